@@ -1,0 +1,53 @@
+Partial Class f76CadCandidatoNew
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents cmdIncluiTrein As VBLibrary.VB6CommandButton
+    Public WithEvents cmdExcluiTrein As VBLibrary.VB6CommandButton
+    Public WithEvents txObservacaoTreinGrid As VBLibrary.VB6TextBox
+    Public WithEvents frEdicaoTrein As VBLibrary.VB6Frame
+    Public WithEvents txCodTrein As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_010 As VBLibrary.VB6CommandButton
+    Public WithEvents cbSitTrein As VBLibrary.VB6ComboBox
+    Public WithEvents txObservacaoTrein As VBLibrary.VB6TextBox
+    Public WithEvents cmdSalvaTrein As VBLibrary.VB6CommandButton
+    Public WithEvents cmdCancelaTrein As VBLibrary.VB6CommandButton
+    Public WithEvents txePrimDia As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeSegDia As VBLibrary.VB6MaskEdBox
+    Public WithEvents CRDater1_010 As CRDater80.CRDater
+    Public WithEvents CRDater1_011 As CRDater80.CRDater
+    Public WithEvents Label46 As VBLibrary.VB6Label
+    Public WithEvents lblNomeTreinamento As VBLibrary.VB6Label
+    Public WithEvents Label48 As VBLibrary.VB6Label
+    Public WithEvents lblPrimDia As VBLibrary.VB6Label
+    Public WithEvents Label50 As VBLibrary.VB6Label
+    Public WithEvents lblSegDia As VBLibrary.VB6Label
+    Public WithEvents Label52 As VBLibrary.VB6Label
+    Public WithEvents Label53 As VBLibrary.VB6Label
+    Public WithEvents grTrein As VBLibrary.VB6MSFlexGrid
+    Public WithEvents Label45 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents txCodClinica As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_008 As VBLibrary.VB6CommandButton
+    Public WithEvents txCodBanco As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlist_009 As VBLibrary.VB6CommandButton
+    Public WithEvents txObservacaoFase As VBLibrary.VB6TextBox
+    Public WithEvents txeDataSolicitacao As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataAdmAprov As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataRecASOArea As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataChegPrevista As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataEncamExames As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataRetDocum As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataRecASO As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeContaCorrente As VBLibrary.VB6MaskEdBox
+    Public WithEvents CRDater1_003 As CRDater80.CRDater
+    Public WithEvents CRDater1_004 As CRDater80.CRDater
+    Public WithEvents CRDater1_005 As CRDater80.CRDater
+    Public WithEvents CRDater1_006 As CRDater80.CRDater
+    Public WithEvents CRDater1_007 As CRDater80.CRDater
+    Public WithEvents CRDater1_008 As CRDater80.CRDater
+    Public WithEvents CRDater1_009 As CRDater80.CRDater
+    Public WithEvents Label26 As VBLibrary.VB6Label
+    Public WithEvents lblDataSolicDoc As VBLibrary.VB6Label
+    Public WithEvents Label28 As VBLibrary.VB6Label
+    Public WithEvents Label29 As VBLibrary.VB6Label
+End Class

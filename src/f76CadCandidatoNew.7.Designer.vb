@@ -1,0 +1,65 @@
+Partial Friend Class f76CadCandidatoNew
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents Label30 As VBLibrary.VB6Label
+    Public WithEvents Label31 As VBLibrary.VB6Label
+    Public WithEvents Label32 As VBLibrary.VB6Label
+    Public WithEvents lblDataAdmAprov As VBLibrary.VB6Label
+    Public WithEvents lblDataRecASOArea As VBLibrary.VB6Label
+    Public WithEvents lblDataChegPrevista As VBLibrary.VB6Label
+    Public WithEvents lblDataEncamExames As VBLibrary.VB6Label
+    Public WithEvents lblDataRetDoc As VBLibrary.VB6Label
+    Public WithEvents Label38 As VBLibrary.VB6Label
+    Public WithEvents lblNomeClinica As VBLibrary.VB6Label
+    Public WithEvents Label40 As VBLibrary.VB6Label
+    Public WithEvents lblDataRecASO As VBLibrary.VB6Label
+    Public WithEvents Label42 As VBLibrary.VB6Label
+    Public WithEvents lblBanco As VBLibrary.VB6Label
+    Public WithEvents Label43 As VBLibrary.VB6Label
+    Public WithEvents Label44 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents chkAutorizDirigir As VBLibrary.VB6CheckBox
+    Public WithEvents chkCracha As VBLibrary.VB6CheckBox
+    Public WithEvents txObservacaoSolicIF As VBLibrary.VB6TextBox
+    Public WithEvents txNumeroIF As VBLibrary.VB6TextBox
+    Public WithEvents txeDataSolicCracha As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataLibCracha As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataEntrFuncArea As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataProtIF As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataAssinContr As VBLibrary.VB6MaskEdBox
+    Public WithEvents CRDater1_012 As CRDater80.CRDater
+    Public WithEvents CRDater1_013 As CRDater80.CRDater
+    Public WithEvents CRDater1_014 As CRDater80.CRDater
+    Public WithEvents CRDater1_015 As CRDater80.CRDater
+    Public WithEvents CRDater1_016 As CRDater80.CRDater
+    Public WithEvents lblDataSolicCracha As VBLibrary.VB6Label
+    Public WithEvents lblDataLibCracha As VBLibrary.VB6Label
+    Public WithEvents lblDataEntrFuncArea As VBLibrary.VB6Label
+    Public WithEvents lblDataProtIF As VBLibrary.VB6Label
+    Public WithEvents lblDataAssinContr As VBLibrary.VB6Label
+    Public WithEvents Label65 As VBLibrary.VB6Label
+    Public WithEvents Label62 As VBLibrary.VB6Label
+    Public WithEvents Label61 As VBLibrary.VB6Label
+    Public WithEvents Label60 As VBLibrary.VB6Label
+    Public WithEvents Label59 As VBLibrary.VB6Label
+    Public WithEvents Label55 As VBLibrary.VB6Label
+    Public WithEvents Label54 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage6 As System.Windows.Forms.TabPage
+    Public WithEvents txObservacao As VBLibrary.VB6TextBox
+    Public WithEvents Label56 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage7 As System.Windows.Forms.TabPage
+    Public WithEvents Label57 As VBLibrary.VB6Label
+    Public WithEvents TVProcSel As VBLibrary.VB6TreeView
+    Public WithEvents SSTab1_TabPage8 As System.Windows.Forms.TabPage
+    Public WithEvents SSTab1_TabPage9 As System.Windows.Forms.TabPage
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents stBar As VBLibrary.VB6StatusBar
+    Public WithEvents stBar_Control As System.Windows.Forms.StatusStrip
+    Public WithEvents stBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stBar_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stBar_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stBar_Panel4 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stBar_Panel5 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents txPossuiOutros As VBLibrary.VB6TextBox
+#End Region
+End Class

@@ -1,0 +1,61 @@
+Friend Partial Class f76CadDependEdita
+    Inherits VBLibrary.VB6Form
+#Region "Campos Originais VB6"
+    Public WithEvents Label26 As VBLibrary.VB6Label
+    Public WithEvents Label25 As VBLibrary.VB6Label
+    Public WithEvents Label24 As VBLibrary.VB6Label
+    Public WithEvents lblPercSegVida As VBLibrary.VB6Label
+    Public WithEvents Label10 As VBLibrary.VB6Label
+    Public WithEvents Label8 As VBLibrary.VB6Label
+    Public WithEvents opSexo_001 As VBLibrary.VB6OptionButton
+    Public WithEvents opSexo_000 As VBLibrary.VB6OptionButton
+    Public WithEvents chkIdFalecimento As VBLibrary.VB6CheckBox
+    Public WithEvents frDtFalecimento As VBLibrary.VB6Frame
+    Public WithEvents txeDtFalecimento As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label21 As VBLibrary.VB6Label
+    Public WithEvents lblDtFalecimento As VBLibrary.VB6Label
+    Public WithEvents cmdPlst1_005 As VBLibrary.VB6CommandButton
+    Public WithEvents txESTpDepESocial As VBLibrary.VB6TextBox
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents txNomeMae As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst1_003 As VBLibrary.VB6CommandButton
+    Public WithEvents txEstadoCivil As VBLibrary.VB6TextBox
+    Public WithEvents Picture1 As VBLibrary.VB6PictureBox
+    Public WithEvents lblTitulo As VBLibrary.VB6Label
+    Public WithEvents Label96 As VBLibrary.VB6Label
+    Public WithEvents stBar As VBLibrary.VB6StatusBar
+    Public WithEvents txTipoDepend As VBLibrary.VB6TextBox
+    Public WithEvents txTipoBeneficiario As VBLibrary.VB6TextBox
+    Public WithEvents txNomeDP As VBLibrary.VB6TextBox
+    Public WithEvents txNroSeqlDP As VBLibrary.VB6TextBox
+    Public WithEvents cmdPlst1_001 As VBLibrary.VB6CommandButton
+    Public WithEvents cmdPlst1_002 As VBLibrary.VB6CommandButton
+    Public WithEvents txeCPFNumeroDigito As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataNascDep As VBLibrary.VB6MaskEdBox
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+    Public WithEvents txeDataNascMae As VBLibrary.VB6MaskEdBox
+    Public WithEvents mskDataExcAssMedDirf As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label23 As VBLibrary.VB6Label
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label22 As VBLibrary.VB6Label
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents lblESTpDepESocial As VBLibrary.VB6Label
+    Public WithEvents Label20 As VBLibrary.VB6Label
+    Public WithEvents Label15 As VBLibrary.VB6Label
+    Public WithEvents Label9 As VBLibrary.VB6Label
+    Public WithEvents Label1 As VBLibrary.VB6Label
+    Public WithEvents lblEstCiv As VBLibrary.VB6Label
+    Public WithEvents Label30 As VBLibrary.VB6Label
+    Public WithEvents Label18 As VBLibrary.VB6Label
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Label5 As VBLibrary.VB6Label
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label4 As VBLibrary.VB6Label
+    Public WithEvents Label2 As VBLibrary.VB6Label
+    Public WithEvents lblTpDep As VBLibrary.VB6Label
+    Public WithEvents lblTpBenef As VBLibrary.VB6Label
+#End Region
+    Public WithEvents stBar_Control As System.Windows.Forms.StatusStrip
+    Public WithEvents stBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+    Public WithEvents stBar_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+End Class

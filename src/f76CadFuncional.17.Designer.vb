@@ -1,0 +1,75 @@
+Friend Partial Class f76CadFuncional
+	Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+
+	Public WithEvents lblTpSalVar As VBLibrary.VB6Label
+	Public WithEvents Label73 As VBLibrary.VB6Label
+	Public WithEvents cbESTpRegimePrev As VBLibrary.VB6ComboBox
+	Public WithEvents frRegimeTrab As VBLibrary.VB6Frame
+	Public WithEvents opESTpRegimeTrab_001 As VBLibrary.VB6OptionButton
+	Public WithEvents opESTpRegimeTrab_000 As VBLibrary.VB6OptionButton
+	Public WithEvents Label72 As VBLibrary.VB6Label
+	Public WithEvents SSTab1_TabPage6 As System.Windows.Forms.TabPage
+	Public WithEvents FrameResc As VBLibrary.VB6Frame
+	Public WithEvents chkOpc_002 As VBLibrary.VB6CheckBox
+	Public WithEvents txCampo_032 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_022 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_033 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_023 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_034 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_024 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_035 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_025 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_036 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_026 As VBLibrary.VB6CommandButton
+	Public WithEvents txeCampo_008 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeCampo_007 As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label4_001 As VBLibrary.VB6Label
+	Public WithEvents Label4_000 As VBLibrary.VB6Label
+	Public WithEvents Label4_002 As VBLibrary.VB6Label
+	Public WithEvents lblMotSai As VBLibrary.VB6Label
+	Public WithEvents Label4_003 As VBLibrary.VB6Label
+	Public WithEvents lblCausaResc As VBLibrary.VB6Label
+	Public WithEvents Label4_004 As VBLibrary.VB6Label
+	Public WithEvents lblCausaRAIS As VBLibrary.VB6Label
+	Public WithEvents Label4_005 As VBLibrary.VB6Label
+	Public WithEvents lblCausaCAGED As VBLibrary.VB6Label
+	Public WithEvents Label4_006 As VBLibrary.VB6Label
+	Public WithEvents lblCausaFGTS As VBLibrary.VB6Label
+	Public WithEvents SSTab1_TabPage7 As System.Windows.Forms.TabPage
+	Public WithEvents Frame9 As VBLibrary.VB6Frame
+	Public WithEvents txCampo_071 As VBLibrary.VB6TextBox
+	Public WithEvents opPossuiCarro_000 As VBLibrary.VB6OptionButton
+	Public WithEvents opPossuiCarro_001 As VBLibrary.VB6OptionButton
+	Public WithEvents txeCampo_028 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeCampo_029 As VBLibrary.VB6MaskEdBox
+	Public WithEvents Label8_009 As VBLibrary.VB6Label
+	Public WithEvents Label8_008 As VBLibrary.VB6Label
+	Public WithEvents Label8_007 As VBLibrary.VB6Label
+	Public WithEvents cmdPlist_049 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_069 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_048 As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_068 As VBLibrary.VB6TextBox
+	Public WithEvents chkSecretaria2 As VBLibrary.VB6CheckBox
+	Public WithEvents chkSecretaria1 As VBLibrary.VB6CheckBox
+	Public WithEvents Frame5 As VBLibrary.VB6Frame
+	Public WithEvents chkOpc_004 As VBLibrary.VB6CheckBox
+	Public WithEvents Label65 As VBLibrary.VB6Label
+	Public WithEvents frBaixada As VBLibrary.VB6Frame
+	Public WithEvents chkOpc_005 As VBLibrary.VB6CheckBox
+	Public WithEvents chkOpc_006 As VBLibrary.VB6CheckBox
+	Public WithEvents txCampo_019 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_031 As VBLibrary.VB6CommandButton
+	Public WithEvents Label64 As VBLibrary.VB6Label
+	Public WithEvents lblNomeAlojamento As VBLibrary.VB6Label
+	Public WithEvents cbEmpresa As VBLibrary.VB6ComboBox
+	Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+	Public WithEvents lblCodPessoaTit As VBLibrary.VB6Label
+	Public WithEvents lblCodPessoa As VBLibrary.VB6Label
+	Public WithEvents lblEmpresa As VBLibrary.VB6Label
+	Public WithEvents SSTab1_TabPage8 As System.Windows.Forms.TabPage
+	Public WithEvents cmdAssinatura As VBLibrary.VB6CommandButton
+	Public WithEvents txCampo_037 As VBLibrary.VB6TextBox
+	Public WithEvents CRAssinatura1 As CRAssinMgr80.CRAssinatura
+#End Region 
+End Class

@@ -1,0 +1,50 @@
+Partial Class f76CadDependEdita
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents txNrSubGrupo As VBLibrary.VB6TextBox
+    Public WithEvents txNrSubGrupoPAeSocial As VBLibrary.VB6TextBox
+    Public WithEvents cmdIncluiProximo As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1 As VBLibrary.VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As TabPage
+    Public WithEvents cmdPlst1_004 As VBLibrary.VB6CommandButton
+    Public WithEvents txDIOrgaoEmissor As VBLibrary.VB6TextBox
+    Public WithEvents txDIEstado As VBLibrary.VB6TextBox
+    Public WithEvents txNroCartNacSaude As VBLibrary.VB6TextBox
+    Public WithEvents txNroDeclNascVivo As VBLibrary.VB6TextBox
+    Public WithEvents txESRICOrgaoEmissor As VBLibrary.VB6TextBox
+    Public WithEvents txeDiDtEmissao As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDINumero As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeNroRegIdentCivil As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeESRICDtExpedicao As VBLibrary.VB6MaskEdBox
+    Public WithEvents Label42 As VBLibrary.VB6Label
+    Public WithEvents Label43 As VBLibrary.VB6Label
+    Public WithEvents Label44 As VBLibrary.VB6Label
+    Public WithEvents Label45 As VBLibrary.VB6Label
+    Public WithEvents Label12 As VBLibrary.VB6Label
+    Public WithEvents Label13 As VBLibrary.VB6Label
+    Public WithEvents Label14 As VBLibrary.VB6Label
+    Public WithEvents Label17 As VBLibrary.VB6Label
+    Public WithEvents Label19 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage1 As TabPage
+    Public WithEvents chkBenefPensao As VBLibrary.VB6CheckBox
+    Public WithEvents chkBenefFichReg As VBLibrary.VB6CheckBox
+    Public WithEvents chkEstudante As VBLibrary.VB6CheckBox
+    Public WithEvents chkBenefSegVida As VBLibrary.VB6CheckBox
+    Public WithEvents chkBenefSegVidaPadrao As VBLibrary.VB6CheckBox
+    Public WithEvents txPercSegVidaPadrao As VBLibrary.VB6TextBox
+    Public WithEvents txCartAssMedica As VBLibrary.VB6TextBox
+    Public WithEvents chkIdAssOdonto As VBLibrary.VB6CheckBox
+    Public WithEvents txCartAssOdonto As VBLibrary.VB6TextBox
+    Public WithEvents chkBenefAssMedica As VBLibrary.VB6CheckBox
+    Public WithEvents Frame2 As VBLibrary.VB6Frame
+    Public WithEvents chkDepRPPS As VBLibrary.VB6CheckBox
+    Public WithEvents chkdepRPPSPermanente As VBLibrary.VB6CheckBox
+    Public WithEvents txLimDepRPPS As VBLibrary.VB6TextBox
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents Frame3 As VBLibrary.VB6Frame
+    Public WithEvents chkPlanoSaudePrivado As VBLibrary.VB6CheckBox
+    Public WithEvents chkIncapFisicaMental As VBLibrary.VB6CheckBox
+    Public WithEvents txeCasamento As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeTutela As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeAdocao As VBLibrary.VB6MaskEdBox
+End Class

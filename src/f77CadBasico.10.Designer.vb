@@ -1,0 +1,84 @@
+Imports VBLibrary
+
+Partial Friend Class f77CadBasico
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents Label90 As VB6Label
+    Public WithEvents Label92 As VB6Label
+    Public WithEvents Label93 As VB6Label
+    Public WithEvents Label94 As VB6Label
+    Public WithEvents chkOpc_015 As VB6CheckBox
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents Label46 As VB6Label
+    Public WithEvents Label45 As VB6Label
+    Public WithEvents Label44 As VB6Label
+    Public WithEvents Label43 As VB6Label
+    Public WithEvents Label42 As VB6Label
+    Public WithEvents Label54 As VB6Label
+    Public WithEvents Label55 As VB6Label
+    Public WithEvents Label56 As VB6Label
+    Public WithEvents Label57 As VB6Label
+    Public WithEvents Label58 As VB6Label
+    Public WithEvents Label64 As VB6Label
+    Public WithEvents Label63 As VB6Label
+    Public WithEvents Label62 As VB6Label
+    Public WithEvents Label61 As VB6Label
+    Public WithEvents Label60 As VB6Label
+    Public WithEvents Label59 As VB6Label
+    Public WithEvents Label67 As VB6Label
+    Public WithEvents Label66 As VB6Label
+    Public WithEvents Label65 As VB6Label
+    Public WithEvents Label7 As VB6Label
+    Public WithEvents Label8 As VB6Label
+    Public WithEvents Label9 As VB6Label
+    Public WithEvents Label11 As VB6Label
+    Public WithEvents Label112 As VB6Label
+    Public WithEvents Label114 As VB6Label
+    Public WithEvents Label115 As VB6Label
+    Public WithEvents Label116 As VB6Label
+    Public WithEvents Label117 As VB6Label
+    Public WithEvents Label123 As VB6Label
+    Public WithEvents Label124 As VB6Label
+    Public WithEvents Label142 As VB6Label
+    Public WithEvents Label143 As VB6Label
+    Public WithEvents Line_001 As VB6Line
+    Public WithEvents Line_002 As VB6Line
+    Public WithEvents Line_000 As VB6Line
+    Public WithEvents Line_003 As VB6Line
+    Public WithEvents txeCampo_035 As VB6MaskEdBox
+    Public WithEvents txeCampo_028 As VB6MaskEdBox
+    Public WithEvents txeCampo_024 As VB6MaskEdBox
+    Public WithEvents txeCampo_021 As VB6MaskEdBox
+    Public WithEvents txeCampo_011 As VB6MaskEdBox
+    Public WithEvents txeCampo_010 As VB6MaskEdBox
+    Public WithEvents txeCampo_009 As VB6MaskEdBox
+    Public WithEvents txeCampo_007 As VB6MaskEdBox
+    Public WithEvents txeCampo_008 As VB6MaskEdBox
+    Public WithEvents txeCampo_020 As VB6MaskEdBox
+    Public WithEvents txCampo_031 As VB6TextBox
+    Public WithEvents txCampo_030 As VB6TextBox
+    Public WithEvents txCampo_034 As VB6TextBox
+    Public WithEvents txCampo_032 As VB6TextBox
+    Public WithEvents txCampo_033 As VB6TextBox
+    Public WithEvents txCampo_035 As VB6TextBox
+    Public WithEvents txCampo_038 As VB6TextBox
+    Public WithEvents txCampo_040 As VB6TextBox
+    Public WithEvents txCampo_039 As VB6TextBox
+    Public WithEvents txCampo_037 As VB6TextBox
+    Public WithEvents txCampo_036 As VB6TextBox
+    Public WithEvents txCampo_042 As VB6TextBox
+    Public WithEvents txCampo_041 As VB6TextBox
+    Public WithEvents cmdPlist_008 As VB6CommandButton
+    Public WithEvents cmdPlist_009 As VB6CommandButton
+    Public WithEvents cmdPlist_010 As VB6CommandButton
+    Public WithEvents txCampo_066 As VB6TextBox
+    Public WithEvents txCampo_068 As VB6TextBox
+    Public WithEvents txCampo_070 As VB6TextBox
+    Public WithEvents cmdPlist_021 As VB6CommandButton
+    Public WithEvents txCampo_086 As VB6TextBox
+    Public WithEvents SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents Label36 As VB6Label
+    Public WithEvents Label35 As VB6Label
+    Public WithEvents Label34 As VB6Label
+#End Region
+End Class

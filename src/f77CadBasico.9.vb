@@ -1,0 +1,555 @@
+Imports VB = Microsoft.VisualBasic
+
+Partial Friend Class f77CadBasico
+    Inherits VBLibrary.VB6Form
+
+    ''' <summary>
+    ''' Returns True when no external registration row with mteCandidato = 2 exists for the person,
+    ''' so only an existing row can fail the check. Returns False on any exception, because fRet is
+    ''' set only after every field has passed.
+    ''' </summary>
+    Private Function fValidaDadosFuncionaisObr() As Boolean
+
+        Dim sSQL As String = ""
+        Dim rs As ADODB.Recordset
+        Dim fRet As Boolean = False
+
+        Try
+
+            sSQL = String.Format(
+                "SELECT * FROM ((((
+                MATRICULA_EXTERNA INNER JOIN PESSOA_FUNC ON
+                MATRICULA_EXTERNA.mteCodPessoa = PESSOA_FUNC.pfuCodPessoa)
+                INNER JOIN PESSOA_FISICA ON
+                PESSOA_FISICA.pfiCodPessoa = PESSOA_FUNC.pfuCodPessoa)
+                INNER JOIN PESSOA_FIS_FUNC ON
+                PESSOA_FIS_FUNC.pffCodPessoa = PESSOA_FISICA.pfiCodPessoa)
+                INNER JOIN PESSOA_PESS ON
+                PESSOA_PESS.pesCodPessoa = pffCodPessoa)
+                WHERE MATRICULA_EXTERNA.mteCandidato = 2
+                AND MATRICULA_EXTERNA.mteCodPessoa = {0}", lCodPessoa)
+            rs = HSIS.BDConexao.Execute(sSQL, , 0)
+
+            ' Each required field fails when its text is blank or its numeric value is zero or
+            ' less. Prefixing "" turns a database null into an empty string before the test.
+            If Not rs.EOF Then 'Se existir registro
+
+                If Trim("" & rs.Fields("pfuCodLotacao").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuCodBancoPgto").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuTipoSalario").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuCodRecebimento").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuCodMaoObra").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuDtInicioContrato").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuTipoContrato").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pfuMotivoContrato").Value) = "" Then Return False
+                If IsDBNullToDouble("" & rs.Fields("pfuCodGRPS").Value) <= 0 Then Return False
+                If Trim("" & rs.Fields("pfuCodTime").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pffCodSindicato").Value) = "" Then Return False
+                If Trim("" & rs.Fields("pffCodCargo").Value) = "" Then Return False
+                If IsDBNullToDouble("" & rs.Fields("pffValorSalario").Value) <= 0 Then Return False
+                If Trim("" & rs.Fields("pffCodHorario").Value) = "" Then Return False
+                If IsDBNullToDouble("" & rs.Fields("pffNroRegistro").Value) <= 0 Then Return False
+                If Trim("" & rs.Fields("pffPerAquisitivo").Value) = "" Then Return False
+                ' The eSocial registration passes if either the text or the numeric column holds a
+                ' positive value.
+                If IsDBNullToDouble("" & rs.Fields("pffESMatrESocialTx").Value) <= 0 AndAlso
+                    IsDBNullToDouble(rs.Fields("pffESMatrESocial").Value) <= 0 Then
+                    Return False
+                End If
+
+            End If
+
+            fRet = True
+
+        Catch ex As Exception
+
+            oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fValidaDadosFuncionaisObr")
+
+        End Try
+
+        Return fRet
+
+    End Function
+
+    Private Sub CRMATR1_ValidaAntes(ByRef Cancela As Boolean) Handles CRMATR1.ValidaAntes
+
+        ' Mode 1 skips this check. Customer CST0064 requires extension field 10 for person type TE
+        ' before the registration selection can go on.
+        If iModoEdicao <> 1 Then
+            If HSIS.CustomID = "CST0064" And sTipoPessoa = "TE" Then
+                'Campo de extensão 10 obrigatorio na pessoa de get terceiro
+                If Not oExtensao.BuscaValorCmpUsr(lCodPessoa, 10) Then
+                    VBLibrary.VB6Methods.MsgBox6("Informe o Campo de extensão 10", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "AVISO")
+                    Cancela = True
+                    Exit Sub
+                End If
+            End If
+        End If
+
+        Cancela = False
+
+    End Sub
+
+    Private Sub CRMATR2_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR2.Erro
+        Dim iRC As Short
+        iRC = oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+    End Sub
+
+    Private Sub CRMATR2_Resposta(ByVal Status As Boolean) Handles CRMATR2.Resposta
+        If Status Then
+            With CRMATR2
+                lCodPesDemHist = .CR_oCodPessoa
+            End With
+        Else
+            ' No selection leaves 0 as the person code.
+            lCodPesDemHist = 0
+        End If
+        cmdSubst(0).Enabled = True
+        cmdSubst(1).Enabled = False
+    End Sub
+
+    Private Sub CRTPES1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String, ByVal Tipo As Short) Handles CRTPES1.Erro
+
+        Dim iRC As Short
+
+        iRC = oErr.CR_ExibeErros(CodErro, Descricao, 16, OndeOcorreu, Tipo)
+
+    End Sub
+
+    Private Sub CRTPES1_Resposta(ByVal pModo As Boolean) Handles CRTPES1.Resposta
+
+        On Error GoTo Trata_Erro
+
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
+
+        If pModo Then
+
+            sCodAgrupMatr = CRTPES1.CR_CodAgrupMatr
+            sTipoPessoa = CRTPES1.CR_CodTipoPessoa
+            fPessoaFisica = CRTPES1.CR_PessoaFisica
+            fCadastroNormal = CRTPES1.CR_CadastroNormal
+
+        Else
+
+            sCodAgrupMatr = ""
+            sTipoPessoa = ""
+            fPessoaFisica = False
+            fCadastroNormal = False
+
+        End If
+
+        ' PIS and RG apply only to natural persons. For any other type they are cleared, so values
+        ' from a previous selection are not kept.
+        If Not fPessoaFisica Then
+            txePIS.Enabled = False
+            txeRG.Enabled = False
+            txePIS.Text = ""
+            txeRG.Text = ""
+        Else
+            txePIS.Enabled = True
+            txeRG.Enabled = True
+            txePIS.SetFocus()
+        End If
+
+Sair:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+Trata_Erro:
+
+        Dim iRC As Short
+
+        iRC = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Seleção Tipo Pessoa", 0)
+
+        ' Resuming at Sair restores the mouse pointer after an error.
+        Resume Sair
+
+    End Sub
+
+    Private Sub Form_Activate() Handles Me.Activate
+
+        ' Works as a one-shot flag: the photo is reloaded on the activation after the flag is set,
+        ' and only once a person is loaded.
+        If iUsaActivate = 1 Then
+            If lCodPessoa <> 0 Then
+                CRFoto1.CR_BuscaFoto()
+            End If
+            iUsaActivate = 0
+        End If
+
+    End Sub
+
+    Private Sub VerificaAcessoPFLModulo(ByRef pCodPerfil As String)
+        Dim sSql As String
+        sSql = "SELECT Privilegio" &
+                " FROM SIS_PERFIL_RECURSO " &
+                " WHERE CodPerfil = '" & pCodPerfil & "'"
+    End Sub
+
+    ''' <summary>
+    ''' Setting Cancel to -1 keeps the form open. Checks continue after a cancel, so every open
+    ''' sub-window is still offered the chance to close.
+    ''' </summary>
+    Private Sub Form_QueryUnload(ByRef Cancel As Short, ByRef UnloadMode As Short) Handles Me.QueryUnload
+
+        On Error Resume Next
+
+        Dim fSaiu As Boolean
+        Dim iRC, iResp As Short
+
+        ' In edit mode 1, a generated registration number blocks closing altogether.
+        If iModoEdicao = 1 Then
+            If fMatriculaGerada Then
+                iRC = oErr.CR_Msg(202, 64, "Crítica")
+                Cancel = -1
+                Exit Sub
+            End If
+        End If
+
+        'Sair
+        If CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crBtnSave) Then
+            iResp = oErr.CR_Msg(1, 36, "Saída")
+            If iResp = 6 Then
+                Cancel = -1
+                CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crBtnSave)
+            End If
+        End If
+
+        ' Each sub-window decides through CR_Unload whether it may close. If it refuses, closing
+        ' is cancelled and that window is brought to the front.
+        If fCadFuncAberto Then
+            f76CadFuncional.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f76CadFuncional.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f76CadFuncional)
+            End If
+        End If
+
+        If fCadExtAberto Then
+            f76CadExtensao.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f76CadExtensao.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f76CadExtensao)
+            End If
+
+        End If
+
+        ' The customer or document-link option decides which document window class was opened, so
+        ' the matching one is closed.
+        If HSIS.CustomID = "CST0002" Or S_ZenbeTra.A_Opcoes.RotVincDocColab = 1 Then
+            If fCadDocAberto Then
+                f77CadDocumentoNewC.CR_Unload(fSaiu)
+                If Not fSaiu Then
+                    Cancel = -1
+                    iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                    f77CadDocumentoNewC.ZOrder(0)
+                Else
+                    VBLibrary.VB6Methods.Unload6(f77CadDocumentoNewC)
+                End If
+
+            End If
+        Else
+            If fCadDocAberto Then
+                f77CadDocumento.CR_Unload(fSaiu)
+                If Not fSaiu Then
+                    Cancel = -1
+                    iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                    f77CadDocumento.ZOrder(0)
+                Else
+                    VBLibrary.VB6Methods.Unload6(f77CadDocumento)
+                End If
+
+            End If
+        End If
+
+
+        If fCadFoto Then
+            F77CadFoto.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                F77CadFoto.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(F77CadFoto)
+            End If
+        End If
+
+
+        If fCadCandAberto Then
+            f76CadCandidatoNew.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f76CadCandidatoNew.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f76CadCandidatoNew)
+            End If
+        End If
+
+        If fCadDependAberto Then
+            f76CadDependentes.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f76CadDependentes.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f76CadDependentes)
+            End If
+        End If
+
+        If fCadAdmisAberto Then
+            f76CadAdmissao.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f76CadAdmissao.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f76CadAdmissao)
+            End If
+        End If
+
+
+        If fCadPreferAberto Then
+            f77CadPreferencias.CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                f77CadPreferencias.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(f77CadPreferencias)
+            End If
+        End If
+
+        If I_CurriculoAberto Then
+
+            Cancel = -1
+            iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+            f77CurriculoNovo.ZOrder(0)
+
+        Else
+
+            VBLibrary.VB6Methods.Unload6(f77CurriculoNovo)
+
+        End If
+
+
+        ' On exit, a vacancy reservation marked "X" for a status 2 or 3 candidate is released and
+        ' the reservation mark is cleared.
+        If CR77Lib.I_AprovAdmissao = 1 Then
+            'Remove reserva de vaga de emprego
+            If S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 2 Or S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 3 Then
+                If CRMATR1.CR_oReserva = "X" And S_ZenbeTra.oCadPes.CR_EEMCodPessoa <> 0 Then
+                    iRC = CInt(CR77Lib.oModObj.CR_fSetRegOcup(S_ZenbeTra.oCadPes.CR_EEMCodPessoa, 2))
+                    CRMATR1.CR_iReserva = ""
+                End If
+            End If
+        End If
+
+
+    End Sub
+
+    Private Sub Form_Unload(ByRef Cancel As Short) Handles Me.Unload
+
+        On Error Resume Next
+
+    End Sub
+
+    Private Sub lstApar_Click() Handles lstApar.Click
+
+        If Me.lstApar.ListCount Then
+            ' Expects the item text to read "code - description". For example, "AB - Desc" has "-"
+            ' at position 4, which leaves "AB". An item without "-" gives a negative length.
+            sCodTipoApar = VB.Left(lstApar.Text, InStr(lstApar.Text, "-") - 2)
+            cmdExcApar.Enabled = True
+        End If
+
+    End Sub
+
+    Private Sub opAprovacao_Click(ByRef Index As Short)
+
+        Dim oSuperv As o77EstrutChefias
+        oSuperv = New o77EstrutChefias
+        Dim sParce As String = ""
+        Dim iRC As Short
+
+        If Index = 0 Then
+
+            ' Cleared so that numbers from an earlier click are not reused when the lookup fails.
+            lNroRequisicao = 0
+            lNroVaga = 0
+
+            bRet = CR77Lib.oModObj.CR_f77BuscaRequisicao(HSIS.CodEmpresa, lCodPessoa, lNroRequisicoes, lNroRequisicao, lNroVaga, lNroProcessos, sCodProcesso)
+
+            ' Without a linked requisition, approval goes on unless requisitions are made
+            ' mandatory.
+            If bRet = False Then
+                If CR77Lib.I_UtilObrigReqPessoal = 1 Then
+                    sMsg = "Não há Processo Seletivo com Requisição de Pessoal vinculado a este candidato."
+                    VBLibrary.VB6Methods.MsgBox6(sMsg, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Crítica")
+                    Exit Sub
+                End If
+            Else
+                ' With more than one qualifying process the vacancy to fill is ambiguous, so
+                ' nothing is linked until the user leaves only one process.
+                If lNroProcessos > 1 Then
+
+                    sMsg = "Este candidato está vinculado em condições de admissão a mais de um processo seletivo com"
+                    sMsg += " requisição de pessoal! Modifique a situação do candidato no processo seletivo"
+                    sMsg += " para que reste apenas um processo seletivo em condições de admissão."
+                    VBLibrary.VB6Methods.MsgBox6(sMsg, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Crítica")
+                    Exit Sub
+
+                Else
+
+                    ' With exactly one requisition the vacancy is occupied straight away.
+                    ' Otherwise the user chooses it in the requisition/vacancy window first.
+                    If lNroRequisicoes = 1 Then
+
+                        bRet = CR77Lib.oModObj.CR_f77VagaQuadroVagasSetaOcupante(HSIS.CodEmpresa, lNroVaga, lCodPessoa, CR77Lib.oModObj.CR_fGetDtAdm(lCodPessoa), lNroRequisicao)
+
+                    Else
+
+                        lNroRequisicao = 0
+                        lNroVaga = 0
+
+                        VBLibrary.VB6Methods.MsgBox6("Escolha a seguir a Requisição/Vaga a ser associada ao novo Colaborador.",
+                                vbCritical + vbOKOnly, "Seleção Requisição/Vaga")
+
+                        fCadRV.ExibeReqProcesso(True, sCodProcesso)
+
+                        bRet = CR77Lib.oModObj.CR_f77VagaQuadroVagasSetaOcupante(HSIS.CodEmpresa, lNroVaga, lCodPessoa, CR77Lib.oModObj.CR_fGetDtAdm(lCodPessoa), lNroRequisicao)
+
+                        ' This branch returns here, so the month-end block, the status change and
+                        ' the supervisor notice below do not run for it.
+                        Exit Sub
+
+                    End If
+
+                End If
+
+            End If
+
+        End If
+
+        iRC = CR77Lib.oFAD.CR_fGetParamGEF(0, "", 0, 1200, sParce)
+
+        ' The parameter value is a count of business days before month end; from that many
+        ' weekdays before the last day of the month onward, admissions are refused.
+        If Val(sParce) > 0 Then
+            Dim dDtString As Date
+            dDtString = CR77Lib.oLib.CR_fUltimoDiaMes(Month(Today), Year(Today)) & "/" & Month(Today) & "/" & Year(Today)
+
+            ' Walks back from the last day of the month and counts only Monday to Friday. Weekday
+            ' with Sunday as first day gives 1 for Sunday and 7 for Saturday. Example: the month
+            ' ends on Friday the 31st and the value is 2; the 31st and 30th are counted and the
+            ' loop stops on the 29th. Admission is then blocked on the 30th and 31st.
+            While (Val(sParce) > 0)
+
+                If Not VBLibrary.VB6Support.Weekday6(VBLibrary.VB6Methods.CDate6(dDtString), 1) = 1 And Not VBLibrary.VB6Support.Weekday6(VBLibrary.VB6Methods.CDate6(dDtString), 1) = 7 Then
+                    sParce = Val(sParce) - 1
+                End If
+
+                dDtString = VBLibrary.VB6VariantMethods.DateAdd6("d", -1, dDtString)
+
+            End While
+
+            ' The date left by the loop is the last day still open. Any later day in the month is
+            ' blocked.
+            If VBLibrary.VB6Methods.CDate6(dDtString) < Today Then
+                VBLibrary.VB6Methods.MsgBox6("Admissões bloqueadas até o final do mês.", vbInformation, "AVISO")
+                Exit Sub
+            End If
+        End If
+
+        ' An active Save button means the screen has unsaved edits. Approval is refused and both
+        ' options are cleared, so no choice appears selected.
+        If CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crBtnSave) Then
+            iRC = oErr.CR_Msg(202, 16, "Crítica")
+            opAprovacao(0).Value = False
+            opAprovacao(1).Value = False
+            Exit Sub
+        End If
+
+        'Matricula
+        If CR77Lib.I_AprovAdmissao = 1 Then
+            ' Index 0 approves and gives candidate status 0. Any other index rejects and gives
+            ' status 3. Both are audited with the registration number.
+            If Index = 0 Then
+                S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 0
+                CR77Lib.oAudit.CR_Registra("Cadastro Pessoal/Dados Pessoais/Aprovação/Matr:" & lMatricula)
+            Else
+                S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 3
+                CR77Lib.oAudit.CR_Registra("Cadastro Pessoal/Dados Pessoais/Reprovação/Matr:" & lMatricula)
+            End If
+            S_ZenbeTra.oCadPes.CR_EEMCodAgrupMatr = sCodAgrupMatr
+            S_ZenbeTra.oCadPes.CR_TrocaStatusAprov()
+            CRMATR1.CR_iReserva = ""
+            CRMATR1.CR_Reset()
+            frAprovacao.Visible = False
+        End If
+
+        Select Case HSIS.CustomID
+
+            Case "CST0085"
+
+                With oSuperv
+                    CR77LibLogin.SetaConexao(.BDConexao)
+                    .BDClasse = HSIS.BDClasse
+                    lCodPessoaSuperv = .BuscaSupervisor(lCodPessoa)
+                End With
+
+                txtObsReprovacao.Text = ""
+
+                'envia e-mail de notificação para o supervisor
+                If CR77Lib.oModObj.CR_f77GetmteCandidato(lCodPessoa) = 3 Then
+                    fraObsReprovacao.Visible = True
+                    fraObsReprovacao.ZOrder(0)
+                Else
+                    Call CR77Email.CR_s77EnviaEmail(Me, lCodPessoaSuperv, lCodPessoa, 1, False, HSIS.CustomID, "")
+                End If
+
+        End Select
+
+        ' The supervisor lookup object is created on every click, so it is disposed here on every
+        ' path that reaches the end.
+        oSuperv.Dispose()
+        oSuperv = Nothing
+
+    End Sub
+
+    Private Sub opOpc_Click(ByRef Index As Short)
+
+        'Altera status dos botões
+        If lfLoading = False Then
+
+            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnSave, CRToolBar80.crEnumTBBotaoStatus.crStatusDisabled)
+            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnCancel, CRToolBar80.crEnumTBBotaoStatus.crStatusDisabled)
+
+            ' Option 4 makes field 19 inapplicable and option 16 does the same for field 40. The
+            ' field is emptied and disabled so no leftover value remains.
+            If opOpc(4).Value Then
+                txeCampo(19).Text = ""
+                txeCampo(19).Enabled = False
+            Else
+                txeCampo(19).Enabled = True
+                txeCampo(19).SetFocus()
+            End If
+
+            If opOpc(16).Value Then
+                txeCampo(40).Text = ""
+                txeCampo(40).Enabled = False
+            Else
+                txeCampo(40).Enabled = True
+                txeCampo(40).SetFocus()
+            End If
+
+        End If
+
+    End Sub
+
+End Class

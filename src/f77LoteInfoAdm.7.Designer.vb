@@ -1,0 +1,50 @@
+Partial Class f77LoteInfoAdm
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents lblNomeSubContratado As VBLibrary.VB6Label
+    Public WithEvents lblTitSubContratado As VBLibrary.VB6Label
+    Public WithEvents Label59 As VBLibrary.VB6Label
+    Public WithEvents lblBanco As VBLibrary.VB6Label
+    Public WithEvents lblMaoObra As VBLibrary.VB6Label
+    Public WithEvents lblCdGrps As VBLibrary.VB6Label
+    Public WithEvents lblCdReceb As VBLibrary.VB6Label
+    Public WithEvents lblTpSal As VBLibrary.VB6Label
+    Public WithEvents lblMotivo As VBLibrary.VB6Label
+    Public WithEvents lblTpContr As VBLibrary.VB6Label
+    Public WithEvents Label6 As VBLibrary.VB6Label
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents Label10 As VBLibrary.VB6Label
+    Public WithEvents Label11 As VBLibrary.VB6Label
+    Public WithEvents Label12 As VBLibrary.VB6Label
+    Public WithEvents Label13 As VBLibrary.VB6Label
+    Public WithEvents Label14 As VBLibrary.VB6Label
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Label15 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents frEmprGer As VBLibrary.VB6Frame
+    Public WithEvents Label19 As VBLibrary.VB6Label
+    Public WithEvents Label16 As VBLibrary.VB6Label
+    Public WithEvents lblSind As VBLibrary.VB6Label
+    Public WithEvents lblHorar As VBLibrary.VB6Label
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents Label49 As VBLibrary.VB6Label
+    Public WithEvents Label51 As VBLibrary.VB6Label
+    Public WithEvents lblTpBenef As VBLibrary.VB6Label
+    Public WithEvents Label46 As VBLibrary.VB6Label
+    Public WithEvents Label54 As VBLibrary.VB6Label
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents frTabSalarial As VBLibrary.VB6Frame
+    Public WithEvents frNiveis As VBLibrary.VB6Frame
+    Public WithEvents cbNiveis As VBLibrary.VB6ComboBox
+    Public WithEvents Label45 As VBLibrary.VB6Label
+    Public WithEvents lblTabSalVig As VBLibrary.VB6Label
+    Public WithEvents lblTabSal As VBLibrary.VB6Label
+    Public WithEvents lblTabSalNome As VBLibrary.VB6Label
+    Public WithEvents frCargo As VBLibrary.VB6Frame
+    Public WithEvents Label18 As VBLibrary.VB6Label
+    Public WithEvents lblCargo As VBLibrary.VB6Label
+    Public WithEvents lblNivel As VBLibrary.VB6Label
+    Public WithEvents Label55 As VBLibrary.VB6Label
+    Public WithEvents lblClasse As VBLibrary.VB6Label
+    Public WithEvents Label56 As VBLibrary.VB6Label
+End Class

@@ -1,0 +1,81 @@
+Imports VBLibrary
+
+Partial Friend Class f77LoteInfoAdmESocial
+	Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+	Public WithEvents Picture1 As VB6PictureBox
+	Public WithEvents Label96 As VB6Label
+    Public WithEvents lblTitulo As VB6Label
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents SSTab1 As VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As System.Windows.Forms.TabPage
+    Public WithEvents chkOpc_000 As VB6CheckBox
+    Public WithEvents cmdPlist_024 As VB6CommandButton
+    Public WithEvents txCampo_005 As VB6TextBox
+    Public WithEvents txCampo_004 As VB6TextBox
+    Public WithEvents cmdPlist_000 As VB6CommandButton
+    Public WithEvents cmdPlist_023 As VB6CommandButton
+    Public WithEvents txCampo_003 As VB6TextBox
+    Public WithEvents cmdPlist_022 As VB6CommandButton
+    Public WithEvents txCampo_002 As VB6TextBox
+    Public WithEvents cmdPlist_013 As VB6CommandButton
+    Public WithEvents txCampo_001 As VB6TextBox
+    Public WithEvents txCampo_000 As VB6TextBox
+    Public WithEvents lblLotac As VB6Label
+    Public WithEvents lblFilial As VB6Label
+    Public WithEvents Label41 As VB6Label
+    Public WithEvents lblTipoPessoa As VB6Label
+    Public WithEvents Label8 As VB6Label
+    Public WithEvents Label39 As VB6Label
+    Public WithEvents Label27 As VB6Label
+    Public WithEvents Line2 As VB6Line
+    Public WithEvents lblEmpresa As VB6Label
+    Public WithEvents Label9 As VB6Label
+    Public WithEvents Label4 As VB6Label
+    Public WithEvents SSTab1_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents chkOpc_001 As VB6CheckBox
+    Public WithEvents Frame2 As VB6Frame
+    Public WithEvents txCampo_072 As VB6TextBox
+    Public WithEvents cmdPlist_037 As VB6CommandButton
+    Public WithEvents txCampo_009 As VB6TextBox
+    Public WithEvents txCampo_010 As VB6TextBox
+    Public WithEvents txCampo_011 As VB6TextBox
+    Public WithEvents txCampo_012 As VB6TextBox
+    Public WithEvents txCampo_013 As VB6TextBox
+    Public WithEvents txCampo_014 As VB6TextBox
+    Public WithEvents cmdPlist_012 As VB6CommandButton
+    Public WithEvents txeCampo_000 As VB6MaskEdBox
+    Public WithEvents txeCampo_030 As VB6MaskEdBox
+    Public WithEvents Label127 As VB6Label
+    Public WithEvents Label48 As VB6Label
+    Public WithEvents lblTxCampo72 As VB6Label
+    Public WithEvents Label26 As VB6Label
+    Public WithEvents Label25 As VB6Label
+    Public WithEvents Label24 As VB6Label
+    Public WithEvents Label21 As VB6Label
+    Public WithEvents Label20 As VB6Label
+    Public WithEvents Label5 As VB6Label
+    Public WithEvents txCampo_008 As VB6TextBox
+    Public WithEvents txCampo_007 As VB6TextBox
+    Public WithEvents txCampo_006 As VB6TextBox
+    Public WithEvents cmdPlist_027 As VB6CommandButton
+    Public WithEvents cmdPlist_026 As VB6CommandButton
+    Public WithEvents cmdPlist_025 As VB6CommandButton
+    Public WithEvents FrSexo As VB6Frame
+    Public WithEvents opOpc_000 As VB6OptionButton
+    Public WithEvents opOpc_001 As VB6OptionButton
+    Public WithEvents Label36 As VB6Label
+    Public WithEvents Label33 As VB6Label
+    Public WithEvents Label32 As VB6Label
+    Public WithEvents lblEstCiv As VB6Label
+    Public WithEvents lblNacion As VB6Label
+    Public WithEvents lblGrauInstr As VB6Label
+    Public WithEvents SSTab1_TabPage2 As System.Windows.Forms.TabPage
+    Public WithEvents Label15 As VB6Label
+    Public WithEvents Label3 As VB6Label
+    Public WithEvents Label14 As VB6Label
+    Public WithEvents Label13 As VB6Label
+    Public WithEvents Label12 As VB6Label
+    Public WithEvents Label11 As VB6Label
+#End Region
+End Class

@@ -1,0 +1,61 @@
+Partial Friend Class fEmissDocum
+    Inherits VBLibrary.VB6Form
+#Region "Windows Form Designer generated code "
+    Public WithEvents lbLotacao As VBLibrary.VB6Label
+    Public WithEvents Label7 As VBLibrary.VB6Label
+    Public WithEvents Label5 As VBLibrary.VB6Label
+    Public WithEvents Label3 As VBLibrary.VB6Label
+    Public WithEvents Shape1 As VBLibrary.VB6Shape
+    Public WithEvents lbIntervalo As VBLibrary.VB6Label
+    Public WithEvents Shape2 As VBLibrary.VB6Shape
+    Public WithEvents lbFim As VBLibrary.VB6Label
+    Public WithEvents lbIni As VBLibrary.VB6Label
+    Public WithEvents lbMov As VBLibrary.VB6Label
+    Public WithEvents MskDtTransfFim As VBLibrary.VB6MaskEdBox
+    Public WithEvents MskDtTransfInic As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataFinal As VBLibrary.VB6MaskEdBox
+    Public WithEvents txeDataInicio As VBLibrary.VB6MaskEdBox
+    Public WithEvents txTpBenef As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_015 As VBLibrary.VB6CommandButton
+    Public WithEvents txHorario As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_017 As VBLibrary.VB6CommandButton
+    Public WithEvents txBancoPagto As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_016 As VBLibrary.VB6CommandButton
+    Public WithEvents txCodRecebimento As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_019 As VBLibrary.VB6CommandButton
+    Public WithEvents txTpSal As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_018 As VBLibrary.VB6CommandButton
+    Public WithEvents txCargo As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_014 As VBLibrary.VB6CommandButton
+    Public WithEvents txSindicato As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_013 As VBLibrary.VB6CommandButton
+    Public WithEvents txLotacao As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_012 As VBLibrary.VB6CommandButton
+    Public WithEvents CbTipoMov As VBLibrary.VB6ComboBox
+    Public WithEvents SSTab1_TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents Label26 As VBLibrary.VB6Label
+    Public WithEvents lbCargoPret As VBLibrary.VB6Label
+    Public WithEvents Label24 As VBLibrary.VB6Label
+    Public WithEvents lbCargoAlt As VBLibrary.VB6Label
+    Public WithEvents ckSitAtual As VBLibrary.VB6CheckBox
+    Public WithEvents ckTransPais As VBLibrary.VB6CheckBox
+    Public WithEvents ckTransEst As VBLibrary.VB6CheckBox
+    Public WithEvents ckTransCid As VBLibrary.VB6CheckBox
+    Public WithEvents ckDispViagem As VBLibrary.VB6CheckBox
+    Public WithEvents txCargoPret As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_020 As VBLibrary.VB6CommandButton
+    Public WithEvents txCargoAlt As VBLibrary.VB6TextBox
+    Public WithEvents cmdPLst_021 As VBLibrary.VB6CommandButton
+    Public WithEvents SSTab1_TabPage4 As System.Windows.Forms.TabPage
+    Public WithEvents Label8 As VBLibrary.VB6Label
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents cmdLimpaColab As VBLibrary.VB6CommandButton
+    Public WithEvents txColabs As VBLibrary.VB6TextBox
+    Public WithEvents SSTab1_TabPage5 As System.Windows.Forms.TabPage
+    Public WithEvents Label25 As VBLibrary.VB6Label
+    Public WithEvents LstColab As VBLibrary.VB6CheckedListBox
+    Public WithEvents CmdSelTodos As VBLibrary.VB6CommandButton
+    Public WithEvents CmdDesmTodos As VBLibrary.VB6CommandButton
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
+#End Region
+End Class

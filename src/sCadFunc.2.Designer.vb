@@ -1,0 +1,77 @@
+Imports VBLibrary
+
+Partial Friend Class sCadFunc
+    Inherits VBLibrary.VB6Form
+
+    Public WithEvents cmdImprime As VB6CommandButton
+    Public WithEvents PL1 As CRPLst80.PL
+    Public WithEvents cmdOper_002 As VB6CommandButton
+    Public WithEvents cmdOper_001 As VB6CommandButton
+    Public WithEvents cmdOper_000 As VB6CommandButton
+    Public WithEvents SSTab1 As VB6SSTab
+    Public WithEvents SSTab1_TabPage0 As TabPage
+    Public WithEvents Frame3 As VB6Frame
+    Public WithEvents txCampo_040 As VB6TextBox
+    Public WithEvents cmdPlist_029 As VB6CommandButton
+    Public WithEvents txCampo_039 As VB6TextBox
+    Public WithEvents cmdPlist_028 As VB6CommandButton
+    Public WithEvents txCampo_038 As VB6TextBox
+    Public WithEvents Label23 As VB6Label
+    Public WithEvents Label22 As VB6Label
+    Public WithEvents Label1 As VB6Label
+    Public WithEvents cmdPlist_007 As VB6CommandButton
+    Public WithEvents cmdPlist_006 As VB6CommandButton
+    Public WithEvents cmdPlist_005 As VB6CommandButton
+    Public WithEvents cmdPlist_004 As VB6CommandButton
+    Public WithEvents cmdPlist_003 As VB6CommandButton
+    Public WithEvents cmdPlist_002 As VB6CommandButton
+    Public WithEvents cmdPlist_001 As VB6CommandButton
+    Public WithEvents txCampo_003 As VB6TextBox
+    Public WithEvents txCampo_004 As VB6TextBox
+    Public WithEvents txCampo_006 As VB6TextBox
+    Public WithEvents txCampo_001 As VB6TextBox
+    Public WithEvents txCampo_002 As VB6TextBox
+    Public WithEvents txCampo_007 As VB6TextBox
+    Public WithEvents txCampo_005 As VB6TextBox
+    Public WithEvents txeCampo_002 As VB6MaskEdBox
+    Public WithEvents txeCampo_001 As VB6MaskEdBox
+    Public WithEvents txeCampo_000 As VB6MaskEdBox
+    Public WithEvents lblBanco As VB6Label
+    Public WithEvents lblMaoObra As VB6Label
+    Public WithEvents lblCdGrps As VB6Label
+    Public WithEvents lblCdReceb As VB6Label
+    Public WithEvents lblTpSal As VB6Label
+    Public WithEvents lblMotivo As VB6Label
+    Public WithEvents lblTpContr As VB6Label
+    Public WithEvents Label6 As VB6Label
+    Public WithEvents Label7 As VB6Label
+    Public WithEvents Label10 As VB6Label
+    Public WithEvents Label11 As VB6Label
+    Public WithEvents Label12 As VB6Label
+    Public WithEvents Label13 As VB6Label
+    Public WithEvents Label14 As VB6Label
+    Public WithEvents Label3 As VB6Label
+    Public WithEvents Label5 As VB6Label
+    Public WithEvents Label15 As VB6Label
+    Public WithEvents SSTab1_TabPage1 As TabPage
+    Public WithEvents txCampo_000 As VB6TextBox
+    Public WithEvents cmdPlist_000 As VB6CommandButton
+    Public WithEvents CRMATR1 As CRSelMat80.CRMATR
+    Public WithEvents Label54 As VB6Label
+    Public WithEvents Label8 As VB6Label
+    Public WithEvents lblLotac As VB6Label
+    Public WithEvents SSTab1_TabPage2 As TabPage
+    Public WithEvents frEmprGer As VB6Frame
+    Public WithEvents cmdPlist_011 As VB6CommandButton
+    Public WithEvents cmdPlist_010 As VB6CommandButton
+    Public WithEvents txCampo_010 As VB6TextBox
+    Public WithEvents txCampo_011 As VB6TextBox
+    Public WithEvents txCampo_008 As VB6TextBox
+    Public WithEvents txCampo_013 As VB6TextBox
+    Public WithEvents txeCampo_003 As VB6MaskEdBox
+    Public WithEvents txeCampo_004 As VB6MaskEdBox
+    Public WithEvents lblHorar As VB6Label
+    Public WithEvents lblSind As VB6Label
+    Public WithEvents Label16 As VB6Label
+    Public WithEvents Label19 As VB6Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class sCadFunc
+    Inherits VBLibrary.VB6Form
+
+	Public WithEvents chkOpc_003 As VBLibrary.VB6CheckBox
+	Public WithEvents Frame6 As VBLibrary.VB6Frame
+	Public WithEvents opOpc_004 As VBLibrary.VB6OptionButton
+	Public WithEvents opOpc_003 As VBLibrary.VB6OptionButton
+	Public WithEvents opOpc_002 As VBLibrary.VB6OptionButton
+	Public WithEvents cmdPlist_016 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlist_017 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlist_018 As VBLibrary.VB6CommandButton
+	Public WithEvents SSTab1_TabPage6 As System.Windows.Forms.TabPage
+	Public WithEvents Label43 As VBLibrary.VB6Label
+	Public WithEvents Label37 As VBLibrary.VB6Label
+	Public WithEvents Label36 As VBLibrary.VB6Label
+	Public WithEvents Label35 As VBLibrary.VB6Label
+	Public WithEvents Label34 As VBLibrary.VB6Label
+	Public WithEvents Line1 As VBLibrary.VB6Line
+	Public WithEvents lblTpAdmFGTS As VBLibrary.VB6Label
+	Public WithEvents lblBancoFGTS As VBLibrary.VB6Label
+	Public WithEvents lblTpAdmCAGED As VBLibrary.VB6Label
+	Public WithEvents txeCampo_006 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeCampo_005 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeCampo_008 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txeCampo_007 As VBLibrary.VB6MaskEdBox
+	Public WithEvents txCampo_032 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_033 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_034 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_035 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_036 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_031 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_030 As VBLibrary.VB6TextBox
+	Public WithEvents txCampo_029 As VBLibrary.VB6TextBox
+	Public WithEvents cmdPlist_019 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlist_020 As VBLibrary.VB6CommandButton
+	Public WithEvents cmdPlist_021 As VBLibrary.VB6CommandButton
+	Public WithEvents SSTab1_TabPage7 As System.Windows.Forms.TabPage
+	Public WithEvents txCampo_037 As VBLibrary.VB6TextBox
+	Public WithEvents SSTab1_TabPage8 As System.Windows.Forms.TabPage
+	Public WithEvents grCua As VBLibrary.VB6MSFlexGrid
+	Public WithEvents SSTab1_TabPage9 As System.Windows.Forms.TabPage
+	Public WithEvents grDepend As VBLibrary.VB6MSFlexGrid
+	Public WithEvents cmdListaBenefs As VBLibrary.VB6CommandButton
+	Public WithEvents stBar As VBLibrary.VB6StatusBar
+	Public WithEvents stBar_Control As System.Windows.Forms.StatusStrip
+	Public WithEvents stBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents stBar_Panel2 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents stBar_Panel3 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents stBar_Panel4 As System.Windows.Forms.ToolStripStatusLabel
+	Public WithEvents stBar_Panel5 As System.Windows.Forms.ToolStripStatusLabel
+End Class
