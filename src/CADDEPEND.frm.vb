@@ -6,6 +6,8 @@ Partial Friend Class f76CadDependEdita
     Dim mMatricula As Int32
     Dim mNroDependente As Int16
     Dim mModoEdicao As Int16
+    Dim mNroFilial As Int16
+    Dim mCodAgrupMatr As String = ""
 
     Dim lfLoading As Boolean
     Dim lfModoEdicao As Int16
@@ -158,6 +160,25 @@ L1:
             mModoEdicao = Value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Branch and registration grouping of the person, handed on to the dependents report.
+    ''' </summary>
+    Public WriteOnly Property CR_NroFilial() As Int16
+        Set(ByVal Value As Int16)
+            mNroFilial = Value
+        End Set
+    End Property
+
+    Public WriteOnly Property CR_CodAgrupMatr() As String
+        Set(ByVal Value As String)
+            mCodAgrupMatr = Value
+        End Set
+    End Property
+
+    Public Sub CR_Unload(ByRef Autorizado As Boolean)
+        Autorizado = Not CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva)
+    End Sub
 
     ''' <summary>
     ''' Every option handler exits while lfLoading is set, so filling the form from a record does

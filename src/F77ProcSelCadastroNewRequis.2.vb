@@ -289,6 +289,127 @@ ErrorHandler:
 
     End Sub
 
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
+        On Error GoTo ErrorHandler
+        Dim lObs As String
+
+        Select Case Button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+                Exit Sub
+            Case "INCLUI"
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_INCLUI_ALTERA, 0) Then Exit Sub
+                sLimpaTela()
+                cbSituacao.ListIndex = 0
+                cbTipoProcSeletivo.ListIndex = 0
+                frEdicao.Enabled = True
+                frEdicao.Caption = "Inclusão"
+                iModoEdicao = 1
+                CRTBAR1.CR_SetBarra("2022102")
+                txCdProcesso.Enabled = True
+                txCdProcesso.SetFocus()
+            Case "EXCLUI"
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_DELETA, 0) Then Exit Sub
+                If oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then Exit Sub
+                With oProcSel
+                    .CodEmpresa = lsCodEmpresa
+                    .CodProcSeletivo = txCdProcesso.Text
+                    .Exclui()
+                    If .Retorno = 0 Then
+                        oAudit.CR_Registra("Processos Seletivos/Exclui/Processo: " & txCdProcesso.Text)
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    End If
+                End With
+            Case "SALVA"
+                If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_INCLUI_ALTERA, 0) Then Exit Sub
+                If txCdProcesso.Text = "" Then
+                    oErr.CR_Msg(13, 16, "Crítica")
+                    Exit Sub
+                End If
+                If txNomeProcesso.Text = "" Then
+                    oErr.CR_Msg(14, 16, "Crítica")
+                    Exit Sub
+                End If
+                If Not VBLibrary.VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
+                    oErr.CR_Msg(22, 16, "Crítica")
+                    Exit Sub
+                End If
+                If opPerVaga(0).Value = False And opPerVaga(1).Value = False Then
+                    VBLibrary.VB6Methods.MsgBox6("Informe o período da vaga!", MsgBoxStyle.Critical, "Crítica")
+                    SSTab1.Tab = 1
+                    Exit Sub
+                End If
+                lObs = txObservacao.Text
+                With oProcSel
+                    .CodEmpresa = lsCodEmpresa
+                    .CodProcSeletivo = txCdProcesso.Text
+                    .Denominacao = txNomeProcesso.Text
+                    .DataInicio = txeDataInicio.FormattedText
+                    .DataEncerramento = IIf(VBLibrary.VB6Methods.IsDate6(txeDataFim.FormattedText), txeDataFim.FormattedText, "")
+                    .DataLimite = IIf(VBLibrary.VB6Methods.IsDate6(txeDataLimite.FormattedText), txeDataLimite.FormattedText, "")
+                    .TipoProcSeletivo = cbTipoProcSeletivo.ListIndex
+                    .DiasLimite = CShort(Val(txDiasLimite.Text))
+                    .TotalVagas = CShort(Val(txTotalVagas.Text))
+                    .NroFilial = IIf(cbFilial.ListIndex >= 0, cbFilial.ItemData(cbFilial.ListIndex), 0)
+                    .CodLotacao = txCodLotacao.Text
+                    .CodCargo = txCodCargo.Text
+                    .Status = cbSituacao.ListIndex
+                    .Observacao1 = Microsoft.VisualBasic.Left(lObs, 250)
+                    .Observacao2 = Mid(lObs, 251, 250)
+                    .Observacao3 = Mid(lObs, 501, 250)
+                    .Observacao4 = Mid(lObs, 751, 250)
+                    .Observacao5 = Mid(lObs, 1001, 250)
+                    .Observacao6 = Mid(lObs, 1251, 250)
+                    .Observacao7 = Mid(lObs, 1501, 250)
+                    .Observacao8 = Mid(lObs, 1751, 250)
+                    .Observacao9 = Mid(lObs, 2001, 250)
+                    .Observacao10 = Mid(lObs, 2251, 250)
+                    .CodRequisitante = lCodPessoa
+                    .Periodo = IIf(opPerVaga(0).Value, 1, 2)
+                    .TipoSalario = txTipoSalario.Text
+                    .Salario = CDbl("0" & Trim(txSalario.Text))
+                    .CodHorario = txCodHorario.Text
+                    .VagasAdmitidas = CShort(Val(txVagasAdmitidas.Text))
+                    .CandProcesso = CShort(Val(txCandProcesso.Text))
+                    .QtdeDisponivel = CShort(Val(txQtdeDisponivel.Text))
+                    .CandPreAdm = CShort(Val(txCandPreAdm.Text))
+                    .VagasDispCPreAdm = CShort(Val(txVagasDispCPreAdm.Text))
+                    .VincRequisVaga = chkVincRequisVaga.Value
+                    .CodPessoaConsResp = lCodPessoaConsResp
+                    .Requisitos = IIf(mExisteRequisitos, txRequisitos.Text, "")
+                    .Salva(IIf(iModoEdicao = 1, 1, 2))
+                    If .Retorno = 0 Then
+                        oAudit.CR_Registra("Processos Seletivos/" & IIf(iModoEdicao = 1, "Inclui", "Edita") & "/Processo: " & txCdProcesso.Text)
+                        iModoEdicao = 0
+                        CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+                    ElseIf .Retorno > 2 Then
+                        oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                    End If
+                End With
+            Case "CANCELA"
+                sLimpaTela()
+                If HSIS.CustomID = "CST0049" Then
+                    CRTBAR1.CR_SetBarra("2022202")
+                Else
+                    CRTBAR1.CR_SetBarra("2022201")
+                End If
+                frEdicao.Enabled = False
+                frEdicao.Caption = "<>"
+                sCarregaProcessos()
+                iModoEdicao = 0
+            Case "IMPRIME"
+                f77ProcSeletivoImp.Show(0, Nothing)
+        End Select
+
+Finaliza:
+        MousePointer = vbDefault
+        Exit Sub
+
+ErrorHandler:
+        CR_s77ExibeMsg(Err, "Operação")
+        Resume Finaliza
+    End Sub
+
     Private Sub sLimpaTela()
 
         ' lfLoading stays True while fields are cleared, so change handlers that check it do not

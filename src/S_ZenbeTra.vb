@@ -10,6 +10,7 @@ Module S_ZenbeTra
 	Public oOpcMgr As New CROpcMgr80.CRGerenciadorOpcoes
 	
 	Public oCadPes As CRCadPes80.CRCadastroDePessoal
+	Public oFator As CRFatorMgr80.CRGerenciadorFatores
 	
 	'--buffer de campos entre telas de inclusao/consulta e relatorios
 	Public P_mtsCodAgrupMatr As String = ""

@@ -25,6 +25,87 @@ Partial Friend Class f76CadDependEdita
 
     'Required by the VB6 Form Designer
 
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
+        On Error GoTo Trata_Err
+        Select Case Button.Key
+            Case "SAI"
+                VB6Methods.Unload6(Me)
+            Case "CANCELA"
+                sMostraTelaDP(lfModoEdicao)
+            Case "SALVA"
+                With oDep
+                    .CodPessoa = mCodPessoa
+                    .NroDepend = CShort(Val(txNroSeqlDP.Text))
+                    .NomeDepend = txNomeDP.Text
+                    .NomeMae = txNomeMae.Text
+                    .TipoDepend = txTipoDepend.Text
+                    .DataNascDep = txeDataNascDep.Text
+                    .DataNascMae = txeDataNascMae.Text
+                    .CPFNumeroDigito = txeCPFNumeroDigito.Text
+                    .DINumero = txeDINumero.Text
+                    .DIDtEmissao = txeDiDtEmissao.Text
+                    .DIOrgaoEmissor = txDIOrgaoEmissor.Text
+                    .DIEstado = txDIEstado.Text
+                    .NroCartNacSaude = txNroCartNacSaude.Text
+                    .NroDeclNascVivo = txNroDeclNascVivo.Text
+                    .NroRegIdentCivil = txeNroRegIdentCivil.Text
+                    .ESTpDepESocial = txESTpDepESocial.Text
+                    .ESRICOrgaoEmissor = txESRICOrgaoEmissor.Text
+                    .ESRICDtExpedicao = txeESRICDtExpedicao.Text
+                    .SexoDepend = IIf(opSexo(1).Value, 1, 0)
+                    .TipoBeneficiario = txTipoBeneficiario.Text
+                    .Beneficiario = chkBenefFichReg.Value
+                    .BenefPenJudic = chkBenefPensao.Value
+                    .EstadoCivil = txEstadoCivil.Text
+                    .Estudante = chkEstudante.Value
+                    If CR77LibLogin.HSIS.CustomID = "CST0007" Then
+                        .IdPrevind = chkBenefSegVida.Value
+                    Else
+                        .IdSegVida = chkBenefSegVidaPadrao.Value
+                        .PercSegVida = CDbl("0" & Trim(txPercSegVidaPadrao.Text))
+                    End If
+                    .BenefAssMedica = chkBenefAssMedica.Value
+                    .CartAssistMedica = txCartAssMedica.Text
+                    .IdDep2 = chkIdAssOdonto.Value
+                    .CartAssistOdonto = txCartAssOdonto.Text
+                    .IdFalecimento = chkIdFalecimento.Value
+                    .DtFalecimento = txeDtFalecimento.Text
+                    .IdDep1 = Val(txNrSubGrupo.Text)
+                    .IdDep3 = Val(txNrSubGrupoPAeSocial.Text)
+                    .ESDepPrevid = chkDepRPPS.Value
+                    .ESDepPrevidPermanente = chkdepRPPSPermanente.Value
+                    .ESDepPrevidIdadeLim = Val(txLimDepRPPS.Text)
+                    .DataExcAssMedDirf = mskDataExcAssMedDirf.Text
+                    .ESPlanPrivSaude = chkPlanoSaudePrivado.Value
+                    .ESIncapFisicaMental = chkIncapFisicaMental.Value
+                    .depDtCasamento = txeCasamento.Text
+                    .depDtTutela = txeTutela.Text
+                    .depDtAdocao = txeAdocao.Text
+                    .Salva(IIf(lfModoEdicao = 1, 1, 2))
+                    If .Retorno <> 0 Then Exit Sub
+                End With
+                If CR77LibLogin.HSIS.CustomID = "CST0003" And lfModoEdicao = 0 Then sComparaCamposCtrlTrilha()
+                sMostraTelaDP(0)
+            Case "EXCLUI"
+                If oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then Exit Sub
+                oDep.CodPessoa = mCodPessoa
+                oDep.NroDepend = CShort(Val(txNroSeqlDP.Text))
+                oDep.Exclui()
+                VB6Methods.Unload6(Me)
+            Case "IMPRIME"
+                With f76CadDependImp
+                    .CR_CodPessoa = mCodPessoa
+                    .CR_Matricula = mMatricula
+                    .CR_NroFilial = mNroFilial
+                    .CR_CodAgrupMatr = mCodAgrupMatr
+                    .CR_Exibe()
+                End With
+        End Select
+        Exit Sub
+Trata_Err:
+        oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "CRTBAR1_Clicado - Botão: " & Button.Key)
+    End Sub
+
     ''' <summary>
     ''' Shows the dependent screen. pOper 1 or 2 prepares it for a new dependent; any other value
     ''' loads the dependent whose number is in txNroSeqlDP. Each path sets the toolbar and

@@ -592,6 +592,7 @@ Partial Friend Class f76CadFuncional
         End If
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbCancelar, CRToolBar80.crEnumTBBotaoStatus.fEnabled)
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.tbGravar, CRToolBar80.crEnumTBBotaoStatus.fEnabled)
+        bAltInfSal = True
     End Sub
 
 End Class

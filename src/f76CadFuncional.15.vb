@@ -42,6 +42,7 @@ Partial Class f76CadFuncional
     Dim lDtInicioCarro As String = ""
     Dim lDtFimCarro As String = ""
     Dim sPesAqsLicPremio As String = ""
+    Dim bAltInfSal As Boolean
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
@@ -87,6 +88,81 @@ Partial Class f76CadFuncional
             If cbNiveis.Enabled = True And cbNiveis.Items.Count > 0 Then Call sEnquadraNivel(txSalario.Text)
         End If
         lfLoading = False
+    End Sub
+
+    ''' <summary>
+    ''' A salary typed by the user asks, on leaving the field, for the document of the salary
+    ''' history change, as the schedule, union and GFIP fields do for theirs.
+    ''' </summary>
+    Private Sub txSalario_LostFocus() Handles txSalario.LostFocus
+        If bAltInfSal Then
+            bAltInfSal = False
+            fDtAltSal.Show(1, Nothing)
+        End If
+    End Sub
+
+    Private Sub Form_Load() Handles MyBase.Load
+        CR77Lib.setaHelpContextID(Me)
+        Me.Icon = FMDI.Icon
+        Me.Top = 45
+        Me.Left = 45
+        lsUsrPrivInd = S_ZenbeTra.P_colUsrPrivInd
+        P_EmpLotac_T = P_EmpLotac
+        P_EmpCargo_T = P_EmpCargo
+        P_EmpHorar_T = P_EmpHorar
+        P_EmpBenef_T = P_EmpBenef
+        P_EmpCCusto_T = P_EmpCCusto
+        If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then oErr.CR_Msg(30, 16, "Crítica")
+        If oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then oErr.CR_Msg(32, 16, "Crítica")
+        If oModObj.CR_fGetMascEdicao(9, "global", LotacMask, sFormat) > 0 Then oErr.CR_Msg(33, 16, "Crítica")
+        CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
+    End Sub
+
+    ''' <summary>
+    ''' The signature is read when its tab is shown, and can then be captured again.
+    ''' </summary>
+    Private Sub SSTab1_Click(ByRef PreviousTab As Short) Handles SSTab1.Click
+        If SSTab1.Tab = 8 And mCodPessoa <> 0 Then
+            CRAssinatura1.CR_iCodPessoa = mCodPessoa
+            CRAssinatura1.CR_BuscaAssinatura()
+            cmdAssinatura.Enabled = True
+        End If
+    End Sub
+
+    Private Sub cmdAssinatura_Click() Handles cmdAssinatura.Click
+        With CRAssinatura1
+            .CR_iCodPessoa = mCodPessoa
+            .CR_CapturaAssinatura()
+            .CR_BuscaAssinatura()
+        End With
+    End Sub
+
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
+        Dim lTpSalva As Short
+        On Error GoTo Trata_Erro
+        Select Case Button.Key
+            Case "SAI"
+                VB6Methods.Unload6(Me)
+            Case "CANCELA"
+                CR_Exibe()
+            Case "SALVA"
+                If Not fValidaDadosFuncionaisObr() Then
+                    oErr.CR_Msg(24, 16, "Crítica")
+                    Exit Sub
+                End If
+                If mUtilObrigReqPessoal = 1 Then sTratamentoVagas()
+                lTpSalva = IIf(iModoEdicao = 1, 1, 2)
+                If fSalvaHistLotac(lTpSalva) <> 0 Then Exit Sub
+                If fSalvaHistCodHorario(lTpSalva) <> 0 Then Exit Sub
+                If fSalvaHistSindicato(lTpSalva) <> 0 Then Exit Sub
+                If fSalvaHistCodGfip(lTpSalva) <> 0 Then Exit Sub
+                If iModoEdicao = 0 And bDadosCadTrilha Then sComparaCamposCtrlTrilha()
+                oAudit.CR_Registra("Cadastro Funcional/" & IIf(iModoEdicao = 1, "Inclui", "Edita") & "/Matr: " & mMatricula)
+                CR_Exibe()
+        End Select
+        Exit Sub
+Trata_Erro:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
     End Sub
 
 End Class

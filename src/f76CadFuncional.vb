@@ -110,7 +110,6 @@ Partial Friend Class f76CadFuncional
 
     'Controle de obrigatoriedade de requisicao e vinculo com plano de carreiras (nao permite exceder quadro de vagas)
     Private mUtilObrigReqPessoal As Short
-    Private mReqVagaCodCargo As String
     Private mNroRequisicao As Integer
     Private mReqNroVaga As Integer
     Private mMovPessVincQdrVagas As Short
@@ -126,8 +125,6 @@ Partial Friend Class f76CadFuncional
 
     Private oVincTransf As o77CstVincTrasnf
 
-    Private CgcMask As String
-    Private CPFFormat As String
     Dim bExisteComplCAGED As Boolean
     ''' <summary>
     ''' Both names are Integer, because the As clause covers the whole list.

@@ -1,6 +1,6 @@
 Partial Friend Class f76LimpaCadCandidato
     Inherits VBLibrary.VB6Form
-    Private oCandidatos As New oPessCandidato
+    Private oCandidatos As New oPessCandidatoNew
 
     Private Sub cmdLimpa_Click() Handles cmdLimpa.Click
         ' The date is checked before the confirmation prompt, so an invalid entry never reaches

@@ -368,6 +368,173 @@ GenericError:
     ''' A user change of situation enables Save and Refresh and flags the change in iAltSitProc. The
     ''' check box handlers below follow the same rule without the flag.
     ''' </summary>
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
+        Select Case Button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+            Case "CANCELA"
+                sMostraTela()
+            Case "SALVA"
+                If fSalvaTela() Then sMostraTela()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Writes the screen back into PESSOA_CANDIDATO, field for field as sMostraTela reads it, and
+    ''' records the situation in the situation history when it was changed.
+    ''' </summary>
+    Private Function fSalvaTela() As Boolean
+        On Error GoTo GenericError
+        Dim sObs As String
+
+        With oCandidato
+            .CodPessoa = mCodPessoa
+            .BuscaChave()
+            .CodCargoPretend = txCodCargoPretend.Text
+            .CodCargoAltern = txCodCargoAltern.Text
+            .RemMinPretend = CDbl("0" & Trim(txRemMinPretend.Text))
+            .RemMaxPretend = CDbl("0" & Trim(txRemMaxPretend.Text))
+            .DispViagem = chkDispViagem.Value
+            .VeiculoProprio = chkVeiculoProprio.Value
+            .TransfCidade = IIf(opTransfCidade(1).Value, 1, 0)
+            .TransfEstado = IIf(opTransfEstado(1).Value, 1, 0)
+            .TransfPais = IIf(opTransfPais(1).Value, 1, 0)
+            .Empregado = IIf(opSitAtual(1).Value, 1, 0)
+            .DtRegistro = txeDtRegistro.Text
+            .RecomendPor = txRecomend.Text
+            .NroVaga = txNroVaga.Text
+            sObs = txObservacao.Text
+            .Observacao = VB.Left(sObs, 250)
+            .Observacao1 = Mid(sObs, 251, 250)
+            .Observacao2 = Mid(sObs, 501, 250)
+            .Observacao3 = Mid(sObs, 751, 250)
+            .ManterNoCadastro = chkManter.Value
+            .FonteRecrutamento = txFonteRecrutamento.Text
+            .NotaConcurso = CDbl("0" & Trim(txNotaConcurso.Text))
+            .CodProcSeletivo = txCdProcesso.Text
+            .TipoSalario = txTipoSalario.Text
+            .Salario = CDbl("0" & Trim(txSalario.Text))
+            .CodHorario = txCodHorario.Text
+            .DataRecrutamento = txeDataRecrutamento.Text
+            .DireitoBaixada = chkDireitoBaixada.Value
+            .RequisVaga = chkRequisVaga.Value
+            .Alojar = chkAlojar.Value
+            .Situacao = cbSituacao.ListIndex
+            sObs = txObservacaoVaga.Text
+            .ObservacaoVaga1 = VB.Left(sObs, 250) : .ObservacaoVaga2 = Mid(sObs, 251, 250)
+            .ObservacaoVaga3 = Mid(sObs, 501, 250) : .ObservacaoVaga4 = Mid(sObs, 751, 250)
+            .ObservacaoVaga5 = Mid(sObs, 1001, 250) : .ObservacaoVaga6 = Mid(sObs, 1251, 250)
+            .ObservacaoVaga7 = Mid(sObs, 1501, 250) : .ObservacaoVaga8 = Mid(sObs, 1751, 250)
+            .ObservacaoVaga9 = Mid(sObs, 2001, 250) : .ObservacaoVaga10 = Mid(sObs, 2251, 250)
+            .DataSolicDoc = txeDataSolicitacao.Text
+            .DataRetDoc = txeDataRetDocum.Text
+            .DataEncamExames = txeDataEncamExames.Text
+            .CodClinica = txCodClinica.Text
+            .DataChegadaPrevista = txeDataChegPrevista.Text
+            .DataRecAso = txeDataRecASO.Text
+            .DataRecAsoArea = txeDataRecASOArea.Text
+            .DataAdmAprovada = txeDataAdmAprov.Text
+            .CodBancoPgto = txCodBanco.Text
+            .NroDigCCorrente = txeContaCorrente.Text
+            sObs = txObservacaoFase.Text
+            .ObservacaoFase1 = VB.Left(sObs, 250) : .ObservacaoFase2 = Mid(sObs, 251, 250)
+            .ObservacaoFase3 = Mid(sObs, 501, 250) : .ObservacaoFase4 = Mid(sObs, 751, 250)
+            .ObservacaoFase5 = Mid(sObs, 1001, 250) : .ObservacaoFase6 = Mid(sObs, 1251, 250)
+            .ObservacaoFase7 = Mid(sObs, 1501, 250) : .ObservacaoFase8 = Mid(sObs, 1751, 250)
+            .ObservacaoFase9 = Mid(sObs, 2001, 250) : .ObservacaoFase10 = Mid(sObs, 2251, 250)
+            .NumeroIF = txNumeroIF.Text
+            .DataSolicCracha = txeDataSolicCracha.Text
+            .Cracha = chkCracha.Value
+            .AutorizDirigir = chkAutorizDirigir.Value
+            .DataLibCracha = txeDataLibCracha.Text
+            .DataEntrFuncArea = txeDataEntrFuncArea.Text
+            .DataProtocoloIF = txeDataProtIF.Text
+            .DataAssinContr = txeDataAssinContr.Text
+            sObs = txObservacaoSolicIF.Text
+            .ObservacaoSolic1 = VB.Left(sObs, 250) : .ObservacaoSolic2 = Mid(sObs, 251, 250)
+            .ObservacaoSolic3 = Mid(sObs, 501, 250) : .ObservacaoSolic4 = Mid(sObs, 751, 250)
+            .ObservacaoSolic5 = Mid(sObs, 1001, 250) : .ObservacaoSolic6 = Mid(sObs, 1251, 250)
+            .ObservacaoSolic7 = Mid(sObs, 1501, 250) : .ObservacaoSolic8 = Mid(sObs, 1751, 250)
+            .ObservacaoSolic9 = Mid(sObs, 2001, 250) : .ObservacaoSolic10 = Mid(sObs, 2251, 250)
+            .PossuiCarro = chkPossuiCarro.Value
+            .PossuiMoto = chkPossuiMoto.Value
+            .ExerceAtivCarro = chkExerceAtivCarro.Value
+            .ExerceAtivMoto = chkExerceAtivMoto.Value
+            .HabRegulCarro = chkHabRegulCarro.Value
+            .HabRegulMoto = chkHabRegulMoto.Value
+            .PossuiTelefone = chkPossuiTelefone.Value
+            .PossuiComputador = chkPossuiComputador.Value
+            .PossuiOutro = chkPossuiOutros.Value
+            .TxPossuiOutro = txPossuiOutros.Text
+            .Objetivos = txObjetivos.Text
+            .Salva(lfModoEdicao)
+            If .Retorno <> 0 Then GoTo ErrorHandler
+        End With
+
+        If iAltSitProc = 1 Then
+            With oHstPSitSel
+                .CodPessoa = mCodPessoa
+                .CodProcSeletivo = txCdProcesso.Text
+                .DataSituacao = VB6Methods.Format6(Now, "dd/mm/yyyy", 0, 0)
+                .Situacao = cbSituacao.ListIndex
+                .BuscaChave()
+                .Salva(1)
+            End With
+            iAltSitProc = 0
+        End If
+        fSalvaTela = True
+
+ErrorHandler:
+        Exit Function
+GenericError:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Gravação", 0)
+        Resume ErrorHandler
+    End Function
+
+    ''' <summary>
+    ''' Saves the candidate, moves the current selection process into the process history and
+    ''' clears it from the candidate, so that a new process can be started.
+    ''' </summary>
+    Private Sub cmdSalvaInicProcAtual_Click() Handles cmdSalvaInicProcAtual.Click
+        On Error GoTo GenericError
+        If Not fSalvaTela() Then Exit Sub
+        With oHstPSel
+            .CodPessoa = mCodPessoa
+            .CodProcSeletivo = txCdProcesso.Text
+            .BuscaChave()
+            .DataRecrutamento = oCandidato.DataRecrutamento
+            .TipoSalario = oCandidato.TipoSalario
+            .CodHorario = oCandidato.CodHorario
+            .Salario = oCandidato.Salario
+            .DireitoBaixada = oCandidato.DireitoBaixada
+            .RequisVaga = oCandidato.RequisVaga
+            .Alojar = oCandidato.Alojar
+            .CodAlojamento = txCodAlojamento.Text
+            .Situacao = oCandidato.Situacao
+            .ObservacaoVaga1 = oCandidato.ObservacaoVaga1 : .ObservacaoVaga2 = oCandidato.ObservacaoVaga2
+            .ObservacaoVaga3 = oCandidato.ObservacaoVaga3 : .ObservacaoVaga4 = oCandidato.ObservacaoVaga4
+            .ObservacaoVaga5 = oCandidato.ObservacaoVaga5 : .ObservacaoVaga6 = oCandidato.ObservacaoVaga6
+            .ObservacaoVaga7 = oCandidato.ObservacaoVaga7 : .ObservacaoVaga8 = oCandidato.ObservacaoVaga8
+            .ObservacaoVaga9 = oCandidato.ObservacaoVaga9 : .ObservacaoVaga10 = oCandidato.ObservacaoVaga10
+            .Salva(1)
+            If .Retorno <> 0 Then Exit Sub
+        End With
+        oAudit.CR_Registra("Candidato/Salva e Inicializa Processo/Pessoa: " & mCodPessoa & "/Processo: " & txCdProcesso.Text)
+        txCdProcesso.Text = ""
+        txTipoSalario.Text = ""
+        txSalario.Text = ""
+        txCodHorario.Text = ""
+        chkDireitoBaixada.Value = 0
+        chkRequisVaga.Value = 0
+        chkAlojar.Value = 0
+        cbSituacao.ListIndex = 0
+        txObservacaoVaga.Text = ""
+        If fSalvaTela() Then sMostraTela()
+        Exit Sub
+GenericError:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Salva e Inicializa Processo Atual", 0)
+    End Sub
+
     Private Sub cbSituacao_Click() Handles cbSituacao.Click
 
         If lfLoading Then

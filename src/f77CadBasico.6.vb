@@ -701,7 +701,7 @@ Partial Friend Class f77CadBasico
     Private Sub cmdDependentes_Click() Handles cmdDependentes.Click
         Dim lRet As Short
 
-        CadDep = New f76CadDependentes
+        CadDep = New f76CadDependEdita
         ' The schema check runs before Load6, so a failed check never loads the dependants form.
         If CR77Lib.oModObj.CR_f77ExisteColunaTabela("DEPENDENTE", "depDtCasamento") = False Then
             VB6Methods.MsgBox6("Execute o serviço de atualização 747!", MsgBoxStyle.Critical, "Crítica")

@@ -292,13 +292,13 @@ Trata_Erro:
         End If
 
         If fCadDependAberto Then
-            f76CadDependentes.CR_Unload(fSaiu)
+            f76CadDependEdita.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
                 iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                f76CadDependentes.ZOrder(0)
+                f76CadDependEdita.ZOrder(0)
             Else
-                VBLibrary.VB6Methods.Unload6(f76CadDependentes)
+                VBLibrary.VB6Methods.Unload6(f76CadDependEdita)
             End If
         End If
 

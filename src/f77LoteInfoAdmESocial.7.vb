@@ -1,9 +1,6 @@
 Imports VBLibrary
 Imports VBRUN = VBLibrary.VBRUN
 Imports MSFlexGridLib = VBLibrary.MSFlexGridLib
-Imports CR77Lib = CRLib.CR77Lib
-Imports CR77LibLogin = CRLib.CR77LibLogin
-Imports CR77LibView = CRLib.CR77LibView
 Imports CRLibFAD = CRLibFAD80.CRLibFAD
 Imports CRLibMatric = CRSelMat80.CRLibMatric
 

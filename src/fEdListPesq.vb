@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports CR77Lib = CR_Lib.CR77Lib
 Imports CR_Login.CR77Lib
 Imports CR_Mensagem.CR77Lib
 Imports CR_LibAssinatura.CR77Lib

@@ -452,8 +452,7 @@ Busca:
 				VBLibrary.VB6Methods.Unload6(Me)
 				Exit Sub
 			Case "IMPRIME"
-				' The toolbar print key does nothing here; printing goes through cmdOper index 5.
-				Exit Sub
+				fDocUsImp.Show(0, Nothing)
 			Case Else
 		End Select
 		Exit Sub

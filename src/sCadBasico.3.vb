@@ -6,10 +6,6 @@ Imports CR77Lib.RotGerais
 #End If
 Partial Friend Class sCadBasico
 	Inherits VBLibrary.VB6Form
-	''' <summary>
-	''' Filled by sMontaSql, and each call replaces it completely.
-	''' </summary>
-	Dim Sql As String
 		
 	
 	''' <summary>

@@ -10,6 +10,9 @@ Partial Friend Class sCadBasico
 
     ' nome da tabela
     Dim tabela As String = ""
+    ''' <summary>
+    ''' Filled by sMontaSql, and each call replaces it completely.
+    ''' </summary>
     Dim Sql As String = ""
 
     ''' <summary>

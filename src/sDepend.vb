@@ -315,7 +315,14 @@ TrataErro:
 	End Sub
 	
 	Private Sub cmdImpVac_Click() Handles cmdImpVac.Click
-		
+		With f76CadDependSFImp
+			.CR_Candidato = P_colCandidato
+			.CR_CodPessoa = P_colCodPessoa
+			.CR_Matricula = P_colNroMatric
+			.CR_NroFilial = P_colNroFilial
+			.CR_CodAgrupMatr = P_colCodAgrupMatr
+			.CR_Exibe()
+		End With
 	End Sub
 	
 	Private Sub cmdInclui_Click() Handles cmdInclui.Click

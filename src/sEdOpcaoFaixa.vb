@@ -42,6 +42,14 @@ Partial Friend Class sEdOpcaoFaixa
     End Sub
 
 
+    Private Sub chkGeraHist_Click() Handles chkGeraHist.Click
+        If Not lfLoading Then
+            cmdSalva.Enabled = True
+            cmdCancela.Enabled = True
+        End If
+    End Sub
+
+
     Private Sub cmdAtribui_Click() Handles cmdAtribui.Click
 
 

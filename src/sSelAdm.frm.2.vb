@@ -11,7 +11,7 @@ Partial Friend Class sSelAdm
     Dim lsDtCompetResc As String = ""
     Dim oPesqAdm As New oPesqAdm
     Dim oPreCadAdm As New oPreCadAdm
-    Dim oLoteInfo As oLoteInfoAdm = New oLoteInfoAdm
+    Dim oLoteInfo As oLoteInfoAdm = New oLoteInfoAdm '22/02/2006 09/09/2019
     Dim oCmpUsuAdm As New oCmpUsuAdm
     Dim oDepAdm As New oDepAdm
     Dim oDepend As o76Dependente = New o76Dependente

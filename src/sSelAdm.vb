@@ -6,112 +6,18 @@ Imports ADODB
 Partial Friend Class sSelAdm
 	Inherits VBLibrary.VB6Form
 	Dim liFilial As Short
-	Dim lsCodAgrupMat As String 
 	Dim iCondicao As Short
-	Dim iCampo As Short
-	Dim iCond1,pCond1 As Short
-	Dim iCond2,pCond2 As Short
-	Dim dset As ADODB.Recordset
-	Dim ArqMsg As Short
-	Dim FlagErro As Boolean
-	Dim lNroMatric As Integer
-	Dim sNomeColab As String
+	Dim pCond1 As Short
+	Dim pCond2 As Short
 	Dim iAvosFV As Short
 	Dim iAvosFP As Short
 	Dim iAvos13 As Short
 	Dim iTServico As Short
 	Dim iDiasFimCtr As Short
-    Dim sMens As String
-	Dim SalvaPessoaFis As Short
 	Dim llCompetResc As Integer
-	Dim lsUsrPrivInd As String
-	Dim lsDtCompetResc As String
-	Dim DT As TD_ParamPessoa
 	
 	Dim ldInIAqs As Object
 	Dim ldFimAqs As Object
-	
-	Private oSelInat As oSelInativos
-	Private oPesqAdm As oPesqAdm
-	Private oPreCadAdm As oPreCadAdm
-	'UPGRADE_NOTE: Object oLoteInfo may not be destroyed until it is garbage collected. Click for more: 'ms-help://MS.VSCC.v10/dv_commoner/local/redirect.htm?keyword="6E35BFF6-CD74-4B09-9689-3E1A43DF8969"'
-	Private oLoteInfo As oLoteInfoAdm '22/02/2006 09/09/2019
-	Private oCmpUsuAdm As oCmpUsuAdm
-	Private oDepAdm As oDepAdm
-	Private oDepend As o76Dependente
-	Private oDepVacina As o76DependVacina
-	Private oDepSfAdm As oDepSfAdm
-	Private oDepVacAdm As oDepVacAdm
-	Private oDepSalFam As o76DependSalFam
-	Private oGratPess As oGratPess
-	Private oPes As oPesPes
-	
-	Private oCampoUsuar As oCampoUsuar
-	Private oEstrCmpUsr As oEstrCmpUsr
-	Private oGratIndiv As oGratIndiv
-	Private oGratValores As oGratValores
-	Private oHistGrat As o76HistGratifcacao
-	
-	Private oBnfOpPes As oBenefOpcPessoa
-	Private oBnfOpAdm As oBnfOpAdm
-    Private oTpPess As o77TipoPessoa
-    Private oExMedAdm As oExMedAdm
-    Private oBenefDoc As oCstBnfDoc
-	Private oMte As oMatrExterna
-	Private oSauExmPess As oSauExmPess
-    Private oHstBnf As oHistBenefIndiv
-	Private oPlanoValor As oPlanoValor
-	Dim sCodGrupo As String
-	
-	Dim sCodClasse As String
-	
-	Dim sCodTabela As String
-	
-	Dim dDataVigencia As String
-	Dim iNroNivel As Short
-	
-	Dim sCodSindicato As String
-	
-	Dim sCodCargo As String
-	
-	Dim NroCamisa As Short
-	Dim Fumante As Short
-	Dim TipoDeficiencia As String
-	Private oPessoaDefic As o76PessoaDefic
-	
-	Dim sVincMultplGRupoCargo As String
-	
-	Dim sCodGrupoCad As String
-	Dim IdSelecao As Short
-	
-	'Required by the Windows Form Designer
-	Private components As System.ComponentModel.IContainer
-	Public cmdPList As VBLibrary.VB6ControlArray(Of VBLibrary.VB6CommandButton)
-	Friend WithEvents PL1 As CRPLst80.PL
-	Friend WithEvents frMatrInicial As VBLibrary.VB6Frame
-	Friend WithEvents txMatrInicial As VBLibrary.VB6TextBox
-	Friend WithEvents Label5 As VBLibrary.VB6Label
-	Friend WithEvents lblTabSalNome As VBLibrary.VB6Label
-	Friend WithEvents cmdPrograma As VBLibrary.VB6CommandButton
-	Friend WithEvents List1 As VBLibrary.VB6CheckedListBox
-	Friend WithEvents cmdDesmarcaTodos As VBLibrary.VB6CommandButton
-	Friend WithEvents cmdSelTodos As VBLibrary.VB6CommandButton
-	Friend WithEvents cmdOK As VBLibrary.VB6CommandButton
-	Friend WithEvents Frame1 As VBLibrary.VB6Frame
-	Friend WithEvents txOpcao2 As VBLibrary.VB6MaskEdBox
-	Friend WithEvents txOpcao1 As VBLibrary.VB6MaskEdBox
-	Friend WithEvents grcot As VBLibrary.VB6MSFlexGrid
-	Friend WithEvents cmdCancel As VBLibrary.VB6CommandButton
-	Friend WithEvents cmdExclui As VBLibrary.VB6CommandButton
-	Friend WithEvents cmdInclui As VBLibrary.VB6CommandButton
-	Friend WithEvents cmdExecSelec As VBLibrary.VB6CommandButton
-	Friend WithEvents cbCond2 As VBLibrary.VB6ComboBox
-	Friend WithEvents cmdPList_001 As VBLibrary.VB6CommandButton
-	Friend WithEvents cbCond1 As VBLibrary.VB6ComboBox
-	Friend WithEvents cmdPList_000 As VBLibrary.VB6CommandButton
-	Friend WithEvents cbCampo As VBLibrary.VB6ComboBox
-	Friend WithEvents Shape1 As VBLibrary.VB6Shape
-	Friend WithEvents Label1 As VBLibrary.VB6Label
 	
 	''' <summary>
 	''' Band 0 means automatic and needs no lookup. Any failure or missing band returns "", since On

@@ -1,0 +1,5 @@
+Option Strict Off
+Option Explicit On
+
+Friend Class oCstBnfDoc
+End Class

@@ -1,0 +1,431 @@
+' Stands in for the basic VB6 controls of the VB6 compatibility layer (VBLibrary): Label, TextBox,
+' CommandButton, OptionButton, CheckBox, Frame, PictureBox, Image and the user control base, each on the
+' Windows Forms control of its kind, with the VB6 properties (Caption, Value, BackStyle, Locked ...) and the
+' VB6 events (Change, Click on value change, DblClick, KeyPress(ByRef KeyAscii) ...) the forms use.
+Imports System.ComponentModel
+
+Namespace VBLibrary
+
+    Public Class VB6Label
+        Inherits Label
+
+        Public Event DblClick As EventHandler
+        Private mBackStyle As VB6BackStyleConstants = VB6BackStyleConstants.vbOpaque
+        Private mBack As Color = SystemColors.Control
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+
+        Public Property Appearance As VB6AppearanceConstants
+
+        Public Property BackStyle As VB6BackStyleConstants
+            Get
+                Return mBackStyle
+            End Get
+            Set(value As VB6BackStyleConstants)
+                mBackStyle = value
+                MyBase.BackColor = If(value = VB6BackStyleConstants.vbTransparent, Color.Transparent, mBack)
+            End Set
+        End Property
+
+        Public Overrides Property BackColor As Color
+            Get
+                Return mBack
+            End Get
+            Set(value As Color)
+                mBack = value
+                If mBackStyle <> VB6BackStyleConstants.vbTransparent Then MyBase.BackColor = value
+            End Set
+        End Property
+
+        Public Shadows Property BorderStyle As VB6BorderStyleConstants
+            Get
+                Return If(MyBase.BorderStyle = System.Windows.Forms.BorderStyle.None, VB6BorderStyleConstants.vbBSNone, VB6BorderStyleConstants.vbFixedSingle)
+            End Get
+            Set(value As VB6BorderStyleConstants)
+                MyBase.BorderStyle = VB6Events.BorderFrom(value)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            RaiseEvent DblClick(Me, e)
+        End Sub
+    End Class
+
+    Public Class VB6TextBox
+        Inherits TextBox
+
+        Public Event Change As EventHandler
+        Public Event DblClick As EventHandler
+        Public Shadows Event KeyPress As VB6KeyPressEventHandler
+        Public Shadows Event KeyDown As VB6KeyEventHandler
+        Public Shadows Event KeyUp As VB6KeyEventHandler
+
+        Public Property Locked As Boolean
+            Get
+                Return [ReadOnly]
+            End Get
+            Set(value As Boolean)
+                [ReadOnly] = value
+            End Set
+        End Property
+
+        Public Property PasswordChar_ As Char
+            Get
+                Return PasswordChar
+            End Get
+            Set(value As Char)
+                PasswordChar = value
+            End Set
+        End Property
+
+        Public Property SelStart As Integer
+            Get
+                Return SelectionStart
+            End Get
+            Set(value As Integer)
+                SelectionStart = Math.Min(Math.Max(0, value), TextLength)
+            End Set
+        End Property
+
+        Public Property SelLength As Integer
+            Get
+                Return SelectionLength
+            End Get
+            Set(value As Integer)
+                SelectionLength = Math.Max(0, value)
+            End Set
+        End Property
+
+        Public Shadows Property ScrollBars As VBRUN.ScrollBarConstants
+            Get
+                Return CType(CShort(MyBase.ScrollBars), VBRUN.ScrollBarConstants)
+            End Get
+            Set(value As VBRUN.ScrollBarConstants)
+                MyBase.ScrollBars = CType(CInt(value), ScrollBars)
+            End Set
+        End Property
+
+        Public Sub SetFocus()
+            Focus()
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If VB6Events.Raise(Me) Then RaiseEvent Change(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            RaiseEvent DblClick(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            Dim k As Short = CShort(AscW(e.KeyChar))
+            RaiseEvent KeyPress(k)
+            VB6Events.ApplyKeyPress(e, k)
+            MyBase.OnKeyPress(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            Dim k As Short = CShort(e.KeyCode And Keys.KeyCode)
+            Dim s As Short = VB6Events.ShiftState(e)
+            RaiseEvent KeyDown(k, s)
+            If k = 0 Then e.Handled = True
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            Dim k As Short = CShort(e.KeyCode And Keys.KeyCode)
+            Dim s As Short = VB6Events.ShiftState(e)
+            RaiseEvent KeyUp(k, s)
+            If k = 0 Then e.Handled = True
+            MyBase.OnKeyUp(e)
+        End Sub
+    End Class
+
+    Public Class VB6CommandButton
+        Inherits Button
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+
+        Public Property HelpContextID As Integer
+        Public Property Style As VBRUN.ButtonConstants
+        Public Property DisabledPicture As Image
+
+        Public Property Picture As Image
+            Get
+                Return Image
+            End Get
+            Set(value As Image)
+                Image = value
+            End Set
+        End Property
+
+        Public Sub SetFocus()
+            Focus()
+        End Sub
+    End Class
+
+    Public Class VB6OptionButton
+        Inherits RadioButton
+
+        ''' <summary>VB6 Click: raised when the option becomes selected, by the user or by code.</summary>
+        Public Shadows Event Click As EventHandler
+        Public Event DblClick As EventHandler
+
+        Public Sub New()
+            MyBase.New()
+            SetStyle(ControlStyles.StandardClick Or ControlStyles.StandardDoubleClick, True)
+        End Sub
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+
+        Public Property Value As Boolean
+            Get
+                Return Checked
+            End Get
+            Set(value As Boolean)
+                Checked = value
+            End Set
+        End Property
+
+        Public Sub SetFocus()
+            Focus()
+        End Sub
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            If Checked AndAlso VB6Events.Raise(Me) Then RaiseEvent Click(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnDoubleClick(e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            RaiseEvent DblClick(Me, e)
+        End Sub
+    End Class
+
+    Public Class VB6CheckBox
+        Inherits CheckBox
+
+        ''' <summary>VB6 Click: raised when Value changes, by the user or by code.</summary>
+        Public Shadows Event Click As EventHandler
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+
+        ''' <summary>VB6 Value: 0 unchecked, 1 checked, 2 grayed (True counts as checked).</summary>
+        Public Property Value As Short
+            Get
+                Return CShort(CheckState)
+            End Get
+            Set(value As Short)
+                Select Case value
+                    Case 0 : CheckState = CheckState.Unchecked
+                    Case 2 : CheckState = CheckState.Indeterminate
+                    Case Else : CheckState = CheckState.Checked
+                End Select
+            End Set
+        End Property
+
+        Public Sub SetFocus()
+            Focus()
+        End Sub
+
+        Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
+            MyBase.OnCheckStateChanged(e)
+            If VB6Events.Raise(Me) Then RaiseEvent Click(Me, e)
+        End Sub
+    End Class
+
+    Public Class VB6Frame
+        Inherits GroupBox
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
+
+        Public Property Appearance As VB6AppearanceConstants
+        Public Shadows Property BorderStyle As VB6BorderStyleConstants = VB6BorderStyleConstants.vbFixedSingle
+
+        Public Sub ZOrder(Optional ByVal Position As Short = 0)
+            If Position = 0 Then BringToFront() Else SendToBack()
+        End Sub
+    End Class
+
+    Public Class VB6PictureBox
+        Inherits PictureBox
+
+        Public Property Appearance As VB6AppearanceConstants
+        Public Property AutoRedraw As Boolean
+        Public Property DrawWidth As Short = 1
+        Public Property FillColor As Color
+        Public Property FillStyle As VBRUN.FillStyleConstants = VBRUN.FillStyleConstants.vbFSTransparent
+        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbTwips
+
+        Public Shadows Property BorderStyle As VB6BorderStyleConstants
+            Get
+                Return If(MyBase.BorderStyle = System.Windows.Forms.BorderStyle.None, VB6BorderStyleConstants.vbBSNone, VB6BorderStyleConstants.vbFixedSingle)
+            End Get
+            Set(value As VB6BorderStyleConstants)
+                MyBase.BorderStyle = VB6Events.BorderFrom(value)
+            End Set
+        End Property
+
+        Public Property Picture As Image
+            Get
+                Return Image
+            End Get
+            Set(value As Image)
+                Image = value
+            End Set
+        End Property
+
+        <Browsable(True)>
+        Public Overrides Property AutoSize As Boolean
+            Get
+                Return SizeMode = PictureBoxSizeMode.AutoSize
+            End Get
+            Set(value As Boolean)
+                SizeMode = If(value, PictureBoxSizeMode.AutoSize, PictureBoxSizeMode.Normal)
+            End Set
+        End Property
+
+        ''' <summary>Inner width in the units of ScaleMode (pixels or twips).</summary>
+        Public ReadOnly Property ScaleWidth As Single
+            Get
+                Return If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, ClientSize.Width, VB6Events.PixelsToTwips(ClientSize.Width))
+            End Get
+        End Property
+
+        Public ReadOnly Property ScaleHeight As Single
+            Get
+                Return If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, ClientSize.Height, VB6Events.PixelsToTwips(ClientSize.Height))
+            End Get
+        End Property
+
+        ''' <summary>VB6 PaintPicture: draws the picture into the box's image (kept as its Image).</summary>
+        Public Sub PaintPicture(ByVal Picture As Image, ByVal X1 As Single, ByVal Y1 As Single, Optional ByVal Width1 As Object = Nothing, Optional ByVal Height1 As Object = Nothing,
+                                Optional ByVal X2 As Object = Nothing, Optional ByVal Y2 As Object = Nothing, Optional ByVal Width2 As Object = Nothing, Optional ByVal Height2 As Object = Nothing)
+            If Picture Is Nothing Then Return
+            Dim toPx As Func(Of Single, Integer) = Function(v) If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, CInt(v), VB6Events.TwipsToPixels(v))
+            Dim w As Integer = If(Width1 Is Nothing, Picture.Width, toPx(CSng(Width1)))
+            Dim h As Integer = If(Height1 Is Nothing, Picture.Height, toPx(CSng(Height1)))
+            Dim bmp As New Bitmap(Math.Max(1, ClientSize.Width), Math.Max(1, ClientSize.Height))
+            Using g As Graphics = Graphics.FromImage(bmp)
+                If Image IsNot Nothing Then g.DrawImage(Image, 0, 0)
+                g.DrawImage(Picture, New Rectangle(toPx(X1), toPx(Y1), w, h))
+            End Using
+            Image = bmp
+        End Sub
+
+        Public Sub Cls()
+            Image = Nothing
+        End Sub
+    End Class
+
+    Public Class VB6Image
+        Inherits PictureBox
+
+        Public Property Picture As Image
+            Get
+                Return Image
+            End Get
+            Set(value As Image)
+                Image = value
+            End Set
+        End Property
+
+        Public Property Stretch As Boolean
+            Get
+                Return SizeMode = PictureBoxSizeMode.StretchImage
+            End Get
+            Set(value As Boolean)
+                SizeMode = If(value, PictureBoxSizeMode.StretchImage, PictureBoxSizeMode.Normal)
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>Base of the user controls of the suite's libraries.</summary>
+    Public Class VB6UserControl
+        Inherits UserControl
+        Implements ISupportInitialize
+
+        Private mObjectIsInitializing As Boolean
+        Private mAlign As VBRUN.AlignConstants
+
+        Protected Overridable Sub InitializeComponents()
+        End Sub
+
+        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+        Public Property ObjectIsInitializing As Boolean
+            Get
+                Return mObjectIsInitializing
+            End Get
+            Set(value As Boolean)
+                mObjectIsInitializing = value
+                If Not value Then VB6ControlArrayBinder.BindArraysOf(Me)
+            End Set
+        End Property
+
+        ''' <summary>VB6 Align: docks the control to a side of its form.</summary>
+        Public Property Align As VBRUN.AlignConstants
+            Get
+                Return mAlign
+            End Get
+            Set(value As VBRUN.AlignConstants)
+                mAlign = value
+                Select Case value
+                    Case VBRUN.AlignConstants.vbAlignTop : Dock = DockStyle.Top
+                    Case VBRUN.AlignConstants.vbAlignBottom : Dock = DockStyle.Bottom
+                    Case VBRUN.AlignConstants.vbAlignLeft : Dock = DockStyle.Left
+                    Case VBRUN.AlignConstants.vbAlignRight : Dock = DockStyle.Right
+                    Case Else : Dock = DockStyle.None
+                End Select
+            End Set
+        End Property
+
+        Public Sub SetFocus()
+            Focus()
+        End Sub
+
+        Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
