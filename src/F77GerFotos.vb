@@ -406,7 +406,7 @@ sListaCargo_error:
 
         mCodErro = 0
         mMsgErro = ""
-        mTipoErro = eTipoErro.Aviso
+        mTipoErro = CRLib80.crEnumTipoErro.crNaoTipado
 
 		'VERIFICA SE FOI INICIALIZADA
         If (Not mInicializado) Then
@@ -508,7 +508,7 @@ sListaCargo_error:
         CR_InsereFoto = -1
         mCodErro = Err.Number
         mMsgErro = Err.Description
-        mTipoErro = eTipoErro.Erro
+        mTipoErro = CRLib80.crEnumTipoErro.crSistema
         Resume ExitFunction
     End Function
 
@@ -1133,7 +1133,7 @@ cmdRemoveFoto_Click_err:
         End If
         mCodErro = Err.Number
         mMsgErro = Err.Description
-        mTipoErro = eTipoErro.Erro
+        mTipoErro = CRLib80.crEnumTipoErro.crSistema
         Resume L1
 
     End Sub
@@ -1175,7 +1175,7 @@ cmdSalvaImg_Click_Err:
         End If
         mCodErro = Err.Number
         mMsgErro = Err.Description
-        mTipoErro = eTipoErro.Erro
+        mTipoErro = CRLib80.crEnumTipoErro.crSistema
         Resume L1
     End Sub
 
@@ -1574,7 +1574,7 @@ AddFoto_Err:
 
         mCodErro = 0
         mMsgErro = ""
-        mTipoErro = eTipoErro.Aviso
+        mTipoErro = CRLib80.crEnumTipoErro.crNaoTipado
 
         'VERIFICA SE FOI INICIALIZADA
         If (Not mInicializado) Then
@@ -1663,7 +1663,7 @@ L0:
 CR_RemoveFoto_err: 
 		mCodErro = Err.Number
 		mMsgErro = Err.Description
-		mTipoErro = eTipoErro.Erro
+		mTipoErro = CRLib80.crEnumTipoErro.crSistema
 		Resume L0
 
 	End Function
@@ -1675,7 +1675,7 @@ CR_RemoveFoto_err:
 		mInicializado = False
 
 		mMsgErro = ""
-		mTipoErro = eTipoErro.Aviso
+		mTipoErro = CRLib80.crEnumTipoErro.crNaoTipado
 
 		'VERIFICA SE FOI INFORMADO A CONEXAO COM O BANCO DE DADOS
 		If Trim(mStrConexao) = "" Then
@@ -1705,7 +1705,7 @@ L0:
 oCR_Inicializa_err:
         mCodErro = Err.Number
         mMsgErro = Err.Description
-        mTipoErro = eTipoErro.Erro
+        mTipoErro = CRLib80.crEnumTipoErro.crSistema
         Resume L0
 
     End Function

@@ -109,9 +109,9 @@ Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1
 			If Trim(CRLib80.CRBiblioteca.GetTextBoxValue(Me.mskDataIni)) <> "" And Trim(CRLib80.CRBiblioteca.GetTextBoxValue(Me.mskDataFim)) <> "" Then
 				pvDependenciaCargo = pvDependenciaCargo & " AND "
 				pvDependenciaCargo = pvDependenciaCargo & "("
-				pvDependenciaCargo = pvDependenciaCargo & "{CES_QL_REQUISICAO_PESSOAL.DataInclusao} >= Date(" & Year(Me.mskDataIni.FormattedText) & "," & Month(Me.mskDataIni.FormattedText) & "," & Day(Me.mskDataIni.FormattedText) & ")"
+				pvDependenciaCargo = pvDependenciaCargo & "{CES_QL_REQUISICAO_PESSOAL.DataInclusao} >= Date(" & Year(Me.mskDataIni.FormattedText) & "," & Month(Me.mskDataIni.FormattedText) & "," & DateAndTime.Day(Me.mskDataIni.FormattedText) & ")"
 				pvDependenciaCargo = pvDependenciaCargo & " AND "
-				pvDependenciaCargo = pvDependenciaCargo & "{CES_QL_REQUISICAO_PESSOAL.DataInclusao} <= Date(" & Year(Me.mskDataFim.FormattedText) & "," & Month(Me.mskDataFim.FormattedText) & "," & Day(Me.mskDataFim.FormattedText) & ")"
+				pvDependenciaCargo = pvDependenciaCargo & "{CES_QL_REQUISICAO_PESSOAL.DataInclusao} <= Date(" & Year(Me.mskDataFim.FormattedText) & "," & Month(Me.mskDataFim.FormattedText) & "," & DateAndTime.Day(Me.mskDataFim.FormattedText) & ")"
 				pvDependenciaCargo = pvDependenciaCargo & ")"
 			End If
 			

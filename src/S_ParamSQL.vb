@@ -4,7 +4,8 @@ Option Explicit On
 ''' <summary>
 ''' Runs the SQL of the data classes that take their values as parameters: each ? of the text takes
 ''' the next value, in order, through an ADODB.Command on the class's connection. Dates typed on the
-''' screens (dd/mm/yyyy) go to the database as dates, and come back as the same text.
+''' screens (dd/mm/yyyy) go to the database as dates, and come back as the same text. A class whose
+''' caller handed it no connection works on the session's (HSIS.BDConexao), as o77ADOAgentes does.
 ''' </summary>
 Module S_ParamSQL
 
@@ -28,6 +29,12 @@ Module S_ParamSQL
         fMontaCmd = xCmd
     End Function
 
+    ''' <summary>The class's connection, or the session's when the caller handed it none.</summary>
+    Friend Function fConexao(ByVal pCn As ADODB.Connection) As ADODB.Connection
+        If pCn Is Nothing Then Return CR77LibLogin.HSIS.BDConexao
+        Return pCn
+    End Function
+
     ''' <summary>A date typed as text (dd/mm/yyyy, with or without time) as a Date; blank or invalid gives NULL.</summary>
     Friend Function fDataParam(ByVal pData As Object) As Object
         If pData Is Nothing OrElse IsDBNull(pData) Then Return DBNull.Value
@@ -43,6 +50,11 @@ Module S_ParamSQL
     Friend Function fDataTexto(ByVal pValor As Object) As String
         If pValor Is Nothing OrElse IsDBNull(pValor) Then Return ""
         If TypeOf pValor Is Date Then Return CDate(pValor).ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+        ' a date kept in a text column comes back as the ISO text the database wrote
+        Dim xData As Date
+        If Date.TryParseExact(CStr(pValor), {"yyyy-MM-dd", "yyyy-MM-dd HH:mm:ss"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, xData) Then
+            Return xData.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+        End If
         Return CStr(pValor)
     End Function
 
@@ -51,6 +63,8 @@ Module S_ParamSQL
         If pValor Is Nothing OrElse IsDBNull(pValor) Then
             If pNumerico Then Return 0 Else Return ""
         End If
+        ' a number kept in a text column ("", "12") is read as its value
+        If pNumerico AndAlso TypeOf pValor Is String Then Return Val(pValor)
         Return pValor
     End Function
 

@@ -18,7 +18,7 @@ Partial Class f76CadFuncional
     Dim oPlanoValor As oPlanoValor = New oPlanoValor
     Dim oCmpUsuAdm As oCmpUsuAdm = New oCmpUsuAdm
     Dim oCampoUsuar As oCampoUsuar = New oCampoUsuar
-    Dim oEstrCmpUsr As oEstrCmpUsr = New oEstrCmpUsr
+    Dim oEstrCmpUsr As o76EstrutExtCadastro = New o76EstrutExtCadastro
 
     Dim oGratPess As oGratPess = New oGratPess
     Dim oGratIndiv As oGratIndiv = New oGratIndiv
@@ -115,6 +115,7 @@ Partial Class f76CadFuncional
         If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then oErr.CR_Msg(30, 16, "Crítica")
         If oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then oErr.CR_Msg(32, 16, "Crítica")
         If oModObj.CR_fGetMascEdicao(9, "global", LotacMask, sFormat) > 0 Then oErr.CR_Msg(33, 16, "Crítica")
+        sCarregaPrazosContrato()
         CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
     End Sub
 
@@ -152,6 +153,7 @@ Partial Class f76CadFuncional
                 End If
                 If mUtilObrigReqPessoal = 1 Then sTratamentoVagas()
                 lTpSalva = IIf(iModoEdicao = 1, 1, 2)
+                If fSalvaDadosFuncionais() <> 0 Then Exit Sub
                 If fSalvaHistLotac(lTpSalva) <> 0 Then Exit Sub
                 If fSalvaHistCodHorario(lTpSalva) <> 0 Then Exit Sub
                 If fSalvaHistSindicato(lTpSalva) <> 0 Then Exit Sub

@@ -177,11 +177,11 @@ Partial Friend Class f76CadFuncional
                 ' Codes stored as text sort as text, for example '10' before '9'. When
                 ' ConteudoNumerico reports the column as all numeric, it is cast per engine so the
                 ' order is 9, 10. No order by code is set here for other engines.
-                If HSIS.BDClasse = BaseDados.Access Then
+                If HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLCE Then
                     PL1.SqlOrdCod = String.Format("ORDER BY {0} ASC, {1} ASC", IIf(bcoCodBancoAgenciaNumerico, "Val(bcoCodBancoAgencia)", "bcoCodBancoAgencia"), IIf(BcoAgeNumerico, "Val(bcoNroAgenciaDigito)", "bcoNroAgenciaDigito"))
-                ElseIf HSIS.BDClasse = BaseDados.Oracle Then
+                ElseIf HSIS.BDClasse = crEnumBDClasse.crBDClasseOracle Then
                     PL1.SqlOrdCod = String.Format("ORDER BY {0} ASC, {1}  ASC", IIf(bcoCodBancoAgenciaNumerico, "TO_NUMBER(bcoCodBancoAgencia)", "bcoCodBancoAgencia"), IIf(BcoAgeNumerico, "TO_NUMBER(bcoNroAgenciaDigito)", "bcoNroAgenciaDigito"))
-                ElseIf (HSIS.BDClasse = BaseDados.MSSQL Or HSIS.BDClasse = BaseDados.MySQL Or HSIS.BDClasse = BaseDados.DB2) Then
+                ElseIf (HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2G Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K5) Then
                     PL1.SqlOrdCod = String.Format("ORDER BY {0} ASC, {1} ASC", IIf(bcoCodBancoAgenciaNumerico, "Cast(bcoCodBancoAgencia as int)", "bcoCodBancoAgencia"), IIf(BcoAgeNumerico, "Cast(bcoNroAgenciaDigito as int)", "bcoNroAgenciaDigito"))
                 End If
 
@@ -298,11 +298,11 @@ Partial Friend Class f76CadFuncional
                     ' Seta ordenação por código
                     bCodHorarioNumerico = CR77Lib.oModObj.CR_f76CodHorarioNumerico
                     If bCodHorarioNumerico = True Then
-                        If HSIS.BDClasse = BaseDados.Access Then
+                        If HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLCE Then
                             PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Val(RH.CodHorario) ASC"
-                        ElseIf HSIS.BDClasse = BaseDados.Oracle Then
+                        ElseIf HSIS.BDClasse = crEnumBDClasse.crBDClasseOracle Then
                             PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, TO_NUMBER(RH.CodHorario) ASC"
-                        ElseIf (HSIS.BDClasse = BaseDados.MSSQL Or HSIS.BDClasse = BaseDados.MySQL Or HSIS.BDClasse = BaseDados.DB2) Then
+                        ElseIf (HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2G Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K5) Then
                             PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Cast(RH.CodHorario as int) ASC"
                         Else
                             ' For engines not listed, only the horário code is sorted, and the
@@ -376,11 +376,11 @@ Partial Friend Class f76CadFuncional
                 bCodHorarioNumerico = CR77Lib.oModObj.CR_f76CodCargoNumerico
                 If Trim(sVincMultplGRupoCargo) <> "1" Then
                     If bCodHorarioNumerico = True Then
-                        If HSIS.BDClasse = BaseDados.Access Then
+                        If HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLCE Then
                             PL1.SqlOrdCod = "ORDER BY Val(C.Codcargo) ASC"
-                        ElseIf HSIS.BDClasse = BaseDados.Oracle Then
+                        ElseIf HSIS.BDClasse = crEnumBDClasse.crBDClasseOracle Then
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC"
-                        ElseIf (HSIS.BDClasse = BaseDados.MSSQL Or HSIS.BDClasse = BaseDados.MySQL Or HSIS.BDClasse = BaseDados.DB2) Then
+                        ElseIf (HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2G Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K5) Then
                             PL1.SqlOrdCod = "ORDER BY Cast(C.Codcargo as int) ASC"
                         Else
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC"
@@ -393,11 +393,11 @@ Partial Friend Class f76CadFuncional
                     ' A cargo can repeat across groups, so CC.CodGrupo is added as a second key to
                     ' keep a fixed order within one cargo.
                     If bCodHorarioNumerico = True Then
-                        If HSIS.BDClasse = BaseDados.Access Then
+                        If HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLCE Then
                             PL1.SqlOrdCod = "ORDER BY Val(C.Codcargo) ASC, CC.CodGrupo ASC"
-                        ElseIf HSIS.BDClasse = BaseDados.Oracle Then
+                        ElseIf HSIS.BDClasse = crEnumBDClasse.crBDClasseOracle Then
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC, CC.CodGrupo ASC"
-                        ElseIf (HSIS.BDClasse = BaseDados.MSSQL Or HSIS.BDClasse = BaseDados.MySQL Or HSIS.BDClasse = BaseDados.DB2) Then
+                        ElseIf (HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2G Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K5) Then
                             PL1.SqlOrdCod = "ORDER BY Cast(C.Codcargo as int) ASC, CC.CodGrupo ASC"
                         Else
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC, CC.CodGrupo ASC"
@@ -671,11 +671,11 @@ Partial Friend Class f76CadFuncional
             PL1.Sql = Sql
             bCodHorarioNumerico = CR77Lib.oModObj.CR_f76CodHorarioNumerico
             If bCodHorarioNumerico = True Then
-                If HSIS.BDClasse = BaseDados.Access Then
+                If HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLCE Then
                     PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Val(RH.CodHorario) ASC"
-                ElseIf HSIS.BDClasse = BaseDados.Oracle Then
+                ElseIf HSIS.BDClasse = crEnumBDClasse.crBDClasseOracle Then
                     PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, TO_NUMBER(RH.CodHorario) ASC"
-                ElseIf (HSIS.BDClasse = BaseDados.MSSQL Or HSIS.BDClasse = BaseDados.MySQL Or HSIS.BDClasse = BaseDados.DB2) Then
+                ElseIf (HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2G Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K Or HSIS.BDClasse = crEnumBDClasse.crBDClasseSQLS2K5) Then
                     PL1.SqlOrdCod = "ORDER BY RG.CodGrupo ASC, Cast(RH.CodHorario as int) ASC"
                 Else
                     PL1.SqlOrdCod = "ORDER BY TO_NUMBER(RH.CodHorario) ASC"

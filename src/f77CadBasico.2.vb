@@ -11,17 +11,17 @@ Partial Friend Class f77CadBasico
 
     Private WithEvents CadFunc As f76CadFuncional
     Private WithEvents CadFunc1 As VBLibrary.VB6Form
-    Private WithEvents CadExt As VBLibrary.VB6Form
+    Private WithEvents CadExt As f76CadExtensao
     Private WithEvents CadDoc As VBLibrary.VB6Form
-    Private WithEvents CadCand As VBLibrary.VB6Form
-    Private WithEvents CadDep As VBLibrary.VB6Form
+    Private WithEvents CadCand As f76CadCandidatoNew
+    Private WithEvents CadDep As f76CadDependEdita
 
     Private WithEvents CadAdmis As f76CadAdmissao
     Private WithEvents CadAdmis1 As VBLibrary.VB6Form
 
-    Private WithEvents CadPrefer As VBLibrary.VB6Form
+    Private WithEvents CadPrefer As f77CadPreferencias
     Private WithEvents CadPessoalImp As VBLibrary.VB6Form
-    Private WithEvents CadFoto As VBLibrary.VB6Form
+    Private WithEvents CadFoto As F77CadFoto
     Private WithEvents fCadRV As f77CadRequisVaga
 
     ''' <summary>

@@ -27,41 +27,41 @@ Partial Friend Class f77CadBasico
         ' showing this person.
         Load6(CadDoc)
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_CadastroNormal = fCadastroNormal
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_PessoaFisica = fPessoaFisica
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_CodPessoa = lCodPessoa
         End With
 
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_TipoPessoa = sTipoPessoa
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_NomePessoa = sNomePessoa
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_Matricula = lMatricula
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_NroFilial = iNroFilial
         End With
 
-        With CadDoc
+        With CObj(CadDoc)
             .CR_CodAgrupMatr = sCodAgrupMatr
         End With
 
 
-        Ind = CadDoc.CR_Exibe
+        Ind = CObj(CadDoc).CR_Exibe
 
     End Sub
 

@@ -214,6 +214,7 @@ Partial Friend Class f77CadBasico
 
         Dim iRet As Short
 
+        CadPrefer = New f77CadPreferencias
         VBLibrary.VB6Methods.Load6(CadPrefer)
         CadPrefer.CR_CadastroNormal = fCadastroNormal
         CadPrefer.CR_PessoaFisica = fPessoaFisica

@@ -165,6 +165,242 @@ Trata_Erro:
 
     End Sub
 
+    Private Sub Form_Load() Handles Me.Load
+        CR77Lib.setaHelpContextID(Me)
+        Me.Icon = FMDI.Icon
+        Me.Top = 45
+        Me.Left = 45
+        lsUsrPrivInd = S_ZenbeTra.P_colUsrPrivInd
+        If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
+        If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CeiMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(31, 16, "Crítica")
+        If CR77Lib.oModObj.CR_fGetMascEdicao(6, "global", CpfMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(32, 16, "Crítica")
+        CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
+        CRTBAR1.CR_SetBarra("1002202")
+        SSTab1.Enabled = False
+        iCandidato = IIf(HSIS.IndCandidato, 1, 0)
+        With CRLibMatric.MATRIC
+            .Candidato = iCandidato
+            .Cadastro = CRSelMat80.crEnumTipoCadastro.Normal
+            .Pessoa = CRSelMat80.crEnumTipoPessoa.Todas
+        End With
+        CRLibMatric.CR_fStartMATRIC(CRMATR1)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the person's photo from the webcam into the photo register, and shows it here.
+    ''' </summary>
+    Private Sub cmdFoto_Click() Handles cmdFoto.Click
+        If lCodPessoa = 0 Then
+            VBLibrary.VB6Methods.MsgBox6("Nenhum Colaborador foi selecionado!", MsgBoxStyle.Critical, "Crítica")
+            Exit Sub
+        End If
+        F77CadFoto.CR_iCodPessoa = lCodPessoa
+        VBLibrary.VB6Methods.Load6(F77CadFoto)
+        iCadFotoIndiv = 1
+        F77CaptaWebcam.Show(1, Nothing)
+        CRFoto1.CR_iCodPessoa = lCodPessoa
+        CRFoto1.CR_BuscaFoto()
+    End Sub
+
+    Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
+        On Error GoTo Trata_Erro
+        Select Case Button.Key
+            Case "SAI"
+                VBLibrary.VB6Methods.Unload6(Me)
+            Case "INCLUI"
+                If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivilIncluir, 0) Then Exit Sub
+                CRMATR1.CR_Reset()
+                sLimpaTela()
+                iModoEdicao = 1
+                frInclusao.Visible = True
+                CRTBAR1.CR_SetBarra("2002102")
+            Case "CANCELA"
+                frInclusao.Visible = False
+                iModoEdicao = 0
+                If lCodPessoa <> 0 Then
+                    Exibe()
+                Else
+                    sLimpaTela()
+                    CRTBAR1.CR_SetBarra("1002202")
+                End If
+            Case "SALVA"
+                If fSalvaTela() Then Exibe()
+            Case "IMPRIME"
+                With f76CadPessoalImp
+                    .CR_CodPessoa = lCodPessoa
+                    .CR_PesFisJur = IIf(fPessoaFisica, 1, 2)
+                    .CR_PesFisCadastro = IIf(fCadastroNormal, 1, 2)
+                    .CR_Candidato = iCandidato
+                    .CR_NroFilial = iNroFilial
+                    .CR_CodAgrupMatr = sCodAgrupMatr
+                    .Show(0)
+                End With
+        End Select
+        Exit Sub
+Trata_Erro:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the screen back into the personal register, field for field as sMostraTela reads
+    ''' it, and records the audit trail of the changed fields.
+    ''' </summary>
+    Private Function fSalvaTela() As Boolean
+        On Error GoTo Trata_Erro
+        With S_ZenbeTra.oCadPes
+            .CR_iPessoaFisica = fPessoaFisica
+            .CR_EEMCodPessoa = lCodPessoa
+            .CR_PESEndRua = txCampo(22).Text
+            .CR_PESEndNumero = txCampo(23).Text
+            .CR_PESEndComplem = txCampo(24).Text
+            .CR_PESEndBairro = txCampo(58).Text
+            .CR_PESEndCidade = txCampo(25).Text
+            .CR_PESEndEstado = txCampo(26).Text
+            .CR_PESEndCEP = txeCampo(6).Text
+            .CR_PESTelefone = txCampo(27).Text
+            .CR_PESRamal = txCampo(28).Text
+            .CR_PESFax = txCampo(29).Text
+            .CR_PESEmail = txCampo(59).Text
+            .CR_PESEmailPessoal = txtEmailPessoal.Text
+            .CR_PESLocalizacao = txCampo(60).Text
+            .CR_PESTelComercial = txCampo(61).Text
+            .CR_PESTelCelular = txCampo(62).Text
+            .CR_PESTelCelularExtra = txCampo(63).Text
+            .CR_PESESEndTpLogradouro = txCampo(72).Text
+            .CR_PESESEndCodMunicipio = txeCampo(30).Text
+            .CR_PESESExtPaisResidencia = txCampo(73).Text
+            .CR_PESESExtDescLogradouro = txCampo(74).Text
+            .CR_PESESExtNrLogradouro = txCampo(75).Text
+            .CR_PESESExtComplemento = txCampo(76).Text
+            .CR_PESESExtBairro = txCampo(77).Text
+            .CR_PESESExtNomeCidade = txCampo(78).Text
+            .CR_PESESExtCodPostal = txCampo(79).Text
+            .CR_PESESResidExterior = chkOpc(15).Value
+            .CR_PESUserID = txLoginPadrao.Text
+            .CR_PESUserPwd = txUsrPwd.Text
+            .CR_PESAdminPortalWeb = chkAdminPortal.Value
+            .CR_PESAdminTrabConosco = chkAdminTrabConosco.Value
+            .CR_PESAdminDASH = chkAdminDash.Value
+            .CR_PESCEmergNome = txCampo(110).Text
+            .CR_PESCEmergGrauParent = txCampo(111).Text
+            .CR_PESCEmergTelefone = txCampo(112).Text
+            If fPessoaFisica Then
+                .CR_EEMNomeExtenso = txCampo(0).Text
+                .CR_PESNomeReduzido = txCampo(1).Text
+                .CR_PFISexo = IIf(opOpc(1).Value, "0", "1")
+                .CR_PFIDataNascimento = txeCampo(36).Text
+                .CR_PFILocalNascimento = txCampo(91).Text
+                .CR_PFIEstadoNascimento = txCampo(92).Text
+                .CR_PFIESNascCodMunicipio = txeCampo(37).Text
+                .CR_PFIESNascCodPaisNascto = txCampo(93).Text
+                .CR_PFINomeMae = txCampo(96).Text
+                .CR_PFIDINumero = txeCampo(38).Text
+                .CR_PFIDIDataEmissao = txeCampo(39).Text
+                .CR_PFIDIOrgaoEmissor = txCampo(94).Text
+                .CR_PFIDIEstado = txCampo(95).Text
+                .CR_pfiNomeSocial = txCampo(89).Text
+                .CR_pfiCodSindCategProf = txCampo(90).Text
+                .CR_PFIEstadoCivil = txCampo(4).Text
+                .CR_PFINacionalidade = txCampo(5).Text
+                .CR_PFIGrauInstrucao = txCampo(6).Text
+                .CR_PFIProfissao = txCampo(7).Text
+                .CR_PFINroRegProfissional = txCampo(9).Text
+                .CR_PFIProfNomeConselho = txCampo(8).Text
+                .CR_PFIProfSiglaConselho = txCampo(11).Text
+                .CR_PFIProfRegiaoConselho = txCampo(10).Text
+                .CR_PFIProfissaoMae = txCampo(17).Text
+                .CR_PFINacionalMae = txCampo(18).Text
+                .CR_PFINomePai = txCampo(19).Text
+                .CR_PFIProfissaoPai = txCampo(20).Text
+                .CR_PFINacionalPai = txCampo(21).Text
+                .CR_PFIPISNumeroDigito = txeCampo(12).Text
+                .CR_PFIPISDataCadastram = txeCampo(13).Text
+                .CR_PFIPISCodBanco = txCampo(43).Text
+                .CR_PFIPISDescrBanco = txCampo(44).Text
+                .CR_PFICPFNumeroDigito = txeCampo(20).Text
+                .CR_PFICTPSNumero = txCampo(45).Text
+                .CR_PFICTPSSerie = txCampo(46).Text
+                .CR_PFICTPSDataEmissao = txeCampo(14).Text
+                .CR_PFICTPSEstado = txCampo(47).Text
+                .CR_PFINroCartNacSaude = txCampo(66).Text
+                .CR_PFINroRegIdentCivil = txeCampo(21).Text
+                .CR_PFITENumero = txCampo(32).Text
+                .CR_PFITEZona = txCampo(33).Text
+                .CR_PFITESecao = txCampo(34).Text
+                .CR_PFITEDataEmissao = txeCampo(9).Text
+                .CR_PFITEEstado = txCampo(35).Text
+                .CR_PFICMNumero = txCampo(36).Text
+                .CR_PFICMEspecie = txCampo(37).Text
+                .CR_PFICMCategoria = txCampo(38).Text
+                .CR_PFICMTipoDispensa = txCampo(39).Text
+                .CR_PFICMDataEmissao = txeCampo(10).Text
+                .CR_PFICMEstado = txCampo(40).Text
+                .CR_PFICNHNumero = txCampo(41).Text
+                .CR_PFICNHCategoria = txCampo(42).Text
+                .CR_PFICNHDataVencimento = txeCampo(11).Text
+                .CR_PFIESCNHDtPrimHabilitacao = txeCampo(35).Text
+                .CR_PFIESCNHEstadoEmissor = txCampo(86).Text
+                .CR_PFIESRICOrgaoEmissor = txCampo(68).Text
+                .CR_PFIESRICDtExpedicao = txeCampo(24).Text
+                .CR_PFIESRNEOrgaoEmissor = txCampo(69).Text
+                .CR_PFIESRNEDtExpedicao = txeCampo(25).Text
+                .CR_PFIESOCDtExpedicao = txeCampo(26).Text
+                .CR_PFIESOCDtValidade = txeCampo(27).Text
+                .CR_PFIESCNHOrgaoEmissor = txCampo(70).Text
+                .CR_PFIESCNHDtExpedicao = txeCampo(28).Text
+                .CR_PFIESResidenciaPropria = chkOpc(4).Value
+                .CR_PFIESRecursoFGTS = chkOpc(5).Value
+                .CR_PFIESEstrDtNaturalizacao = txeCampo(29).Text
+                .CR_PFIESEstrFilhosBr = chkOpc(6).Value
+                .CR_PFIESDeficDeMotora = chkOpc(7).Value
+                .CR_PFIESDeficDeVisual = chkOpc(8).Value
+                .CR_PFIESDeficDeAuditiva = chkOpc(9).Value
+                .CR_PFIESDeficReabilitado = chkOpc(10).Value
+                .CR_PFIESDeficDeMental = chkOpc(11).Value
+                .CR_PFIESDeficDeIntelectual = chkOpc(12).Value
+                .CR_PFIESDeficObservacao = txCampo(71).Text
+                .CR_PFIFisAltura = Val(txCampo(51).Text)
+                .CR_PFIFisPeso = Val(txCampo(52).Text)
+                .CR_PFIFisCorCabelo = txCampo(53).Text
+                .CR_PFIFisCorOlhos = txCampo(54).Text
+                .CR_PFIManequim = Val(txCampo(55).Text)
+                .CR_PFINumeroCalcado = Val(txCampo(56).Text)
+                .CR_PFITpFtrSangue = txCampo(57).Text
+                .CR_PFIDataUltimaDoacao = txeCampo(19).Text
+                .CR_PFIESDtIncFisMen = txeCampo(40).Text
+                .CR_PFINroCamisa = Val(txCampo(64).Text)
+                .CR_PFITipoDeficiencia = txCampo(65).Text
+                .CR_PFIEstrangCartNro = txCampo(48).Text
+                .CR_PFIEstrangRENro = txCampo(49).Text
+                .CR_PFIDecreto = txCampo(50).Text
+                .CR_PFINaturalizado = chkOpc(0).Value
+                .CR_PFICasadoBrasil = chkOpc(1).Value
+                .CR_PFIDataChegada = txeCampo(15).Text
+                .CR_PFIVenctoVisto = txeCampo(16).Text
+                .CR_PFIVenctoCTPS = txeCampo(17).Text
+                .CR_PFIVenctoDI = txeCampo(18).Text
+            Else
+                .CR_EEMNomeExtenso = txCampo(12).Text
+                .CR_PESNomeReduzido = txCampo(13).Text
+                .CR_PJUCGCCompleto = txeCampo(1).Text
+                .CR_PJUCEINumero = txeCampo(2).Text
+                .CR_PJUCPFNumeroDigito = txeCampo(3).Text
+                .CR_PJUInscrEstadual = txeCampo(4).Text
+                .CR_PJUInscrMunicipal = txeCampo(5).Text
+                .CR_PJUEspecialidade = txCampo(14).Text
+                .CR_PJUNomeContato = txCampo(15).Text
+            End If
+            .CR_EditaDadosPessoais()
+            If .CR_oRetorno <> 0 Then Exit Function
+        End With
+        If CR77LibLogin.HSIS.CustomID = "CST0042" Or CR77LibLogin.HSIS.CustomID = "CST0003" Or bDadosCadTrilha Then sComparaCamposCtrlTrilha()
+        CR77Lib.oAudit.CR_Registra("Cadastro Básico/Edita/Matr: " & lMatricula)
+        fSalvaTela = True
+        Exit Function
+Trata_Erro:
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Gravação", 0)
+    End Function
+
     Private Sub Form_Activate() Handles Me.Activate
 
         ' Works as a one-shot flag: the photo is reloaded on the activation after the flag is set,

@@ -395,8 +395,8 @@ Trata_Erro:
 			fDataInicio = My.Forms.fEmissDocum.txeDataInicio.FormattedText
             fDataFim = My.Forms.fEmissDocum.txeDataFinal.FormattedText
 
-            SF = SF & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(fDataInicio) & "," & Month(fDataInicio) & "," & Day(fDataInicio) & ")"
-            SF = SF & " To Date(" & Year(fDataFim) & "," & Month(fDataFim) & "," & Day(fDataFim) & ")"
+            SF = SF & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(fDataInicio) & "," & Month(fDataInicio) & "," & DateAndTime.Day(fDataInicio) & ")"
+            SF = SF & " To Date(" & Year(fDataFim) & "," & Month(fDataFim) & "," & DateAndTime.Day(fDataFim) & ")"
 
 			idPessoaFunc = 1
 		End If
@@ -406,7 +406,7 @@ Trata_Erro:
             fDataFim = My.Forms.fEmissDocum.MskDtTransfFim.FormattedText
 
             SF = SF & " and {HIST_LOTACAO.hltDataEntrada} <= "
-            SF = SF & " Date(" & Year(fDataFim) & "," & Month(fDataFim) & "," & Day(fDataFim) & ")"
+            SF = SF & " Date(" & Year(fDataFim) & "," & Month(fDataFim) & "," & DateAndTime.Day(fDataFim) & ")"
 			idTransferencia = 1
 		End If
 

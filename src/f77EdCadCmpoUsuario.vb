@@ -2,7 +2,7 @@ Friend Class f77EdCadCmpoUsuario
     Dim lfLoading As Short
     Dim lfLoadMask As Short
 
-    Dim oEstCUs As New oEstrCmpUsr
+    Dim oEstCUs As New o76EstrutExtCadastro
     Dim oCmpUsuAdm As New oCmpUsuAdm
 
     Public optTipo As VBLibrary.VB6ControlArray(Of VBLibrary.VB6OptionButton)

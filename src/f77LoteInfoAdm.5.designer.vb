@@ -267,5 +267,5 @@ Partial Friend Class f77LoteInfoAdm
     Public WithEvents stBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents stBar_Panel2 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents stBar_Panel3 As System.Windows.Forms.ToolStripStatusLabel
-    Public WithEvents CRTBAR1 As VBLibrary.VB6UserControl
+    Public WithEvents CRTBAR1 As CRToolBar80.CRTBAR
 End Class

@@ -770,12 +770,12 @@ L1:
             Filtro = Filtro & " and {RES_PROC_SELETIVO.pslDataInicio} In " _
             & "Date(" & Year(mskDataIni(0).FormattedText) _
             & "," & Month(mskDataIni(0).FormattedText) _
-            & "," & Day(mskDataIni(0).FormattedText) _
+            & "," & DateAndTime.Day(mskDataIni(0).FormattedText) _
             & ")" _
             & " To " _
             & "Date(" & Year(mskDataFim(0).FormattedText) _
             & "," & Month(mskDataFim(0).FormattedText) _
-            & "," & Day(mskDataFim(0).FormattedText) _
+            & "," & DateAndTime.Day(mskDataFim(0).FormattedText) _
             & ")"
         End If
         'monta o filtro da data de fechamento
@@ -784,12 +784,12 @@ L1:
             Filtro = Filtro & " and {RES_PROC_SELETIVO.pslDataEncerramento} In " _
             & "Date(" & Year(mskDataIni(1).FormattedText) _
             & "," & Month(mskDataIni(1).FormattedText) _
-            & "," & Day(mskDataIni(1).FormattedText) _
+            & "," & DateAndTime.Day(mskDataIni(1).FormattedText) _
             & ")" _
             & " To " _
             & "Date(" & Year(mskDataFim(1).FormattedText) _
             & "," & Month(mskDataFim(1).FormattedText) _
-            & "," & Day(mskDataFim(1).FormattedText) _
+            & "," & DateAndTime.Day(mskDataFim(1).FormattedText) _
             & ")"
         End If
 

@@ -400,8 +400,8 @@ Friend Class f77RequisVagaImp
             ' The date filter applies only when both dates are filled. Both bounds are inclusive.
             ' CDate reads the masked text in the current culture, and its year, month and day go
             ' into Crystal's Date(y,m,d), so a day/month/year entry must parse under that culture.
-            SelRestr = SelRestr & " AND ({CES_QL_REQUISICAO_PESSOAL.DataInclusao} >= Date(" & Year(CDate(Me.mskDataIni.FormattedText)) & "," & Month(CDate(Me.mskDataIni.FormattedText)) & "," & Day(CDate(Me.mskDataIni.FormattedText)) & ")"
-            SelRestr = SelRestr & " AND {CES_QL_REQUISICAO_PESSOAL.DataInclusao} <= Date(" & Year(CDate(Me.mskDataFim.FormattedText)) & "," & Month(CDate(Me.mskDataFim.FormattedText)) & "," & Day(CDate(Me.mskDataFim.FormattedText)) & "))"
+            SelRestr = SelRestr & " AND ({CES_QL_REQUISICAO_PESSOAL.DataInclusao} >= Date(" & Year(CDate(Me.mskDataIni.FormattedText)) & "," & Month(CDate(Me.mskDataIni.FormattedText)) & "," & DateAndTime.Day(CDate(Me.mskDataIni.FormattedText)) & ")"
+            SelRestr = SelRestr & " AND {CES_QL_REQUISICAO_PESSOAL.DataInclusao} <= Date(" & Year(CDate(Me.mskDataFim.FormattedText)) & "," & Month(CDate(Me.mskDataFim.FormattedText)) & "," & DateAndTime.Day(CDate(Me.mskDataFim.FormattedText)) & "))"
         End If
 
         bRestr = False

@@ -262,8 +262,8 @@ ErrorHandler:
                         vDTfimID = My.Forms.fEmissDocum.txeDataFinal.FormattedText
                         ' CDate parses with the current culture. A start date of 5 March 2021
                         ' becomes Date(2021,3,5), and the In ... To range includes both ends.
-                        SelectionExtr = SelectionExtr & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(CDate(vDTiniID)) & "," & Month(CDate(vDTiniID)) & "," & Day(CDate(vDTiniID)) & ")"
-                        SelectionExtr = SelectionExtr & " To Date(" & Year(CDate(vDTfimID)) & "," & Month(CDate(vDTfimID)) & "," & Day(CDate(vDTfimID)) & ")"
+                        SelectionExtr = SelectionExtr & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(CDate(vDTiniID)) & "," & Month(CDate(vDTiniID)) & "," & DateAndTime.Day(CDate(vDTiniID)) & ")"
+                        SelectionExtr = SelectionExtr & " To Date(" & Year(CDate(vDTfimID)) & "," & Month(CDate(vDTfimID)) & "," & DateAndTime.Day(CDate(vDTfimID)) & ")"
                     End If
                     If My.Forms.fEmissDocum.txCargoPret.Text <> "" Then
                         SelectionExtr = SelectionExtr & " and {PESSOA_CANDIDATO.pcaCodCargoPretend} = " & My.Forms.fEmissDocum.txCargoPret.Text

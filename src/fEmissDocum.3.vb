@@ -272,8 +272,8 @@ Partial Friend Class fEmissDocum
             V_DtInic = txeDataInicio.FormattedText 'na mascara pode haver '_' e espacos vazios, contras as datas do bd
             V_DtFim = txeDataFinal.FormattedText
 
-            SF = SF & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(V_DtInic) & "," & Month(V_DtInic) & "," & Day(V_DtInic) & ")"
-            SF = SF & " To Date(" & Year(V_DtFim) & "," & Month(V_DtFim) & "," & Day(V_DtFim) & ")"
+            SF = SF & " and {PESSOA_FUNC.pfuDtInicioContrato} In Date(" & Year(V_DtInic) & "," & Month(V_DtInic) & "," & DateAndTime.Day(V_DtInic) & ")"
+            SF = SF & " To Date(" & Year(V_DtFim) & "," & Month(V_DtFim) & "," & DateAndTime.Day(V_DtFim) & ")"
 
             idPessoaFunc = 1
 
@@ -290,8 +290,8 @@ Partial Friend Class fEmissDocum
 			' chosen, which is the same condition used here.
 			V_DtInic2 = MskDtTransfInic.FormattedText 'na mascara pode haver '_' e espacos vazios, contras as datas do bd
 			V_DtFim2 = MskDtTransfFim.FormattedText
-			SF = SF & " and {HIST_LOTACAO.hltDataEntrada} In Date(" & Year(V_DtInic2) & "," & Month(V_DtInic2) & "," & Day(V_DtInic2) & ")"
-			SF = SF & " To Date(" & Year(V_DtFim2) & "," & Month(V_DtFim2) & "," & Day(V_DtFim2) & ")"
+			SF = SF & " and {HIST_LOTACAO.hltDataEntrada} In Date(" & Year(V_DtInic2) & "," & Month(V_DtInic2) & "," & DateAndTime.Day(V_DtInic2) & ")"
+			SF = SF & " To Date(" & Year(V_DtFim2) & "," & Month(V_DtFim2) & "," & DateAndTime.Day(V_DtFim2) & ")"
 			idTransferencia = 1
 		End If
 		

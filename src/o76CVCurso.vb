@@ -30,15 +30,6 @@ Friend Class o76CVCurso
         End Set
     End Property
 
-    Public Property NroSeql() As Short
-        Get
-            NroSeql = mNroSeql
-        End Get
-        Set(ByVal pValue As Short)
-            mNroSeql = pValue
-        End Set
-    End Property
-
     Public Property Observacao() As String
         Get
             Observacao = mObservacao
@@ -88,10 +79,10 @@ Friend Class o76CVCurso
         If mvarTotalSet Then
             xSQL = xSQL & " WHERE cvcCodPessoa = ?"
             xSQL = xSQL & " ORDER BY cvcCodPessoa, cvcNroSeql"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodPessoa)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodPessoa)
         Else
             xSQL = xSQL & " WHERE cvcCodPessoa = ? AND cvcNroSeql = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodPessoa, mNroSeql)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodPessoa, mNroSeql)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -141,3 +132,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -4,7 +4,7 @@ Option Explicit On
 Imports VBLibrary
 
 ''' <summary>
-''' The competence factors (group, factor, grade) of the job groups (CARGO_COMPETENCIA).
+''' The competence factors (group, factor, grade) of the job groups (CES_GRUPO_COMPETENCIA).
 ''' With TotalSet True MontaSet reads every factor of CodEmpresa and CodGrupo; pTip 1 keeps only the
 ''' essential ones, 0 all kinds. BuscaChave sets Chave when the grade row exists.
 ''' </summary>
@@ -71,15 +71,6 @@ Friend Class o76CargoCompet
         End Set
     End Property
 
-    Public Property TipoFator() As Short
-        Get
-            TipoFator = mTipoFator
-        End Get
-        Set(ByVal pValue As Short)
-            mTipoFator = pValue
-        End Set
-    End Property
-
     Public Property BDConexao() As ADODB.Connection
         Get
             BDConexao = mvarCn
@@ -124,12 +115,12 @@ Friend Class o76CargoCompet
 
     Private Sub sMoveDados()
         On Error GoTo TrataErro
-        mCodEmpresa = "" & mvarDset.Fields("ccpCodEmpresa").Value
-        mCodGrupo = "" & mvarDset.Fields("ccpCodGrupo").Value
-        mCodGrupoFator = "" & mvarDset.Fields("ccpCodGrupoFator").Value
-        mCodFator = "" & mvarDset.Fields("ccpCodFator").Value
-        mOrdemGrau = fValorCampo(mvarDset.Fields("ccpOrdemGrau").Value, True)
-        mTipoFator = fValorCampo(mvarDset.Fields("ccpTipoFator").Value, True)
+        mCodEmpresa = "" & mvarDset.Fields("CodEmpresa").Value
+        mCodGrupo = "" & mvarDset.Fields("CodGrupo").Value
+        mCodGrupoFator = "" & mvarDset.Fields("CodGrupoFator").Value
+        mCodFator = "" & mvarDset.Fields("CodFator").Value
+        mOrdemGrau = fValorCampo(mvarDset.Fields("OrdemGrau").Value, True)
+        mTipoFator = fValorCampo(mvarDset.Fields("TipoFator").Value, True)
 
         mvarRetorno = 0
         Exit Sub
@@ -160,20 +151,20 @@ TrataErro:
             mvarDset.Close()
             mvarDset = Nothing
         End If
-        xSQL = "SELECT * FROM CARGO_COMPETENCIA WHERE ccpCodEmpresa = ? AND ccpCodGrupo = ?"
+        xSQL = "SELECT * FROM CES_GRUPO_COMPETENCIA WHERE CodEmpresa = ? AND CodGrupo = ?"
         If mvarTotalSet Then
             If mvarTip <> 0 Then
-                xSQL = xSQL & " AND ccpTipoFator = ?"
+                xSQL = xSQL & " AND TipoFator = ?"
             End If
-            xSQL = xSQL & " ORDER BY ccpCodGrupoFator, ccpCodFator"
+            xSQL = xSQL & " ORDER BY CodGrupoFator, CodFator"
             If mvarTip <> 0 Then
-                mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodGrupo, mvarTip)
+                mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa, mCodGrupo, mvarTip)
             Else
-                mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodGrupo)
+                mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa, mCodGrupo)
             End If
         Else
-            xSQL = xSQL & " AND ccpCodGrupoFator = ? AND ccpCodFator = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodGrupo, mCodGrupoFator, mCodFator)
+            xSQL = xSQL & " AND CodGrupoFator = ? AND CodFator = ?"
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa, mCodGrupo, mCodGrupoFator, mCodFator)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -190,7 +181,7 @@ TrataErro:
     Public Sub BuscaChave()
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT ccpCodFator FROM CARGO_COMPETENCIA WHERE ccpCodEmpresa = ? AND ccpCodGrupo = ? AND ccpCodGrupoFator = ? AND ccpCodFator = ? AND ccpOrdemGrau = ?", mCodEmpresa, mCodGrupo, mCodGrupoFator, mCodFator, mOrdemGrau)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT CodFator FROM CES_GRUPO_COMPETENCIA WHERE CodEmpresa = ? AND CodGrupo = ? AND CodGrupoFator = ? AND CodFator = ? AND OrdemGrau = ?", mCodEmpresa, mCodGrupo, mCodGrupoFator, mCodFator, mOrdemGrau)
         mvarChave = Not xDset.EOF
         xDset.Close()
         Exit Sub
@@ -208,3 +199,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

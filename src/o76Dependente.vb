@@ -6,7 +6,7 @@ Imports VBLibrary
 ''' <summary>
 ''' One dependant of a person (DEPENDENTE, keyed by depCodPessoa and depNroDepend), with the names of its
 ''' dependant type (TIPO_DEPEND) and beneficiary type (TIPBENEF) for display. With TotalSet True MontaSet
-''' reads every dependant of CodPessoa in number order; Exclui removes every dependant of CodPessoa.
+''' reads every dependant of CodPessoa in number order.
 ''' Retorno: 0 loaded/saved, 1 none, 2 error, 15 insert of an existing key, 45 update of a missing one.
 ''' </summary>
 Friend Class o76Dependente
@@ -528,12 +528,12 @@ Friend Class o76Dependente
         End If
         xSQL = "SELECT DEPENDENTE.*, tdpDescTpDepend, cadDenominacao FROM DEPENDENTE LEFT JOIN TIPO_DEPEND ON tdpTipoDepend = depTipoDepend LEFT JOIN TIPBENEF ON cadCodDetAssunto = depTipoBeneficiario"
         If mvarTotalSet Then
-            xSQL = xSQL & " WHERE depCodPessoa = ?"
-            xSQL = xSQL & " ORDER BY depCodPessoa, depNroDepend"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodPessoa)
+            xSQL = xSQL & " WHERE DEPENDENTE.depCodPessoa = ?"
+            xSQL = xSQL & " ORDER BY DEPENDENTE.depCodPessoa, DEPENDENTE.depNroDepend"
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodPessoa)
         Else
-            xSQL = xSQL & " WHERE depCodPessoa = ? AND depNroDepend = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodPessoa, mNroDepend)
+            xSQL = xSQL & " WHERE DEPENDENTE.depCodPessoa = ? AND DEPENDENTE.depNroDepend = ?"
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodPessoa, mNroDepend)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -564,7 +564,7 @@ TrataErro:
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT depCodPessoa, depNroDepend FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, mNroDepend)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT depCodPessoa, depNroDepend FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, mNroDepend)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -590,9 +590,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE DEPENDENTE SET depTipoDepend = ?, depNomeDepend = ?, depDataNascDep = ?, depSexoDepend = ?, depTipoBeneficiario = ?, depBenefPenJudic = ?, depBeneficiario = ?, depCPFNumeroDigito = ?, depReserva = ?, depEstadoCivil = ?, depEstudante = ?, depBenefAssMedica = ?, depNomeMae = ?, depDataNascMae = ?, depDINumero = ?, depDIDtEmissao = ?, depDIOrgaoEmissor = ?, depDIEstado = ?, depNroCartNacSaude = ?, depNroDeclNascVivo = ?, depNroRegIdentCivil = ?, depESTpDepESocial = ?, depESRICOrgaoEmissor = ?, depESRICDtExpedicao = ?, depIdPrevind = ?, depIdSegVida = ?, depPercSegVida = ?, depCartAssistMedica = ?, depIdDep1 = ?, depIdDep2 = ?, depIdDep3 = ?, depCartAssistOdonto = ?, depIdFalecimento = ?, depDtFalecimento = ?, depESDepPrevid = ?, depESDepPrevidPermanente = ?, depESDepPrevidIdadeLim = ?, depDataExcAssMedDirf = ?, depESPlanPrivSaude = ?, depESIncapFisicaMental = ?, depDtCasamento = ?, depDtTutela = ?, depDtAdocao = ? WHERE depCodPessoa = ? AND depNroDepend = ?", mTipoDepend, mNomeDepend, fDataParam(mDataNascDep), mSexoDepend, mTipoBeneficiario, mBenefPenJudic, mBeneficiario, mCPFNumeroDigito, mReserva, mEstadoCivil, mEstudante, mBenefAssMedica, mNomeMae, fDataParam(mDataNascMae), mDINumero, fDataParam(mDIDtEmissao), mDIOrgaoEmissor, mDIEstado, mNroCartNacSaude, mNroDeclNascVivo, mNroRegIdentCivil, mESTpDepESocial, mESRICOrgaoEmissor, fDataParam(mESRICDtExpedicao), mIdPrevind, mIdSegVida, mPercSegVida, mCartAssistMedica, mIdDep1, mIdDep2, mIdDep3, mCartAssistOdonto, mIdFalecimento, fDataParam(mDtFalecimento), mESDepPrevid, mESDepPrevidPermanente, mESDepPrevidIdadeLim, fDataParam(mDataExcAssMedDirf), mESPlanPrivSaude, mESIncapFisicaMental, fDataParam(mdepDtCasamento), fDataParam(mdepDtTutela), fDataParam(mdepDtAdocao), mCodPessoa, mNroDepend)
+            sExecParam(fConexao(mvarCn), "UPDATE DEPENDENTE SET depTipoDepend = ?, depNomeDepend = ?, depDataNascDep = ?, depSexoDepend = ?, depTipoBeneficiario = ?, depBenefPenJudic = ?, depBeneficiario = ?, depCPFNumeroDigito = ?, depReserva = ?, depEstadoCivil = ?, depEstudante = ?, depBenefAssMedica = ?, depNomeMae = ?, depDataNascMae = ?, depDINumero = ?, depDIDtEmissao = ?, depDIOrgaoEmissor = ?, depDIEstado = ?, depNroCartNacSaude = ?, depNroDeclNascVivo = ?, depNroRegIdentCivil = ?, depESTpDepESocial = ?, depESRICOrgaoEmissor = ?, depESRICDtExpedicao = ?, depIdPrevind = ?, depIdSegVida = ?, depPercSegVida = ?, depCartAssistMedica = ?, depIdDep1 = ?, depIdDep2 = ?, depIdDep3 = ?, depCartAssistOdonto = ?, depIdFalecimento = ?, depDtFalecimento = ?, depESDepPrevid = ?, depESDepPrevidPermanente = ?, depESDepPrevidIdadeLim = ?, depDataExcAssMedDirf = ?, depESPlanPrivSaude = ?, depESIncapFisicaMental = ?, depDtCasamento = ?, depDtTutela = ?, depDtAdocao = ? WHERE depCodPessoa = ? AND depNroDepend = ?", mTipoDepend, mNomeDepend, fDataParam(mDataNascDep), mSexoDepend, mTipoBeneficiario, mBenefPenJudic, mBeneficiario, mCPFNumeroDigito, mReserva, mEstadoCivil, mEstudante, mBenefAssMedica, mNomeMae, fDataParam(mDataNascMae), mDINumero, fDataParam(mDIDtEmissao), mDIOrgaoEmissor, mDIEstado, mNroCartNacSaude, mNroDeclNascVivo, mNroRegIdentCivil, mESTpDepESocial, mESRICOrgaoEmissor, fDataParam(mESRICDtExpedicao), mIdPrevind, mIdSegVida, mPercSegVida, mCartAssistMedica, mIdDep1, mIdDep2, mIdDep3, mCartAssistOdonto, mIdFalecimento, fDataParam(mDtFalecimento), mESDepPrevid, mESDepPrevidPermanente, mESDepPrevidIdadeLim, fDataParam(mDataExcAssMedDirf), mESPlanPrivSaude, mESIncapFisicaMental, fDataParam(mdepDtCasamento), fDataParam(mdepDtTutela), fDataParam(mdepDtAdocao), mCodPessoa, mNroDepend)
         Else
-            sExecParam(mvarCn, "INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depTipoDepend, depNomeDepend, depDataNascDep, depSexoDepend, depTipoBeneficiario, depBenefPenJudic, depBeneficiario, depCPFNumeroDigito, depReserva, depEstadoCivil, depEstudante, depBenefAssMedica, depNomeMae, depDataNascMae, depDINumero, depDIDtEmissao, depDIOrgaoEmissor, depDIEstado, depNroCartNacSaude, depNroDeclNascVivo, depNroRegIdentCivil, depESTpDepESocial, depESRICOrgaoEmissor, depESRICDtExpedicao, depIdPrevind, depIdSegVida, depPercSegVida, depCartAssistMedica, depIdDep1, depIdDep2, depIdDep3, depCartAssistOdonto, depIdFalecimento, depDtFalecimento, depESDepPrevid, depESDepPrevidPermanente, depESDepPrevidIdadeLim, depDataExcAssMedDirf, depESPlanPrivSaude, depESIncapFisicaMental, depDtCasamento, depDtTutela, depDtAdocao) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDepend, mTipoDepend, mNomeDepend, fDataParam(mDataNascDep), mSexoDepend, mTipoBeneficiario, mBenefPenJudic, mBeneficiario, mCPFNumeroDigito, mReserva, mEstadoCivil, mEstudante, mBenefAssMedica, mNomeMae, fDataParam(mDataNascMae), mDINumero, fDataParam(mDIDtEmissao), mDIOrgaoEmissor, mDIEstado, mNroCartNacSaude, mNroDeclNascVivo, mNroRegIdentCivil, mESTpDepESocial, mESRICOrgaoEmissor, fDataParam(mESRICDtExpedicao), mIdPrevind, mIdSegVida, mPercSegVida, mCartAssistMedica, mIdDep1, mIdDep2, mIdDep3, mCartAssistOdonto, mIdFalecimento, fDataParam(mDtFalecimento), mESDepPrevid, mESDepPrevidPermanente, mESDepPrevidIdadeLim, fDataParam(mDataExcAssMedDirf), mESPlanPrivSaude, mESIncapFisicaMental, fDataParam(mdepDtCasamento), fDataParam(mdepDtTutela), fDataParam(mdepDtAdocao))
+            sExecParam(fConexao(mvarCn), "INSERT INTO DEPENDENTE (depCodPessoa, depNroDepend, depTipoDepend, depNomeDepend, depDataNascDep, depSexoDepend, depTipoBeneficiario, depBenefPenJudic, depBeneficiario, depCPFNumeroDigito, depReserva, depEstadoCivil, depEstudante, depBenefAssMedica, depNomeMae, depDataNascMae, depDINumero, depDIDtEmissao, depDIOrgaoEmissor, depDIEstado, depNroCartNacSaude, depNroDeclNascVivo, depNroRegIdentCivil, depESTpDepESocial, depESRICOrgaoEmissor, depESRICDtExpedicao, depIdPrevind, depIdSegVida, depPercSegVida, depCartAssistMedica, depIdDep1, depIdDep2, depIdDep3, depCartAssistOdonto, depIdFalecimento, depDtFalecimento, depESDepPrevid, depESDepPrevidPermanente, depESDepPrevidIdadeLim, depDataExcAssMedDirf, depESPlanPrivSaude, depESIncapFisicaMental, depDtCasamento, depDtTutela, depDtAdocao) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDepend, mTipoDepend, mNomeDepend, fDataParam(mDataNascDep), mSexoDepend, mTipoBeneficiario, mBenefPenJudic, mBeneficiario, mCPFNumeroDigito, mReserva, mEstadoCivil, mEstudante, mBenefAssMedica, mNomeMae, fDataParam(mDataNascMae), mDINumero, fDataParam(mDIDtEmissao), mDIOrgaoEmissor, mDIEstado, mNroCartNacSaude, mNroDeclNascVivo, mNroRegIdentCivil, mESTpDepESocial, mESRICOrgaoEmissor, fDataParam(mESRICDtExpedicao), mIdPrevind, mIdSegVida, mPercSegVida, mCartAssistMedica, mIdDep1, mIdDep2, mIdDep3, mCartAssistOdonto, mIdFalecimento, fDataParam(mDtFalecimento), mESDepPrevid, mESDepPrevidPermanente, mESDepPrevidIdadeLim, fDataParam(mDataExcAssMedDirf), mESPlanPrivSaude, mESIncapFisicaMental, fDataParam(mdepDtCasamento), fDataParam(mdepDtTutela), fDataParam(mdepDtAdocao))
         End If
         mvarRetorno = 0
         Exit Sub
@@ -601,21 +601,11 @@ TrataErro:
         mvarRetorno = 2
     End Sub
 
-    Public Sub Exclui()
-        On Error GoTo TrataErro
-        sExecParam(mvarCn, "DELETE FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
-        mvarRetorno = 0
-        Exit Sub
-TrataErro:
-        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "o76Dependente: Exclui")
-        mvarRetorno = 2
-    End Sub
-
     ''' <summary>Highest NroDepend of the set plus one; 1 for an empty set.</summary>
     Public Function ProximoRegistro() As Short
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT MAX(depNroDepend) AS M FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT MAX(depNroDepend) AS M FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
         If xDset.EOF OrElse IsDBNull(xDset.Fields("M").Value) Then
             ProximoRegistro = 1
         Else
@@ -685,6 +675,20 @@ TrataErro:
         mvarRetorno = 2
     End Sub
 
+    ''' <summary>Removes dependant NroDepend of CodPessoa; with NroDepend 0, every dependant of CodPessoa.</summary>
+    Public Sub Exclui()
+        On Error GoTo TrataErro
+        If mNroDepend = 0 Then
+            sExecParam(fConexao(mvarCn), "DELETE FROM DEPENDENTE WHERE depCodPessoa = ?", mCodPessoa)
+        Else
+            sExecParam(fConexao(mvarCn), "DELETE FROM DEPENDENTE WHERE depCodPessoa = ? AND depNroDepend = ?", mCodPessoa, mNroDepend)
+        End If
+        mvarRetorno = 0
+        Exit Sub
+TrataErro:
+        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "o76Dependente: Exclui")
+        mvarRetorno = 2
+    End Sub
 
     Public Overloads Sub Dispose() Implements IDisposable.Dispose
         On Error Resume Next
@@ -695,3 +699,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -4,7 +4,8 @@ Option Explicit On
 Imports VBLibrary
 
 ''' <summary>
-''' One skill or knowledge required by a job (CARGO_HABILIDADE). Exclui removes every skill of the job.
+''' One skill or knowledge required by a job (CES_CARGO_HABILIDADE), with where it came from (Origem 1:
+''' from a competence factor of the job description). Exclui removes that skill of the job.
 ''' </summary>
 Friend Class o76HabilPorCargo
     Implements IDisposable
@@ -82,7 +83,7 @@ Friend Class o76HabilPorCargo
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT chbCodEmpresa, chbCodCargo, chbCodHabilConhecimento FROM CARGO_HABILIDADE WHERE chbCodEmpresa = ? AND chbCodCargo = ? AND chbCodHabilConhecimento = ?", mCodEmpresa, mCodCargo, mCodHabilConhecimento)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT CodEmpresa, CodCargo, CodHabilConhecimento FROM CES_CARGO_HABILIDADE WHERE CodEmpresa = ? AND CodCargo = ? AND CodHabilConhecimento = ?", mCodEmpresa, mCodCargo, mCodHabilConhecimento)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -108,9 +109,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE CARGO_HABILIDADE SET chbOrigem = ? WHERE chbCodEmpresa = ? AND chbCodCargo = ? AND chbCodHabilConhecimento = ?", mOrigem, mCodEmpresa, mCodCargo, mCodHabilConhecimento)
+            sExecParam(fConexao(mvarCn), "UPDATE CES_CARGO_HABILIDADE SET Origem = ? WHERE CodEmpresa = ? AND CodCargo = ? AND CodHabilConhecimento = ?", mOrigem, mCodEmpresa, mCodCargo, mCodHabilConhecimento)
         Else
-            sExecParam(mvarCn, "INSERT INTO CARGO_HABILIDADE (chbCodEmpresa, chbCodCargo, chbCodHabilConhecimento, chbOrigem) VALUES (?, ?, ?, ?)", mCodEmpresa, mCodCargo, mCodHabilConhecimento, mOrigem)
+            sExecParam(fConexao(mvarCn), "INSERT INTO CES_CARGO_HABILIDADE (CodEmpresa, CodCargo, CodHabilConhecimento, Origem) VALUES (?, ?, ?, ?)", mCodEmpresa, mCodCargo, mCodHabilConhecimento, mOrigem)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -121,7 +122,7 @@ TrataErro:
 
     Public Sub Exclui()
         On Error GoTo TrataErro
-        sExecParam(mvarCn, "DELETE FROM CARGO_HABILIDADE WHERE chbCodEmpresa = ? AND chbCodCargo = ?", mCodEmpresa, mCodCargo)
+        sExecParam(fConexao(mvarCn), "DELETE FROM CES_CARGO_HABILIDADE WHERE CodEmpresa = ? AND CodCargo = ? AND CodHabilConhecimento = ?", mCodEmpresa, mCodCargo, mCodHabilConhecimento)
         mvarRetorno = 0
         Exit Sub
 TrataErro:
@@ -139,3 +140,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -4,8 +4,9 @@ Option Explicit On
 Imports VBLibrary
 
 ''' <summary>
-''' The training courses a job asks for (CARGO_TREINAMENTO), with the course title from CURSO.
-''' MontaSetEsp reads every course of CodEmpresa and CodCargo.
+''' The training courses a job asks for (CES_CARGO_TREINAMENTO), with each course's title and kind
+''' (lecture, induction ...) from TRN_CURSO. MontaSetEsp reads every course of CodEmpresa and CodCargo
+''' (TotalSet True) or only the course CodEmpCurso/CodCurso.
 ''' </summary>
 Friend Class o76TreinDoCargo
     Implements IDisposable
@@ -122,12 +123,12 @@ Friend Class o76TreinDoCargo
 
     Private Sub sMoveDados()
         On Error GoTo TrataErro
-        mCodEmpresa = "" & mvarDset.Fields("ctrCodEmpresa").Value
-        mCodCargo = "" & mvarDset.Fields("ctrCodCargo").Value
-        mCodEmpCurso = "" & mvarDset.Fields("ctrCodEmpCurso").Value
-        mCodCurso = "" & mvarDset.Fields("ctrCodCurso").Value
-        mTituloCurso = "" & mvarDset.Fields("ctrTituloCurso").Value
-        mTreinamento = fValorCampo(mvarDset.Fields("ctrTreinamento").Value, True)
+        mCodEmpresa = "" & mvarDset.Fields("CodEmpresa").Value
+        mCodCargo = "" & mvarDset.Fields("CodCargo").Value
+        mCodEmpCurso = "" & mvarDset.Fields("CodEmpCurso").Value
+        mCodCurso = "" & mvarDset.Fields("CodCurso").Value
+        mTituloCurso = "" & mvarDset.Fields("crsTituloCurso").Value
+        mTreinamento = fValorCampo(mvarDset.Fields("crsTreinamento").Value, True)
 
         mvarRetorno = 0
         Exit Sub
@@ -143,12 +144,11 @@ TrataErro:
             mvarDset.Close()
             mvarDset = Nothing
         End If
-        xSQL = "SELECT CARGO_TREINAMENTO.*, ctrCodCurso AS ctrTituloCurso FROM CARGO_TREINAMENTO WHERE ctrCodEmpresa = ? AND ctrCodCargo = ?"
+        xSQL = "SELECT CES_CARGO_TREINAMENTO.*, crsTituloCurso, crsTreinamento FROM CES_CARGO_TREINAMENTO LEFT JOIN TRN_CURSO ON crsCodEmpresa = CodEmpCurso AND crsCodCurso = CodCurso WHERE CodEmpresa = ? AND CodCargo = ?"
         If Not mvarTotalSet Then
-            xSQL = xSQL & " AND ctrCodEmpCurso = ? AND ctrCodCurso = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL & " ORDER BY ctrCodEmpCurso, ctrCodCurso", mCodEmpresa, mCodCargo, mCodEmpCurso, mCodCurso)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL & " AND CodEmpCurso = ? AND CodCurso = ?", mCodEmpresa, mCodCargo, mCodEmpCurso, mCodCurso)
         Else
-            mvarDset = fAbreParam(mvarCn, xSQL & " ORDER BY ctrCodEmpCurso, ctrCodCurso", mCodEmpresa, mCodCargo)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL & " ORDER BY CodEmpCurso, CodCurso", mCodEmpresa, mCodCargo)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -170,3 +170,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -177,12 +177,12 @@ Friend Class o77QuadroVagas
         End If
         xSQL = "SELECT CES_QL_VAGA.*, filNomeFilial, lotDenominacao, CES_CARGO.Denominacao, tppDenominacao FROM CES_QL_VAGA LEFT JOIN FILIAL ON filCodEmpresa = CES_QL_VAGA.CodEmpresa AND filNroFilial = CES_QL_VAGA.NroFilial LEFT JOIN LOTACAO ON lotCodEmpresa = CES_QL_VAGA.CodEmpLotacao AND lotCodLotacao = CES_QL_VAGA.CodLotacao LEFT JOIN CES_CARGO ON CES_CARGO.CodEmpresa = CES_QL_VAGA.CodEmpCargo AND CES_CARGO.CodCargo = CES_QL_VAGA.CodCargo LEFT JOIN TIPO_PESSOA ON tppCodTipoPessoa = CES_QL_VAGA.TipoPessoa"
         If mvarTotalSet Then
-            xSQL = xSQL & " WHERE CodEmpresa = ?"
-            xSQL = xSQL & " ORDER BY CodEmpresa, NroVaga"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa)
+            xSQL = xSQL & " WHERE CES_QL_VAGA.CodEmpresa = ?"
+            xSQL = xSQL & " ORDER BY CES_QL_VAGA.CodEmpresa, CES_QL_VAGA.NroVaga"
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa)
         Else
-            xSQL = xSQL & " WHERE CodEmpresa = ? AND NroVaga = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mNroVaga)
+            xSQL = xSQL & " WHERE CES_QL_VAGA.CodEmpresa = ? AND CES_QL_VAGA.NroVaga = ?"
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa, mNroVaga)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -241,3 +241,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -369,3 +369,45 @@ Friend Class o77RequisVaga
     End Property
 
 End Class
+
+''' <summary>Kind of requisition: replacing someone or a headcount increase.</summary>
+Friend Enum crTipoRequisicao
+    crSubstituicao = 0
+    crAumentoQuadro = 1
+End Enum
+
+''' <summary>Why the replaced person left the post: dismissal or internal move.</summary>
+Friend Enum crTipoSubstituicao
+    crDesligamento = 0
+    crMovimentoInterno = 1
+End Enum
+
+''' <summary>Who raised the requisition: HR, a manager on the portal, or a subordinate on the portal.</summary>
+Friend Enum crOrigemRequisicao
+    crDeptoRecursosHumanos = 0
+    crGestorViaPortal = 1
+    crSubordViaPortal = 2
+End Enum
+
+''' <summary>Shift of the vacancy (Turno).</summary>
+Friend Enum crEnumPeriodo
+    crDiurno = 1
+    crNoturno = 2
+End Enum
+
+''' <summary>
+''' The requisition codes as the selection-process screens name them: the type, the replacement kind,
+''' the origin, and the situation (0 open, 1 approved, 2 in selection, 3 filled, 4 not approved,
+''' 5 cancelled, the order of the requisition screen's list).
+''' </summary>
+Friend Module M_RequisVaga
+    Friend Const ENUM_REQREQ_SUBSTITUICAO As Short = crTipoRequisicao.crSubstituicao
+    Friend Const ENUM_SUBSTITUICAO_DESLIGAMENTO As Short = crTipoSubstituicao.crDesligamento
+    Friend Const ENUM_REQORIGEM_RH As Short = crOrigemRequisicao.crDeptoRecursosHumanos
+    Friend Const ENUM_REQSIT_ABERTA As Short = 0
+    Friend Const ENUM_REQSIT_APROVADA As Short = 1
+    Friend Const ENUM_REQSIT_EM_SELECAO As Short = 2
+    Friend Const ENUM_REQSIT_PREENCHIDA As Short = 3
+    Friend Const ENUM_REQSIT_NAO_APROVADA As Short = 4
+    Friend Const ENUM_REQSIT_CANCELADA As Short = 5
+End Module

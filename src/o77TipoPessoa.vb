@@ -117,10 +117,10 @@ Friend Class o77TipoPessoa
         xSQL = "SELECT * FROM TIPO_PESSOA"
         If mvarTotalSet Then
             xSQL = xSQL & " ORDER BY tppCodTipoPessoa"
-            mvarDset = fAbreParam(mvarCn, xSQL)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL)
         Else
             xSQL = xSQL & " WHERE tppCodTipoPessoa = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodTipoPessoa)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodTipoPessoa)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -151,8 +151,8 @@ TrataErro:
         On Error GoTo TrataErro
         mCodTipoPessoa = "" & mvarDset.Fields("tppCodTipoPessoa").Value
         mDenominacao = "" & mvarDset.Fields("tppDenominacao").Value
-        mCodAgrupMatr = "" & mvarDset.Fields("tppCodEspAgrupMatr").Value
-        mTipoFisJur = fValorCampo(mvarDset.Fields("tppTipoFisJur").Value, True)
+        mCodAgrupMatr = "" & mvarDset.Fields("tppCodAgrupMatr").Value
+        mTipoFisJur = fValorCampo(mvarDset.Fields("tppPesFisJur").Value, True)
         mPesFisCadastro = fValorCampo(mvarDset.Fields("tppPesFisCadastro").Value, True)
         mDVAtivo = fValorCampo(mvarDset.Fields("tppDVAtivo").Value, True)
 
@@ -173,3 +173,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -115,7 +115,7 @@ Friend Class oBenefOpcPessoa
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT bopCodPessoa, bopNroDependente, bopCodBeneficio FROM BNF_OPCAO_PESSOA WHERE bopCodPessoa = ? AND bopNroDependente = ? AND bopCodBeneficio = ?", mCodPessoa, mNroDependente, mCodBeneficio)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT bopCodPessoa, bopNroDependente, bopCodBeneficio FROM BNF_OPCAO_PESSOA WHERE bopCodPessoa = ? AND bopNroDependente = ? AND bopCodBeneficio = ?", mCodPessoa, mNroDependente, mCodBeneficio)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -141,9 +141,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE BNF_OPCAO_PESSOA SET bopCodPlano = ?, bopNroFaixa = ?, bopTipoBeneficiario = ?, bopEnquadramento = ? WHERE bopCodPessoa = ? AND bopNroDependente = ? AND bopCodBeneficio = ?", mCodPlano, mNroFaixa, mTipoBeneficiario, mEnquadramento, mCodPessoa, mNroDependente, mCodBeneficio)
+            sExecParam(fConexao(mvarCn), "UPDATE BNF_OPCAO_PESSOA SET bopCodPlano = ?, bopNroFaixa = ?, bopTipoBeneficiario = ?, bopEnquadramento = ? WHERE bopCodPessoa = ? AND bopNroDependente = ? AND bopCodBeneficio = ?", mCodPlano, mNroFaixa, mTipoBeneficiario, mEnquadramento, mCodPessoa, mNroDependente, mCodBeneficio)
         Else
-            sExecParam(mvarCn, "INSERT INTO BNF_OPCAO_PESSOA (bopCodPessoa, bopNroDependente, bopCodBeneficio, bopCodPlano, bopNroFaixa, bopTipoBeneficiario, bopEnquadramento) VALUES (?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDependente, mCodBeneficio, mCodPlano, mNroFaixa, mTipoBeneficiario, mEnquadramento)
+            sExecParam(fConexao(mvarCn), "INSERT INTO BNF_OPCAO_PESSOA (bopCodPessoa, bopNroDependente, bopCodBeneficio, bopCodPlano, bopNroFaixa, bopTipoBeneficiario, bopEnquadramento) VALUES (?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroDependente, mCodBeneficio, mCodPlano, mNroFaixa, mTipoBeneficiario, mEnquadramento)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -154,7 +154,7 @@ TrataErro:
 
     Public Sub Exclui()
         On Error GoTo TrataErro
-        sExecParam(mvarCn, "DELETE FROM BNF_OPCAO_PESSOA WHERE bopCodPessoa = ?", mCodPessoa)
+        sExecParam(fConexao(mvarCn), "DELETE FROM BNF_OPCAO_PESSOA WHERE bopCodPessoa = ?", mCodPessoa)
         mvarRetorno = 0
         Exit Sub
 TrataErro:
@@ -181,10 +181,10 @@ TrataErro:
         mvarNomeBeneficio = ""
         mvarNomePlano = ""
         If pTipo = 0 Then
-            xDset = fAbreParam(mvarCn, "SELECT bnfDenominacao FROM BENEFICIO WHERE bnfCodEmpresa = ? AND bnfCodBeneficio = ?", pEmp, pCodBnf)
+            xDset = fAbreParam(fConexao(mvarCn), "SELECT bnfDenominacao FROM BENEFICIO WHERE bnfCodEmpresa = ? AND bnfCodBeneficio = ?", pEmp, pCodBnf)
             If Not xDset.EOF Then mvarNomeBeneficio = "" & xDset.Fields("bnfDenominacao").Value
         Else
-            xDset = fAbreParam(mvarCn, "SELECT bnpDenominacao FROM BNF_BENEFICIO_PLANO WHERE bnpCodEmpresa = ? AND bnpCodBeneficio = ? AND bnpCodPlano = ?", pEmp, pCodBnf, pCodPln)
+            xDset = fAbreParam(fConexao(mvarCn), "SELECT bnpDenominacao FROM BNF_BENEFICIO_PLANO WHERE bnpCodEmpresa = ? AND bnpCodBeneficio = ? AND bnpCodPlano = ?", pEmp, pCodBnf, pCodPln)
             If Not xDset.EOF Then mvarNomePlano = "" & xDset.Fields("bnpDenominacao").Value
         End If
         xDset.Close()
@@ -204,3 +204,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -87,10 +87,10 @@ Friend Class oExmMedicoPC
         If mvarTotalSet Then
             xSQL = xSQL & " WHERE exmCodEmpresa = ?"
             xSQL = xSQL & " ORDER BY exmCodEmpresa, exmCodExameMedico"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa)
         Else
             xSQL = xSQL & " WHERE exmCodEmpresa = ? AND exmCodExameMedico = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodExameMedico)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mCodEmpresa, mCodExameMedico)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -140,3 +140,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

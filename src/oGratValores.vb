@@ -4,8 +4,8 @@ Option Explicit On
 Imports VBLibrary
 
 ''' <summary>
-''' The bonuses (gratificacoes) of one salary table and effective date in GRATIF_VALOR. MontaSet reads
-''' every bonus of CodEmpresa, CodTabela and DataVigencia in code order.
+''' The bonuses (gratificacoes) of a salary table in force from a date (GRATIF_VALOR). MontaSet reads the
+''' bonuses of CodEmpresa, CodTabela and DataVigencia in code order and loads the first.
 ''' </summary>
 Friend Class oGratValores
     Implements IDisposable
@@ -51,15 +51,6 @@ Friend Class oGratValores
         End Set
     End Property
 
-    Public Property CodGratificacao() As String
-        Get
-            CodGratificacao = mCodGratificacao
-        End Get
-        Set(ByVal pValue As String)
-            mCodGratificacao = pValue
-        End Set
-    End Property
-
     Public Property Denominacao() As String
         Get
             Denominacao = mDenominacao
@@ -99,34 +90,6 @@ Friend Class oGratValores
         End Get
     End Property
 
-    ''' <summary>Opens the rows and loads the first; Retorno 0 loaded, 1 none, 2 error.</summary>
-    Public Sub MontaSet()
-        Dim xSQL As String
-        On Error GoTo TrataErro
-        If Not mvarDset Is Nothing Then
-            mvarDset.Close()
-            mvarDset = Nothing
-        End If
-        xSQL = "SELECT * FROM GRATIF_VALOR"
-        If mvarTotalSet Then
-            xSQL = xSQL & " WHERE gvlCodEmpresa = ? AND gvlCodTabela = ? AND gvlDataVigencia = ?"
-            xSQL = xSQL & " ORDER BY gvlCodEmpresa, gvlCodTabela, gvlDataVigencia, gvlCodGratificacao"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodTabela, fDataParam(mDataVigencia))
-        Else
-            xSQL = xSQL & " WHERE gvlCodEmpresa = ? AND gvlCodTabela = ? AND gvlDataVigencia = ? AND gvlCodGratificacao = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mCodEmpresa, mCodTabela, fDataParam(mDataVigencia), mCodGratificacao)
-        End If
-        If mvarDset.EOF Then
-            mvarRetorno = 1
-            Exit Sub
-        End If
-        sMoveDados()
-        Exit Sub
-TrataErro:
-        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "oGratValores: MontaSet")
-        mvarRetorno = 2
-    End Sub
-
     Public Sub LeProximo()
         On Error Resume Next
         If mvarDset Is Nothing Then
@@ -157,6 +120,23 @@ TrataErro:
         mvarRetorno = 2
     End Sub
 
+    Public Sub MontaSet()
+        On Error GoTo TrataErro
+        If Not mvarDset Is Nothing Then
+            mvarDset.Close()
+            mvarDset = Nothing
+        End If
+        mvarDset = fAbreParam(fConexao(mvarCn), "SELECT * FROM GRATIF_VALOR WHERE gvlCodEmpresa = ? AND gvlCodTabela = ? AND gvlDataVigencia = ? ORDER BY gvlCodGratificacao", mCodEmpresa, mCodTabela, fDataParam(mDataVigencia))
+        If mvarDset.EOF Then
+            mvarRetorno = 1
+            Exit Sub
+        End If
+        sMoveDados()
+        Exit Sub
+TrataErro:
+        CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "oGratValores: MontaSet")
+        mvarRetorno = 2
+    End Sub
 
     Public Overloads Sub Dispose() Implements IDisposable.Dispose
         On Error Resume Next
@@ -167,3 +147,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

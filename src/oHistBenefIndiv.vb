@@ -163,7 +163,7 @@ Friend Class oHistBenefIndiv
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT hbiCodPessoa, hbiNroBeneficiario, hbiCodBeneficio, hbiDataOcorrencia FROM BNF_HISTORICO_INDIV WHERE hbiCodPessoa = ? AND hbiNroBeneficiario = ? AND hbiCodBeneficio = ? AND hbiDataOcorrencia = ?", mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia))
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT hbiCodPessoa, hbiNroBeneficiario, hbiCodBeneficio, hbiDataOcorrencia FROM BNF_HISTORICO_INDIV WHERE hbiCodPessoa = ? AND hbiNroBeneficiario = ? AND hbiCodBeneficio = ? AND hbiDataOcorrencia = ?", mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia))
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -189,9 +189,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE BNF_HISTORICO_INDIV SET hbiTipoOcorrencia = ?, hbiCodPlano = ?, hbiNroFaixa = ?, hbiNroPontos = ?, hbiNroPontosUsados = ?, hbiObservacao = ?, hbiDenomBenef = ?, hbiDenomPlano = ? WHERE hbiCodPessoa = ? AND hbiNroBeneficiario = ? AND hbiCodBeneficio = ? AND hbiDataOcorrencia = ?", mTipoOcorrencia, mCodPlano, mNroFaixa, mNroPontos, mNroPontosUsados, mObservacao, mDenomBenef, mDenomPlano, mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia))
+            sExecParam(fConexao(mvarCn), "UPDATE BNF_HISTORICO_INDIV SET hbiTipoOcorrencia = ?, hbiCodPlano = ?, hbiNroFaixa = ?, hbiNroPontos = ?, hbiNroPontosUsados = ?, hbiObservacao = ?, hbiDenomBenef = ?, hbiDenomPlano = ? WHERE hbiCodPessoa = ? AND hbiNroBeneficiario = ? AND hbiCodBeneficio = ? AND hbiDataOcorrencia = ?", mTipoOcorrencia, mCodPlano, mNroFaixa, mNroPontos, mNroPontosUsados, mObservacao, mDenomBenef, mDenomPlano, mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia))
         Else
-            sExecParam(mvarCn, "INSERT INTO BNF_HISTORICO_INDIV (hbiCodPessoa, hbiNroBeneficiario, hbiCodBeneficio, hbiDataOcorrencia, hbiTipoOcorrencia, hbiCodPlano, hbiNroFaixa, hbiNroPontos, hbiNroPontosUsados, hbiObservacao, hbiDenomBenef, hbiDenomPlano) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia), mTipoOcorrencia, mCodPlano, mNroFaixa, mNroPontos, mNroPontosUsados, mObservacao, mDenomBenef, mDenomPlano)
+            sExecParam(fConexao(mvarCn), "INSERT INTO BNF_HISTORICO_INDIV (hbiCodPessoa, hbiNroBeneficiario, hbiCodBeneficio, hbiDataOcorrencia, hbiTipoOcorrencia, hbiCodPlano, hbiNroFaixa, hbiNroPontos, hbiNroPontosUsados, hbiObservacao, hbiDenomBenef, hbiDenomPlano) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroBeneficiario, mCodBeneficio, fDataParam(mDataOcorrencia), mTipoOcorrencia, mCodPlano, mNroFaixa, mNroPontos, mNroPontosUsados, mObservacao, mDenomBenef, mDenomPlano)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -210,3 +210,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

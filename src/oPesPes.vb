@@ -293,7 +293,7 @@ Friend Class oPesPes
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesCodPessoa = ?", mCodPessoa)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT pesCodPessoa FROM PESSOA_PESS WHERE pesCodPessoa = ?", mCodPessoa)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -319,9 +319,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE PESSOA_PESS SET pesNroFilial = ?, pesNomeExtenso = ?, pesNomeReduzido = ?, pesEndRua = ?, pesEndNumero = ?, pesEndComplem = ?, pesEndBairro = ?, pesEndCidade = ?, pesEndEstado = ?, pesEndCEP = ?, pesTelefone = ?, pesRamal = ?, pesFax = ?, pesEmail = ?, pesCandidato = ?, pesTipoPessoa = ?, pesMatrExterna = ?, pesConfidencial = ?, pesTelComercial = ?, pesTelCelular = ?, pesLocalizacao = ?, pesReserva = ?, pesUserId = ?, pesUserPwd = ? WHERE pesCodPessoa = ?", mNroFilial, mNomeExtenso, mNomeReduzido, mEndRua, mEndNumero, mEndComplem, mEndBairro, mEndCidade, mEndEstado, mEndCEP, mTelefone, mRamal, mFax, mEmail, mCandidato, mTipoPessoa, mMatrExterna, mConfidencial, mTelComercial, mTelCelular, mLocalizacao, mReserva, mUserID, mUserPWD, mCodPessoa)
+            sExecParam(fConexao(mvarCn), "UPDATE PESSOA_PESS SET pesNroFilial = ?, pesNomeExtenso = ?, pesNomeReduzido = ?, pesEndRua = ?, pesEndNumero = ?, pesEndComplem = ?, pesEndBairro = ?, pesEndCidade = ?, pesEndEstado = ?, pesEndCEP = ?, pesTelefone = ?, pesRamal = ?, pesFax = ?, pesEmail = ?, pesCandidato = ?, pesTipoPessoa = ?, pesMatrExterna = ?, pesConfidencial = ?, pesTelComercial = ?, pesTelCelular = ?, pesLocalizacao = ?, pesReserva = ?, pesUserId = ?, pesUserPwd = ? WHERE pesCodPessoa = ?", mNroFilial, mNomeExtenso, mNomeReduzido, mEndRua, mEndNumero, mEndComplem, mEndBairro, mEndCidade, mEndEstado, mEndCEP, mTelefone, mRamal, mFax, mEmail, mCandidato, mTipoPessoa, mMatrExterna, mConfidencial, mTelComercial, mTelCelular, mLocalizacao, mReserva, mUserID, mUserPWD, mCodPessoa)
         Else
-            sExecParam(mvarCn, "INSERT INTO PESSOA_PESS (pesCodPessoa, pesNroFilial, pesNomeExtenso, pesNomeReduzido, pesEndRua, pesEndNumero, pesEndComplem, pesEndBairro, pesEndCidade, pesEndEstado, pesEndCEP, pesTelefone, pesRamal, pesFax, pesEmail, pesCandidato, pesTipoPessoa, pesMatrExterna, pesConfidencial, pesTelComercial, pesTelCelular, pesLocalizacao, pesReserva, pesUserId, pesUserPwd) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroFilial, mNomeExtenso, mNomeReduzido, mEndRua, mEndNumero, mEndComplem, mEndBairro, mEndCidade, mEndEstado, mEndCEP, mTelefone, mRamal, mFax, mEmail, mCandidato, mTipoPessoa, mMatrExterna, mConfidencial, mTelComercial, mTelCelular, mLocalizacao, mReserva, mUserID, mUserPWD)
+            sExecParam(fConexao(mvarCn), "INSERT INTO PESSOA_PESS (pesCodPessoa, pesNroFilial, pesNomeExtenso, pesNomeReduzido, pesEndRua, pesEndNumero, pesEndComplem, pesEndBairro, pesEndCidade, pesEndEstado, pesEndCEP, pesTelefone, pesRamal, pesFax, pesEmail, pesCandidato, pesTipoPessoa, pesMatrExterna, pesConfidencial, pesTelComercial, pesTelCelular, pesLocalizacao, pesReserva, pesUserId, pesUserPwd) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, mNroFilial, mNomeExtenso, mNomeReduzido, mEndRua, mEndNumero, mEndComplem, mEndBairro, mEndCidade, mEndEstado, mEndCEP, mTelefone, mRamal, mFax, mEmail, mCandidato, mTipoPessoa, mMatrExterna, mConfidencial, mTelComercial, mTelCelular, mLocalizacao, mReserva, mUserID, mUserPWD)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -340,3 +340,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -139,9 +139,9 @@ TrataErro:
         End If
         xSQL = "SELECT * FROM BNF_PLANO_VALOR WHERE pvlCodEmpresa = ? AND pvlCodBeneficio = ? AND pvlCodPlano = ? AND pvlTipoBeneficiario = ?"
         If pModo = 2 Then
-            mvarDset = fAbreParam(mvarCn, xSQL & " AND pvlNroFaixa = ?", mCodEmpresa, mCodBeneficio, mCodPlano, mTipoBeneficiario, mNroFaixa)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL & " AND pvlNroFaixa = ?", mCodEmpresa, mCodBeneficio, mCodPlano, mTipoBeneficiario, mNroFaixa)
         Else
-            mvarDset = fAbreParam(mvarCn, xSQL & " ORDER BY pvlNroFaixa", mCodEmpresa, mCodBeneficio, mCodPlano, mTipoBeneficiario)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL & " ORDER BY pvlNroFaixa", mCodEmpresa, mCodBeneficio, mCodPlano, mTipoBeneficiario)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -163,3 +163,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

@@ -143,7 +143,7 @@ Friend Class oSauExmPess
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT empCodPessoa, empDataExame, empCodExameMedico FROM EXAME_MEDICO_PESSOA WHERE empCodPessoa = ? AND empDataExame = ? AND empCodExameMedico = ?", mCodPessoa, fDataParam(mDataExame), mCodExameMedico)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT empCodPessoa, empDataExame, empCodExameMedico FROM EXAME_MEDICO_PESSOA WHERE empCodPessoa = ? AND empDataExame = ? AND empCodExameMedico = ?", mCodPessoa, fDataParam(mDataExame), mCodExameMedico)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -169,9 +169,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE EXAME_MEDICO_PESSOA SET empParecer = ?, empObservacao = ?, empCodEmpresa = ?, empNroFilial = ?, empCodLotacao = ?, empNroMatrExterno = ?, empNroRegistro = ? WHERE empCodPessoa = ? AND empDataExame = ? AND empCodExameMedico = ?", mParecer, mObservacao, mCodEmpresa, mNroFilial, mCodLotacao, mNroMatrExterno, mNroRegistro, mCodPessoa, fDataParam(mDataExame), mCodExameMedico)
+            sExecParam(fConexao(mvarCn), "UPDATE EXAME_MEDICO_PESSOA SET empParecer = ?, empObservacao = ?, empCodEmpresa = ?, empNroFilial = ?, empCodLotacao = ?, empNroMatrExterno = ?, empNroRegistro = ? WHERE empCodPessoa = ? AND empDataExame = ? AND empCodExameMedico = ?", mParecer, mObservacao, mCodEmpresa, mNroFilial, mCodLotacao, mNroMatrExterno, mNroRegistro, mCodPessoa, fDataParam(mDataExame), mCodExameMedico)
         Else
-            sExecParam(mvarCn, "INSERT INTO EXAME_MEDICO_PESSOA (empCodPessoa, empDataExame, empCodExameMedico, empParecer, empObservacao, empCodEmpresa, empNroFilial, empCodLotacao, empNroMatrExterno, empNroRegistro) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, fDataParam(mDataExame), mCodExameMedico, mParecer, mObservacao, mCodEmpresa, mNroFilial, mCodLotacao, mNroMatrExterno, mNroRegistro)
+            sExecParam(fConexao(mvarCn), "INSERT INTO EXAME_MEDICO_PESSOA (empCodPessoa, empDataExame, empCodExameMedico, empParecer, empObservacao, empCodEmpresa, empNroFilial, empCodLotacao, empNroMatrExterno, empNroRegistro) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", mCodPessoa, fDataParam(mDataExame), mCodExameMedico, mParecer, mObservacao, mCodEmpresa, mNroFilial, mCodLotacao, mNroMatrExterno, mNroRegistro)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -182,7 +182,7 @@ TrataErro:
 
     Public Sub Exclui()
         On Error GoTo TrataErro
-        sExecParam(mvarCn, "DELETE FROM EXAME_MEDICO_PESSOA WHERE empCodPessoa = ? AND empDataExame = ?", mCodPessoa, fDataParam(mDataExame))
+        sExecParam(fConexao(mvarCn), "DELETE FROM EXAME_MEDICO_PESSOA WHERE empCodPessoa = ? AND empDataExame = ?", mCodPessoa, fDataParam(mDataExame))
         mvarRetorno = 0
         Exit Sub
 TrataErro:
@@ -200,3 +200,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

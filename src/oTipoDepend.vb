@@ -117,10 +117,10 @@ Friend Class oTipoDepend
         xSQL = "SELECT * FROM TIPO_DEPEND"
         If mvarTotalSet Then
             xSQL = xSQL & " ORDER BY tdpTipoDepend"
-            mvarDset = fAbreParam(mvarCn, xSQL)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL)
         Else
             xSQL = xSQL & " WHERE tdpTipoDepend = ?"
-            mvarDset = fAbreParam(mvarCn, xSQL, mTipoDepend)
+            mvarDset = fAbreParam(fConexao(mvarCn), xSQL, mTipoDepend)
         End If
         If mvarDset.EOF Then
             mvarRetorno = 1
@@ -151,7 +151,7 @@ TrataErro:
     Public Function BuscaChave() As Boolean
         Dim xDset As ADODB.Recordset
         On Error GoTo TrataErro
-        xDset = fAbreParam(mvarCn, "SELECT tdpTipoDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = ?", mTipoDepend)
+        xDset = fAbreParam(fConexao(mvarCn), "SELECT tdpTipoDepend FROM TIPO_DEPEND WHERE tdpTipoDepend = ?", mTipoDepend)
         BuscaChave = Not xDset.EOF
         xDset.Close()
         Exit Function
@@ -177,9 +177,9 @@ TrataErro:
             Exit Sub
         End If
         If xExiste Then
-            sExecParam(mvarCn, "UPDATE TIPO_DEPEND SET tdpDescTpDepend = ?, tdpValidoIRRF = ?, tdpIRRFLimiteIdade = ?, tdpValidoSF = ?, tdpSFLimiteIdade = ? WHERE tdpTipoDepend = ?", mDescTpDepend, mValidoIRRF, mIRRFLimiteIdade, mValidoSF, mSFLimiteIdade, mTipoDepend)
+            sExecParam(fConexao(mvarCn), "UPDATE TIPO_DEPEND SET tdpDescTpDepend = ?, tdpValidoIRRF = ?, tdpIRRFLimiteIdade = ?, tdpValidoSF = ?, tdpSFLimiteIdade = ? WHERE tdpTipoDepend = ?", mDescTpDepend, mValidoIRRF, mIRRFLimiteIdade, mValidoSF, mSFLimiteIdade, mTipoDepend)
         Else
-            sExecParam(mvarCn, "INSERT INTO TIPO_DEPEND (tdpTipoDepend, tdpDescTpDepend, tdpValidoIRRF, tdpIRRFLimiteIdade, tdpValidoSF, tdpSFLimiteIdade) VALUES (?, ?, ?, ?, ?, ?)", mTipoDepend, mDescTpDepend, mValidoIRRF, mIRRFLimiteIdade, mValidoSF, mSFLimiteIdade)
+            sExecParam(fConexao(mvarCn), "INSERT INTO TIPO_DEPEND (tdpTipoDepend, tdpDescTpDepend, tdpValidoIRRF, tdpIRRFLimiteIdade, tdpValidoSF, tdpSFLimiteIdade) VALUES (?, ?, ?, ?, ?, ?)", mTipoDepend, mDescTpDepend, mValidoIRRF, mIRRFLimiteIdade, mValidoSF, mSFLimiteIdade)
         End If
         mvarRetorno = 0
         Exit Sub
@@ -214,3 +214,4 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
 End Class
+

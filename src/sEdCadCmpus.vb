@@ -13,7 +13,7 @@ Partial Friend Class sEdCadCmpus
     ''' Nonzero whenever the date box lacks focus, so only typing in it enables Save.
     ''' </summary>
     Private lfLoadMask As Short
-    Private oEstCUs As New oEstrCmpUsr
+    Private oEstCUs As New o76EstrutExtCadastro
     Private oCmpUsuAdm As New oCmpUsuAdm
 
     <System.Diagnostics.DebuggerNonUserCode()> _

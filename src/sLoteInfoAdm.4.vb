@@ -235,7 +235,7 @@ Partial Class sLoteInfoAdm
         ' Processes pending messages so that the hourglass shows before the database work starts.
         DoEvents6()
 
-        ZENTATRA.BDConexao.BeginTrans()
+        HSIS.BDConexao.BeginTrans()
 
         ' lfTrans records that BeginTrans succeeded, so the error handler rolls back only a
         ' transaction that is open.
@@ -255,7 +255,7 @@ Partial Class sLoteInfoAdm
 
         End With
 
-        ZENTATRA.BDConexao.CommitTrans()
+        HSIS.BDConexao.CommitTrans()
 
         lfTrans = False
 
@@ -268,7 +268,7 @@ TrataFim:
 
 TrataErro:
 
-        If lfTrans Then ZENTATRA.BDConexao.RollbackTrans()
+        If lfTrans Then HSIS.BDConexao.RollbackTrans()
 
         lfTrans = False
 
@@ -276,7 +276,7 @@ TrataErro:
 
 TrataRollback:
 
-        ZENTATRA.BDConexao.RollbackTrans()
+        HSIS.BDConexao.RollbackTrans()
 
         lfTrans = False
 
@@ -407,7 +407,7 @@ TrataErro:
             lfTrans = 0
 
             DoEvents6()
-            ZENTATRA.BDConexao.BeginTrans()
+            HSIS.BDConexao.BeginTrans()
             lfTrans = True
 
             With oGratPess
@@ -432,7 +432,7 @@ TrataErro:
 
             End With
 
-            ZENTATRA.BDConexao.CommitTrans()
+            HSIS.BDConexao.CommitTrans()
             lfTrans = 0
 
             sMontaGrid()
@@ -447,7 +447,7 @@ TrataFim:
 
 TrataErro:
 
-        If lfTrans Then ZENTATRA.BDConexao.RollbackTrans()
+        If lfTrans Then HSIS.BDConexao.RollbackTrans()
 
         lfTrans = 0
 
@@ -455,7 +455,7 @@ TrataErro:
 
 TrataRollBack:
 
-        ZENTATRA.BDConexao.RollbackTrans()
+        HSIS.BDConexao.RollbackTrans()
 
         ' This is reached by GoTo, not from an error, so it leaves with GoTo instead of Resume.
         GoTo TrataFim
@@ -491,7 +491,7 @@ TrataRollBack:
 
         Me.MousePointer = MousePointerConstants.vbHourglass
 
-        PL1.DBClasse = ZENTATRA.BDClasse
+        PL1.DBClasse = HSIS.BDClasse
         SetaConexao(PL1.DBConexao)
         PL1.Tipo = CRPLst80.crEnumTipoPickList.crDISCRETA
         PL1.Indice = Index
@@ -534,7 +534,7 @@ TrataRollBack:
                 PL1.Titulo = "Cód. GRPS"
                 PL1.Campo1 = "grpCodGRPS"
                 PL1.Campo2 = "grpDenominacao"
-                PL1.Sql = "GPRS WHERE grpCodEmpresa='" & Replace(ZENTATRA.CodEmpresa, "'", "''") & "' AND (grpHabilitado = 0 OR grpHabilitado Is Null)"
+                PL1.Sql = "GPRS WHERE grpCodEmpresa='" & Replace(HSIS.CodEmpresa, "'", "''") & "' AND (grpHabilitado = 0 OR grpHabilitado Is Null)"
                 PL1.SqlOrdCod = "ORDER BY grpCodGRPS ASC"
                 PL1.SqlOrdAlfa = "ORDER BY grpDenominacao ASC"
 
@@ -641,15 +641,15 @@ TrataRollBack:
 
                     If lfCdg Then
 
-                        If ZENTATRA.BDClasse = 0 Then 'Acces
+                        If HSIS.BDClasse = 0 Then 'Acces
 
                             PL1.SqlOrdCod = "ORDER BY Val(C.Codcargo) ASC"
 
-                        ElseIf ZENTATRA.BDClasse = 1 Then 'SQLServer
+                        ElseIf HSIS.BDClasse = 1 Then 'SQLServer
 
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC"
 
-                        ElseIf ZENTATRA.BDClasse = 2 Or ZENTATRA.BDClasse = 3 Or ZENTATRA.BDClasse = 4 Then  'Oracle  7 / 8 /8i
+                        ElseIf HSIS.BDClasse = 2 Or HSIS.BDClasse = 3 Or HSIS.BDClasse = 4 Then  'Oracle  7 / 8 /8i
 
                             PL1.SqlOrdCod = "ORDER BY Cast(C.Codcargo as int) ASC"
 
@@ -668,11 +668,11 @@ TrataRollBack:
                 Else
 
                     If lfCdg Then
-                        If ZENTATRA.BDClasse = 0 Then 'Acces
+                        If HSIS.BDClasse = 0 Then 'Acces
                             PL1.SqlOrdCod = "ORDER BY Val(C.Codcargo) ASC, CC.CodGrupo ASC"
-                        ElseIf ZENTATRA.BDClasse = 1 Then 'SQLServer
+                        ElseIf HSIS.BDClasse = 1 Then 'SQLServer
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC, CC.CodGrupo ASC"
-                        ElseIf ZENTATRA.BDClasse = 2 Or ZENTATRA.BDClasse = 3 Or ZENTATRA.BDClasse = 4 Then  'Oracle  7 / 8 /8i
+                        ElseIf HSIS.BDClasse = 2 Or HSIS.BDClasse = 3 Or HSIS.BDClasse = 4 Then  'Oracle  7 / 8 /8i
                             PL1.SqlOrdCod = "ORDER BY Cast(C.Codcargo as int) ASC, CC.CodGrupo ASC"
                         Else
                             PL1.SqlOrdCod = "ORDER BY TO_NUMBER(C.Codcargo) ASC, CC.CodGrupo ASC"
@@ -901,7 +901,7 @@ TrataRollBack:
             ' if BuscaChave finds a holder row for the same batch, benefit, plan, place, unit,
             ' band and Enquadramento. If none is found, the editor is locked and nothing is
             ' written.
-            If ZENTATRA.CustomID = "CST0001" Then
+            If HSIS.CustomID = "CST0001" Then
 
                 If txBeneficiario.Text <> "1" Then
 

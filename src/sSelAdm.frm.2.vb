@@ -22,7 +22,7 @@ Partial Friend Class sSelAdm
     Dim oGratPess As New oGratPess
     Dim oPes As New oPesPes
     Dim oCampoUsuar As New oCampoUsuar
-    Dim oEstrCmpUsr As New oEstrCmpUsr
+    Dim oEstrCmpUsr As New o76EstrutExtCadastro
     Dim oGratIndiv As New oGratIndiv
     Dim oGratValores As New oGratValores
     Dim oHistGrat As New o76HistGratifcacao

@@ -121,8 +121,8 @@ Friend Class s_ImpDoc
                     s_fim = txeDataFinal.FormattedText
                     ' The dates are written as Date(year, month, day), and the In ... To range
                     ' includes both ends.
-                    selecao = selecao & " and {PRE_CADASTRO_ADM.prcDtInicioContrato} In Date(" & Year(CDate(s_inicio)) & "," & Month(CDate(s_inicio)) & "," & Day(CDate(s_inicio)) & ")"
-                    selecao = selecao & " To Date(" & Year(CDate(s_fim)) & "," & Month(CDate(s_fim)) & "," & Day(CDate(s_fim)) & ")"
+                    selecao = selecao & " and {PRE_CADASTRO_ADM.prcDtInicioContrato} In Date(" & Year(CDate(s_inicio)) & "," & Month(CDate(s_inicio)) & "," & DateAndTime.Day(CDate(s_inicio)) & ")"
+                    selecao = selecao & " To Date(" & Year(CDate(s_fim)) & "," & Month(CDate(s_fim)) & "," & DateAndTime.Day(CDate(s_fim)) & ")"
                 End If
 
 

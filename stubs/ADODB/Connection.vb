@@ -6,8 +6,8 @@
 '   Initial Catalog/Database, User ID/Uid, Password/Pwd and Port are mapped, other keys
 '   (Provider, Persist Security Info ...) are dropped.
 ' - Session sql_mode at open: NO_BACKSLASH_ESCAPES (a backslash in a literal is plain text, as on
-'   SQL Server) and NO_ENGINE_SUBSTITUTION; no STRICT mode, so '' into a number or date column is
-'   converted as SQL Server converts it instead of being refused.
+'   SQL Server; the connector escapes parameters to match) and NO_ENGINE_SUBSTITUTION; no STRICT
+'   mode, so '' written to a number column is taken as 0, as SQL Server takes it, not refused.
 ' - T-SQL translated (only what the program's given SQL uses and MariaDB rejects):
 '   "SELECT TOP n ..." at the start of a statement becomes "SELECT ... LIMIT n".
 ' - A server error raises a COMException with HRESULT -2147217900 (DB_E_ERRORSINCOMMAND) and the
@@ -23,7 +23,6 @@ Namespace ADODB
 
         Private mCnx As MySqlConnection
         Private mTrans As MySqlTransaction
-        Private mNivelTrans As Integer
 
         Public Property ConnectionString As String = ""
         Public Property ConnectionTimeout As Integer = 15
@@ -56,14 +55,12 @@ Namespace ADODB
                 Throw Erro(ex)
             End Try
             mCnx = c
-            mNivelTrans = 0
         End Sub
 
         Public Sub Close()
             If State <> ObjectStateEnum.adStateOpen Then Throw Erro("Operation is not allowed when the object is closed.", -2146824584)
             If mTrans IsNot Nothing Then mTrans.Dispose()
             mTrans = Nothing
-            mNivelTrans = 0
             mCnx.Close()
             mCnx.Dispose()
             mCnx = Nothing
@@ -85,8 +82,7 @@ Namespace ADODB
             Catch ex As MySqlException
                 Throw Erro(ex)
             End Try
-            mNivelTrans = 1
-            Return mNivelTrans
+            Return 1   ' the nesting level
         End Function
 
         Public Sub CommitTrans()
@@ -107,7 +103,6 @@ Namespace ADODB
             Finally
                 mTrans.Dispose()
                 mTrans = Nothing
-                mNivelTrans = 0
             End Try
         End Sub
 
@@ -129,7 +124,6 @@ Namespace ADODB
             Dim rs As New Recordset
             Try
                 Using rd = cmd.ExecuteReader()
-                    Dim afetados As Integer = 0
                     Dim lido As Boolean = False
                     Do
                         If rd.FieldCount > 0 AndAlso Not lido Then
@@ -137,8 +131,7 @@ Namespace ADODB
                             lido = True
                         End If
                     Loop While rd.NextResult()
-                    afetados = rd.RecordsAffected
-                    If Not lido Then RecordsAffected = afetados
+                    If Not lido Then RecordsAffected = rd.RecordsAffected
                 End Using
             Catch ex As MySqlException
                 Throw Erro(ex)
@@ -179,7 +172,9 @@ Namespace ADODB
             Next
             b.SslMode = MySqlSslMode.None
             b.AllowUserVariables = True
+            b.NoBackslashEscapes = True   ' parameters and literals as the session's NO_BACKSLASH_ESCAPES reads them
             b.ConvertZeroDateTime = True
+            b.GuidFormat = MySqlGuidFormat.None   ' CHAR(36) columns read as text, as on SQL Server
             b.CharacterSet = "utf8mb4"
             Return b
         End Function

@@ -46,26 +46,14 @@ Namespace AForge.Video.DirectShow
 
     Public Class VideoCaptureDevice
         Public Event NewFrame As AForge.Video.NewFrameEventHandler
-        Private mRodando As Boolean
-
-        Public Sub New()
-        End Sub
+        Private ReadOnly mMoniker As String
 
         Public Sub New(ByVal deviceMoniker As String)
-            Source = deviceMoniker
+            mMoniker = deviceMoniker
         End Sub
-
-        Public Property Source As String = ""
-
-        Public ReadOnly Property IsRunning As Boolean
-            Get
-                Return mRodando
-            End Get
-        End Property
 
         ''' <summary>Starts the (absent) device: one blank frame is handed out at once.</summary>
         Public Sub Start()
-            mRodando = True
             Using bmp As New Bitmap(320, 240, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.Black)
@@ -75,22 +63,12 @@ Namespace AForge.Video.DirectShow
         End Sub
 
         Public Sub [Stop]()
-            mRodando = False
-        End Sub
-
-        Public Sub SignalToStop()
-            mRodando = False
-        End Sub
-
-        Public Sub WaitForStop()
         End Sub
     End Class
 
     ''' <summary>Device choice dialog: lists the (no) devices; OK stays disabled.</summary>
     Public Class VideoCaptureDeviceForm
         Inherits Form
-        Public Property VideoDevice As VideoCaptureDevice
-        Public Property VideoDeviceMoniker As String = ""
 
         Public Sub New()
             Text = "Dispositivo de captura"

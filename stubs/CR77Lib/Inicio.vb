@@ -1,9 +1,8 @@
 ' Stand-in for the part of the suite's CR77Lib that a module's MDI window runs at start and on
 ' company selection: sign-in, version check, the user's companies, company start, help,
-' customisations, closing, and the two licence key look-ups. The key look-ups ask the licence
-' server of ZenbeTra.ini ([Licenca] Servidor, port 7770); no key is made here, so where no server
-' confirms a key the look-up is refused: no customer key (no customisation, no licence version)
-' and no crypto key (refusal shown and logged).
+' customisations, closing, and the two licence key look-ups. The key look-ups get the answer of a
+' licence server that refuses: no key is made here, so there is no customer key (no
+' customisation, no licence version) and no crypto key (the refusal is shown and logged).
 Imports CR77LibLogin
 
 Namespace Global.CR77Lib
@@ -55,6 +54,7 @@ Namespace Global.CR77Lib
             Dim s As String = ""
             oFAD.CR_fGetOpcaoModulo(9, 3, s) : I_TempoMaxInatividade = CInt(Val(s))
             oFAD.CR_fGetOpcaoModulo(9, 4, s) : I_RestricaoHorario = CShort(Val(s))
+            oFAD.CR_fGetParametrosSistema(0, "", 0, 5, s) : I_TpMatrESocial = CShort(Val(s))
             HSIS.NroEstacao = Math.Max(1, CInt(Val(HSIS.LeConfig("Estacao", "Nro"))))
             If Not System.IO.Directory.Exists(HSIS.DiretorioTemp) Then System.IO.Directory.CreateDirectory(HSIS.DiretorioTemp)
             oAudit.CR_Registra("Entrada no módulo")
@@ -201,47 +201,20 @@ Namespace Global.CR77Lib
         End Function
 
         ' ---- licence keys ----
-        ''' <summary>Asks the licence server for a key; Nothing when no server confirms one.</summary>
-        Private Function ConsultaChave(ByVal pPedido As String) As String
-            Dim srv As String = HSIS.LeConfig("Licenca", "Servidor")
-            If srv = "" Then Return Nothing
-            Try
-                Using cli As New System.Net.Sockets.TcpClient()
-                    If Not cli.ConnectAsync(srv, 7770).Wait(3000) Then Return Nothing
-                    Using st = cli.GetStream(), wr As New System.IO.StreamWriter(st), rd As New System.IO.StreamReader(st)
-                        wr.WriteLine(pPedido & " " & HSIS.CodEmpresa)
-                        wr.Flush()
-                        st.ReadTimeout = 3000
-                        Dim r As String = rd.ReadLine()
-                        If r Is Nothing OrElse Not r.StartsWith("OK ") Then Return Nothing
-                        Return r.Substring(3).Trim()
-                    End Using
-                End Using
-            Catch ex As Exception
-                cErr.CR_Log("Licença", ex.Message)
-                Return Nothing
-            End Try
-        End Function
+        ' This stand-in answers as the licence server does when it refuses: no key exists here and
+        ' none is made.
 
-        ''' <summary>Customer key of the installation: sets HSIS.CustomID and gVersaoLicenca when the
-        ''' licence server confirms one ("CUSTOMID VERSION"); refused: both stay empty.</summary>
+        ''' <summary>Customer key of the installation. Refused: no customisation (HSIS.CustomID stays
+        ''' empty) and no licence version; the refusal is logged.</summary>
         Public Function fBuscaChaveClienteNaMitadex() As Boolean
-            Dim r As String = ConsultaChave("CHAVECLIENTE")
-            If r Is Nothing Then
-                cErr.CR_Log("Licença", "Chave do cliente não confirmada pelo servidor de licenças.")
-                gVersaoLicenca = ""
-                Return False
-            End If
-            Dim p As String() = r.Split(" "c)
-            HSIS.CustomID = p(0)
-            gVersaoLicenca = If(p.Length > 1, p(1), "")
-            Return True
+            gVersaoLicenca = ""
+            cErr.CR_Log("Licença", "Chave do cliente recusada pelo servidor de licenças.")
+            Return False
         End Function
 
-        ''' <summary>Crypto key of the chosen company; refused: the refusal is shown and False returned.</summary>
+        ''' <summary>Crypto key of the chosen company. Refused: the refusal is shown and logged.</summary>
         Public Function fVerificaChaveCripto() As Boolean
-            If ConsultaChave("CHAVECRIPTO") IsNot Nothing Then Return True
-            cErr.CR_Mostra("Chave de criptografia da empresa " & HSIS.CodEmpresa & " não confirmada pelo servidor de licenças.", 48, "Licença")
+            cErr.CR_Mostra("Chave de criptografia da empresa " & HSIS.CodEmpresa & " recusada pelo servidor de licenças.", 48, "Licença")
             Return False
         End Function
     End Module

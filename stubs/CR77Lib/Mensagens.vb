@@ -55,10 +55,17 @@ Namespace Global.CR77Lib
             Return CR_Mostra(s, pEstilo, pTitulo)
         End Function
 
-        ''' <summary>Shows an error (number, message text or description) and logs it.</summary>
+        ''' <summary>Shows an error and logs it. A message number (no description, or one of the
+        ''' CR_MsgID numbers from 1000 up) shows its text with the description below it; a run-time
+        ''' error shows its number and description.</summary>
         Public Shared Function CR_ExibeErros(ByVal pNro As Integer, Optional ByVal pDescricao As String = "", Optional ByVal pEstilo As Integer = 16, Optional ByVal pTitulo As String = "", Optional ByVal pTipoLog As Integer = 0) As Short
-            Dim s As String = If(pNro > 0 AndAlso pNro < 5000, CR_TextoMsg(pNro), "Erro " & pNro & ".")
-            If pDescricao <> "" Then s = s & vbCrLf & pDescricao
+            Dim s As String
+            If pNro > 0 AndAlso (pDescricao = "" OrElse pNro >= 1000) Then
+                s = CR_TextoMsg(pNro)
+                If pDescricao <> "" Then s = s & vbCrLf & pDescricao
+            Else
+                s = "Erro " & pNro & ": " & pDescricao
+            End If
             Return CShort(CR_Mostra(s, pEstilo, pTitulo))
         End Function
 

@@ -355,7 +355,7 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Function CR_f77BuscaCNPJCEI(ByVal pCodPessoa As Object) As String
-            Return T("SELECT pjuCNPJCEI FROM PESSOA_JURIDICA WHERE pjuCodPessoa = ?", CInt(Val(S(pCodPessoa))))
+            Return T("SELECT COALESCE(NULLIF(pjuCGCCompleto, ''), pjuCEINumero) FROM PESSOA_JURIDICA WHERE pjuCodPessoa = ?", CInt(Val(S(pCodPessoa))))
         End Function
 
         ''' <summary>Home, mobile and work phones of a person.</summary>
@@ -400,7 +400,7 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Sub CR_f77EstragInfBusca(ByVal pCodPessoa As Object, ByRef pIndFGTSPag As Object, ByRef pNIF As Object)
-            Dim r = Linha("SELECT pfiESIndFGTSPag, pfiESNIF FROM PESSOA_FISICA WHERE pfiCodPessoa = ?", CInt(Val(S(pCodPessoa))))
+            Dim r = Linha("SELECT pfiESIndNIF, pfiESNrNIF FROM PESSOA_FISICA WHERE pfiCodPessoa = ?", CInt(Val(S(pCodPessoa))))
             If r Is Nothing Then Exit Sub
             pIndFGTSPag = CInt(Val(S(r(0)))) : pNIF = S(r(1))
         End Sub
@@ -452,28 +452,35 @@ Namespace Global.CR77Lib
             Return CStr(CInt(N("SELECT MAX(CAST(pffESMatrESocial AS INT)) FROM PESSOA_FIS_FUNC F INNER JOIN MATRICULA_EXTERNA M ON M.mteCodPessoa = F.pffCodPessoa WHERE M.mteCodEmpresa = ?", Trim(pCodEmpresa))) + 1)
         End Function
 
-        ''' <summary>pModo 1: person code of a registration number (pMatric); 2 and 5: registration
-        ''' number of a person (pCodPessoa). 0 when not found.</summary>
-        Public Shared Function CR_fGetMatrOuPessoa(ByVal pCodEmpresa As String, ByVal pNroFilial As Integer, ByVal pCodAgrup As String, ByVal pCodPessoa As Long,
-                                                   ByVal pMatric As Long, ByVal pModo As Integer, ByVal pCandidato As Integer) As Long
-            Dim filtro As String = " WHERE mteCodEmpresa = ? AND (mteNroFilial = ? OR ? = 0) AND mteCodAgrupMatr = ?"
-            If pCodPessoa <> 0 Then
-                Return CLng(N("SELECT mteNroMatrExterno FROM MATRICULA_EXTERNA" & filtro & " AND mteCodPessoa = ?", Trim(pCodEmpresa), pNroFilial, pNroFilial, Trim(pCodAgrup), CInt(pCodPessoa)))
-            End If
-            Return CLng(N("SELECT mteCodPessoa FROM MATRICULA_EXTERNA" & filtro & " AND mteNroMatrExterno = ?", Trim(pCodEmpresa), pNroFilial, pNroFilial, Trim(pCodAgrup), CInt(pMatric)))
+        ''' <summary>The registration number pMatric of company/key branch/grouping/candidate flag:
+        ''' pModo 5 answers the number itself when it is taken, any other mode the person's code; -1
+        ''' when no such registration exists.</summary>
+        Public Shared Function CR_fGetMatrOuPessoa(ByVal pCodEmpresa As String, ByVal pNroFilialChave As Integer, ByVal pCodAgrup As String, ByVal pCandidato As Integer,
+                                                   ByVal pMatric As Long, ByVal pModo As Integer, ByVal pTipo As Integer) As Long
+            Dim r = Linha("SELECT mteCodPessoa, mteNroMatrExterno FROM MATRICULA_EXTERNA WHERE mteCodEmpresa = ? AND mteNroFilialChave = ? AND mteCodAgrupMatr = ?" &
+                          " AND mteCandidato = ? AND mteNroMatrExterno = ?", Trim(pCodEmpresa), pNroFilialChave, Trim(pCodAgrup), pCandidato, CInt(pMatric))
+            If r Is Nothing Then Return -1
+            Return CLng(Val(S(If(pModo = 5, r(1), r(0)))))
         End Function
 
-        ''' <summary>Marks (1) or reads (2) the registration letter of a person's occupation record.</summary>
+        ''' <summary>Vacancy reservation of a candidate's registration (MATRICULA_EXTERNA.mteReserva):
+        ''' pModo 1 reserves ("X"), 2 releases. 0 when written.</summary>
         Public Shared Function CR_fSetRegOcup(ByVal pCodPessoa As Object, ByVal pModo As Integer) As Integer
-            Return CInt(N("SELECT pffNroRegistro FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa)))))
+            BDAux.BDConsulta("UPDATE MATRICULA_EXTERNA SET mteReserva = ? WHERE mteCodPessoa = ?", If(pModo = 1, "X", ""), CInt(Val(S(pCodPessoa))))
+            Return 0
         End Function
 
-        ''' <summary>True when a CPF or PIS is on the black list of company pCodEmp.</summary>
-        Public Shared Function CR_f77GetListaNegra(ByVal pCodEmp As String, ByVal pCPF As Object, ByVal pPIS As Object) As Boolean
+        ''' <summary>True when a person with the CPF or the PIS is registered in one of the companies
+        ''' that hold the black list (pEmpresas: their codes, comma separated, quoted or not).</summary>
+        Public Shared Function CR_f77GetListaNegra(ByVal pEmpresas As String, ByVal pCPF As Object, ByVal pPIS As Object) As Boolean
             Dim cpf As String = S(pCPF), pis As String = S(pPIS)
-            If cpf = "" AndAlso pis = "" Then Return False
-            Return N("SELECT COUNT(*) FROM MATRICULA_EXTERNA M INNER JOIN PESSOA_FISICA F ON F.pfiCodPessoa = M.mteCodPessoa WHERE M.mteCodEmpresa = ?" &
-                     " AND M.mteUltSituacao = 'LN' AND ((F.pfiCPFNumeroDigito = ? AND ? <> '') OR (F.pfiPISNumeroDigito = ? AND ? <> ''))", Trim(pCodEmp), cpf, cpf, pis, pis) > 0
+            Dim emps As String() = If(pEmpresas, "").Split(","c).Select(Function(e) e.Trim().Trim("'"c).Trim()).Where(Function(e) e <> "").ToArray()
+            If emps.Length = 0 OrElse (cpf = "" AndAlso pis = "") Then Return False
+            Dim p As New List(Of Object)(emps)
+            p.AddRange(New Object() {cpf, cpf, pis, pis})
+            Return N("SELECT COUNT(*) FROM MATRICULA_EXTERNA M INNER JOIN PESSOA_FISICA F ON F.pfiCodPessoa = M.mteCodPessoa" &
+                     " WHERE M.mteCodEmpresa IN (" & String.Join(", ", emps.Select(Function(e) "?")) & ")" &
+                     " AND ((F.pfiCPFNumeroDigito = ? AND ? <> '') OR (F.pfiPISNumeroDigito = ? AND ? <> ''))", p.ToArray()) > 0
         End Function
 
         ' ---- structures of the company ----
@@ -482,7 +489,7 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Function CR_fGetCodCCusto(ByVal pCodEmpresa As String, ByVal pCodLotacao As Object) As String
-            Return T("SELECT lotCodCentroCusto FROM LOTACAO WHERE lotCodEmpresa = ? AND lotCodLotacao = ?", Emp(pCodEmpresa), S(pCodLotacao))
+            Return T("SELECT mapCodCentroCusto FROM MAPA_CUSTO WHERE mapCodEmpresa = ? AND mapCodlotacao = ?", Emp(pCodEmpresa), S(pCodLotacao))
         End Function
 
         Public Shared Function CR_fGetNomeCCusto(ByVal pCodEmpresa As String, ByVal pCodCCusto As Object) As String
@@ -546,23 +553,27 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Function CR_fGetNomeGRPS(ByVal pCodGRPS As Object) As String
-            Return T("SELECT grpDenominacao FROM GPRS WHERE grpCodEmpresa = ? AND grpCodGRPS = ?", HSIS.CodEmpresa, CInt(Val(S(pCodGRPS))))
+            Return T("SELECT grpDenominacao FROM GPRS WHERE grpCodEmpresa = ? AND grpCodGRPS = ?", HSIS.CodEmpresa, S(pCodGRPS))
         End Function
 
         Public Shared Function CR_fGetNomeGPS(ByVal pCodEmpresa As String, ByVal pCodGPS As Object) As String
-            Return T("SELECT grpDenominacao FROM GPRS WHERE grpCodEmpresa = ? AND grpCodGRPS = ?", Emp(pCodEmpresa), CInt(Val(S(pCodGPS))))
+            Return T("SELECT grpDenominacao FROM GPRS WHERE grpCodEmpresa = ? AND grpCodGRPS = ?", Emp(pCodEmpresa), S(pCodGPS))
         End Function
 
-        ''' <summary>GPS of a location (LOTACAO.lotCodGRPS) with its name; False when none.</summary>
+        ''' <summary>GPS linked to a location of the branch (LOTACAO_GPS) with its name; False when none.</summary>
         Public Shared Function CR_fGetGPSPessoa(ByVal pCodEmpresa As String, ByVal pNroFilial As Object, ByVal pCodLotacao As Object, ByRef pCodGPS As Object, ByRef pDescr As Object) As Boolean
-            Dim cod As Double = N("SELECT lotCodGRPS FROM LOTACAO WHERE lotCodEmpresa = ? AND lotCodLotacao = ?", Emp(pCodEmpresa), S(pCodLotacao))
-            pCodGPS = CInt(cod)
-            pDescr = If(cod > 0, CR_fGetNomeGPS(pCodEmpresa, cod), "")
+            Dim r = Linha("SELECT L.lgpCodGRPS, G.grpDenominacao FROM LOTACAO_GPS L LEFT JOIN GPRS G ON G.grpCodEmpresa = L.lgpCodEmpresa AND G.grpCodGRPS = L.lgpCodGRPS" &
+                          " WHERE L.lgpCodEmpresa = ? AND L.lgpNroFilial = ? AND L.lgpCodLotacao = ? ORDER BY L.lgpCodGRPS", Emp(pCodEmpresa), CInt(Val(S(pNroFilial))), S(pCodLotacao))
+            If r Is Nothing Then Return False
+            pCodGPS = CInt(Val(S(r(0)))) : pDescr = S(r(1))
             Return True
         End Function
 
+        ''' <summary>True when GPS pCodGPS is enabled and linked to the location of the branch.</summary>
         Public Shared Function CR_fGetGPSValida(ByVal pCodEmpresa As String, ByVal pNroFilial As Object, ByVal pCodLotacao As Object, ByVal pCodGPS As Object) As Boolean
-            Return N("SELECT COUNT(*) FROM GPRS WHERE grpCodEmpresa = ? AND grpCodGRPS = ? AND (grpHabilitado = 0 OR grpHabilitado IS NULL)", Emp(pCodEmpresa), CInt(Val(S(pCodGPS)))) > 0
+            Return N("SELECT COUNT(*) FROM LOTACAO_GPS L INNER JOIN GPRS G ON G.grpCodEmpresa = L.lgpCodEmpresa AND G.grpCodGRPS = L.lgpCodGRPS" &
+                     " WHERE L.lgpCodEmpresa = ? AND L.lgpNroFilial = ? AND L.lgpCodLotacao = ? AND CAST(L.lgpCodGRPS AS INT) = CAST(? AS INT)" &
+                     " AND (G.grpHabilitado = 0 OR G.grpHabilitado IS NULL)", Emp(pCodEmpresa), CInt(Val(S(pNroFilial))), S(pCodLotacao), S(pCodGPS)) > 0
         End Function
 
         ''' <summary>Labour kind (mão de obra) linked to a location: first of LOTACAO_MDO with its name.</summary>
@@ -622,8 +633,12 @@ Namespace Global.CR77Lib
             Return T("SELECT brhDescricao FROM CAD_BRANCH WHERE brhCodBranch = ?", S(pCodBranch))
         End Function
 
+        ''' <summary>Person code of the first secretary (a job with IdSecretaria 1) of the location; 0 when none.</summary>
         Public Shared Function CR_f77BuscaSecretaria(ByVal pCodEmpresa As String, ByVal pNroFilial As Object, ByVal pCodLotacao As Object) As Integer
-            Return CInt(N("SELECT lotCodSecretaria FROM LOTACAO WHERE lotCodEmpresa = ? AND lotCodLotacao = ?", Emp(pCodEmpresa), S(pCodLotacao)))
+            Return CInt(N("SELECT M.mteCodPessoa FROM MATRICULA_EXTERNA M, PESSOA_FUNC F, PESSOA_FIS_FUNC P, CES_CARGO C WHERE M.mteCodPessoa = F.pfuCodPessoa" &
+                          " AND M.mteCodPessoa = P.pffCodPessoa AND P.pffCodCargo = C.CodCargo AND C.IdSecretaria = 1 AND F.pfuCodLotacao = ?" &
+                          " AND M.mteCodEmpresa = ? AND M.mteNroFilial = ? AND M.mteUltSituacao <> '3' ORDER BY M.mteNroMatrExterno",
+                          S(pCodLotacao), Emp(pCodEmpresa), CInt(Val(S(pNroFilial)))))
         End Function
 
         Public Shared Function CR_f76GetNomeGrupoFator(ByVal pCodGrupo As Object) As String
@@ -631,7 +646,7 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Function CR_f76GetDescrFator(ByVal pCodGrupo As Object, ByVal pCodFator As Object, ByVal pCodGrau As Object) As String
-            Return T("SELECT Descricao FROM CAD_FATOR WHERE CodGrupoFator = ? AND CodFator = ?", S(pCodGrupo), S(pCodFator))
+            Return T("SELECT DenominacaoFator FROM CAD_FATOR WHERE CodGrupoFator = ? AND CodFator = ?", S(pCodGrupo), S(pCodFator))
         End Function
 
         Public Shared Function CR_f76GetDescrGrau(ByVal pCodGrupo As Object, ByVal pCodFator As Object, ByVal pCodGrau As Object) As String
@@ -740,29 +755,39 @@ Namespace Global.CR77Lib
         End Function
 
         ' ---- staffing table (quadro de vagas) ----
+        ' CES_QL_VAGA.Ocupada: 0 free, 1 occupied, 2 reserved by an approved requisition.
+        ' CES_QL_REQUISICAO_PESSOAL.Situacao: 0 open, 1 approved, 2 in selection, 3 filled, 4 not approved,
+        ' 5 cancelled; its CodRequisitado/DataAdmissao hold the person admitted to the requisition's vacancy.
         Public Shared Function CR_f77VagaQuadroVagasRequisAprov(ByVal pCodEmpresa As String) As Boolean
             Return N("SELECT COUNT(*) FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = ? AND Situacao = 1", Emp(pCodEmpresa)) > 0
         End Function
 
+        ''' <summary>True when an open process of the company has requisitions not yet filled.</summary>
         Public Shared Function CR_f77VagaQuadroVagasBuscaVagasAbertas(ByVal pCodEmpresa As String) As Boolean
             Return N("SELECT COUNT(*) FROM RES_PROC_SELETIVO P INNER JOIN CES_QL_REQUISICAO_PESSOAL R ON R.CodProcSeletivo = P.pslCodProcSeletivo AND R.CodEmpresa = P.pslCodEmpresa" &
-                     " WHERE P.pslCodEmpresa = ? AND (P.pslDataEncerramento IS NULL OR P.pslDataEncerramento >= CURDATE()) AND R.Situacao IN (0, 1)", Emp(pCodEmpresa)) > 0
+                     " WHERE P.pslCodEmpresa = ? AND (P.pslDataEncerramento IS NULL OR P.pslDataEncerramento >= CURDATE()) AND R.Situacao IN (0, 1, 2)", Emp(pCodEmpresa)) > 0
         End Function
 
-        ''' <summary>A free vacancy of branch/location/job/person type: its number and whether the job is filled.</summary>
+        ''' <summary>First enabled vacancy of branch/location/job/person type that is free or reserved (its
+        ''' number); pCargoOcupado 1 when the job has vacancies there but all are occupied.</summary>
         Public Shared Function CR_f77VagaQuadroVagasVerifVaga(ByVal pCodEmpresa As String, ByVal pNroFilial As Object, ByVal pCodLotacao As Object, ByVal pTipoPessoa As Object,
                                                               ByVal pCodCargo As Object, ByRef pNroVaga As Object, Optional ByRef pCargoOcupado As Object = Nothing) As Boolean
-            Dim v As Object = V("SELECT MIN(NroVaga) FROM CES_QL_VAGA WHERE CodEmpresa = ? AND NroFilial = ? AND CodLotacao = ? AND TipoPessoa = ? AND CodCargo = ? AND (Ocupada = 0 OR Ocupada IS NULL)",
-                                Emp(pCodEmpresa), CInt(Val(S(pNroFilial))), S(pCodLotacao), S(pTipoPessoa), S(pCodCargo))
-            If v Is Nothing Then Return False
-            pNroVaga = CInt(v)
+            Dim filtro As String = " FROM CES_QL_VAGA WHERE CodEmpresa = ? AND NroFilial = ? AND CodLotacao = ? AND TipoPessoa = ? AND CodCargo = ? AND (Desabilitada = 0 OR Desabilitada IS NULL)"
+            Dim chaves As Object() = {Emp(pCodEmpresa), CInt(Val(S(pNroFilial))), S(pCodLotacao), S(pTipoPessoa), S(pCodCargo)}
+            Dim vaga As Object = V("SELECT MIN(NroVaga)" & filtro & " AND (Ocupada IN (0, 2) OR Ocupada IS NULL)", chaves)
+            If vaga Is Nothing Then
+                pCargoOcupado = If(N("SELECT COUNT(*)" & filtro, chaves) > 0, 1, 0)
+                Return False
+            End If
+            pNroVaga = CInt(vaga)
             pCargoOcupado = 0
             Return True
         End Function
 
         Public Shared Function CR_f77VagaQuadroVagasVerifVagaEspecifica(ByVal pCodEmpresa As String, ByVal pNroFilial As Object, ByVal pCodLotacao As Object, ByVal pTipoPessoa As Object,
                                                                         ByVal pCodCargo As Object, ByVal pNroVaga As Object) As Boolean
-            Return N("SELECT COUNT(*) FROM CES_QL_VAGA WHERE CodEmpresa = ? AND NroFilial = ? AND CodLotacao = ? AND TipoPessoa = ? AND CodCargo = ? AND NroVaga = ? AND (Ocupada = 0 OR Ocupada IS NULL)",
+            Return N("SELECT COUNT(*) FROM CES_QL_VAGA WHERE CodEmpresa = ? AND NroFilial = ? AND CodLotacao = ? AND TipoPessoa = ? AND CodCargo = ? AND NroVaga = ?" &
+                     " AND (Desabilitada = 0 OR Desabilitada IS NULL) AND (Ocupada IN (0, 2) OR Ocupada IS NULL)",
                      Emp(pCodEmpresa), CInt(Val(S(pNroFilial))), S(pCodLotacao), S(pTipoPessoa), S(pCodCargo), CInt(Val(S(pNroVaga)))) > 0
         End Function
 
@@ -772,21 +797,25 @@ Namespace Global.CR77Lib
         End Function
 
         Public Shared Function CR_f77VagaQuadroVagasMarcaDesocupada(ByVal pCodEmpresa As String, ByVal pNroVaga As Object) As Boolean
-            BDAux.BDConsulta("UPDATE CES_QL_VAGA SET Ocupada = 0, CodPessoa = NULL WHERE CodEmpresa = ? AND NroVaga = ?", Emp(pCodEmpresa), CInt(Val(S(pNroVaga))))
+            BDAux.BDConsulta("UPDATE CES_QL_VAGA SET Ocupada = 0 WHERE CodEmpresa = ? AND NroVaga = ?", Emp(pCodEmpresa), CInt(Val(S(pNroVaga))))
             Return True
         End Function
 
+        ''' <summary>Occupies the vacancy and records the person and admission date on its requisition.</summary>
         Public Shared Function CR_f77VagaQuadroVagasSetaOcupante(ByVal pCodEmpresa As String, ByVal pNroVaga As Object, ByVal pCodPessoa As Object, ByVal pDataAdm As Object, ByVal pNroRequisicao As Object) As Boolean
-            BDAux.BDConsulta("UPDATE CES_QL_VAGA SET Ocupada = 1, CodPessoa = ?, DataOcupacao = ? WHERE CodEmpresa = ? AND NroVaga = ?",
-                             CInt(Val(S(pCodPessoa))), If(Dt(pDataAdm) = "", Nothing, CType(Date.ParseExact(Dt(pDataAdm), "dd/MM/yyyy", CultureInfo.InvariantCulture), Object)),
-                             Emp(pCodEmpresa), CInt(Val(S(pNroVaga))))
+            CR_f77VagaQuadroVagasMarcaOcupada(pCodEmpresa, pNroVaga)
+            If Val(S(pNroRequisicao)) > 0 Then
+                Dim d As Date
+                BDAux.BDConsulta("UPDATE CES_QL_REQUISICAO_PESSOAL SET CodRequisitado = ?, DataAdmissao = ? WHERE CodEmpresa = ? AND NroRequisicao = ?",
+                                 CInt(Val(S(pCodPessoa))), If(cLib.LeData(pDataAdm, d), CType(d, Object), Nothing), Emp(pCodEmpresa), CInt(Val(S(pNroRequisicao))))
+            End If
             Return True
         End Function
 
-        ''' <summary>Vacancy held by a person: its number and requisition; 1 when found, 0 when none.</summary>
+        ''' <summary>Vacancy and requisition a person was admitted to: 1 when found, 0 when none.</summary>
         Public Shared Function CR_f77VagaQuadroVagasBuscaVagaOcupante(ByVal pCodEmpresa As String, ByVal pCodPessoa As Object, ByRef pNroVaga As Object, ByRef pNroRequisicao As Object) As Integer
-            Dim r = Linha("SELECT V.NroVaga, R.NroRequisicao FROM CES_QL_VAGA V LEFT JOIN CES_QL_REQUISICAO_PESSOAL R ON R.CodEmpresa = V.CodEmpresa AND R.NroVaga = V.NroVaga" &
-                          " WHERE V.CodEmpresa = ? AND V.CodPessoa = ?", Emp(pCodEmpresa), CInt(Val(S(pCodPessoa))))
+            Dim r = Linha("SELECT NroVaga, NroRequisicao FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = ? AND CodRequisitado = ? ORDER BY NroRequisicao DESC",
+                          Emp(pCodEmpresa), CInt(Val(S(pCodPessoa))))
             If r Is Nothing Then Return 0
             pNroVaga = CInt(Val(S(r(0)))) : pNroRequisicao = CInt(Val(S(r(1))))
             Return 1

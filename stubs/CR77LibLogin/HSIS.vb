@@ -4,10 +4,27 @@
 ' environment variable ZENBETRA_INI).
 Namespace Global.CR77LibLogin
 
-    Public Class HSIS
+    ''' <summary>Database classes the program is written for (HSIS.BDClasse).</summary>
+    Public Enum crEnumBDClasse
+        crBDClasseSQLCE = 0
+        crBDClasseOracle = 1
+        crBDClasseSQLS2G = 2
+        crBDClasseSQLS2K = 3
+        crBDClasseSQLS2K5 = 4
+    End Enum
+
+    ''' <summary>The same classes as ADO engines (the SQL Server engine is the class the program runs as).</summary>
+    Public Enum eDBEngine
+        ADO_Access = crEnumBDClasse.crBDClasseSQLCE
+        ADO_Oracle = crEnumBDClasse.crBDClasseOracle
+        ADO_SQLServer = crEnumBDClasse.crBDClasseSQLS2G
+    End Enum
+
+    ''' <summary>The session; reached through the HSIS object below (so that "With HSIS" works).</summary>
+    Public Class cHSIS
         Public Const VERSAO As String = "7.7.7"
 
-        Public Shared BDClasse As Integer = 1            ' 1 = SQL Server class
+        Public Shared BDClasse As Integer = crEnumBDClasse.crBDClasseSQLS2G   ' run as SQL Server (on MariaDB)
         Public Shared BDCnxString As String = ""
         Public Shared BDConexao As ADODB.Connection
         Public Shared CodEmpresa As String = ""
@@ -78,6 +95,9 @@ Namespace Global.CR77LibLogin
     End Class
 
     Public Module CR77LibLoginModule
+        ''' <summary>The session of the running module.</summary>
+        Public ReadOnly HSIS As New cHSIS
+
         ''' <summary>Hands the session's open connection to a library object's connection property.</summary>
         Public Sub SetaConexao(ByRef pConexao As Object)
             pConexao = HSIS.BDConexao

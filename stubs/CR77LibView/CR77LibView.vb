@@ -26,9 +26,19 @@ Namespace Global.CR77LibView
             pForm.Top = area.Top + Math.Max(0, (area.Height - pForm.Height) \ 2)
         End Sub
 
+        ''' <summary>Draws a sunken outline around pControle on pForm (called from the form's Paint).</summary>
+        Public Sub CR_sOutline(ByVal pControle As Control, ByVal pForm As Form)
+            If pControle Is Nothing OrElse pForm Is Nothing OrElse pControle.Parent IsNot pForm Then Exit Sub
+            Using g As Graphics = pForm.CreateGraphics()
+                Dim r As Rectangle = pControle.Bounds
+                r.Inflate(1, 1)
+                ControlPaint.DrawBorder3D(g, r, Border3DStyle.SunkenOuter)
+            End Using
+        End Sub
+
         ''' <summary>Shows or updates the progress window: pModo 0 starts it, otherwise pValor (0-100)
         ''' moves the bar. Returns False when it could not be shown.</summary>
-        Public Function CR_fSetProgresso(ByVal pTitulo As String, ByVal pModo As Integer, ByVal pMsg1 As String, ByVal pMsg2 As String, ByVal pValor As Integer) As Boolean
+        Public Function CR_fSetProgresso(ByVal pTitulo As String, ByVal pModo As Integer, Optional ByVal pMsg1 As String = "", Optional ByVal pMsg2 As String = "", Optional ByVal pValor As Integer = 0) As Boolean
             Try
                 If mProgresso Is Nothing OrElse mProgresso.IsDisposed Then
                     mProgresso = New fProgresso

@@ -37,7 +37,7 @@ Namespace CRAdmP
                 rs.Close()
             Catch ex As Exception
                 Retorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Grupo/Classe do Cargo")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "Grupo/Classe do Cargo")
             End Try
         End Sub
 
@@ -76,7 +76,7 @@ Namespace CRAdmP
                 rs.Close()
             Catch ex As Exception
                 Retorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Tabela Salarial")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "Tabela Salarial")
             End Try
         End Sub
 
@@ -102,7 +102,7 @@ Namespace CRAdmP
                 rs.Close()
             Catch ex As Exception
                 Retorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Níveis Salariais")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "Níveis Salariais")
             End Try
         End Sub
 

@@ -113,6 +113,11 @@ Namespace CRCadPes80
         Public CR_PFFRAISTpVinculo As String = ""
         Public CR_PFFRacaCor As String = ""
         Public CR_PFFTipoBeneficiario As String = ""
+        Public CR_PFFValorSalario As Double
+        Public CR_PFFNivelSalarial As Short
+        Public CR_PFFCodTabSalarial As String = ""
+        Public CR_PFFDtVigTabSal As String = ""
+        Public CR_PFFCodClasse As String = ""
         Public CR_PFICMCategoria As String = ""
         Public CR_PFICMDataEmissao As String = ""
         Public CR_PFICMEspecie As String = ""
@@ -159,7 +164,7 @@ Namespace CRCadPes80
         Public CR_PFIESEstrClassifCond As Short
         Public CR_PFIESEstrDtNaturalizacao As String = ""
         Public CR_PFIESEstrFilhosBr As Short
-        Public CR_PFIESEstrTmpResid As String = ""
+        Public CR_PFIESEstrTmpResid As Short
         Public CR_PFIESIncFisMen As Short
         Public CR_PFIESNascCodMunicipio As String = ""
         Public CR_PFIESNascCodPaisNascto As String = ""
@@ -331,6 +336,11 @@ Namespace CRCadPes80
             {"CR_PFFRAISTpVinculo", "pffRAISTpVinculo"},
             {"CR_PFFRacaCor", "pffRacaCor"},
             {"CR_PFFTipoBeneficiario", "pffTipoBeneficiario"},
+            {"CR_PFFValorSalario", "pffValorSalario"},
+            {"CR_PFFNivelSalarial", "pffNivelSalarial"},
+            {"CR_PFFCodTabSalarial", "pffCodTabSalarial"},
+            {"CR_PFFDtVigTabSal", "pffDtVigTabSal"},
+            {"CR_PFFCodClasse", "pffCodClasse"},
             {"CR_PFICMCategoria", "pfiCMCategoria"},
             {"CR_PFICMDataEmissao", "pfiCMDtEmissao"},
             {"CR_PFICMEspecie", "pfiCMEspecie"},
@@ -472,7 +482,7 @@ Namespace CRCadPes80
                 mCnx.Open(CR_iDBConectStr)
                 Return True
             Catch ex As Exception
-                MsgBox("Erro ao conectar o Cadastro de Pessoal: " & ex.Message, MsgBoxStyle.Critical, "CRCadPes80")
+                CR77Lib.cErr.CR_Mostra("Erro ao conectar o Cadastro de Pessoal: " & ex.Message, MsgBoxStyle.Critical, "CRCadPes80")
                 Return False
             End Try
         End Function
@@ -480,8 +490,9 @@ Namespace CRCadPes80
         ''' <summary>Personal data of CR_EEMCodPessoa: PESSOA_PESS, PESSOA_FISICA or PESSOA_JURIDICA and its registration.</summary>
         Public Sub CR_BuscaDadosPessoais()
             Try
-                If Not Carrega("PES", CR_EEMCodPessoa) Then CR_oRetorno = 1 : Exit Sub
+                Dim bAchou As Boolean = Carrega("PES", CR_EEMCodPessoa)
                 Carrega(If(CR_iPessoaFisica, "PFI", "PJU"), CR_EEMCodPessoa)
+                If Not bAchou Then CR_oRetorno = 1 : Exit Sub
                 LeMatricula()
                 If CR_iPessoaFisica Then
                     CR_PFIDenomEstCiv = Denom("ESTCIVIL", CR_PFIEstadoCivil)
@@ -496,15 +507,30 @@ Namespace CRCadPes80
                 CR_oRetorno = 0
             Catch ex As Exception
                 CR_oRetorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_BuscaDadosPessoais")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_BuscaDadosPessoais")
+            End Try
+        End Sub
+
+        ''' <summary>Writes the personal fields back to PESSOA_PESS and PESSOA_FISICA or PESSOA_JURIDICA, and the name to the registrations.</summary>
+        Public Sub CR_EditaDadosPessoais()
+            Try
+                Grava("PES", CR_EEMCodPessoa)
+                Grava(If(CR_iPessoaFisica, "PFI", "PJU"), CR_EEMCodPessoa)
+                Executa("UPDATE PESSOA_PESS SET pesNomeExtenso = ? WHERE pesCodPessoa = ?", CR_EEMNomeExtenso, CR_EEMCodPessoa)
+                Executa("UPDATE MATRICULA_EXTERNA SET mteNomeExtenso = ? WHERE mteCodPessoa = ?", CR_EEMNomeExtenso, CR_EEMCodPessoa)
+                CR_oRetorno = 0
+            Catch ex As Exception
+                CR_oRetorno = 2
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_EditaDadosPessoais")
             End Try
         End Sub
 
         ''' <summary>Functional data of CR_EEMCodPessoa (PESSOA_FUNC, PESSOA_FIS_FUNC) with the names of its codes; 1 when it has none yet.</summary>
         Public Sub CR_BuscaDadosFuncionais()
             Try
-                If Not Carrega("PFU", CR_EEMCodPessoa) Then CR_oRetorno = 1 : Exit Sub
-                If CR_iPessoaFisica Then Carrega("PFF", CR_EEMCodPessoa)
+                Dim bAchou As Boolean = Carrega("PFU", CR_EEMCodPessoa)
+                Carrega("PFF", CR_EEMCodPessoa)
+                If Not bAchou Then CR_oRetorno = 1 : Exit Sub
                 CR_PFUDenomLotacao = Texto("SELECT lotDenominacao FROM LOTACAO WHERE lotCodLotacao = ? ORDER BY CASE WHEN lotCodEmpresa = ? THEN 0 ELSE 1 END", CR_PFUCodLotacao, CR_EEMCodEmpresa)
                 CR_PFUDenomMaoObra = Denom("MAOOBRA", CR_PFUCodMaoObra)
                 CR_PFUDenomTipoContr = Denom("TIPCONTR", CR_PFUTipoContrato)
@@ -521,7 +547,7 @@ Namespace CRCadPes80
                 CR_oRetorno = 0
             Catch ex As Exception
                 CR_oRetorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_BuscaDadosFuncionais")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_BuscaDadosFuncionais")
             End Try
         End Sub
 
@@ -533,7 +559,7 @@ Namespace CRCadPes80
                 CR_oRetorno = 0
             Catch ex As Exception
                 CR_oRetorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_EditaDadosFuncionais")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_EditaDadosFuncionais")
             End Try
         End Sub
 
@@ -583,12 +609,12 @@ Namespace CRCadPes80
                     CR_EEMNroMatricula = CInt(If(v Is Nothing, 0, v)) + 1
                 Else
                     If pNovaMatricula < 1 Then
-                        MsgBox("Matrícula inválida.", MsgBoxStyle.Critical, "Cadastro de Pessoal")
+                        CR77Lib.cErr.CR_Msg(466, MsgBoxStyle.Critical, "Cadastro de Pessoal")
                         Return -1
                     End If
                     oPar.Add(pNovaMatricula)
                     If Valor("SELECT mteCodPessoa FROM MATRICULA_EXTERNA WHERE " & sWhere & " AND mteNroMatrExterno = ?", oPar.ToArray()) IsNot Nothing Then
-                        MsgBox("Matrícula já cadastrada.", MsgBoxStyle.Critical, "Cadastro de Pessoal")
+                        CR77Lib.cErr.CR_Msg(15, MsgBoxStyle.Critical, "Cadastro de Pessoal")
                         Return -1
                     End If
                     CR_EEMNroMatricula = pNovaMatricula
@@ -622,7 +648,7 @@ Namespace CRCadPes80
                 Return CR_EEMNroMatricula
             Catch ex As Exception
                 If fTrans Then mCnx.RollbackTrans()
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_GetProxMatricula")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_GetProxMatricula")
                 Return -1
             End Try
         End Function
@@ -637,14 +663,13 @@ Namespace CRCadPes80
             Dim fTrans As Boolean
             Try
                 Dim iStatus As Short = If(CR_iAprovAdmissao = 1, CR_EEMCandidatoEspecif, CShort(0))
-                Dim sUltSit As String = If(Trim(CR_EEMUltimaSituacao) = "", "1", CR_EEMUltimaSituacao)
                 mCnx.BeginTrans()
                 fTrans = True
                 Dim n As Integer = Executa("UPDATE MATRICULA_EXTERNA SET mteCodEmpresa = ?, mteNroFilialChave = ?, mteCodAgrupMatr = ?, mteCandidato = ?, mteNroMatrExterno = ?, mteNroFilial = ?, mteUltSituacao = ? WHERE mteCodPessoa = ? AND mteCandidato = 1",
-                                           CR_EEMCodEmpresa, CR_EEMNroFilialChave, CR_EEMCodAgrupMatr, iStatus, CR_EEMNroMatricula, CR_EEMNroFilial, sUltSit, CR_EEMCodPessoa)
+                                           CR_EEMCodEmpresa, CR_EEMNroFilialChave, CR_EEMCodAgrupMatr, iStatus, CR_EEMNroMatricula, CR_EEMNroFilial, CR_EEMUltimaSituacao, CR_EEMCodPessoa)
                 If n = 0 Then
                     Executa("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao, mteReserva) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, NULL)",
-                            CR_EEMCodEmpresa, CR_EEMNroFilialChave, CR_EEMCodAgrupMatr, iStatus, CR_EEMNroMatricula, CR_EEMCodPessoa, CR_EEMNomeExtenso, CR_EEMNroFilial, sUltSit)
+                            CR_EEMCodEmpresa, CR_EEMNroFilialChave, CR_EEMCodAgrupMatr, iStatus, CR_EEMNroMatricula, CR_EEMCodPessoa, CR_EEMNomeExtenso, CR_EEMNroFilial, CR_EEMUltimaSituacao)
                 End If
                 Executa("UPDATE PESSOA_PESS SET pesCandidato = ?, pesTipoPessoa = ?, pesNroFilial = ?, pesMatrExterna = ? WHERE pesCodPessoa = ?",
                         iStatus, CR_PESTipoPessoa, CR_EEMNroFilial, CR_EEMNroMatricula, CR_EEMCodPessoa)
@@ -661,7 +686,7 @@ Namespace CRCadPes80
             Catch ex As Exception
                 If fTrans Then mCnx.RollbackTrans()
                 CR_oRetorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_AdmiteCandidato")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_AdmiteCandidato")
             End Try
         End Sub
 
@@ -673,7 +698,7 @@ Namespace CRCadPes80
                 CR_oRetorno = 0
             Catch ex As Exception
                 CR_oRetorno = 2
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "CR_TrocaStatusAprov")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "CR_TrocaStatusAprov")
             End Try
         End Sub
 
@@ -727,8 +752,10 @@ Namespace CRCadPes80
                         f.SetValue(Me, If(f.FieldType Is GetType(String), CObj(""), Activator.CreateInstance(f.FieldType)))
                     ElseIf f.FieldType Is GetType(String) Then
                         f.SetValue(Me, If(TypeOf v Is Date, CStr(CDate(v)), CStr(v)))
-                    Else
+                    ElseIf TypeOf v Is String Then
                         f.SetValue(Me, Convert.ChangeType(Val(CStr(v)), f.FieldType))
+                    Else
+                        f.SetValue(Me, Convert.ChangeType(v, f.FieldType))
                     End If
                 Next
                 Return bAchou
@@ -766,16 +793,16 @@ Namespace CRCadPes80
             Return System.Text.RegularExpressions.Regex.IsMatch(pColuna, "Data|Dt[A-Z]|Vencto|PerAquisitivo")
         End Function
 
-        ''' <summary>Registration row of CR_EEMCodPessoa, the one of CR_EEMCodEmpresa first.</summary>
+        ''' <summary>Registration row of CR_EEMCodPessoa: the one in CR_EEMCodEmpresa first, a company one before a candidate one.</summary>
         Private Function LeMatricula() As Boolean
-            Dim rs As ADODB.Recordset = Consulta("SELECT * FROM MATRICULA_EXTERNA WHERE mteCodPessoa = ? ORDER BY CASE WHEN mteCodEmpresa = ? THEN 0 ELSE 1 END, mteCandidato", CR_EEMCodPessoa, CR_EEMCodEmpresa)
+            Dim rs As ADODB.Recordset = Consulta("SELECT * FROM MATRICULA_EXTERNA WHERE mteCodPessoa = ? ORDER BY CASE WHEN mteCodEmpresa = ? THEN 0 ELSE 1 END, CASE WHEN mteCandidato = 1 THEN 1 ELSE 0 END", CR_EEMCodPessoa, CR_EEMCodEmpresa)
             Try
                 If rs.EOF Then Return False
-                CR_EEMCodEmpresa = Nz(rs.Fields("mteCodEmpresa").Value)
                 CR_EEMNroFilialChave = CInt(Val(Nz(rs.Fields("mteNroFilialChave").Value)))
                 CR_EEMCodAgrupMatr = Nz(rs.Fields("mteCodAgrupMatr").Value)
-                CR_EEMCandidato = CShort(Val(Nz(rs.Fields("mteCandidato").Value)))
-                CR_EEMCandidatoEspecif = CR_EEMCandidato
+                ' mteCandidato: 1 candidate; 0 employee, or under admission approval 2 pending / 3 rejected.
+                CR_EEMCandidatoEspecif = CShort(Val(Nz(rs.Fields("mteCandidato").Value)))
+                CR_EEMCandidato = CShort(If(CR_EEMCandidatoEspecif = 1, 1, 0))
                 CR_EEMNroMatricula = CInt(Val(Nz(rs.Fields("mteNroMatrExterno").Value)))
                 CR_EEMNomeExtenso = Nz(rs.Fields("mteNomeExtenso").Value)
                 CR_EEMNroFilial = CInt(Val(Nz(rs.Fields("mteNroFilial").Value)))

@@ -27,7 +27,7 @@ Namespace CRDater80
         End Property
 
         ''' <summary>Sets the date and raises Click as a choice in the calendar does.</summary>
-        Public Sub Escolhe(ByVal pData As Date)
+        Private Sub Escolhe(ByVal pData As Date)
             mData = pData.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
             OnClick(EventArgs.Empty)
         End Sub

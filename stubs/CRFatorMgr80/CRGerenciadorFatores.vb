@@ -21,7 +21,7 @@ Namespace CRFatorMgr80
                 Consulta("SELECT COUNT(*) FROM CAD_GRUPO_FATOR").Close()
                 Return True
             Catch ex As Exception
-                MsgBox("Gerenciador de Fatores: " & ex.Message, MsgBoxStyle.Critical, "Fatores")
+                CR77Lib.cErr.CR_Mostra("Gerenciador de Fatores: " & ex.Message, MsgBoxStyle.Critical, "Fatores")
                 Return False
             End Try
         End Function
@@ -52,7 +52,7 @@ Namespace CRFatorMgr80
 
         ''' <summary>Lets the user pick a factor grade of group CR_CodGrupoFator; True with the CR_ fields set.</summary>
         Public Function CR_Exibe() As Boolean
-            Dim f As New Form With {.Text = "Fatores - " & CR_GetNomeGrupo(), .StartPosition = FormStartPosition.CenterScreen,
+            Dim f As New Form With {.Name = "fFatores", .Text = "Fatores - " & CR_GetNomeGrupo(), .StartPosition = FormStartPosition.CenterScreen,
                                     .ClientSize = New Size(520, 330), .FormBorderStyle = FormBorderStyle.FixedDialog, .MinimizeBox = False, .MaximizeBox = False}
             Dim lst As New ListView With {.View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}
             lst.SetBounds(8, 8, 504, 278)

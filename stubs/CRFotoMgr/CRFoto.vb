@@ -7,7 +7,8 @@ Namespace CRFotoMgr
         Implements System.ComponentModel.ISupportInitialize
 
         Public ReadOnly picFoto As New PictureBox With {.Dock = DockStyle.Fill, .SizeMode = PictureBoxSizeMode.Zoom, .Name = "picFoto"}
-        Private mCodPessoa As Integer
+        ''' <summary>The person whose photo CR_BuscaFoto shows.</summary>
+        Public Property CR_iCodPessoa As Integer
 
         Public Property AutoRedraw As Boolean
 
@@ -16,11 +17,11 @@ Namespace CRFotoMgr
             Controls.Add(picFoto)
         End Sub
 
-        ''' <summary>Shows the stored photo of pCodPessoa (0: of the person shown last); False when none.</summary>
-        Public Function CR_BuscaFoto(Optional ByVal pCodPessoa As Integer = 0) As Boolean
-            If pCodPessoa <> 0 Then mCodPessoa = pCodPessoa
-            If mCodPessoa = 0 Then Return False
-            Dim v As Object = CR77LibLogin.BDAux.BDValor("SELECT pesFoto FROM PESSOA_FOTO1 WHERE pesCodPessoa = ?", mCodPessoa)
+        ''' <summary>Shows the stored photo of CR_iCodPessoa; False (and no picture) when there is none.</summary>
+        Public Function CR_BuscaFoto() As Boolean
+            picFoto.Image = Nothing
+            If CR_iCodPessoa = 0 Then Return False
+            Dim v As Object = CR77LibLogin.BDAux.BDValor("SELECT pesFoto FROM PESSOA_FOTO1 WHERE pesCodPessoa = ?", CR_iCodPessoa)
             Dim bytes As Byte() = TryCast(v, Byte())
             If bytes Is Nothing OrElse bytes.Length = 0 Then picFoto.Image = Nothing : Return False
             Using ms As New System.IO.MemoryStream(bytes)

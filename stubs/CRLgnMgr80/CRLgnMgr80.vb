@@ -72,8 +72,15 @@ Namespace Global.CRLgnMgr80
             Return CR_DialogoLogin("Módulo Bloqueado", pUsuario, False)
         End Function
 
-        ''' <summary>Password change dialog for pUsuario; True when the new password was stored.</summary>
-        Public Function CR_TrocaSenha(ByVal pUsuario As String, Optional ByVal pTamMinimo As Integer = 6) As Boolean
+        ''' <summary>Password change dialog for pUsuario; True when the new password was stored. The
+        ''' minimum length is option 9/1 of SIS_OPCAO_MODULO (6 to 10; 6 otherwise).</summary>
+        Public Function CR_TrocaSenha(ByVal pUsuario As String) As Boolean
+            Dim pTamMinimo As Integer = 6
+            Try
+                Dim v As Object = BDAux.BDValor("SELECT Valor FROM SIS_OPCAO_MODULO WHERE NroModulo = 9 AND NroOpcao = 1")
+                If v IsNot Nothing AndAlso Val(CStr(v)) >= 6 AndAlso Val(CStr(v)) <= 10 Then pTamMinimo = CInt(Val(CStr(v)))
+            Catch
+            End Try
             Using f As New fTrocaSenha(pUsuario)
                 Do
                     If f.ShowDialog() <> DialogResult.OK Then Return False
@@ -112,7 +119,7 @@ Namespace Global.CRLgnMgr80
             Controls.AddRange(New Control() {New Label With {.Text = "Usuário:", .Left = 12, .Top = 15, .AutoSize = True}, txUsuario,
                 New Label With {.Text = "Senha:", .Left = 12, .Top = 45, .AutoSize = True}, txSenha, ok, cancela})
             AcceptButton = ok : CancelButton = cancela
-            If pFixo Then ActiveControl = txSenha
+            If pFixo OrElse pUsuario <> "" Then ActiveControl = txSenha
         End Sub
     End Class
 

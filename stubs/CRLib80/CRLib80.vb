@@ -8,20 +8,15 @@ Namespace Global.CRLib80
     End Enum
 
     Public Class CRBiblioteca
-        ''' <summary>The characters typed in a (masked) text box: its ClipText when it has one, else
-        ''' its Text without the mask's placeholder and literal characters.</summary>
+        ''' <summary>The characters typed in a masked text box (its ClipText: the text without the
+        ''' mask's literals and placeholders); the Text of a box without a mask.</summary>
         Public Shared Function GetTextBoxValue(ByVal pCampo As Object) As String
             If pCampo Is Nothing Then Return ""
             Try
                 Return CStr(CallByName(pCampo, "ClipText", CallType.Get))
             Catch
+                Return CStr(CallByName(pCampo, "Text", CallType.Get))
             End Try
-            Dim s As String = CStr(CallByName(pCampo, "Text", CallType.Get))
-            Dim sb As New System.Text.StringBuilder
-            For Each c As Char In s
-                If Char.IsLetterOrDigit(c) Then sb.Append(c)
-            Next
-            Return sb.ToString()
         End Function
     End Class
 

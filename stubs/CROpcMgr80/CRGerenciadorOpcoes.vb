@@ -1,7 +1,7 @@
 ' Stand-in for CROpcMgr80.CRGerenciadorOpcoes (suite options manager): the options dialog of menu
 ' Opções. It lists the options of module CR_NroModulo from SIS_OPCAO_MODULO (NroModulo, NroOpcao,
-' Valor, Descricao), lets the user change their values and saves the changed ones, which
-' CR77Lib.oFAD.CR_fGetOpcaoModulo then reads.
+' Valor, Descricao), lets the user change their values and saves the changed ones (with an audit
+' entry when CR_AuditAtiva), which CR77Lib.oFAD.CR_fGetOpcaoModulo then reads.
 Namespace CROpcMgr80
 
     Public Class CRGerenciadorOpcoes
@@ -22,7 +22,7 @@ Namespace CROpcMgr80
                 rs.Close()
                 Return True
             Catch ex As Exception
-                MsgBox("Opções do módulo: " & ex.Message, MsgBoxStyle.Critical, "Gerenciador de Opções")
+                CR77Lib.cErr.CR_Mostra("Opções do módulo: " & ex.Message, MsgBoxStyle.Critical, "Gerenciador de Opções")
                 Return False
             End Try
         End Function
@@ -34,11 +34,12 @@ Namespace CROpcMgr80
                     If f.ShowDialog() <> DialogResult.OK Then Return 0
                     For Each o As KeyValuePair(Of Integer, String) In f.Alteradas
                         Executa("UPDATE SIS_OPCAO_MODULO SET Valor = ? WHERE NroModulo = ? AND NroOpcao = ?", o.Value, CR_NroModulo, o.Key)
+                        If CR_AuditAtiva Then CR77Lib.oAudit.CR_Registra("Opções do Módulo/Opção " & o.Key & ": " & o.Value)
                     Next
                     Return 1
                 End Using
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Gerenciador de Opções")
+                CR77Lib.cErr.CR_Mostra(ex.Message, MsgBoxStyle.Critical, "Gerenciador de Opções")
                 Return -1
             End Try
         End Function
@@ -77,6 +78,7 @@ Namespace CROpcMgr80
         Private ReadOnly mOriginais As New Dictionary(Of Integer, String)
 
         Public Sub New(ByVal pMgr As CRGerenciadorOpcoes)
+            Name = "fOpcoes"
             Text = "Opções do Módulo"
             FormBorderStyle = FormBorderStyle.FixedDialog
             StartPosition = FormStartPosition.CenterScreen

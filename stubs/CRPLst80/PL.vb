@@ -123,7 +123,7 @@ Namespace CRPLst80
         End Sub
 
         ''' <summary>The columns listed: Campo1..Campo4, or the code table's columns.</summary>
-        Public Function Colunas() As List(Of String)
+        Friend Function Colunas() As List(Of String)
             Dim l As New List(Of String)
             If Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "" Then
                 l.Add("cadCodDetAssunto") : l.Add("cadDenominacao")
@@ -136,7 +136,7 @@ Namespace CRPLst80
         End Function
 
         ''' <summary>The SELECT run for the list in one of its two orders.</summary>
-        Public Function MontaSql(ByVal pOrdemAlfa As Boolean) As String
+        Friend Function MontaSql(ByVal pOrdemAlfa As Boolean) As String
             Dim cols As List(Of String) = Colunas()
             Dim fonte As String = Trim(Sql)
             If fonte.StartsWith("SELECT ", StringComparison.OrdinalIgnoreCase) Then Return fonte
@@ -262,6 +262,7 @@ Namespace CRPLst80
                     achou = cod.StartsWith(t, StringComparison.OrdinalIgnoreCase) OrElse nome.StartsWith(t, StringComparison.OrdinalIgnoreCase)
                 End If
                 If achou Then
+                    Lista.SelectedItems.Clear()
                     it.Selected = True
                     it.EnsureVisible()
                     Exit For

@@ -57,6 +57,22 @@ Namespace Global.CRRegMgr80
             End Try
         End Function
 
+        ''' <summary>Reads name under the section ("" when absent).</summary>
+        Public Function CR_LeValor(ByVal pSecao As String, ByVal pNome As String) As String
+            Dim arq As String = Arquivo()
+            If Not System.IO.File.Exists(arq) Then Return ""
+            Dim cab As String = "[" & Secao(pSecao) & "]"
+            Dim dentro As Boolean = False
+            For Each l As String In System.IO.File.ReadAllLines(arq)
+                If l.Trim().StartsWith("[") Then
+                    dentro = String.Equals(l.Trim(), cab, StringComparison.OrdinalIgnoreCase)
+                ElseIf dentro Then
+                    Dim p As Integer = l.IndexOf("="c)
+                    If p > 0 AndAlso String.Equals(l.Substring(0, p).Trim(), pNome, StringComparison.OrdinalIgnoreCase) Then Return l.Substring(p + 1)
+                End If
+            Next
+            Return ""
+        End Function
     End Class
 
 End Namespace

@@ -82,7 +82,7 @@ Namespace CRRelMgr80
         End Function
 
         ''' <summary>The job as text: report file, selection formula, formulas, logons.</summary>
-        Public Function Descricao() As String
+        Private Function Descricao() As String
             Dim sb As New System.Text.StringBuilder
             sb.AppendLine("Relatório: " & ReportFileName)
             If WindowTitle <> "" Then sb.AppendLine("Título: " & WindowTitle)

@@ -39,6 +39,8 @@ Namespace Global.CRSegMgr80
         L_Atualizar = 2
         CR_MANUTENCAO = 2
         crGrava = 2
+        crIncluir = 2
+        Inclusao = 2
         ' 3: delete
         crPrivExcluir = 3
         crPrivExclui = 3
@@ -51,11 +53,13 @@ Namespace Global.CRSegMgr80
         crExc = 3
         I_Excluir = 3
         crEnumPrivExclusao = 3
+        Exclusao = 3
         ' 4: print / reports
         crRelatorio = 4
         crPrivImprimir = 4
         crPrivImpr = 4
         crImp = 4
+        crImprimir = 4
         ' 5: run processes
         crPrivExecuta = 5
         crPrivExec = 5

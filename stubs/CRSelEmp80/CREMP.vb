@@ -3,6 +3,11 @@
 ' database error.
 Namespace CRSelEmp80
 
+    Public Enum crEnumModoCargaDeEmpresa
+        crEMPCargaNormal = 0
+        RH = 1
+    End Enum
+
     Public Class CREMP
         Inherits System.Windows.Forms.UserControl
         Implements System.ComponentModel.ISupportInitialize
@@ -16,6 +21,10 @@ Namespace CRSelEmp80
         Private mSetando As Boolean
 
         Public Property AutoRedraw As Boolean
+        Public Property CR_DBClasse As Integer
+        Public Property CR_DBConexao As ADODB.Connection
+        Public Property CR_UserID As String = ""
+        Public Property CR_UserNivel As Object
         Public Property BackStyle As VBLibrary.VB6BackStyleConstants
 
         Public Sub New()
@@ -27,6 +36,15 @@ Namespace CRSelEmp80
                                                             RaiseEvent Resposta(True)
                                                         End Sub
             AddHandler cbEmpresa.GotFocus, Sub() OnGotFocus(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>(Re)loads the companies, keeping the chosen one when it is still listed.</summary>
+        Public Sub CR_Carrega(Optional ByVal pModo As crEnumModoCargaDeEmpresa = crEnumModoCargaDeEmpresa.crEMPCargaNormal)
+            Dim atual As String = CR_CodEmpresa
+            mCarregado = False
+            mCodigos.Clear() : cbEmpresa.Items.Clear()
+            Carrega()
+            If atual <> "" Then CR_SetEmpresa(atual)
         End Sub
 
         Private Sub Carrega()

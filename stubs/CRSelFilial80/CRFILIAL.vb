@@ -3,6 +3,11 @@
 ' CR_NroFilial and raises Resposta(True); Erro reports a database error.
 Namespace CRSelFilial80
 
+    ''' <summary>Which branches are listed: all enabled branches with their registration.</summary>
+    Public Enum crEnumFilialModoCarga
+        crFilModoComCadastro = 1
+    End Enum
+
     Public Class CRFILIAL
         Inherits System.Windows.Forms.UserControl
         Implements System.ComponentModel.ISupportInitialize
@@ -15,6 +20,14 @@ Namespace CRSelFilial80
         Private mSetando As Boolean
 
         Public Property CR_CodEmpresa As String = ""
+        Public Property CR_DBClasse As Integer
+        Public Property CR_DBConexao As ADODB.Connection
+        ''' <summary>Lists a first line "(Selecione)" that stands for no branch.</summary>
+        Public Property CR_IncluiMsgSelecao As Boolean
+        Public Property CR_ModoDeCarga As crEnumFilialModoCarga = crEnumFilialModoCarga.crFilModoComCadastro
+        Public Property CR_UsrNivel As Object
+        Public Property CR_UsrNome As String = ""
+        Public Property CR_TipoRestricao As Object
 
         Public Sub New()
             MyBase.New()
@@ -22,7 +35,7 @@ Namespace CRSelFilial80
             Size = New Size(300, 21)
             AddHandler cbFilial.SelectedIndexChanged, Sub()
                                                            If mSetando OrElse cbFilial.SelectedIndex < 0 Then Exit Sub
-                                                           RaiseEvent Resposta(True)
+                                                           RaiseEvent Resposta(CR_NroFilial <> 0)
                                                        End Sub
         End Sub
 
@@ -38,6 +51,7 @@ Namespace CRSelFilial80
         Public Sub CR_Carrega()
             mNumeros.Clear() : cbFilial.Items.Clear()
             Dim emp As String = If(CR_CodEmpresa <> "", CR_CodEmpresa, CR77LibLogin.HSIS.CodEmpresa)
+            If CR_IncluiMsgSelecao Then mNumeros.Add(0) : cbFilial.Items.Add("(Selecione)")
             Try
                 Dim rs As ADODB.Recordset = CR77LibLogin.BDAux.BDConsulta("SELECT filNroFilial, filNomeFilial FROM FILIAL WHERE filCodEmpresa = ? AND (filHabilitado = 0 OR filHabilitado IS NULL) ORDER BY filNroFilial", emp)
                 Try

@@ -49,6 +49,8 @@ Namespace CRSelMat80
         Public TituloQuadro As String = ""
     End Class
 
+    ''' <summary>Start module of the selector (the forms use CRLibMatric.MATRIC, MATRIC and
+    ''' CR_fStartMATRIC; the program imports CRSelMat80).</summary>
     Public Module CRLibMatric
         Public MATRIC As New cMatricConfig
 
@@ -170,14 +172,14 @@ Namespace CRSelMat80
         End Function
 
         ''' <summary>Finds the person by registration number; raises ValidaAntes and Resposta.</summary>
-        Public Sub CR_BuscaMatricula(ByVal pMatricula As String)
+        Private Sub CR_BuscaMatricula(ByVal pMatricula As String)
             If mBloqueado Then Exit Sub
             If Trim(pMatricula) = "" Then Exit Sub
             Escolhe(Procura("mteNroMatrExterno = ?", Trim(pMatricula), True))
         End Sub
 
         ''' <summary>Finds people whose name holds pNome; a list is offered when several match.</summary>
-        Public Sub CR_BuscaNome(ByVal pNome As String)
+        Private Sub CR_BuscaNome(ByVal pNome As String)
             If mBloqueado Then Exit Sub
             If Trim(pNome) = "" Then Exit Sub
             Escolhe(Procura("mteNomeExtenso LIKE ?", "%" & Trim(pNome) & "%", True))
@@ -229,6 +231,8 @@ Namespace CRSelMat80
             CR_oReserva = Texto(r("mteReserva"))
             CR_oTpPessoaCodigo = Texto(r("pesTipoPessoa"))
             CR_oTpPessoaDenom = Texto(r("tppDenominacao"))
+            CR_oTpPessoaFisica = CShort(Val(Texto(r("tppPesFisJur"))))
+            CR_oTpPessoaCadastro = CShort(Val(Texto(r("tppPesFisCadastro"))))
             CR_oCodLotacao = Texto(r("pfuCodLotacao"))
             txMatricula.Text = CR_oMatricula
             txNome.Text = CR_oNomePessoa
@@ -244,7 +248,7 @@ Namespace CRSelMat80
         Private Function Procura(ByVal pCond As String, ByVal pValor As Object, ByVal pFiltra As Boolean) As List(Of Dictionary(Of String, Object))
             Dim emp As String = If(CR_iCodEmpresa <> "", CR_iCodEmpresa, CR77LibLogin.HSIS.CodEmpresa)
             Dim sql As String = "SELECT mteCodPessoa, mteNroMatrExterno, mteNomeExtenso, mteNroFilial, mteCodAgrupMatr, mteUltSituacao, mteReserva," &
-                " pesTipoPessoa, tppDenominacao, pfuCodLotacao" &
+                " pesTipoPessoa, tppDenominacao, tppPesFisJur, tppPesFisCadastro, pfuCodLotacao" &
                 " FROM MATRICULA_EXTERNA LEFT JOIN PESSOA_PESS ON pesCodPessoa = mteCodPessoa" &
                 " LEFT JOIN TIPO_PESSOA ON tppCodTipoPessoa = pesTipoPessoa" &
                 " LEFT JOIN PESSOA_FUNC ON pfuCodPessoa = mteCodPessoa" &

@@ -1,6 +1,6 @@
 ' Stands in for the control of CRTPes80 (the suite's person-type selector, CRTPES): a list of the
 ' person types of TIPO_PESSOA; choosing one sets CR_CodTipoPessoa, CR_CodAgrupMatr (the type's
-' registration grouping), CR_PessoaFisica and CR_CadastroNormal and raises Resposta(True).
+' registration grouping tppCodAgrupMatr), CR_PessoaFisica and CR_CadastroNormal and raises Resposta(True).
 Namespace CRTPes80
 
     Public Class CRTPES
@@ -15,6 +15,13 @@ Namespace CRTPes80
         Private mSetando As Boolean
 
         Public Property AutoRedraw As Boolean
+        Public Property CR_DBClasse As Integer
+        Public Property CR_DBConexao As ADODB.Connection
+        ''' <summary>Lists a first line "(Selecione)" that stands for no type.</summary>
+        Public Property CR_IncluiMsgSelecao As Boolean
+        Public Property CR_ModoDeCarga As crEnumTPESModoCarga = crEnumTPESModoCarga.crTPEModoComTipoPessoa
+        ''' <summary>Type chosen when the list is loaded.</summary>
+        Public Property CR_CodTpPessoaDefault As String = ""
 
         Public Sub New()
             MyBase.New()
@@ -22,7 +29,7 @@ Namespace CRTPes80
             Size = New Size(300, 21)
             AddHandler cbTipo.SelectedIndexChanged, Sub()
                                                          If mSetando OrElse cbTipo.SelectedIndex < 0 Then Exit Sub
-                                                         RaiseEvent Resposta(True)
+                                                         RaiseEvent Resposta(CR_CodTipoPessoa <> "")
                                                      End Sub
         End Sub
 
@@ -66,8 +73,9 @@ Namespace CRTPes80
         ''' <summary>Loads the person types.</summary>
         Public Sub CR_Carrega()
             mTipos.Clear() : cbTipo.Items.Clear()
+            If CR_IncluiMsgSelecao Then mTipos.Add({"", "", Nothing, Nothing, Nothing}) : cbTipo.Items.Add("(Selecione)")
             Try
-                Dim rs As ADODB.Recordset = CR77LibLogin.BDAux.BDConsulta("SELECT tppCodTipoPessoa, tppDenominacao, tppCodEspAgrupMatr, tppPesFisJur, tppPesFisCadastro FROM TIPO_PESSOA ORDER BY tppCodTipoPessoa")
+                Dim rs As ADODB.Recordset = CR77LibLogin.BDAux.BDConsulta("SELECT tppCodTipoPessoa, tppDenominacao, tppCodAgrupMatr, tppPesFisJur, tppPesFisCadastro FROM TIPO_PESSOA ORDER BY tppCodTipoPessoa")
                 Try
                     Do While Not rs.EOF
                         Dim r(4) As Object
@@ -84,11 +92,17 @@ Namespace CRTPes80
             Catch ex As Exception
                 RaiseEvent Erro(Err.Number, ex.Message, "CRTPES.CR_Carrega", 16)
             End Try
+            If CR_CodTpPessoaDefault <> "" Then CR_SetTipoPessoa(CR_CodTpPessoaDefault)
         End Sub
 
         ''' <summary>Selects type pCodigo without raising Resposta; False when it is not listed.</summary>
         Public Function CR_SetTipoPessoa(ByVal pCodigo As String) As Boolean
-            If mTipos.Count = 0 Then CR_Carrega()
+            If mTipos.Count = 0 Then
+                Dim padrao As String = CR_CodTpPessoaDefault
+                CR_CodTpPessoaDefault = ""
+                CR_Carrega()
+                CR_CodTpPessoaDefault = padrao
+            End If
             mSetando = True
             Try
                 cbTipo.SelectedIndex = mTipos.FindIndex(Function(r) String.Equals(Trim(CStr(r(0))), Trim(pCodigo), StringComparison.OrdinalIgnoreCase))

@@ -109,7 +109,7 @@ Namespace CRToolBar80
         CRTB_BOTAOSEMLUZ = 2
     End Enum
 
-    <System.ComponentModel.ToolboxItem(True)>
+
     Public Class CRTBAR
         Inherits System.Windows.Forms.UserControl
         Implements System.ComponentModel.ISupportInitialize
@@ -119,27 +119,25 @@ Namespace CRToolBar80
 
         Private Shared ReadOnly Chaves() As String = {"INCLUI", "EDITA", "EXCLUI", "SALVA", "CANCELA", "SELECT", "IMPRIME", "SAI"}
         Private Shared ReadOnly Titulos() As String = {"Incluir", "Editar", "Excluir", "Salvar", "Cancelar", "Selecionar", "Imprimir", "Sair"}
-        Private ReadOnly mBotoes As New List(Of VBLibrary.VB6Button)
+        Private ReadOnly mStrip As New ToolStrip With {.Dock = DockStyle.Fill, .GripStyle = ToolStripGripStyle.Hidden, .Name = "tsBotoes"}
+        Private ReadOnly mBarra As New VBLibrary.VB6Toolbar
         Private ReadOnly mStatus() As Integer = {0, 0, 0, 0, 0, 0, 0, 1}
-        Private mMostraTitulo As Boolean = True
         Private mPermiteSelecao As Boolean
         Private mAlign As VBLibrary.VBRUN.AlignConstants
 
         Public Sub New()
             MyBase.New()
-            Dim painel As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False}
             For i As Integer = 0 To Chaves.Length - 1
-                Dim b As New VBLibrary.VB6Button
-                b.Key = Chaves(i)
-                b.Name = "btn" & Chaves(i)
-                b.Text = Titulos(i)
-                b.AutoSize = True
-                b.TabStop = False
-                AddHandler b.Click, AddressOf Botao_Click
-                mBotoes.Add(b)
-                painel.Controls.Add(b)
+                Dim b As New ToolStripButton(Titulos(i)) With {.Name = "btn" & Chaves(i), .ToolTipText = Titulos(i)}
+                b.Tag = "Key" & ChrW(13) & Chaves(i) & ChrW(10)
+                Dim pos As Integer = i + 1
+                AddHandler b.Click, Sub()
+                                        If b.Enabled AndAlso b.Available Then CR_ClicaBotao(pos)
+                                    End Sub
+                mStrip.Items.Add(b)
             Next
-            Me.Controls.Add(painel)
+            mBarra.ToolStrip = mStrip
+            Me.Controls.Add(mStrip)
             Me.Height = 39
             Atualiza()
         End Sub
@@ -187,37 +185,31 @@ Namespace CRToolBar80
         ''' <summary>True when the button is shown and enabled.</summary>
         Public Function CR_BotaoAtivo(ByVal pBotao As crEnumTBBotoes) As Boolean
             Dim i As Integer = CInt(pBotao) - 1
-            If i < 0 OrElse i >= mBotoes.Count Then Return False
-            Return mBotoes(i).Visible AndAlso mBotoes(i).Enabled
+            If i < 0 OrElse i >= mStrip.Items.Count Then Return False
+            Return mStrip.Items(i).Available AndAlso mStrip.Items(i).Enabled
         End Function
 
         ''' <summary>Clicks the button in code: raises Clicado with it.</summary>
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
-            Dim i As Integer = CInt(pBotao) - 1
-            If i < 0 OrElse i >= mBotoes.Count Then Exit Sub
-            RaiseEvent Clicado(mBotoes(i))
+            Dim i As Integer = CInt(pBotao)
+            If i < 1 OrElse i > mStrip.Items.Count Then Exit Sub
+            RaiseEvent Clicado(mBarra.Buttons(i))
         End Sub
 
-        ''' <summary>Shows the captions under the buttons (True) or only their initials.</summary>
+        ''' <summary>Shows the captions of the buttons (True) or only their initials.</summary>
         Public Sub CR_MostraTitulo(ByVal pMostra As Boolean)
-            mMostraTitulo = pMostra
-            For i As Integer = 0 To mBotoes.Count - 1
-                mBotoes(i).Text = If(pMostra, Titulos(i), Titulos(i).Substring(0, 3))
+            For i As Integer = 0 To mStrip.Items.Count - 1
+                mStrip.Items(i).Text = If(pMostra, Titulos(i), Titulos(i).Substring(0, 3))
             Next
         End Sub
 
         Private Sub Atualiza()
-            For i As Integer = 0 To mBotoes.Count - 1
+            For i As Integer = 0 To mStrip.Items.Count - 1
                 Dim st As Integer = mStatus(i)
                 If i = 5 AndAlso Not mPermiteSelecao Then st = 0
-                mBotoes(i).Visible = (st <> 0)
-                mBotoes(i).Enabled = (st = 1)
+                mStrip.Items(i).Available = (st <> 0)
+                mStrip.Items(i).Enabled = (st = 1)
             Next
-        End Sub
-
-        Private Sub Botao_Click(sender As Object, e As EventArgs)
-            Dim b As VBLibrary.VB6Button = DirectCast(sender, VBLibrary.VB6Button)
-            If b.Enabled Then RaiseEvent Clicado(b)
         End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit

@@ -9,7 +9,6 @@ Namespace VBLibrary
     Public Class VB6Label
         Inherits Label
 
-        Public Event DblClick As EventHandler
         Private mBackStyle As VB6BackStyleConstants = VB6BackStyleConstants.vbOpaque
         Private mBack As Color = SystemColors.Control
 
@@ -52,18 +51,12 @@ Namespace VBLibrary
                 MyBase.BorderStyle = VB6Events.BorderFrom(value)
             End Set
         End Property
-
-        Protected Overrides Sub OnDoubleClick(e As EventArgs)
-            MyBase.OnDoubleClick(e)
-            RaiseEvent DblClick(Me, e)
-        End Sub
     End Class
 
     Public Class VB6TextBox
         Inherits TextBox
 
         Public Event Change As EventHandler
-        Public Event DblClick As EventHandler
         Public Shadows Event KeyPress As VB6KeyPressEventHandler
         Public Shadows Event KeyDown As VB6KeyEventHandler
         Public Shadows Event KeyUp As VB6KeyEventHandler
@@ -120,11 +113,6 @@ Namespace VBLibrary
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             If VB6Events.Raise(Me) Then RaiseEvent Change(Me, e)
-        End Sub
-
-        Protected Overrides Sub OnDoubleClick(e As EventArgs)
-            MyBase.OnDoubleClick(e)
-            RaiseEvent DblClick(Me, e)
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
@@ -277,12 +265,23 @@ Namespace VBLibrary
             End Set
         End Property
 
-        Public Property Appearance As VB6AppearanceConstants
-        Public Shadows Property BorderStyle As VB6BorderStyleConstants = VB6BorderStyleConstants.vbFixedSingle
-
         Public Sub ZOrder(Optional ByVal Position As Short = 0)
             If Position = 0 Then BringToFront() Else SendToBack()
         End Sub
+    End Class
+
+    ''' <summary>VB6 Frame with BorderStyle 0: a plain container.</summary>
+    Public Class VB6FrameNoBorder
+        Inherits Panel
+
+        Public Property Caption As String
+            Get
+                Return Text
+            End Get
+            Set(value As String)
+                Text = value
+            End Set
+        End Property
     End Class
 
     Public Class VB6PictureBox
@@ -323,37 +322,48 @@ Namespace VBLibrary
             End Set
         End Property
 
-        ''' <summary>Inner width in the units of ScaleMode (pixels or twips).</summary>
-        Public ReadOnly Property ScaleWidth As Single
+        Private mScaleWidth As Single = -1
+        Private mScaleHeight As Single = -1
+
+        ''' <summary>Inner width in the units of ScaleMode (pixels, twips, or the user scale set here).</summary>
+        Public Property ScaleWidth As Single
             Get
-                Return If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, ClientSize.Width, VB6Events.PixelsToTwips(ClientSize.Width))
+                Return VB6Scale.Measure(ScaleMode, mScaleWidth, ClientSize.Width)
             End Get
+            Set(value As Single)
+                mScaleWidth = value
+                ScaleMode = VBRUN.ScaleModeConstants.vbUser
+            End Set
         End Property
 
-        Public ReadOnly Property ScaleHeight As Single
+        Public Property ScaleHeight As Single
             Get
-                Return If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, ClientSize.Height, VB6Events.PixelsToTwips(ClientSize.Height))
+                Return VB6Scale.Measure(ScaleMode, mScaleHeight, ClientSize.Height)
             End Get
+            Set(value As Single)
+                mScaleHeight = value
+                ScaleMode = VBRUN.ScaleModeConstants.vbUser
+            End Set
         End Property
 
-        ''' <summary>VB6 PaintPicture: draws the picture into the box's image (kept as its Image).</summary>
+        ''' <summary>VB6 PaintPicture: draws (part of) a picture into the box's image, which it keeps as its Image.
+        ''' Positions and sizes are pixels, like the control sizes the callers pass; -1 or none takes the whole.</summary>
         Public Sub PaintPicture(ByVal Picture As Image, ByVal X1 As Single, ByVal Y1 As Single, Optional ByVal Width1 As Object = Nothing, Optional ByVal Height1 As Object = Nothing,
-                                Optional ByVal X2 As Object = Nothing, Optional ByVal Y2 As Object = Nothing, Optional ByVal Width2 As Object = Nothing, Optional ByVal Height2 As Object = Nothing)
+                                Optional ByVal X2 As Object = Nothing, Optional ByVal Y2 As Object = Nothing, Optional ByVal Width2 As Object = Nothing, Optional ByVal Height2 As Object = Nothing,
+                                Optional ByVal Opcode As Object = Nothing)
             If Picture Is Nothing Then Return
-            Dim toPx As Func(Of Single, Integer) = Function(v) If(ScaleMode = VBRUN.ScaleModeConstants.vbPixels, CInt(v), VB6Events.TwipsToPixels(v))
-            Dim w As Integer = If(Width1 Is Nothing, Picture.Width, toPx(CSng(Width1)))
-            Dim h As Integer = If(Height1 Is Nothing, Picture.Height, toPx(CSng(Height1)))
+            Dim px As Func(Of Object, Integer, Integer) = Function(v, d) If(v Is Nothing OrElse CSng(v) < 0, d, CInt(CSng(v)))
+            Dim dest As New Rectangle(CInt(X1), CInt(Y1), px(Width1, Picture.Width), px(Height1, Picture.Height))
+            Dim src As New Rectangle(px(X2, 0), px(Y2, 0), px(Width2, Picture.Width), px(Height2, Picture.Height))
             Dim bmp As New Bitmap(Math.Max(1, ClientSize.Width), Math.Max(1, ClientSize.Height))
             Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(BackColor)
                 If Image IsNot Nothing Then g.DrawImage(Image, 0, 0)
-                g.DrawImage(Picture, New Rectangle(toPx(X1), toPx(Y1), w, h))
+                g.DrawImage(Picture, dest, src, GraphicsUnit.Pixel)
             End Using
             Image = bmp
         End Sub
 
-        Public Sub Cls()
-            Image = Nothing
-        End Sub
     End Class
 
     Public Class VB6Image
@@ -378,27 +388,12 @@ Namespace VBLibrary
         End Property
     End Class
 
-    ''' <summary>Base of the user controls of the suite's libraries.</summary>
+    ''' <summary>VB6 UserControl: a user control that docks by Align.</summary>
     Public Class VB6UserControl
         Inherits UserControl
         Implements ISupportInitialize
 
-        Private mObjectIsInitializing As Boolean
         Private mAlign As VBRUN.AlignConstants
-
-        Protected Overridable Sub InitializeComponents()
-        End Sub
-
-        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
-        Public Property ObjectIsInitializing As Boolean
-            Get
-                Return mObjectIsInitializing
-            End Get
-            Set(value As Boolean)
-                mObjectIsInitializing = value
-                If Not value Then VB6ControlArrayBinder.BindArraysOf(Me)
-            End Set
-        End Property
 
         ''' <summary>VB6 Align: docks the control to a side of its form.</summary>
         Public Property Align As VBRUN.AlignConstants
@@ -416,10 +411,6 @@ Namespace VBLibrary
                 End Select
             End Set
         End Property
-
-        Public Sub SetFocus()
-            Focus()
-        End Sub
 
         Public Overridable Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -10,7 +10,6 @@ Namespace VBLibrary
     Public Delegate Sub VB6KeyEventHandler(ByRef KeyCode As Short, ByRef Shift As Short)
     Public Delegate Sub VB6ItemCheckEventHandler(ByRef Item As Short)
     Public Delegate Sub VB6TabClickEventHandler(ByRef PreviousTab As Short)
-    Public Delegate Sub VB6ValidateEventHandler(ByRef Cancel As Boolean)
 
     Friend Module VB6Events
 
@@ -21,15 +20,7 @@ Namespace VBLibrary
         ''' VB6 raises no events for design-time values.</summary>
         Friend Function Raise(ByVal c As Control) As Boolean
             Dim f As Form = c.FindForm()
-            If f Is Nothing Then
-                Dim p As Control = c
-                While p.Parent IsNot Nothing
-                    p = p.Parent
-                End While
-                Dim uc As VB6UserControl = TryCast(p, VB6UserControl)
-                If uc IsNot Nothing AndAlso uc.ObjectIsInitializing Then Return False
-                Return sInitializing Is Nothing
-            End If
+            If f Is Nothing Then Return sInitializing Is Nothing
             Dim vf As VB6Form = TryCast(f, VB6Form)
             If vf IsNot Nothing AndAlso vf.ObjectIsInitializing Then Return False
             Return True
@@ -152,7 +143,6 @@ Namespace VBLibrary
 
         Public Property Name As String
         Public Property Name6 As String
-        Public Property Tag As Object
         ''' <summary>The form the control belongs to.</summary>
         Public Property ParentForm As Form
 
@@ -162,5 +152,14 @@ Namespace VBLibrary
         Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
+
+    Friend Module VB6Scale
+        ''' <summary>A VB6 ScaleWidth/ScaleHeight: the user scale when set, else the pixels in pixels or twips.</summary>
+        Function Measure(ByVal mode As VBRUN.ScaleModeConstants, ByVal userValue As Single, ByVal pixels As Integer) As Single
+            If mode = VBRUN.ScaleModeConstants.vbUser AndAlso userValue >= 0 Then Return userValue
+            If mode = VBRUN.ScaleModeConstants.vbPixels Then Return pixels
+            Return VB6Events.PixelsToTwips(pixels)
+        End Function
+    End Module
 
 End Namespace

@@ -14,7 +14,6 @@ Namespace VBLibrary
         ''' <summary>VB6 Change: the text of the edit part changed.</summary>
         Public Event Change As EventHandler
         Public Event DblClick As EventHandler
-        Public Shadows Event KeyPress As VB6KeyPressEventHandler
 
         Private ReadOnly mList As VB6ListLogic
         Private mStyle As VBRUN.ComboBoxConstants = VBRUN.ComboBoxConstants.vbComboDropdown
@@ -38,14 +37,8 @@ Namespace VBLibrary
             End Set
         End Property
 
-        Public Property Locked As Boolean
-
         Public Sub AddItem(ByVal Item As Object, Optional ByVal Index As Object = Nothing)
             mList.AddItem(Item, Index)
-        End Sub
-
-        Public Sub RemoveItem(ByVal Index As Integer)
-            mList.RemoveItem(Index)
         End Sub
 
         Public Sub Clear()
@@ -88,12 +81,7 @@ Namespace VBLibrary
                 Return SelectedIndex
             End Get
             Set(value As Integer)
-                If value = SelectedIndex Then
-                    ' VB6 raises Click even when the same entry is set again
-                    If value >= 0 AndAlso VB6Events.Raise(Me) Then RaiseEvent Click(Me, EventArgs.Empty)
-                Else
-                    SelectedIndex = value
-                End If
+                SelectedIndex = value
             End Set
         End Property
 
@@ -116,13 +104,6 @@ Namespace VBLibrary
             RaiseEvent DblClick(Me, e)
         End Sub
 
-        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
-            Dim k As Short = CShort(AscW(e.KeyChar))
-            RaiseEvent KeyPress(k)
-            VB6Events.ApplyKeyPress(e, k)
-            If Locked Then e.Handled = True
-            MyBase.OnKeyPress(e)
-        End Sub
     End Class
 
     Public Class VB6ListBox
@@ -221,16 +202,18 @@ Namespace VBLibrary
     End Class
 
     ''' <summary>VB6 ListBox of checkbox style: Selected(i) is the check mark of entry i.</summary>
-    Public Class VB6CheckedListBox
+    Public Class VB6CheckedListBoxBase
         Inherits CheckedListBox
 
         Public Shadows Event Click As EventHandler
-        Public Event DblClick As EventHandler
         ''' <summary>VB6 ItemCheck: entry Item was checked or unchecked.</summary>
         Public Shadows Event ItemCheck As VB6ItemCheckEventHandler
 
         Private ReadOnly mList As VB6ListLogic
         Private mSettingCheck As Boolean
+
+        ''' <summary>Designer-saved ItemData of the entries (kept as given).</summary>
+        Public Property ItemDataValues As String = ""
 
         Public Sub New()
             MyBase.New()
@@ -239,10 +222,6 @@ Namespace VBLibrary
 
         Public Sub AddItem(ByVal Item As Object, Optional ByVal Index As Object = Nothing)
             mList.AddItem(Item, Index)
-        End Sub
-
-        Public Sub RemoveItem(ByVal Index As Integer)
-            mList.RemoveItem(Index)
         End Sub
 
         Public Sub Clear()
@@ -327,10 +306,14 @@ Namespace VBLibrary
             MyBase.OnSelectedIndexChanged(e)
             If VB6Events.Raise(Me) Then RaiseEvent Click(Me, e)
         End Sub
+    End Class
 
-        Protected Overrides Sub OnDoubleClick(e As EventArgs)
-            MyBase.OnDoubleClick(e)
-            RaiseEvent DblClick(Me, e)
+    Public Class VB6CheckedListBox
+        Inherits VB6CheckedListBoxBase
+
+        ''' <summary>The accessor the upgraded code calls directly.</summary>
+        Public Shadows Sub set_Selected(ByVal Index As Integer, ByVal Value As Boolean)
+            Selected(Index) = Value
         End Sub
     End Class
 
@@ -352,14 +335,6 @@ Namespace VBLibrary
                 Dim p As MaskedTextProvider = MaskedTextProvider
                 If p Is Nothing Then Return Text
                 Return p.ToString(True, True)
-            End Get
-        End Property
-
-        ''' <summary>The text without literals (VB6 ClipText).</summary>
-        Public ReadOnly Property ClipText As String
-            Get
-                If String.IsNullOrEmpty(Mask) Then Return Text
-                Return MaskedTextProvider.ToString(False, False).Trim()
             End Get
         End Property
 

@@ -52,78 +52,40 @@ Namespace VBLibrary
         End Function
     End Module
 
-    ''' <summary>A button of a VB6 Toolbar (a ToolStrip item).</summary>
+    ''' <summary>A VB6 toolbar button: a Button (the suite's toolbars place it themselves) or, for a
+    ''' VB6Toolbar, the face of one of its ToolStrip items, whose state it reads and sets.</summary>
     Public Class VB6Button
-        Private ReadOnly mItem As ToolStripItem
-        Private ReadOnly mToolbar As VB6Toolbar
+        Inherits Button
 
-        Friend Sub New(ByVal toolbar As VB6Toolbar, ByVal item As ToolStripItem, ByVal index As Integer)
-            mToolbar = toolbar
+        Private ReadOnly mItem As ToolStripItem
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        Friend Sub New(ByVal item As ToolStripItem)
+            MyBase.New()
             mItem = item
-            Me.Index = index
             Dim bag As Dictionary(Of String, String) = VB6PropertyBag.Parse(item.Tag)
             Dim v As String = Nothing
             Key = If(bag.TryGetValue("Key", v), v, "")
             Tag = If(bag.TryGetValue("Tag", v), v, "")
-            Style = If(bag.TryGetValue("Style", v), CShort(Val(v)), 0S)
         End Sub
 
-        Public ReadOnly Property Index As Integer
-        Public Property Key As String
-        Public Property Tag As Object
-        Public Property Style As Short
+        Public Property Key As String = ""
 
-        Public ReadOnly Property Item As ToolStripItem
+        Friend ReadOnly Property Item As ToolStripItem
             Get
                 Return mItem
             End Get
         End Property
 
-        Public Property Enabled As Boolean
+        Public Shadows Property Enabled As Boolean
             Get
-                Return mItem.Enabled
+                Return If(mItem Is Nothing, MyBase.Enabled, mItem.Enabled)
             End Get
             Set(value As Boolean)
-                mItem.Enabled = value
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return mItem.Available
-            End Get
-            Set(value As Boolean)
-                mItem.Available = value
-            End Set
-        End Property
-
-        Public Property Caption As String
-            Get
-                Return mItem.Text
-            End Get
-            Set(value As String)
-                mItem.Text = value
-            End Set
-        End Property
-
-        Public Property ToolTipText As String
-            Get
-                Return mItem.ToolTipText
-            End Get
-            Set(value As String)
-                mItem.ToolTipText = value
-            End Set
-        End Property
-
-        ''' <summary>VB6 Value: 1 (tbrPressed) when a check button is down.</summary>
-        Public Property Value As Short
-            Get
-                Dim b As ToolStripButton = TryCast(mItem, ToolStripButton)
-                Return If(b IsNot Nothing AndAlso b.Checked, 1S, 0S)
-            End Get
-            Set(value As Short)
-                Dim b As ToolStripButton = TryCast(mItem, ToolStripButton)
-                If b IsNot Nothing Then b.Checked = (value <> 0)
+                If mItem Is Nothing Then MyBase.Enabled = value Else mItem.Enabled = value
             End Set
         End Property
     End Class
@@ -183,12 +145,22 @@ Namespace VBLibrary
                 Return mToolStrip
             End Get
             Set(value As ToolStrip)
-                If mToolStrip IsNot Nothing Then RemoveHandler mToolStrip.ItemClicked, AddressOf OnItemClicked
+                If mToolStrip IsNot Nothing Then RemoveHandler mToolStrip.ItemAdded, AddressOf OnItemAdded
                 mToolStrip = value
                 mButtons = Nothing
-                If value IsNot Nothing Then AddHandler value.ItemClicked, AddressOf OnItemClicked
+                If value IsNot Nothing Then
+                    AddHandler value.ItemAdded, AddressOf OnItemAdded
+                    For Each it As ToolStripItem In value.Items
+                        AddHandler it.Click, AddressOf OnItemClick
+                    Next
+                End If
             End Set
         End Property
+
+        Private Sub OnItemAdded(ByVal sender As Object, ByVal e As ToolStripItemEventArgs)
+            mButtons = Nothing
+            AddHandler e.Item.Click, AddressOf OnItemClick
+        End Sub
 
         Public ReadOnly Property Buttons As VB6Buttons
             Get
@@ -201,10 +173,8 @@ Namespace VBLibrary
                 If mButtons Is Nothing Then
                     mButtons = New List(Of VB6Button)
                     If mToolStrip IsNot Nothing Then
-                        Dim i As Integer = 1
                         For Each it As ToolStripItem In mToolStrip.Items
-                            mButtons.Add(New VB6Button(Me, it, i))
-                            i += 1
+                            mButtons.Add(New VB6Button(it))
                         Next
                     End If
                 End If
@@ -212,20 +182,10 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public Shadows Property Visible As Boolean
-            Get
-                Return If(mToolStrip Is Nothing, MyBase.Visible, mToolStrip.Visible)
-            End Get
-            Set(value As Boolean)
-                If mToolStrip IsNot Nothing Then mToolStrip.Visible = value
-            End Set
-        End Property
-
-        Private Sub OnItemClicked(ByVal sender As Object, ByVal e As ToolStripItemClickedEventArgs)
+        Private Sub OnItemClick(ByVal sender As Object, ByVal e As EventArgs)
             For Each b As VB6Button In ButtonList
-                If b.Item Is e.ClickedItem Then
-                    If Not b.Enabled Then Return
-                    RaiseEvent ButtonClick(b)
+                If b.Item Is sender Then
+                    If b.Enabled Then RaiseEvent ButtonClick(b)
                     Return
                 End If
             Next
@@ -296,15 +256,6 @@ Namespace VBLibrary
             Get
                 Return New VB6Panels(mStrip)
             End Get
-        End Property
-
-        Public Shadows Property Visible As Boolean
-            Get
-                Return If(mStrip Is Nothing, MyBase.Visible, mStrip.Visible)
-            End Get
-            Set(value As Boolean)
-                If mStrip IsNot Nothing Then mStrip.Visible = value
-            End Set
         End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -420,13 +371,13 @@ Namespace VBLibrary
             End Set
         End Property
 
-        Public Sub ShowOpen()
+        Private Sub ShowOpen()
             Using d As New OpenFileDialog()
                 RunFileDialog(d)
             End Using
         End Sub
 
-        Public Sub ShowSave()
+        Private Sub ShowSave()
             Using d As New SaveFileDialog()
                 RunFileDialog(d)
             End Using

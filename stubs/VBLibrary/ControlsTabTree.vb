@@ -7,7 +7,7 @@ Imports System.ComponentModel
 
 Namespace VBLibrary
 
-    Public Class VB6SSTab
+    Public Class VB6SSTabBase
         Inherits TabControl
         Implements ISupportInitialize
 
@@ -28,19 +28,13 @@ Namespace VBLibrary
             MyBase.OnControlAdded(e)
             Dim p As TabPage = TryCast(e.Control, TabPage)
             If p IsNot Nothing AndAlso Not mPages.Contains(p) Then mPages.Add(p)
+            If mPrevious < 0 AndAlso SelectedTab IsNot Nothing Then mPrevious = mPages.IndexOf(SelectedTab)
             If mPendingTab >= 0 AndAlso mPendingTab < mPages.Count AndAlso mPages(mPendingTab) Is p Then
                 Dim t As Integer = mPendingTab
                 mPendingTab = -1
                 Tab = CShort(t)
             End If
         End Sub
-
-        ''' <summary>Number of tabs, hidden ones included.</summary>
-        Public ReadOnly Property Tabs As Integer
-            Get
-                Return mPages.Count
-            End Get
-        End Property
 
         ''' <summary>VB6 Tab: index of the current tab among all tabs (hidden ones included).</summary>
         Public Property Tab As Short
@@ -62,6 +56,7 @@ Namespace VBLibrary
                 Finally
                     mChanging -= 1
                 End Try
+                Track()
             End Set
         End Property
 
@@ -114,9 +109,14 @@ Namespace VBLibrary
 
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
+            Track()
+        End Sub
+
+        ''' <summary>Raises Click when the current tab is another than the one last seen.</summary>
+        Private Sub Track()
             Dim now As Integer = If(SelectedTab Is Nothing, -1, mPages.IndexOf(SelectedTab))
-            Dim prev As Short = CShort(Math.Max(mPrevious, 0))
             If now = mPrevious Then Return
+            Dim prev As Short = CShort(Math.Max(mPrevious, 0))
             mPrevious = now
             If now >= 0 AndAlso VB6Events.Raise(Me) Then RaiseEvent Click(prev)
         End Sub
@@ -126,6 +126,27 @@ Namespace VBLibrary
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             mPrevious = If(SelectedTab Is Nothing, -1, mPages.IndexOf(SelectedTab))
+        End Sub
+    End Class
+
+    ''' <summary>VB6 SSTab; the accessor methods are those the upgraded code calls directly.</summary>
+    Public Class VB6SSTab
+        Inherits VB6SSTabBase
+
+        Public Shadows Function get_TabVisible(ByVal Index As Short) As Boolean
+            Return TabVisible(Index)
+        End Function
+
+        Public Shadows Sub set_TabVisible(ByVal Index As Short, ByVal Value As Boolean)
+            TabVisible(Index) = Value
+        End Sub
+
+        Public Shadows Sub set_TabEnabled(ByVal Index As Short, ByVal Value As Boolean)
+            TabEnabled(Index) = Value
+        End Sub
+
+        Public Shadows Sub set_TabCaption(ByVal Index As Short, ByVal Value As String)
+            TabCaption(Index) = Value
         End Sub
     End Class
 
@@ -175,15 +196,23 @@ Namespace VBLibrary
             End Set
         End Property
 
-        Public Shadows ReadOnly Property Parent As VB6Node
+        ''' <summary>VB6 Index: position of the node in the tree's Nodes collection (1-based).</summary>
+        Public Shadows ReadOnly Property Index As Integer
             Get
-                Return TryCast(MyBase.Parent, VB6Node)
+                Dim tv As VB6TreeView = TryCast(TreeView, VB6TreeView)
+                Return If(tv Is Nothing, 0, tv.AllNodes.IndexOf(Me) + 1)
             End Get
         End Property
 
-        Public ReadOnly Property Children As Integer
+        Friend ReadOnly Property SiblingIndex As Integer
             Get
-                Return Nodes.Count
+                Return MyBase.Index
+            End Get
+        End Property
+
+        Public Shadows ReadOnly Property Parent As VB6Node
+            Get
+                Return TryCast(MyBase.Parent, VB6Node)
             End Get
         End Property
 
@@ -193,20 +222,6 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public ReadOnly Property [Next] As VB6Node
-            Get
-                Return TryCast(NextNode, VB6Node)
-            End Get
-        End Property
-
-        Public Property Selected As Boolean
-            Get
-                Return TreeView IsNot Nothing AndAlso TreeView.SelectedNode Is Me
-            End Get
-            Set(value As Boolean)
-                If value AndAlso TreeView IsNot Nothing Then TreeView.SelectedNode = Me
-            End Set
-        End Property
     End Class
 
     ''' <summary>VB6 Nodes: all nodes of the tree in the order added, 1-based, also by key.</summary>
@@ -237,8 +252,8 @@ Namespace VBLibrary
                 Select Case how
                     Case MSComctlLib.TreeRelationshipConstants.tvwChild : rel.Nodes.Add(n)
                     Case MSComctlLib.TreeRelationshipConstants.tvwFirst : siblings.Insert(0, n)
-                    Case MSComctlLib.TreeRelationshipConstants.tvwPrevious : siblings.Insert(rel.Index, n)
-                    Case MSComctlLib.TreeRelationshipConstants.tvwNext : siblings.Insert(rel.Index + 1, n)
+                    Case MSComctlLib.TreeRelationshipConstants.tvwPrevious : siblings.Insert(rel.SiblingIndex, n)
+                    Case MSComctlLib.TreeRelationshipConstants.tvwNext : siblings.Insert(rel.SiblingIndex + 1, n)
                     Case Else : siblings.Add(n)
                 End Select
             End If
@@ -268,24 +283,6 @@ Namespace VBLibrary
         Public Sub Clear()
             mTree.BaseNodes.Clear()
             mTree.AllNodes.Clear()
-        End Sub
-
-        Public Sub Remove(ByVal Index As Object)
-            Dim n As VB6Node = Item(Index)
-            Dim gone As New List(Of VB6Node)
-            Collect(n, gone)
-            For Each g As VB6Node In gone
-                mTree.AllNodes.Remove(g)
-            Next
-            n.Remove()
-        End Sub
-
-        Private Shared Sub Collect(ByVal n As VB6Node, ByVal into As List(Of VB6Node))
-            into.Add(n)
-            For Each c As TreeNode In n.Nodes
-                Dim vn As VB6Node = TryCast(c, VB6Node)
-                If vn IsNot Nothing Then Collect(vn, into)
-            Next
         End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator

@@ -29,10 +29,12 @@ Namespace VBLibrary
         Private mInDialog As Boolean
         Private mMousePointer As VBRUN.MousePointerConstants
         Private mBorderStyle As VBRUN.FormBorderStyleConstants = VBRUN.FormBorderStyleConstants.vbSizable
+        Private mToolTip As ToolTip
+        Private mScaleWidth As Single = -1
+        Private mScaleHeight As Single = -1
 
         Public Sub New()
             MyBase.New()
-            KeyPreview = False
         End Sub
 
         ''' <summary>Designer code of the forms overrides this and builds the controls and control arrays in it.</summary>
@@ -115,19 +117,10 @@ Namespace VBLibrary
             End Set
         End Property
 
-        ''' <summary>True once Load has run and until the form is unloaded.</summary>
-        <Browsable(False)>
-        Public ReadOnly Property IsLoaded As Boolean
-            Get
-                Return mLoaded AndAlso Not mUnloaded
-            End Get
-        End Property
-
         ''' <summary>VB6 Load statement: runs the form's Load handlers (once) without showing it.</summary>
         Public Sub LoadForm()
             If mLoaded OrElse IsDisposed Then Return
-            CreateControl()
-            If Not mLoaded Then RunLoad(EventArgs.Empty)
+            RunLoad(EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnLoad(e As EventArgs)
@@ -145,8 +138,9 @@ Namespace VBLibrary
                 mInLoad = False
             End Try
             If mUnloadPending Then
+                ' Unload ran inside Load: close once the showing that raised Load is over
                 mUnloadPending = False
-                FinishUnload()
+                If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf FinishUnload)) Else FinishUnload()
             End If
         End Sub
 
@@ -155,11 +149,16 @@ Namespace VBLibrary
             RaiseEvent Activate(Me, e)
         End Sub
 
-        ''' <summary>VB6 Unload statement: QueryUnload and Unload (either may cancel), then the form closes and is disposed.
+        ''' <summary>VB6 Unload statement: QueryUnload, then (for the MDI form) the children's unload, then Unload;
+        ''' any of them may cancel. Then the form closes and is disposed. A form never loaded is just disposed.
         ''' Returns False when a handler cancelled.</summary>
         Public Function UnloadForm(Optional ByVal UnloadMode As Short = VBRUN.UnloadMode.vbFormCode) As Boolean
             If mUnloaded OrElse IsDisposed Then Return True
-            If Not RaiseUnloadEvents(UnloadMode) Then Return False
+            If mLoaded Then
+                If Not RaiseQueryUnload(UnloadMode) Then Return False
+                If Not UnloadChildren() Then Return False
+                If Not RaiseUnload() Then Return False
+            End If
             mUnloaded = True
             If mInLoad Then
                 mUnloadPending = True
@@ -169,9 +168,15 @@ Namespace VBLibrary
             Return True
         End Function
 
+        ''' <summary>The MDI form unloads its children (UnloadMode vbFormMDIForm) before its own Unload.</summary>
+        Friend Overridable Function UnloadChildren() As Boolean
+            Return True
+        End Function
+
         Private Sub FinishUnload()
+            If IsDisposed Then Return
             If mInDialog Then
-                ' ShowDialog returns and then disposes the form (see Show)
+                ' ShowDialog returns and Show disposes the form
                 DialogResult = DialogResult.Cancel
             ElseIf IsHandleCreated AndAlso Visible Then
                 Close()
@@ -181,43 +186,66 @@ Namespace VBLibrary
             End If
         End Sub
 
-        Private Function RaiseUnloadEvents(ByVal mode As Short) As Boolean
+        Private Function RaiseQueryUnload(ByVal mode As Short) As Boolean
             Dim cancel As Short = 0
             Dim um As Short = mode
             RaiseEvent QueryUnload(cancel, um)
-            If cancel <> 0 Then Return False
-            cancel = 0
+            Return cancel = 0
+        End Function
+
+        Private Function RaiseUnload() As Boolean
+            Dim cancel As Short = 0
             RaiseEvent Unload(cancel)
             Return cancel = 0
         End Function
 
+        ''' <summary>Closing from the window (control menu, MDI form closing, Windows): the VB6 events, as for Unload.
+        ''' The MDI form's QueryUnload comes before its children's, as in VB6.</summary>
         Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
-            If Not mUnloaded Then
-                Dim mode As Short
-                Select Case e.CloseReason
-                    Case CloseReason.UserClosing : mode = VBRUN.UnloadMode.vbFormControlMenu
-                    Case CloseReason.MdiFormClosing : mode = VBRUN.UnloadMode.vbFormMDIForm
-                    Case CloseReason.WindowsShutDown : mode = VBRUN.UnloadMode.vbAppWindows
-                    Case CloseReason.TaskManagerClosing : mode = VBRUN.UnloadMode.vbAppTaskManager
-                    Case CloseReason.FormOwnerClosing : mode = VBRUN.UnloadMode.vbFormOwner
-                    Case Else : mode = VBRUN.UnloadMode.vbFormCode
-                End Select
-                If Not RaiseUnloadEvents(mode) Then
-                    e.Cancel = True
-                    Return
+            Dim mdiSelf As VB6MdiForm = TryCast(Me, VB6MdiForm)
+            Try
+                If Not mUnloaded AndAlso Not e.Cancel Then
+                    Dim mode As Short
+                    Select Case e.CloseReason
+                        Case CloseReason.UserClosing : mode = VBRUN.UnloadMode.vbFormControlMenu
+                        Case CloseReason.MdiFormClosing : mode = VBRUN.UnloadMode.vbFormMDIForm
+                        Case CloseReason.WindowsShutDown : mode = VBRUN.UnloadMode.vbAppWindows
+                        Case CloseReason.TaskManagerClosing : mode = VBRUN.UnloadMode.vbAppTaskManager
+                        Case CloseReason.FormOwnerClosing : mode = VBRUN.UnloadMode.vbFormOwner
+                        Case Else : mode = VBRUN.UnloadMode.vbFormCode
+                    End Select
+                    Dim parent As VB6MdiForm = TryCast(MdiParent, VB6MdiForm)
+                    If e.CloseReason = CloseReason.MdiFormClosing AndAlso parent IsNot Nothing AndAlso Not parent.QueryBeforeChildren() Then
+                        e.Cancel = True
+                        Return
+                    End If
+                    Dim asked As Boolean = mdiSelf IsNot Nothing AndAlso mdiSelf.QueryAsked
+                    If Not asked AndAlso Not RaiseQueryUnload(mode) Then
+                        e.Cancel = True
+                        Return
+                    End If
+                    If Not RaiseUnload() Then
+                        e.Cancel = True
+                        Return
+                    End If
+                    mUnloaded = True
                 End If
-                mUnloaded = True
-            End If
-            MyBase.OnFormClosing(e)
-            If e.Cancel Then mUnloaded = False
+                MyBase.OnFormClosing(e)
+                If e.Cancel Then mUnloaded = False
+            Finally
+                If mdiSelf IsNot Nothing Then mdiSelf.EndCloseRound()
+            End Try
         End Sub
+
+        ''' <summary>Raises QueryUnload from the window's close (used by the MDI form for its children's turn).</summary>
+        Friend Function QueryUnloadFromWindow(ByVal mode As Short) As Boolean
+            Return RaiseQueryUnload(mode)
+        End Function
 
         ''' <summary>VB6 Show: Modal = 1 (vbModal) waits until the form is closed; 0 shows it modeless
         ''' (inside the MDI form when MDIChild).</summary>
         Public Overloads Sub Show(ByVal Modal As Integer, Optional ByVal OwnerForm As Object = Nothing)
-            If IsDisposed Then Return
             If Modal <> 0 Then
-                If Visible Then Return
                 mInDialog = True
                 Try
                     Dim owner As IWin32Window = TryCast(OwnerForm, IWin32Window)
@@ -233,13 +261,13 @@ Namespace VBLibrary
             Else
                 If MDIChild AndAlso MdiParent Is Nothing Then
                     Dim mdi As VB6MdiForm = VB6MdiForm.Current
-                    If mdi IsNot Nothing AndAlso Not mdi.IsDisposed AndAlso mdi IsNot Me Then MdiParent = mdi
+                    ' (an MDI form not shown, as in a test, leaves the child a window of its own)
+                    If mdi IsNot Nothing AndAlso Not mdi.IsDisposed AndAlso mdi.Visible AndAlso mdi IsNot Me Then MdiParent = mdi
                 End If
                 Dim owner As Form = TryCast(OwnerForm, Form)
                 If owner IsNot Nothing AndAlso MdiParent Is Nothing AndAlso owner IsNot Me Then Me.Owner = owner
                 MyBase.Show()
-                If WindowState = FormWindowState.Minimized Then WindowState = FormWindowState.Normal
-                Activate2()
+                If Not IsDisposed AndAlso Visible Then MyBase.Activate()
             End If
         End Sub
 
@@ -247,8 +275,64 @@ Namespace VBLibrary
             Show(0, Nothing)
         End Sub
 
-        Private Sub Activate2()
-            If Not IsDisposed AndAlso Visible Then MyBase.Activate()
+        ''' <summary>VB6 Controls("name"): the form's control or windowless control of that name.</summary>
+        Public Function Controls6(ByVal Name As String) As Object
+            Dim t As Type = Me.GetType()
+            Const flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
+            While t IsNot Nothing AndAlso t IsNot GetType(VB6Form)
+                Dim p As PropertyInfo = t.GetProperty(Name, flags Or BindingFlags.DeclaredOnly)
+                If p IsNot Nothing AndAlso p.GetIndexParameters().Length = 0 Then Return p.GetValue(Me, Nothing)
+                Dim f As FieldInfo = t.GetField(Name, flags Or BindingFlags.DeclaredOnly)
+                If f IsNot Nothing Then Return f.GetValue(Me)
+                t = t.BaseType
+            End While
+            Dim found As Control() = Controls.Find(Name, True)
+            If found.Length > 0 Then Return found(0)
+            Throw New ArgumentException("Control '" & Name & "' not found")
+        End Function
+
+        ''' <summary>The form's tool tips (the designer code sets the controls' VB6 ToolTipText through it).</summary>
+        <Browsable(False)>
+        Public ReadOnly Property ToolTip1 As ToolTip
+            Get
+                If mToolTip Is Nothing Then mToolTip = New ToolTip()
+                Return mToolTip
+            End Get
+        End Property
+
+        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbTwips
+
+        Public Property ScaleWidth As Single
+            Get
+                Return VB6Scale.Measure(ScaleMode, mScaleWidth, ClientSize.Width)
+            End Get
+            Set(value As Single)
+                mScaleWidth = value
+                ScaleMode = VBRUN.ScaleModeConstants.vbUser
+            End Set
+        End Property
+
+        Public Property ScaleHeight As Single
+            Get
+                Return VB6Scale.Measure(ScaleMode, mScaleHeight, ClientSize.Height)
+            End Get
+            Set(value As Single)
+                mScaleHeight = value
+                ScaleMode = VBRUN.ScaleModeConstants.vbUser
+            End Set
+        End Property
+
+        ''' <summary>VB6 TextWidth: width of the text in the form's font, in pixels like the control sizes it is used with.</summary>
+        Public Function TextWidth(ByVal Str As String) As Single
+            Return TextRenderer.MeasureText(If(Str, ""), Font).Width
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso mToolTip IsNot Nothing Then
+                mToolTip.Dispose()
+                mToolTip = Nothing
+            End If
+            MyBase.Dispose(disposing)
         End Sub
 
         ''' <summary>VB6 ZOrder: 0 brings the form to the front.</summary>
@@ -289,6 +373,37 @@ Namespace VBLibrary
                 Return f
             End Get
         End Property
+
+        Private mQueryAsked As Boolean
+        Private mQueryRefused As Boolean
+
+        Friend ReadOnly Property QueryAsked As Boolean
+            Get
+                Return mQueryAsked
+            End Get
+        End Property
+
+        ''' <summary>On the first child closing with the MDI form, the MDI form's own QueryUnload runs (once).</summary>
+        Friend Function QueryBeforeChildren() As Boolean
+            If Not mQueryAsked Then
+                mQueryAsked = True
+                mQueryRefused = Not QueryUnloadFromWindow(VBRUN.UnloadMode.vbFormControlMenu)
+            End If
+            Return Not mQueryRefused
+        End Function
+
+        Friend Sub EndCloseRound()
+            mQueryAsked = False
+            mQueryRefused = False
+        End Sub
+
+        Friend Overrides Function UnloadChildren() As Boolean
+            For Each c As Form In MdiChildren
+                Dim vf As VB6Form = TryCast(c, VB6Form)
+                If vf IsNot Nothing AndAlso Not vf.UnloadForm(VBRUN.UnloadMode.vbFormMDIForm) Then Return False
+            Next
+            Return True
+        End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)
             If sCurrent Is Me Then sCurrent = Nothing

@@ -19,7 +19,7 @@ Namespace VBLibrary
         Private ReadOnly mItems As New SortedDictionary(Of Integer, T)
         Private mBound As Boolean
 
-        Public Sub New(ByVal Controls As T())
+        Public Sub New(ByVal ParamArray Controls As T())
             Dim pos As Integer = 0
             For Each c As T In Controls
                 If c IsNot Nothing Then
@@ -49,26 +49,6 @@ Namespace VBLibrary
                 Return mItems.Count
             End Get
         End Property
-
-        Public ReadOnly Property LBound As Integer
-            Get
-                Return If(mItems.Count = 0, 0, mItems.Keys.First())
-            End Get
-        End Property
-
-        Public ReadOnly Property UBound As Integer
-            Get
-                Return If(mItems.Count = 0, -1, mItems.Keys.Last())
-            End Get
-        End Property
-
-        ''' <summary>The VB6 Index of an element (-1 when it is not in the array).</summary>
-        Public Function GetIndex(ByVal Control As T) As Integer
-            For Each kv In mItems
-                If Object.ReferenceEquals(kv.Value, Control) Then Return kv.Key
-            Next
-            Return -1
-        End Function
 
         Public Function GetEnumerator() As IEnumerator(Of T) Implements IEnumerable(Of T).GetEnumerator
             Return mItems.Values.GetEnumerator()
@@ -165,19 +145,37 @@ Namespace VBLibrary
             Return Nothing
         End Function
 
-        ''' <summary>A delegate of the event's type that calls owner.method(Index, event arguments...).</summary>
+        ''' <summary>Compiled makers of handlers, one per (method, event type): maker(owner, index) gives the delegate.</summary>
+        Private ReadOnly sMakers As New Dictionary(Of Tuple(Of MethodInfo, Type), Func(Of Object, Integer, [Delegate]))
+
+        ''' <summary>A delegate of the event's type that calls owner.method(Index, event arguments...), or Nothing
+        ''' when the method's parameters do not fit the event's.</summary>
         Private Function MakeHandler(ByVal evType As Type, ByVal owner As Object, ByVal mi As MethodInfo, ByVal index As Integer) As [Delegate]
+            Dim key As Tuple(Of MethodInfo, Type) = Tuple.Create(mi, evType)
+            Dim maker As Func(Of Object, Integer, [Delegate]) = Nothing
+            SyncLock sMakers
+                If Not sMakers.TryGetValue(key, maker) Then
+                    maker = CompileMaker(evType, mi)
+                    sMakers(key) = maker
+                End If
+            End SyncLock
+            Return If(maker Is Nothing, Nothing, maker(owner, index))
+        End Function
+
+        Private Function CompileMaker(ByVal evType As Type, ByVal mi As MethodInfo) As Func(Of Object, Integer, [Delegate])
             Dim inv As MethodInfo = evType.GetMethod("Invoke")
             Dim dps As ParameterInfo() = inv.GetParameters()
             Dim mps As ParameterInfo() = mi.GetParameters()
-            Dim lambdaPars As ParameterExpression() = dps.Select(Function(p) Expression.Parameter(p.ParameterType, p.Name)).ToArray()
             Dim extra As Integer = mps.Length - 1
             If extra <> 0 AndAlso extra <> dps.Length Then Return Nothing
+            Dim ownerPar As ParameterExpression = Expression.Parameter(GetType(Object), "owner")
+            Dim indexPar As ParameterExpression = Expression.Parameter(GetType(Integer), "index")
+            Dim lambdaPars As ParameterExpression() = dps.Select(Function(p) Expression.Parameter(p.ParameterType, p.Name)).ToArray()
             Dim idxType As Type = mps(0).ParameterType
             If idxType.IsByRef Then idxType = idxType.GetElementType()
             Dim idxVar As ParameterExpression = Expression.Variable(idxType, "Index")
             Dim vars As New List(Of ParameterExpression) From {idxVar}
-            Dim body As New List(Of Expression) From {Expression.Assign(idxVar, Expression.Constant(Convert.ChangeType(index, idxType), idxType))}
+            Dim body As New List(Of Expression) From {Expression.Assign(idxVar, Expression.Convert(indexPar, idxType))}
             Dim args As New List(Of Expression) From {idxVar}
             Dim writeBack As New List(Of Expression)
             For i As Integer = 0 To extra - 1
@@ -194,11 +192,11 @@ Namespace VBLibrary
                     If lp.IsByRef Then writeBack.Add(Expression.Assign(lp, Expression.Convert(tmp, lp.Type)))
                 End If
             Next
-            Dim target As Expression = If(mi.IsStatic, Nothing, Expression.Constant(owner))
-            body.Add(Expression.Call(target, mi, args))
+            body.Add(Expression.Call(Expression.Convert(ownerPar, mi.DeclaringType), mi, args))
             body.AddRange(writeBack)
             If inv.ReturnType IsNot GetType(Void) Then body.Add(Expression.Default(inv.ReturnType))
-            Return Expression.Lambda(evType, Expression.Block(inv.ReturnType, vars, body), lambdaPars).Compile()
+            Dim handler As LambdaExpression = Expression.Lambda(evType, Expression.Block(inv.ReturnType, vars, body), lambdaPars)
+            Return Expression.Lambda(Of Func(Of Object, Integer, [Delegate]))(Expression.Convert(handler, GetType([Delegate])), ownerPar, indexPar).Compile()
         End Function
 
     End Module

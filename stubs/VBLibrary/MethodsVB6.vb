@@ -100,24 +100,10 @@ Namespace Global.VBLibrary
             Return Strings.Split(Expression, Delimiter, Limit, Compare)
         End Function
 
-        ''' <summary>VB6 StrConv; vbProperCase lowers every word and raises its first letter, as VB6 did.</summary>
+        ''' <summary>VB6 StrConv (vbProperCase 3, vbUpperCase 1, vbLowerCase 2 ...).</summary>
         Public Function StrConv6(ByVal Str As Object, ByVal Conversion As Object, Optional ByVal LocaleID As Integer = 0) As String
             Dim s As String = If(Str Is Nothing OrElse TypeOf Str Is DBNull, "", CStr(Str))
-            Dim conv As Integer = CInt(Conversion)
-            If conv = 3 Then
-                Dim chars() As Char = s.ToLower().ToCharArray()
-                Dim startWord As Boolean = True
-                For i As Integer = 0 To chars.Length - 1
-                    If chars(i) = " "c OrElse chars(i) = ControlChars.Tab OrElse chars(i) = ControlChars.Lf OrElse chars(i) = ControlChars.Cr OrElse chars(i) = ControlChars.NullChar Then
-                        startWord = True
-                    ElseIf startWord Then
-                        chars(i) = Char.ToUpper(chars(i))
-                        startWord = False
-                    End If
-                Next
-                Return New String(chars)
-            End If
-            Return Strings.StrConv(s, CType(conv, Microsoft.VisualBasic.VbStrConv), LocaleID)
+            Return Strings.StrConv(s, CType(CInt(Conversion), Microsoft.VisualBasic.VbStrConv), LocaleID)
         End Function
 
         ''' <summary>VB6 Dir: the first (or, with no argument, the next) file matching the pattern, or "".</summary>

@@ -3,6 +3,19 @@
 Imports ZenbeTra
 
 Public Class AdodbTests
+    Implements IDisposable
+
+    ' messages the classes report go to this file instead of a message box
+    Private ReadOnly mLog As String = IO.Path.GetTempFileName()
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", mLog)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Nothing)
+        IO.File.Delete(mLog)
+    End Sub
 
     Private Shared Function Sessao() As ADODB.Connection
         If CR77LibLogin.HSIS.BDConexao Is Nothing OrElse CR77LibLogin.HSIS.BDConexao.State <> ADODB.ObjectStateEnum.adStateOpen Then
@@ -16,7 +29,7 @@ Public Class AdodbTests
         Dim o As New o76ProcSeletivosNew
         o.BDConexao = Sessao()
         o.BDClasse = 2
-        o.CodEmpresa = "01"
+        o.CodEmpresa = "001"
         o.CodProcSeletivo = pCodigo
         o.TotalSet = False
         Return o
@@ -54,11 +67,15 @@ Public Class AdodbTests
     <Fact>
     Public Sub ComandoInvalidoChegaAoTratamentoDeErroDaClasse()
         ' Without a company MontaSet builds "... RES_PROC_SELETIVO AND pslCodProcSeletivo=..."; the
-        ' server's syntax error must reach the class's On Error handler, which answers 2.
+        ' server's syntax error must reach the class's On Error handler, which reports it through
+        ' CR77Lib's message layer and answers 2.
         Dim o = Processo("T902")
         o.CodEmpresa = ""
         o.MontaSet()
         Assert.Equal(2, CInt(o.Retorno))
+        Dim relato = IO.File.ReadAllText(mLog)
+        Assert.Contains("-2147217900", relato)
+        Assert.Contains("SQL syntax", relato)
     End Sub
 
 End Class

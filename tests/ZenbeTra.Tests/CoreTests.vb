@@ -25,7 +25,7 @@ Public Class CoreTests
     End Sub
 
     <Fact>
-    Public Sub DireitosDoPerfilNeganMenuDeRelatoriosEMantemCadastros()
+    Public Sub DireitosDoPerfilNegamMenuDeRelatoriosEMantemCadastros()
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:RECRUT /pwd:recrut123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         Dim mdi As New MDIZenbeTra

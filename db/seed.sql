@@ -1,0 +1,212 @@
+-- ZenbeTra seed (MariaDB): the least data to sign in, pick the company and use each screen.
+-- Sign-in: ADMIN / admin123 (every right) or RECRUT / recrut123 (rows of the core stand-ins below).
+-- Company 001 "ZenbeTra Demonstração Ltda" with branch 1 "Matriz"; a few rows of each code table.
+-- Loaded by db/load.sh after db/schema.sql.
+
+-- rows from /work/scratch/ddl/business.sql
+INSERT INTO CONTROLE_GLOBAL (ctlUltColab) SELECT 0 FROM DUAL WHERE NOT EXISTS (SELECT * FROM CONTROLE_GLOBAL);
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Valor) VALUES (4, 0, '0'), (4, 1, '1'), (4, 6, '0'), (4, 7, '0'), (4, 9, '0'), (4, 13, '30');
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Aprovação de admissão (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 0;
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Lotes de informação de admissão (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 1;
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Movimentação do quadro de vagas (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 6;
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Requisição de pessoal obrigatória (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 7;
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Vinculação de documentos com o colaborador' WHERE NroModulo = 4 AND NroOpcao = 9;
+-- rows from /work/scratch/ddl/business.sql
+UPDATE SIS_OPCAO_MODULO SET Descricao = 'Dias para o término do processo seletivo' WHERE NroModulo = 4 AND NroOpcao = 13;
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao) VALUES ('001', '01', 'Administração'), ('001', '02', 'Produção');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Prazo indeterminado'), ('2', 'Prazo determinado');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO MAOOBRA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Direta'), ('2', 'Indireta');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO MOTCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Vaga nova'), ('2', 'Substituição');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO TIPOSAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Mensalista'), ('2', 'Horista');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO CODRECEB (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Crédito em conta');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Solteiro(a)'), ('2', 'Casado(a)');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO GRAUINST (cadCodDetAssunto, cadDenominacao) VALUES ('7', 'Ensino médio completo'), ('9', 'Superior completo');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO NACIONAL (cadCodDetAssunto, cadDenominacao) VALUES ('10', 'Brasileira');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO CAD_GRUPO_FATOR (CodGrupoFator, DenominacaoGrupo) VALUES ('G1', 'Competências gerais');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO CAD_FATOR (CodGrupoFator, CodFator, DenominacaoFator) VALUES ('G1', 'F1', 'Comunicação');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO CAD_FATOR_GRAU (CodGrupoFator, CodFator, CodGrau, Descricao, NroPontos) VALUES ('G1', 'F1', '1', 'Básico', 10), ('G1', 'F1', '2', 'Avançado', 20);
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (1, 'Candidato de Exemplo', '', 1, 1, 1);
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO PESSOA_FISICA (pfiCodPessoa, pfiSexo) VALUES (1, '1');
+-- rows from /work/scratch/ddl/business.sql
+INSERT IGNORE INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao)
+ VALUES ('001', 0, '', 1, 1, 1, 'Candidato de Exemplo', 1, '1');
+-- rows from /work/scratch/ddl/business.sql
+UPDATE CONTROLE_GLOBAL SET ctlUltColab = 1 WHERE ctlUltColab < 1;
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_USUARIO (Codigo, Nome, Senha, Nivel, NomeNivel, PrivilegioNivel) VALUES
+ ('ADMIN', 'Administrador', '240BE518FABD2724DDB6F04EEB1DA5967448D7E831C08C8FA822809F74C720A9', 0, 'Administrador', '11111'),
+ ('RECRUT', 'Recrutador', 'D66455DE5D54B0FCD361FCF5AB9BA009C1ED816DB4A8582B57F45D3972DA825A', 1, 'Usuário', '11111');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('ADMIN', 'ADMIN'), ('RECRUT', 'RECRUT');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio, CustomID) VALUES
+ ('RECRUT', 4, 'RELAT', '00000', ''),
+ ('RECRUT', 4, 'ENTRDESLIG', '00000', ''),
+ ('RECRUT', 4, 'CANDIDATO', '11101', ''),
+ ('RECRUT', 4, 'PROCSEL', '11111', '');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_RESTRICAO_EMPRESA (CodEmpresa, TipoRestricao) VALUES ('001', 0);
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO EMPRESA (empCodEmpresa, empRazaoSocial) VALUES ('001', 'ZenbeTra Demonstração Ltda');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO FILIAL (filCodEmpresa, filNroFilial, filNomeFilial, filHabilitado) VALUES ('001', 1, 'Matriz', 0);
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Valor) VALUES
+ (4, 0, '0'), (4, 1, '1'), (4, 6, '0'), (4, 7, '0'), (4, 9, '0'), (4, 13, '30'),
+ (9, 1, '6'), (9, 2, '0'), (9, 3, '0'), (9, 4, '0'), (9, 26, '0'), (6, 13, '0');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES
+ (1, 'NumMatr', '0'), (2, 'ControleMatricula', '1'), (3, 'MatriculaPorAgrupamento', '0'),
+ (4, 'CodCargoNumerico', '0'), (5, 'CodHorarioNumerico', '0'), (6, 'CodProcSeletivoNumerico', '0');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_MASCARA_EDICAO (Tipo, Codigo, Mascara, Formato) VALUES
+ (3, 'global', '#########-#', '@@@@@@@@@-@'), (4, 'global', '##.###.###/####-##', '@@.@@@.@@@/@@@@-@@'),
+ (5, 'global', '##.###.#####/##', '@@.@@@.@@@@@/@@'), (6, 'global', '###.###.###-##', '@@@.@@@.@@@-@@'),
+ (7, 'global', '###.###.###.###', '@@@.@@@.@@@.@@@'), (8, 'global', '###########', '@@@@@@@@@@@'),
+ (9, 'global', '##.##.##', '@@.@@.@@'), (11, 'global', '####-##', '@@@@-@@'), (20, 'global', '#######', '@@@@@@@'),
+ (13, 'global', '###############', '@@@@@@@@@@@@@@@'), (14, 'global', '###.#####.##-#', '@@@.@@@@@.@@-@'),
+ (15, 'global', '###########', '@@@@@@@@@@@'), (19, 'global', '###############', '@@@@@@@@@@@@@@@');
+-- rows from /work/scratch/ddl/core.sql
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (1, 'Confirma a saída?'),
+ (12, 'Confirma a exclusão do registro?'),
+ (13, 'Campo de preenchimento obrigatório.'),
+ (15, 'Matrícula já cadastrada.'),
+ (22, 'Data inválida.'),
+ (24, 'Código não informado.'),
+ (28, 'Máscara de conta corrente não cadastrada.'),
+ (33, 'Máscara de edição não cadastrada.'),
+ (34, 'Máscara de edição não cadastrada.'),
+ (149, 'Nenhum registro encontrado.'),
+ (202, 'Conclua ou cancele a edição em andamento.'),
+ (238, 'A data final deve ser igual ou posterior à inicial.'),
+ (275, 'CPF com dígito verificador inválido.'),
+ (277, 'PIS com dígito verificador inválido.'),
+ (289, 'Selecione uma pessoa antes desta operação.'),
+ (447, 'Cadastro de candidatos indisponível: controle de matrícula em andamento.'),
+ (816, 'Selecione ao menos uma empresa.'),
+ (1002, 'Conexão com o banco de dados não aberta.'),
+ (1019, 'Erro na tradução do comando SQL.'),
+ (1020, 'Tipo de banco de dados não informado.'),
+ (1021, 'Registro já existe.');
+-- rows from /work/scratch/ddl/ownclasses.sql
+INSERT IGNORE INTO TIPO_DEPEND (tdpTipoDepend, tdpDescTpDepend, tdpValidoIRRF, tdpIRRFLimiteIdade, tdpValidoSF, tdpSFLimiteIdade) VALUES
+  ('01', 'Filho(a)', 1, 21, 1, 14), ('02', 'Conjuge', 1, 0, 0, 0), ('99', 'Dependente Transitorio', 0, 0, 0, 0);
+
+-- ---- the program's own code tables and registers (db helper) ----
+-- person types (tppCodTipoPessoa as the screens quote it)
+INSERT IGNORE INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppCodEspAgrupMatr, tppPesFisJur, tppPesFisCadastro) VALUES
+ ('1', 'Empregado', '', 1, 1), ('2', 'Estagiário', '', 1, 1), ('3', 'Prestador de serviço', '', 2, 1);
+-- cargos, horários (with their days) and other registers of company 001
+INSERT IGNORE INTO CES_CARGO (CodEmpresa, CodCargo, Denominacao, Habilitado, IdSecretaria) VALUES
+ ('001', '1', 'Analista de Recursos Humanos', 0, 0), ('001', '2', 'Assistente Administrativo', 0, 1),
+ ('001', '3', 'Operador de Produção', 0, 0);
+INSERT IGNORE INTO RGL_GRUPO_HORARIO (CodEmpresa, CodGrupo, Descricao) VALUES ('001', '1', 'Administrativo');
+INSERT IGNORE INTO RGL_HORARIO (CodEmpresa, CodGrupo, CodHorario, Descricao, Habilitado, CHMensal, CHSemanal) VALUES
+ ('001', '1', '1', 'Comercial 08:00 às 17:00', 0, 220, 44), ('001', '1', '2', 'Turno 06:00 às 14:20', 0, 220, 44);
+INSERT IGNORE INTO RGL_HORARIO_DIA (CodEmpresa, CodHorario, DiaSemana, HoraInicioTurno1, HoraFimTurno1, HoraInicioTurno2, HoraFimTurno2, Descanso, HorasDia) VALUES
+ ('001', '1', '2', '0800', '1200', '1300', '1700', 0, 8.8), ('001', '1', '3', '0800', '1200', '1300', '1700', 0, 8.8),
+ ('001', '1', '4', '0800', '1200', '1300', '1700', 0, 8.8), ('001', '1', '5', '0800', '1200', '1300', '1700', 0, 8.8),
+ ('001', '1', '6', '0800', '1200', '1300', '1700', 0, 8.8);
+INSERT IGNORE INTO SINDICATO (sinCodSindicato, sinNomeSindicato, sinHabilitado) VALUES
+ ('1', 'Sindicato dos Empregados no Comércio', 0), ('2', 'Sindicato dos Metalúrgicos', 0);
+INSERT IGNORE INTO BANCO_AGENCIA (bcoCodBancoAgencia, bcoCodBanco, bcoNomeBanco, bcoNomeAgencia, bcoNroAgenciaDigito, bcoTipoBancoAgencia, bcoHabilitado) VALUES
+ ('0010001', '001', 'Banco do Brasil', 'Centro', '0001-9', '1', 0), ('2370002', '237', 'Bradesco', 'Paulista', '0002-8', '1', 0);
+INSERT IGNORE INTO CENTRO_CUSTO (ccuCodEmpresa, ccuCodCentroCusto, ccuDenominacao) VALUES
+ ('001', '100', 'Administração'), ('001', '200', 'Produção');
+INSERT IGNORE INTO GPRS (grpCodEmpresa, grpCodGRPS, grpDenominacao, grpHabilitado) VALUES ('001', '2100', 'Empresas em geral', 0);
+INSERT IGNORE INTO PROJETO_TIME (CodTime, Denominacao, Habilitado) VALUES ('1', 'Time de implantação', 0);
+INSERT IGNORE INTO CAD_BRANCH (brhCodBranch, brhDescricao, brhHabilitado) VALUES ('1', 'Ramo principal', 0);
+INSERT IGNORE INTO TIPO_MOVIMENTACAO (tpmCodTipMovim, tpmDenominacao) VALUES ('1', 'Admissão'), ('2', 'Transferência');
+INSERT IGNORE INTO BENEFICIO (bnfCodEmpresa, bnfCodBeneficio, bnfDenominacao) VALUES ('001', '001', 'Assistência médica');
+INSERT IGNORE INTO BNF_BENEFICIO_PLANO (bnpCodEmpresa, bnpCodBeneficio, bnpCodPlano, bnpDenominacao) VALUES ('001', '001', '1', 'Plano básico');
+INSERT IGNORE INTO PRESTADOR_BENEFICIO (prsCodEmpresa, prsCodPrestador, prsRazaoSocial, prsClinica, prsHabilitado) VALUES
+ ('001', '1', 'Clínica Saúde Ocupacional', 1, 0);
+INSERT IGNORE INTO ALJ_CAD_ALOJAMENTO (alcCodEmpresa, alcCodAlojamento, alcRazaoSocial) VALUES ('001', '1', 'Alojamento Central');
+INSERT IGNORE INTO ESO_INST_ENSINO (eieCodInstEnsino, eieNomeInstEnsino) VALUES ('1', 'Escola Técnica Estadual');
+INSERT IGNORE INTO ESO_AGENTE_INTEGRACAO (eaiCodAgenteIntegr, eaiNomeAgenteIntegr) VALUES ('1', 'Centro de Integração Empresa-Escola');
+INSERT IGNORE INTO TRN_CURSO (crsCodEmpresa, crsCodCurso, crsTituloCurso, crsCategoria, crsExigido, crsTreinamento) VALUES
+ ('001', '1', 'Integração de novos empregados', '1', 1, '1');
+INSERT IGNORE INTO TRN_CONCEITO (conCodConceito, conDenominacao) VALUES ('1', 'Ótimo'), ('2', 'Bom'), ('3', 'Regular');
+INSERT IGNORE INTO RES_QUESTAO_GRUPO (egrCodGrupo, egrDenominacao) VALUES ('1', 'Motivos do desligamento');
+INSERT IGNORE INTO RES_ENTRDESL_TPQUESTAO (etqTipoQuestao, etqDenominacao, etqNroColunas, etqTipoResposta) VALUES
+ (1, 'Resposta livre', 1, 1), (2, 'Escala de 1 a 5', 5, 2);
+INSERT IGNORE INTO CAD_MUNICIPIO (Estado, Denominacao, CodMunIBGE) VALUES
+ ('SP', 'São Paulo', '3550308'), ('SP', 'Campinas', '3509502'), ('RJ', 'Rio de Janeiro', '3304557'), ('MG', 'Belo Horizonte', '3106200');
+INSERT IGNORE INTO CAD_END_LOCALIDADE (UFE_SG, LOC_NO, MUN_NU, LOC_IN_TIPO_LOC) VALUES
+ ('SP', 'São Paulo', '3550308', 'M'), ('RJ', 'Rio de Janeiro', '3304557', 'M');
+-- one selection process of company 001 for the candidate screens
+INSERT IGNORE INTO RES_PROC_SELETIVO (pslCodEmpresa, pslCodProcSeletivo, pslDenominacao, pslDataInicio, pslDataLimite, pslStatus, pslNroFilial,
+ pslCodLotacao, pslCodCargo, pslCodHorario, pslTipoProcSeletivo, pslTotalVagas, pslVagasAdmitidas, pslCandProcesso, pslQtdeDisponivel, pslCandPreAdm,
+ pslVagasDispCPreAdm, pslTipoSalario, pslSalario, pslDiasLimite, pslPeriodo, pslCodRequisitante, pslNomeCliente)
+ VALUES ('001', '1', 'Seleção de analistas', '2026-01-05', '2026-12-31', 0, 1, '01', '1', '1', 0, 2, 0, 0, 2, 0, 2, '1', 4500, 30, 0, 0, '');
+-- code tables of the pick lists and CR_fGetDescrCarac: cadCodDetAssunto / cadDenominacao
+INSERT IGNORE INTO TIPBENEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Titular'), ('2', 'Dependente');
+INSERT IGNORE INTO ESTADO (cadCodDetAssunto, cadDenominacao) VALUES ('SP', 'São Paulo'), ('RJ', 'Rio de Janeiro'), ('MG', 'Minas Gerais');
+INSERT IGNORE INTO RACACOR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Branca'), ('2', 'Preta'), ('3', 'Parda');
+INSERT IGNORE INTO VINCRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('10', 'CLT urbano indeterminado'), ('60', 'CLT urbano determinado');
+INSERT IGNORE INTO TPSLRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPADRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPADFGTS (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPADCAGE (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TABOCOR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO HSTSALAR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Admissão'), ('2', 'Promoção');
+INSERT IGNORE INTO CATEGTRA (cadCodDetAssunto, cadDenominacao) VALUES ('101', 'Empregado geral'), ('103', 'Aprendiz');
+INSERT IGNORE INTO SUBCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPLOGRAD (cadCodDetAssunto, cadDenominacao) VALUES ('R', 'Rua'), ('AV', 'Avenida');
+INSERT IGNORE INTO TPDEFIC (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Física'), ('2', 'Auditiva'), ('3', 'Visual');
+INSERT IGNORE INTO TABOCESO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO RACAURES (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO NIVELCUR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Básico'), ('2', 'Avançado');
+INSERT IGNORE INTO MOTVOSAI (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO FGCAURES (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO ESPECIAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CAUSARES (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CATTRAES (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CAGEDRES (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO AREA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Administrativa'), ('2', 'Industrial');
+INSERT IGNORE INTO TPMOTMOV (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPDPESOC (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPDOCUM (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Portaria'), ('2', 'Ofício');
+INSERT IGNORE INTO TPCTRPRZ (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TPCONHEN (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO TIPVACIN (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Antitetânica'), ('2', 'Hepatite B');
+INSERT IGNORE INTO TIPOALOJ (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Coletivo'), ('2', 'Individual');
+INSERT IGNORE INTO TBPAISES (cadCodDetAssunto, cadDenominacao) VALUES ('105', 'Brasil'), ('063', 'Argentina');
+INSERT IGNORE INTO MOVREMAG (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO MOVRAIS (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO MOVCAGED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO FONTEREC (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Indicação'), ('2', 'Anúncio'), ('3', 'Site da empresa');
+INSERT IGNORE INTO FASESSEL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Triagem'), ('2', 'Entrevista'), ('3', 'Exame médico');
+INSERT IGNORE INTO ESTAGAT (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CPMLTRAB (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CPMDEPTO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CPMCLDP2 (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CPMCLDP1 (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CPMCLCRG (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CARGOSIN (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO SITUACAO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Ativo'), ('2', 'Afastado'), ('3', 'Desligado');
+INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apto'), ('2', 'Inapto');
+INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
+INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
