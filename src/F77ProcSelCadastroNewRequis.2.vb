@@ -867,7 +867,7 @@ ErrorHandler:
 
             ' Carrega controle de empresas proces. converte restrição TipoRestricao
             ' p/TipoEmpProcessada
-            .CR_Carrega(crEnumModoCargaDeEmpresa.crEMPCargaNormal)
+            .CR_Carrega(CRSelEmp80.crEnumModoCargaDeEmpresa.crEMPCargaNormal)
 
         End With
 

@@ -67,7 +67,7 @@ Friend Class f76AgendaFases
           ' The option value is a comma list that may end with a comma. "A,B," becomes "'A','B'",
           ' and the SQL becomes "PARECMED  WHERE cadCodDetAssunto not in ('A','B' )". If the
           ' option is empty, the list is unfiltered.
-          If Right(lsCodigo, 1) = "," Then lsCodigo = Mid(lsCodigo, 1, VB6Methods.Len6(lsCodigo) - 1)
+          If Strings.Right(lsCodigo, 1) = "," Then lsCodigo = Mid(lsCodigo, 1, VB6Methods.Len6(lsCodigo) - 1)
           lsCodigos1 = ","
           lsCodigos2 = "','"
           lsCodigo = Replace(lsCodigo, lsCodigos1, lsCodigos2)
@@ -145,7 +145,7 @@ Friend Class f76AgendaFases
           ' parts. For 600 characters: part 1 holds characters 1–250, part 2 holds 251–500, part 3
           ' holds 501–600, and part 4 is empty. sMostraTela joins the four parts back together in
           ' this order.
-          .Observacao1 = Left(txObservacao.Text, 250)
+          .Observacao1 = Strings.Left(txObservacao.Text, 250)
           .Observacao2 = Mid(txObservacao.Text, 251, 250)
           .Observacao3 = Mid(txObservacao.Text, 501, 250)
           .Observacao4 = Mid(txObservacao.Text, 751)

@@ -1042,7 +1042,7 @@ TrataErro:
         With oCandidato
             .CodPessoa = mCodPessoa
             .TotalSet = False
-            .MontaSet()
+            .MontaSet(0)
 
             ' If the candidate record is not found, none of these checks run and sCodProcSeletivo
             ' stays empty, so the result is True.

@@ -223,7 +223,7 @@ Partial Friend Class f76CadCandidatoNew
 			' The stored status is the combo's ListIndex, so the order of the items added to
 			' cbSitTrein in Form_Load must not change.
 			.Situacao = cbSitTrein.ListIndex
-			.Observacao1 = Left(txObservacaoTrein.Text, 250)
+			.Observacao1 = Strings.Left(txObservacaoTrein.Text, 250)
 			' The observation text is saved in ten slices of 250 characters. For example, 600
 			' characters go to Observacao1 (1-250), Observacao2 (251-500) and Observacao3
 			' (501-600), and the rest stay empty. Anything past character 2500 is not saved.

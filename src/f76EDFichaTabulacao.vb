@@ -800,9 +800,9 @@ L1:
 		
 		With CRLibMatric.MATRIC
 			.Candidato = P_pslCandidato
-			.Cadastro = TD_CadPes
-			.Pessoa = TD_FisJur
-			.Situacao = TD_UltSit
+			.Cadastro = CRSelMat80.crEnumTipoCadastro.DMATR_CADASTRO_GERAL
+			.Pessoa = CRSelMat80.crEnumTipoPessoa.DMATR_PESSOA_FISICA
+			.Situacao = CRSelMat80.crEnumUltimaSituacao.DMATR_ULTIMA_SITUACAO_TODAS
 			.PermiteSelecao = True
 		End With
 		

@@ -11,6 +11,7 @@ Friend Class f76EDSelRescisaoGuia
     Private oFchInd As New o76EDFichaIndiv
     Private lfLoading As Boolean
     Private lsUsrPrivInd As String = ""
+    Private PC_sTipoPessoa As String = ""
 	
 	Private Sub sLimpaTela()
 

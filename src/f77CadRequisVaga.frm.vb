@@ -215,7 +215,7 @@ Partial Class f77CadRequisVaga
                     ' character 1000 is dropped. A 600-character text gives slices 1-250, 251-500
                     ' and 501-600, and an empty fourth slice. sCarregaObjeto joins the slices back
                     ' in the same order.
-                    .Justificativa1 = Left(txJustificativa1.Text, 250)
+                    .Justificativa1 = Strings.Left(txJustificativa1.Text, 250)
                     .Justificativa2 = Mid(txJustificativa1.Text, 251, 250)
                     .Justificativa3 = Mid(txJustificativa1.Text, 501, 250)
                     .Justificativa4 = Mid(txJustificativa1.Text, 751, 250)
@@ -237,7 +237,7 @@ Partial Class f77CadRequisVaga
                     .TipoSalario = txTipoSalario.Text
                     .Salario = CDbl(txSalario.Text)
                     .CodHorario = txCodHorario.Text
-                    .ObservacaoRequis1 = Left(txObservacaoRequis1.Text, 250)
+                    .ObservacaoRequis1 = Strings.Left(txObservacaoRequis1.Text, 250)
                     .ObservacaoRequis2 = Mid(txObservacaoRequis1.Text, 251, 250)
                     .ObservacaoRequis3 = Mid(txObservacaoRequis1.Text, 501, 250)
                     .ObservacaoRequis4 = Mid(txObservacaoRequis1.Text, 751, 250)
@@ -247,7 +247,7 @@ Partial Class f77CadRequisVaga
                     Else
                         .DataAprovacao = ""
                     End If
-                    .ObservacaoAprov1 = Left(txObservacaoAprov1.Text, 250)
+                    .ObservacaoAprov1 = Strings.Left(txObservacaoAprov1.Text, 250)
                     .ObservacaoAprov2 = Mid(txObservacaoAprov1.Text, 251, 250)
                     .ObservacaoAprov3 = Mid(txObservacaoAprov1.Text, 501, 250)
                     .ObservacaoAprov4 = Mid(txObservacaoAprov1.Text, 751, 250)

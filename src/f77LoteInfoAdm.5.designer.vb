@@ -257,12 +257,12 @@ Partial Friend Class f77LoteInfoAdm
     End Sub
     Public WithEvents lblBenef As VBLibrary.VB6Label
     Public WithEvents lblPlano As VBLibrary.VB6Label
-    Public WithEvents cmdExcBen As VBLibrary.VB6Button
-    Public WithEvents cmdAtribui As VBLibrary.VB6Button
+    Public WithEvents cmdExcBen As VBLibrary.VB6CommandButton
+    Public WithEvents cmdAtribui As VBLibrary.VB6CommandButton
     Public WithEvents grBnfDep As VBLibrary.VB6FlexGrid
     Public WithEvents Line2 As VBLibrary.VB6Line
     Public WithEvents Line1 As VBLibrary.VB6Line
-    Public WithEvents stBar As VBLibrary.VB6PictureBox
+    Public WithEvents stBar As VBLibrary.VB6StatusBar
     Public WithEvents stBar_Control As System.Windows.Forms.StatusStrip
     Public WithEvents stBar_Panel1 As System.Windows.Forms.ToolStripStatusLabel
     Public WithEvents stBar_Panel2 As System.Windows.Forms.ToolStripStatusLabel

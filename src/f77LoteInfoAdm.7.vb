@@ -61,18 +61,18 @@ Partial Friend Class f77LoteInfoAdm
 			Select Case Indice
 				' For these lists, a False Status still copies Retorno1 and Retorno2 into their
 				' fields. Every other list stops here.
-				Case PL1.BancoPlist, PL1.RacaCorPlist, PL1.cCodNiveis, PL1.BancoFGTS, PL1.cCodGrauInstr, PL1.NaciPlist, PL1.EstPlist, PL1.aUnNegocio
+				Case ePList.BancoPlist, ePList.RacaCorPlist, ePList.cCodNiveis, ePList.BancoFGTS, ePList.cCodGrauInstr, ePList.NaciPlist, ePList.EstPlist, ePList.aUnNegocio
 					'Segue para o tratamento do retorno
 				Case Else
 					Select Case Indice
-						Case PL1.aCodPlano
+						Case ePList.aCodPlano
 							' A failed plan pick cancels the whole benefit edit, not just the plan
 							' field.
 							cmdCancela_Click()
-						Case PL1.tNomeAlojamento
+						Case ePList.tNomeAlojamento
 							txCampo(30).Text = ""
 							lblNomeAlojamento.Caption = ""
-						Case PL1.tNomeSubContratado
+						Case ePList.tNomeSubContratado
 							txCampo(31).Text = ""
 							lblNomeSubContratado.Caption = ""
 					End Select
@@ -84,47 +84,47 @@ Partial Friend Class f77LoteInfoAdm
 		End If
 
         Select Case Indice
-            Case PL1.cCodLotac
+            Case ePList.cCodLotac
                 lsCodLotac = PL1.Retorno1
                 ' The "!" prefix makes Format fill placeholders from the left.
                 txCampo(crLotaPessoa).Text = VB6Methods.Format6(CObj(lsCodLotac), "!" & Lotacformat, 0, 0)
                 lblLotac.Caption = PL1.Retorno2
-            Case PL1.cCodTpContr
+            Case ePList.cCodTpContr
                 txCampo(15).Text = PL1.Retorno1
                 lblTpContr.Caption = PL1.Retorno2
-            Case PL1.cCodMotivo
+            Case ePList.cCodMotivo
                 txCampo(16).Text = PL1.Retorno1
                 lblMotivo.Caption = PL1.Retorno2
-            Case PL1.cCodTpSal
+            Case ePList.cCodTpSal
                 txCampo(17).Text = PL1.Retorno1
                 lblTpSal.Caption = PL1.Retorno2
-            Case PL1.cCodReceb
+            Case ePList.cCodReceb
                 txCampo(18).Text = PL1.Retorno1
                 lblCdReceb.Caption = PL1.Retorno2
-            Case PL1.cCodGrps
+            Case ePList.cCodGrps
                 txCampo(19).Text = PL1.Retorno1
                 lblCdGrps.Caption = PL1.Retorno2
-            Case PL1.cCodMaoObra
+            Case ePList.cCodMaoObra
                 txCampo(20).Text = PL1.Retorno1
                 lblMaoObra.Caption = PL1.Retorno2
-            Case PL1.BancoPlist
+            Case ePList.BancoPlist
                 txCampo(21).Text = PL1.Retorno1
                 lblBanco.Caption = PL1.Retorno2
-            Case PL1.RacaCorPlist
+            Case ePList.RacaCorPlist
                 txCampo(38).Text = PL1.Retorno1
                 lblRacaCor.Caption = PL1.Retorno2
-            Case PL1.TpBenefPlist
+            Case ePList.TpBenefPlist
                 txCampo(29).Text = PL1.Retorno1
                 lblTpBenef.Caption = PL1.Retorno2
-            Case PL1.SindPlist
+            Case ePList.SindPlist
                 txCampo(25).Text = PL1.Retorno1
                 lblSind.Caption = PL1.Retorno2
-            Case PL1.HorarPlist
+            Case ePList.HorarPlist
                 txCampo(26).Text = PL1.Retorno1
                 lblHorar.Caption = PL1.Retorno2
-            Case PL1.cCodNiveis
+            Case ePList.cCodNiveis
                 txCampo(14).Text = PL1.Retorno1
-            Case PL1.aLocDidLote
+            Case ePList.aLocDidLote
                 S_ZenbeTra.sCodLote = PL1.Retorno1
                 ' lfLoading stays set while the lot code and name are written, so txCampo_Change
                 ' does not mark the batch as edited.
@@ -137,7 +137,7 @@ Partial Friend Class f77LoteInfoAdm
                 Else
                     sMostraTela(3)
                 End If
-            Case PL1.CodCargo
+            Case ePList.CodCargo
                 'Cargo do Cadastro de Cargos
                 If CRObsoletas.P_tbsParGbl4 = 1 AndAlso Trim(txCampo(25).Text) = "" Then
                     CR77Lib.oErr.CR_Msg(346, 16, "Código do Sindicato")
@@ -163,55 +163,55 @@ Partial Friend Class f77LoteInfoAdm
                 ' This is reached only after a successful pick, so the copied denomination is the
                 ' new caption.
                 S_ZenbeTra.P_crgDenominacao = lblCargo.Caption
-            Case PL1.cHistAdm
+            Case ePList.cHistAdm
                 txCampo(34).Text = PL1.Retorno1
                 lblHistAdm.Caption = PL1.Retorno2
-            Case PL1.cCodTpAdm_RAIS
+            Case ePList.cCodTpAdm_RAIS
                 txCampo(35).Text = PL1.Retorno1
                 lblTpAdmRAIS.Caption = PL1.Retorno2
-            Case PL1.cCodTpSal_RAIS
+            Case ePList.cCodTpSal_RAIS
                 txCampo(36).Text = PL1.Retorno1
                 lblTpSalRAIS.Caption = PL1.Retorno2
-            Case PL1.cVinculo
+            Case ePList.cVinculo
                 txCampo(37).Text = PL1.Retorno1
                 lblVinculo.Caption = PL1.Retorno2
-            Case PL1.cTpAdm_FGTS
+            Case ePList.cTpAdm_FGTS
                 txCampo(39).Text = PL1.Retorno1
                 lblTpAdmFGTS.Caption = PL1.Retorno2
-            Case PL1.BancoFGTS
+            Case ePList.BancoFGTS
                 txCampo(40).Text = PL1.Retorno1
                 lblBancoFGTS.Caption = PL1.Retorno2
-            Case PL1.cTpAdm_CAGED
+            Case ePList.cTpAdm_CAGED
                 txCampo(41).Text = PL1.Retorno1
                 lblTpAdmCAGED.Caption = PL1.Retorno2
-            Case PL1.EmpPlist
+            Case ePList.EmpPlist
                 txCampo(2).Text = PL1.Retorno1
                 lblEmpresa.Caption = PL1.Retorno2
-            Case PL1.FilPlist
+            Case ePList.FilPlist
                 txCampo(3).Text = PL1.Retorno1
                 lblFilial.Caption = PL1.Retorno2
-            Case PL1.tpessPlist
+            Case ePList.tpessPlist
                 txCampo(5).Text = PL1.Retorno1
                 If txCampo(5).Text = PL1.Retorno1 Then
                     lblTipoPessoa.Caption = PL1.Retorno2
                 End If
-            Case PL1.cCodGrauInstr
+            Case ePList.cCodGrauInstr
                 txCampo(8).Text = PL1.Retorno1
                 lblGrauInstr.Caption = PL1.Retorno2
-            Case PL1.NaciPlist
+            Case ePList.NaciPlist
                 txCampo(7).Text = PL1.Retorno1
                 lblNacion.Caption = PL1.Retorno2
-            Case PL1.EstPlist
+            Case ePList.EstPlist
                 txCampo(6).Text = PL1.Retorno1
                 lblEstCiv.Caption = PL1.Retorno2
-            Case PL1.Domic_Pessoa_CodCidade
+            Case ePList.Domic_Pessoa_CodCidade
                 txCampo(22).Text = PL1.Retorno1
-            Case PL1.cCodAlojamento
+            Case ePList.cCodAlojamento
                 txCampo(24).Text = PL1.Retorno1
-            Case PL1.aCodBenef
+            Case ePList.aCodBenef
                 txCodBenef.Text = PL1.Retorno1
                 lblBenef.Caption = PL1.Retorno2
-            Case PL1.aCodPlano
+            Case ePList.aCodPlano
                 txCodPlano.Text = PL1.Retorno1
                 lblPlano.Caption = PL1.Retorno2
                 cbFaixa.Enabled = True
@@ -248,7 +248,7 @@ Partial Friend Class f77LoteInfoAdm
                         cbFaixa.ListIndex = 0
                     End If
                 End With 
-            Case PL1.aCodBnfOpcrg
+            Case ePList.aCodBnfOpcrg
                 ' The picked beneficiary type must equal the batch's type in txCampo(29). Only the
                 ' field is trimmed, so padding in Retorno1 fails the match.
                 If Trim(txCampo(29).Text) <> PL1.Retorno1 Then
@@ -258,15 +258,15 @@ Partial Friend Class f77LoteInfoAdm
                 End If
                 txBeneficiario.Text = PL1.Retorno1
                 lblBeneficiario.Caption = PL1.Retorno2
-            Case PL1.RepassePLIst
+            Case ePList.RepassePLIst
                 ' This field takes the second return column, Retorno2, not the code column.
                 txRepasse.Text = PL1.Retorno2
-            Case PL1.aUnNegocio
+            Case ePList.aUnNegocio
                 txUnNeg.Text = PL1.Retorno2
-            Case PL1.tNomeAlojamento
+            Case ePList.tNomeAlojamento
                 txCampo(30).Text = PL1.Retorno1
                 lblNomeAlojamento.Caption = PL1.Retorno2
-            Case PL1.tNomeSubContratado
+            Case ePList.tNomeSubContratado
                 txCampo(31).Text = PL1.Retorno1
                 lblNomeSubContratado.Caption = PL1.Retorno2
         End Select

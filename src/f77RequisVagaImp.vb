@@ -935,7 +935,6 @@ DFError:
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponents()
-        AddHandler SSTab1.Click, AddressOf SSTab1_Click
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _

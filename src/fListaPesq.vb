@@ -47,7 +47,7 @@ Friend Class fListaPesq
         oRel.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
 
         oRel.SelectionFormula = sFormula
-        oRel.SetFormula("Titulo = 'Currículo'")
+        oRel.SetFormula("Titulo = 'Currículo'", 0)
         oRel.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rsccdt_o.rpt", True)
 
         If Not oRel.Action(1) Then

@@ -228,8 +228,8 @@ Partial Friend Class sCadBasico
 		Else
 			' Only the first and last characters are read. A one-character text uses the same
 			' digit twice ("A" gives 170), and the middle characters of a longer text are ignored.
-			vPrimC = UCase(Left(pNro, 1))
-			vSegC = UCase(Right(pNro, 1))
+			vPrimC = UCase(Strings.Left(pNro, 1))
+			vSegC = UCase(Strings.Right(pNro, 1))
 			' Letters map by character code, so "A" is 65-55 = 10. Any character above "@" counts
 			' as a letter, so "G" yields 16. A character at or below that code must be a digit, or
 			' CShort fails.

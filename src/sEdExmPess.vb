@@ -95,7 +95,7 @@ Friend Class sEdExmPess
           ' is empty, every opinion type is listed.
           Call CR77Lib.oFAD.CR_fGetOpcaoModulo(7, 6, s)
           If s <> "" Then
-            If Right(s, 1) = "," Then
+            If Strings.Right(s, 1) = "," Then
               s = Mid(s, 1, Len6(s) - 1)
             End If
             s = Replace(s, "'", "''")

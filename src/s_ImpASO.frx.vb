@@ -64,7 +64,7 @@ Partial Friend Class s_ImpASO
 
         If IsDate(txeDataInicio.FormattedText) Then
             ' A negative difference means the final date is earlier than the initial one.
-            If DateDiff(DateInterval.Day, txeDataInicio.FormattedText, txeDataFinal.FormattedText) < 0 Then
+            If DateDiff(DateInterval.Day, CDate(txeDataInicio.FormattedText), CDate(txeDataFinal.FormattedText)) < 0 Then
                 oErr.CR_Msg(238, 16, "Crítica")
                 txeDataInicio.SetFocus()
                 Exit Sub
@@ -92,7 +92,7 @@ Partial Friend Class s_ImpASO
         End If
 
         If IsDate(txDtExmIni.FormattedText) Then
-            If DateDiff(DateInterval.Day, txDtExmIni.FormattedText, txDtExmFim.FormattedText) < 0 Then
+            If DateDiff(DateInterval.Day, CDate(txDtExmIni.FormattedText), CDate(txDtExmFim.FormattedText)) < 0 Then
                 oErr.CR_Msg(238, 16, "Crítica")
                 txDtExmIni.SetFocus()
                 Exit Sub

@@ -3,7 +3,9 @@
 ' chosen row in Retorno1..Retorno4, raising Change(Indice, True) (False when the user gives up).
 ' Sql is the FROM part ("TABLE WHERE ...") for Campo1..Campo4, SqlOrdCod / SqlOrdAlfa the ORDER BY
 ' for the code and name orders. A list of Tipo 1 (or one with no Campo1) is a code table of the
-' suite (columns cadCodDetAssunto, cadDenominacao), Sql holding the table name.
+' suite (columns cadCodDetAssunto, cadDenominacao), Sql holding the table name. A list of Tipo 2 lists
+' the enabled lotações (LOTACAO) of CodEmpresa, only those of the user's profiles (SIS_PERFIL_LOTACAO)
+' when Restricao is 3 and the user (UserID) is not of level 0 (UserGrupo).
 Namespace CRPLst80
 
     Public Enum crEnumTipoPickList
@@ -14,7 +16,6 @@ Namespace CRPLst80
         TP_SQL = 0
         TP_CODIGO = 0
         PL_CODIGO = 0
-        PL_LOTACAO = 0
         crRESTRITA = 0
         cr0PickList_Lista = 0
         enumTipoPickListFixo = 0
@@ -65,6 +66,8 @@ Namespace CRPLst80
         crPLstPadrao = 0
         crTipoPLstSimples = 0
         crPLlstCaracTodos = 1
+        crPLTLotacao = 2
+        PL_LOTACAO = 2
     End Enum
 
     ''' <summary>Imported by the main window; holds nothing the program calls.</summary>
@@ -106,8 +109,6 @@ Namespace CRPLst80
         Public Property Restricao As Object
         Public Property UserGrupo As Object
         Public Property UserID As String = ""
-        ''' <summary>Codes are numbers: the search box compares them by value.</summary>
-        Public Property ConteudoNumerico As Boolean
         Public Property InvisibleAtRuntime As Boolean = True
         Public Property KeyPreview As Boolean
         Public Property AutoRedraw As Boolean
@@ -122,10 +123,29 @@ Namespace CRPLst80
             If InvisibleAtRuntime Then Me.Visible = False
         End Sub
 
-        ''' <summary>The columns listed: Campo1..Campo4, or the code table's columns.</summary>
+        ''' <summary>True when every non-empty value of pCampo in pTabela (rows of pWhere) is a number,
+        ''' so the caller can sort the codes by value.</summary>
+        Public Function ConteudoNumerico(ByVal pTabela As String, ByVal pCampo As String, ByVal pBDClasse As Integer, ByVal pWhere As String) As Boolean
+            Dim rs As New ADODB.Recordset
+            rs.Open("SELECT " & pCampo & " FROM " & pTabela & " " & pWhere, Conexao())
+            Try
+                Do While Not rs.EOF
+                    Dim v As Object = rs.Fields(0).Value
+                    If Not IsDBNull(v) AndAlso Trim(CStr(v)) <> "" AndAlso Not IsNumeric(Trim(CStr(v))) Then Return False
+                    rs.MoveNext()
+                Loop
+            Finally
+                rs.Close()
+            End Try
+            Return True
+        End Function
+
+        ''' <summary>The columns listed: Campo1..Campo4, the code table's or the lotação's columns.</summary>
         Friend Function Colunas() As List(Of String)
             Dim l As New List(Of String)
-            If Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "" Then
+            If Tipo = crEnumTipoPickList.crPLTLotacao Then
+                l.Add("lotCodLotacao") : l.Add("lotDenominacao")
+            ElseIf Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "" Then
                 l.Add("cadCodDetAssunto") : l.Add("cadDenominacao")
             Else
                 For Each c In {Campo1, Campo2, Campo3, Campo4}
@@ -147,6 +167,27 @@ Namespace CRPLst80
                 ordem = If(pOrdemAlfa AndAlso Trim(SqlOrdAlfa) <> "", SqlOrdAlfa, SqlOrdCod)
             End If
             Return "SELECT " & String.Join(", ", cols) & " FROM " & fonte & " " & ordem
+        End Function
+
+        ''' <summary>The rows of the list in one of its two orders.</summary>
+        Friend Function AbreLista(ByVal pOrdemAlfa As Boolean) As ADODB.Recordset
+            If Tipo <> crEnumTipoPickList.crPLTLotacao Then
+                Dim rs As New ADODB.Recordset
+                rs.Open(MontaSql(pOrdemAlfa), Conexao())
+                Return rs
+            End If
+            Dim emp As String = If(CodEmpresa <> "", CodEmpresa, CR77LibLogin.HSIS.CodEmpresa)
+            Dim cmd As New ADODB.Command
+            cmd.ActiveConnection = Conexao()
+            Dim sql As String = "SELECT lotCodLotacao, lotDenominacao FROM LOTACAO WHERE lotCodEmpresa = ? AND (lotHabilitado = 0 OR lotHabilitado IS NULL)"
+            cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 80, emp))
+            If Val(CStr(If(Restricao, 0))) = 3 AndAlso Val(CStr(If(UserGrupo, 0))) <> 0 Then
+                sql &= " AND lotCodLotacao IN (SELECT CodLotacao FROM SIS_PERFIL_LOTACAO WHERE CodEmpresa = ? AND CodPerfil IN (SELECT CodPerfil FROM SIS_USUARIO_PERFIL WHERE CodUsuario = ?))"
+                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 80, emp))
+                cmd.Parameters.Append(cmd.CreateParameter("", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 80, UCase(UserID)))
+            End If
+            cmd.CommandText = sql & If(pOrdemAlfa, " ORDER BY lotDenominacao", " ORDER BY lotCodLotacao")
+            Return cmd.Execute()
         End Function
 
         ''' <summary>Opens the list; the choice comes back through Change.</summary>
@@ -225,8 +266,7 @@ Namespace CRPLst80
             Dim tits() As String = {mPL.TituloCol1, mPL.TituloCol2, mPL.TituloCol3, mPL.TituloCol4}
             Lista.BeginUpdate()
             Lista.Items.Clear() : Lista.Columns.Clear()
-            Dim rs As New ADODB.Recordset
-            rs.Open(mPL.MontaSql(pOrdemAlfa), mPL.Conexao())
+            Dim rs As ADODB.Recordset = mPL.AbreLista(pOrdemAlfa)
             Try
                 Dim n As Integer = Math.Max(1, Math.Min(rs.Fields.Count, 4))
                 For i As Integer = 0 To n - 1
@@ -255,12 +295,8 @@ Namespace CRPLst80
             For Each it As ListViewItem In Lista.Items
                 Dim cod As String = it.SubItems(0).Text
                 Dim nome As String = If(it.SubItems.Count > 1, it.SubItems(1).Text, "")
-                Dim achou As Boolean
-                If mPL.ConteudoNumerico AndAlso IsNumeric(t) AndAlso IsNumeric(cod) Then
-                    achou = (Val(cod) = Val(t))
-                Else
-                    achou = cod.StartsWith(t, StringComparison.OrdinalIgnoreCase) OrElse nome.StartsWith(t, StringComparison.OrdinalIgnoreCase)
-                End If
+                Dim achou As Boolean = (IsNumeric(t) AndAlso IsNumeric(cod) AndAlso Val(cod) = Val(t)) OrElse
+                    cod.StartsWith(t, StringComparison.OrdinalIgnoreCase) OrElse nome.StartsWith(t, StringComparison.OrdinalIgnoreCase)
                 If achou Then
                     Lista.SelectedItems.Clear()
                     it.Selected = True

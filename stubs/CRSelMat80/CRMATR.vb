@@ -1,5 +1,6 @@
 ' Stands in for CRSelMat80 (the suite's person/registration selector, CRMATR, and its start module
-' CRLibMatric): the user types a registration number (matrícula) or part of a name; the control
+' CRLibMatric): the user types a registration number (matrícula: Enter or leaving the box) or part
+' of a name (Enter or the search button); the control
 ' finds the person in MATRICULA_EXTERNA of the company (candidates or employees as MATRIC.Candidato
 ' says, inactive ones as MATRIC.Situacao says), offers a list when several match, and raises
 ' ValidaAntes, then Resposta(True) with the person in the CR_o* properties (Resposta(False) when
@@ -117,6 +118,9 @@ Namespace CRSelMat80
             AddHandler txNome.KeyDown, Sub(s, e)
                                             If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : CR_BuscaNome(txNome.Text)
                                         End Sub
+            AddHandler txMatricula.Leave, Sub()
+                                               If Trim(txMatricula.Text) <> "" AndAlso Trim(txMatricula.Text) <> CR_oMatricula Then CR_BuscaMatricula(txMatricula.Text)
+                                           End Sub
             AddHandler cmdBusca.Click, Sub()
                                             If Trim(txMatricula.Text) <> "" Then CR_BuscaMatricula(txMatricula.Text) Else CR_BuscaNome(txNome.Text)
                                         End Sub

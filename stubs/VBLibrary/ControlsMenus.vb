@@ -69,7 +69,7 @@ Namespace VBLibrary
             Dim bag As Dictionary(Of String, String) = VB6PropertyBag.Parse(item.Tag)
             Dim v As String = Nothing
             Key = If(bag.TryGetValue("Key", v), v, "")
-            Tag = If(bag.TryGetValue("Tag", v), v, "")
+            If bag.TryGetValue("Tag", v) Then Tag = v
         End Sub
 
         Public Property Key As String = ""

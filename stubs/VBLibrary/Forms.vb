@@ -63,6 +63,9 @@ Namespace VBLibrary
 
         Public Property HelpContextID As Integer
 
+        ''' <summary>VB6 FillColor: colour the form's graphics methods fill with (kept as set).</summary>
+        Public Property FillColor As Color
+
         Public Property MaxButton As Boolean
             Get
                 Return MaximizeBox
@@ -320,6 +323,14 @@ Namespace VBLibrary
                 mScaleHeight = value
                 ScaleMode = VBRUN.ScaleModeConstants.vbUser
             End Set
+        End Property
+
+        ''' <summary>VB6 hWnd: the window handle of the form.</summary>
+        <Browsable(False)>
+        Public ReadOnly Property hWnd As Integer
+            Get
+                Return Handle.ToInt32()
+            End Get
         End Property
 
         ''' <summary>VB6 TextWidth: width of the text in the form's font, in pixels like the control sizes it is used with.</summary>

@@ -65,6 +65,13 @@ Namespace VBLibrary
         Public Property GridLinesFixed As MSFlexGridLib.GridLineSettings = MSFlexGridLib.GridLineSettings.flexGridInset
         Public Property Redraw As Boolean = True
         Public Property WordWrap As Boolean
+            Get
+                Return DefaultCellStyle.WrapMode = DataGridViewTriState.True
+            End Get
+            Set(value As Boolean)
+                DefaultCellStyle.WrapMode = If(value, DataGridViewTriState.True, DataGridViewTriState.False)
+            End Set
+        End Property
 
         '--- structure -------------------------------------------------------------------------------------
 

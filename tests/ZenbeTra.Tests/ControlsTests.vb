@@ -22,14 +22,18 @@ Public Class ControlsTests
         Return CR77LibLogin.HSIS.BDConexao
     End Function
 
+    Private Shared mEspera As Timer
+
     ''' <summary>Runs pAcao on the first open form named pNome as soon as it is shown (a modal
-    ''' dialog opened by the code under test).</summary>
+    ''' dialog opened by the code under test). A wait left from an earlier test is dropped.</summary>
     Private Shared Sub AoAbrir(ByVal pNome As String, ByVal pAcao As Action(Of Form))
+        If mEspera IsNot Nothing Then mEspera.Dispose()
         Dim t As New Timer With {.Interval = 50}
+        mEspera = t
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    If f.Name = pNome AndAlso f.Visible Then
-                                       t.Stop() : t.Dispose()
+                                       t.Stop()
                                        pAcao(f)
                                        Exit Sub
                                    End If
@@ -82,6 +86,7 @@ Public Class ControlsTests
             For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "CRRelPreview").ToList()
                 p.Close()
             Next
+            mEspera.Dispose()
             f.Dispose()
             cnx.Execute("DELETE FROM CES_CARGO WHERE CodCargo IN ('T91', 'T92')")
         End Try
@@ -109,6 +114,7 @@ Public Class ControlsTests
             Assert.Equal("ANT", S_ZenbeTra.P_ccrCargo)
             Assert.Equal("Anterior", f.txCargo.Text)
         Finally
+            mEspera.Dispose()
             f.Dispose()
             cnx.Execute("DELETE FROM CES_CARGO WHERE CodCargo = 'T91'")
         End Try

@@ -1,0 +1,53 @@
+' Job 13 (Lotes de Informação): the eSocial batch screen creates a batch through its toolbar.
+' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
+' named by ZENBETRA_MSG_LOG.
+Imports ZenbeTra
+
+Public Class LoteInfoTests
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_loteinfo_msgs.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub LoteIncluidoPelaBarraFicaNaTabela()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T13'")
+        ' As the menu Cadastros / Lotes de Informação opens it.
+        S_ZenbeTra.S_OrigemLoteInfAdm = 1
+        S_ZenbeTra.S_Priv.LoteInf = "11111"
+        Dim f As New f77LoteInfoAdmESocial
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crtbInclui)
+            Application.DoEvents()
+            Assert.True(f.txCampo(0).Enabled)
+            Assert.True(f.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva))
+            f.txCampo(0).Text = "T13"
+            ' The user tabs on from the code: the check of an existing code (LostFocus) finds none.
+            f.txCampo(1).Focus()
+            Application.DoEvents()
+            f.txCampo(1).Text = "Lote de teste"
+            f.txeCampo(1).Mask = "##/##/####"
+            f.txeCampo(1).Text = "01/03/2026"
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Application.DoEvents()
+            Dim rs = cnx.Execute("SELECT liaDenomLote, liaDtInicioContrato FROM LOTE_INFO_ADM WHERE liaCodLote = 'T13'")
+            Assert.False(rs.EOF)
+            Assert.Equal("Lote de teste", CStr(rs.Fields(0).Value))
+            Assert.Equal(#3/1/2026#, CDate(rs.Fields(1).Value))
+            rs.Close()
+            ' The saved batch is shown again: key locked, Exclui offered.
+            Assert.False(f.txCampo(0).Enabled)
+            Assert.True(f.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBExclui))
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T13'")
+        End Try
+    End Sub
+
+End Class
