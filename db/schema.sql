@@ -2264,6 +2264,7 @@ ALTER TABLE SIS_OPCAO_MODULO ADD COLUMN IF NOT EXISTS Descricao VARCHAR(100);
 -- from /work/scratch/ddl/controls.sql (tables of the controls stand-ins)
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppPesFisJur SMALLINT NULL;
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppPesFisCadastro SMALLINT NULL;
+ALTER TABLE LOTACAO ADD COLUMN IF NOT EXISTS lotHabilitado INT NULL;
 
 -- from /work/scratch/ddl/core.sql (tables of the core stand-ins)
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppCodAgrupMatr VARCHAR(3), ADD COLUMN IF NOT EXISTS tppCodEspAgrupMatr VARCHAR(3),

@@ -37,9 +37,11 @@ Module S_ConstTBar
 	Public Const CR_TBENABLED As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.crTBEnabled
 	Public Const CR_TB_HABILITADO As CRToolBar80.crEnumTBBotaoStatus = CRToolBar80.crEnumTBBotaoStatus.crTBEnabled
 
-	' Pick list kinds: a list of Campo1..Campo4 from its own SQL, and a code table named in Sql.
+	' Pick list kinds: a list of Campo1..Campo4 from its own SQL, a code table named in Sql, and the
+	' lotações of a company/branch.
 	Public Const crPLTException As CRPLst80.crEnumTipoPickList = CRPLst80.crEnumTipoPickList.crPLSQL
 	Public Const crPLTCaracteristica As CRPLst80.crEnumTipoPickList = CRPLst80.crEnumTipoPickList.crPLlstCaracTodos
+	Public Const crPLTLotacao As CRPLst80.crEnumTipoPickList = CRPLst80.crEnumTipoPickList.crPLTLotacao
 
 	' Result codes of oLoteInfoAdmESocial. Its caller (f77LoteInfoAdmESocial.txCampo_LostFocus)
 	' takes Retorno > 0 after BuscaChave as "batch exists", as the twin oLoteInfoAdm answers it

@@ -259,7 +259,7 @@ Partial Friend Class f77LoteInfoAdm
     Public WithEvents lblPlano As VBLibrary.VB6Label
     Public WithEvents cmdExcBen As VBLibrary.VB6CommandButton
     Public WithEvents cmdAtribui As VBLibrary.VB6CommandButton
-    Public WithEvents grBnfDep As VBLibrary.VB6FlexGrid
+    Public WithEvents grBnfDep As VBLibrary.VB6MSFlexGrid
     Public WithEvents Line2 As VBLibrary.VB6Line
     Public WithEvents Line1 As VBLibrary.VB6Line
     Public WithEvents stBar As VBLibrary.VB6StatusBar

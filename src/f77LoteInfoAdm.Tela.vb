@@ -302,11 +302,11 @@ Trata_Erro:
 			.RAISComissao = IIf(opOpc(4).Value, 1, IIf(opOpc(5).Value, 2, 0))
 			.CodPessoaSuperv = IIf(lCodPessoaSup > 0, lCodPessoaSup, 0)
 
-			.Salva(IIf(S_ZenbeTra.S_Filhacad(1).Modo = 1, xCHAVE, 2))
-			If .Retorno = xERRCHAVEEXISTENTE Then
+			.Salva(IIf(S_ZenbeTra.S_Filhacad(1).Modo = 1, 1, 2))
+			If .Retorno = 15 Then
 				Call CR77Lib.oErr.CR_Msg(15, 16, "Salva")
 				GoTo Saida
-			ElseIf .Retorno <> xOK Then
+			ElseIf .Retorno <> 0 Then
 				GoTo Saida
 			End If
 		End With

@@ -63,11 +63,8 @@ Partial Friend Class sLoteInfoAdm
 				txCampo(5).Text = fCampo("liaTipoPessoa")
 				lblTipoPessoa.Caption = fCampo("tppDenominacao")
 				txCampo(6).Text = fCampo("liaEstadoCivil")
-				lblEstCiv.Caption = fCampo("ECV")
 				txCampo(7).Text = fCampo("liaNacionalidade")
-				lblNacion.Caption = fCampo("NAC")
 				txCampo(8).Text = fCampo("liaGrauInstrucao")
-				lblGrauInstr.Caption = fCampo("GRI")
 				txCampo(9).Text = fCampo("liaEndRua")
 				txCampo(10).Text = fCampo("liaEndNumero")
 				txCampo(11).Text = fCampo("liaEndComplem")
@@ -75,16 +72,11 @@ Partial Friend Class sLoteInfoAdm
 				txCampo(13).Text = fCampo("liaEndCidade")
 				txCampo(14).Text = fCampo("liaEndEstado")
 				txCampo(15).Text = fCampo("liaTipoContrato")
-				lblTpContr.Caption = fCampo("TPC")
 				txCampo(16).Text = fCampo("liaMotivoContrato")
-				lblMotivo.Caption = fCampo("MOC")
 				txCampo(17).Text = fCampo("liaTipoSalario")
-				lblTpSal.Caption = fCampo("TPS")
 				txCampo(18).Text = fCampo("liaCodRecebimento")
-				lblCdReceb.Caption = fCampo("CRB")
 				txCampo(19).Text = fCampo("liaCodGRPS")
 				txCampo(20).Text = fCampo("liaCodMaoObra")
-				lblMaoObra.Caption = fCampo("MAO")
 				txCampo(21).Text = fCampo("liaCodBancoPgto")
 				lblBanco.Caption = fCampo("bcoNomeBanco")
 				txCampo(22).Text = fCampo("liaCategTrab")
@@ -94,20 +86,13 @@ Partial Friend Class sLoteInfoAdm
 				txCampo(26).Text = fCampo("liaCodHorario")
 				txCampo(27).Text = fCampo("liaDiasVlTransp")
 				txCampo(34).Text = fCampo("liaMotivoHistSalario")
-				lblHistAdm.Caption = fCampo("HSL")
 				txCampo(35).Text = fCampo("liaRAISTpAdmissao")
-				lblTpAdmRAIS.Caption = fCampo("TAR")
 				txCampo(36).Text = fCampo("liaRAISTpSalario")
-				lblTpSalRAIS.Caption = fCampo("TSR")
 				txCampo(37).Text = fCampo("liaRAISTpVinculo")
-				lblVinculo.Caption = fCampo("VIR")
 				txCampo(38).Text = fCampo("liaRacaCor")
-				lblRacaCor.Caption = fCampo("RCCO")
 				txCampo(39).Text = fCampo("liaFGTSTpAdmissao")
-				lblTpAdmFGTS.Caption = fCampo("TAF")
 				txCampo(40).Text = fCampo("liaFGTSCodBanco")
 				txCampo(41).Text = fCampo("liaCAGEDTpAdmissao")
-				lblTpAdmCAGED.Caption = fCampo("TAC")
 				txCampo(42).Text = fCampo("liaNroPontosBeneficio")
 
 				' CEP and the two contract dates take their masks before the text.
@@ -137,7 +122,6 @@ Partial Friend Class sLoteInfoAdm
 				' The job brings its group, salary table and levels; the stored level is selected.
 				sCodCargo = fCampo("liaCodCargo")
 				txCampo(28).Text = sCodCargo
-				lblCargo.Caption = fCampo("Denominacao")
 				iNroNivel = Val(fCampo("liaNivelSalarial"))
 				If sCodCargo <> "" Then Call sBuscaDadosCargo(sCodCargo, sCodGrupoCad)
 				txCampo(33).Text = fCampo("liaValorSalario")
@@ -181,8 +165,15 @@ Trata_Erro:
 			Call sSetaFoco(0, 1, 13)
 			Exit Sub
 		End If
+		' The screen lists only batches with company, branch and person type (its query joins them).
+		For i = 2 To 5
+			If i <> 4 And Trim(txCampo(i).Text) = "" Then
+				Call sSetaFoco(0, i, 13)
+				Exit Sub
+			End If
+		Next
 		Call Salario()
-		If Not VB6Methods.IsNumeric6(txCampo(33).Text) Then Exit Sub
+		If Not VB6Methods.IsNumeric6(txCampo(33).Text) Or Trim(txCampo(34).Text) = "" Then Exit Sub
 
 		Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
@@ -245,11 +236,11 @@ Trata_Erro:
 			.RAISComissao = IIf(opOpc(4).Value, 1, IIf(opOpc(5).Value, 2, 0))
 			.CodPessoaSuperv = IIf(lCodPessoaSup > 0, lCodPessoaSup, 0)
 
-			.Salva(IIf(S_ZenbeTra.S_Filhacad(1).Modo = 1, xCHAVE, 2))
-			If .Retorno = xERRCHAVEEXISTENTE Then
+			.Salva(IIf(S_ZenbeTra.S_Filhacad(1).Modo = 1, 1, 2))
+			If .Retorno = 15 Then
 				Call CR77Lib.oErr.CR_Msg(15, 16, "Salva")
 				GoTo Saida
-			ElseIf .Retorno <> xOK Then
+			ElseIf .Retorno <> 0 Then
 				GoTo Saida
 			End If
 		End With

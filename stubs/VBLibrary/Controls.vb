@@ -33,7 +33,8 @@ Namespace VBLibrary
             End Set
         End Property
 
-        Public Overrides Property BackColor As Color
+        ''' <summary>The colour set; a transparent label (BackStyle 0) keeps it but shows its container through.</summary>
+        Public Shadows Property BackColor As Color
             Get
                 Return mBack
             End Get

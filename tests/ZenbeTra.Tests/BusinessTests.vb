@@ -86,6 +86,8 @@ Public Class BusinessTests
             f.CRTBAR1.Controls.OfType(Of ToolStrip)().Single().Items("btnSALVA").PerformClick()
         Finally
             If Not f.IsDisposed Then f.Dispose()
+            ' Set by the admission for the functional data screen that the caller opens next.
+            CR77Lib.I_AdmRecr = False
         End Try
     End Sub
 

@@ -1,4 +1,5 @@
-' Job 13 (Lotes de Informação): the eSocial batch screen creates a batch through its toolbar.
+' Job 13 (Lotes de Informação): the eSocial batch screen creates a batch through its toolbar; job 28
+' (Admissão Coletiva / Lotes de Informação): sLoteInfoAdm does it with its Inclui/Salva buttons.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -47,6 +48,49 @@ Public Class LoteInfoTests
         Finally
             f.Dispose()
             cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T13'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoteColetivoSalvoPeloBotaoExigeEmpresaFilialETipo()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T28'")
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        Dim f As New sLoteInfoAdm
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.cmdoper(1).PerformClick()
+            Application.DoEvents()
+            f.txCampo(0).Text = "T28"
+            f.txCampo(1).Focus()
+            Application.DoEvents()
+            f.txCampo(1).Text = "Lote coletivo"
+            f.txCampo(33).Text = "1500"
+            f.txCampo(34).Text = "01"
+            ' Without company, branch and person type the batch is not written.
+            f.cmdoper(4).PerformClick()
+            Application.DoEvents()
+            Assert.True(cnx.Execute("SELECT liaCodLote FROM LOTE_INFO_ADM WHERE liaCodLote = 'T28'").EOF)
+            f.txCampo(2).Text = "001"
+            f.txCampo(3).Text = "1"
+            f.txCampo(5).Text = "1"
+            f.cmdoper(4).PerformClick()
+            Application.DoEvents()
+            Dim rs = cnx.Execute("SELECT liaDenomLote, liaValorSalario FROM LOTE_INFO_ADM WHERE liaCodLote = 'T28'")
+            Assert.False(rs.EOF)
+            Assert.Equal("Lote coletivo", CStr(rs.Fields(0).Value))
+            Assert.Equal(1500.0, CDbl(rs.Fields(1).Value))
+            rs.Close()
+            ' Shown again as a saved batch: Exclui offered, Salva/Cancela gone.
+            Assert.True(f.cmdoper(2).Visible)
+            Assert.False(f.cmdoper(4).Visible)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T28'")
         End Try
     End Sub
 

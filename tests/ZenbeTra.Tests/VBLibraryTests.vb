@@ -1,10 +1,14 @@
 ' The VB6 compatibility layer (stubs/VBLibrary) through the program's own forms: a control array
 ' element of the candidate screen (f77CadBasico) joined to the form's txCampo_Change, and the menu
 ' arrays of the main window (MDIZenbeTra) joined to mnu..._Click(Index). Forms need the display
-' (xvfb-run).
+' (xvfb-run). Messages of the suite's libraries go to the file named by ZENBETRA_MSG_LOG, not to a box.
 Imports ZenbeTra
 
 Public Class VBLibraryTests
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_vblibrary_msgs.txt"))
+    End Sub
 
     Private Shared Sub Espera()
         For i As Integer = 1 To 10
