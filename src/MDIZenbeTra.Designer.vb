@@ -304,6 +304,7 @@ Partial Friend Class MDIZenbeTra
         '
         'Timer1
         '
+        Me.Timer1.Interval = 1000
         Me.Timer1.Name6 = "Timer1"
         Me.Timer1.ParentForm = Me
         '

@@ -2,7 +2,9 @@
 ' Incluir, Editar, Excluir, Salvar, Cancelar, Selecionar, Imprimir and Sair whose clicks raise
 ' Clicado with the button (Button.Key = INCLUI, EDITA, EXCLUI, SALVA, CANCELA, SELECT, IMPRIME, SAI).
 ' CR_SetBarra takes one digit per button in that order (0 hidden, 1 enabled, 2 disabled); Sair is
-' always shown; Selecionar is shown only while CR_PermiteSelecao is on.
+' always shown; Selecionar is shown only while CR_PermiteSelecao is on. While a click is being
+' handled CR_BotaoAtivo answers False, so a form whose QueryUnload asks "exit?" and clicks Sair when
+' Sair is active does not ask again for the unload that Sair itself starts.
 Namespace CRToolBar80
 
     ''' <summary>Toolbar buttons by position (1-based, the order of CR_SetBarra). The callers name
@@ -123,6 +125,7 @@ Namespace CRToolBar80
         Private ReadOnly mBarra As New VBLibrary.VB6Toolbar
         Private ReadOnly mStatus() As Integer = {0, 0, 0, 0, 0, 0, 0, 1}
         Private mPermiteSelecao As Boolean
+        Private mEmClique As Integer
         Private mAlign As VBLibrary.VBRUN.AlignConstants
 
         Public Sub New()
@@ -182,8 +185,9 @@ Namespace CRToolBar80
             Atualiza()
         End Sub
 
-        ''' <summary>True when the button is shown and enabled.</summary>
+        ''' <summary>True when the button is shown and enabled (False while a click is handled).</summary>
         Public Function CR_BotaoAtivo(ByVal pBotao As crEnumTBBotoes) As Boolean
+            If mEmClique > 0 Then Return False
             Dim i As Integer = CInt(pBotao) - 1
             If i < 0 OrElse i >= mStrip.Items.Count Then Return False
             Return mStrip.Items(i).Available AndAlso mStrip.Items(i).Enabled
@@ -193,7 +197,12 @@ Namespace CRToolBar80
         Public Sub CR_ClicaBotao(ByVal pBotao As crEnumTBBotoes)
             Dim i As Integer = CInt(pBotao)
             If i < 1 OrElse i > mStrip.Items.Count Then Exit Sub
-            RaiseEvent Clicado(mBarra.Buttons(i))
+            mEmClique += 1
+            Try
+                RaiseEvent Clicado(mBarra.Buttons(i))
+            Finally
+                mEmClique -= 1
+            End Try
         End Sub
 
         ''' <summary>Shows the captions of the buttons (True) or only their initials.</summary>
