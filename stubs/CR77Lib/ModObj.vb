@@ -225,7 +225,10 @@ Namespace Global.CR77Lib
             If pModo = 3 Then pCombo.AddItem("Todas")
             For Each r In Linhas("SELECT filNroFilial, filNomeFilial FROM FILIAL WHERE filCodEmpresa = ? AND (filHabilitado = 0 OR filHabilitado IS NULL) ORDER BY filNroFilial", HSIS.CodEmpresa)
                 pCombo.AddItem(cLib.CR_fAjustaDireita(r(0), 4, "0") & " - " & S(r(1)))
+                pCombo.ItemData(pCombo.NewIndex) = CInt(r(0))
             Next
+            ' The callers read ItemData at ListIndex straight away: the first entry is chosen.
+            If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
         End Sub
 
         ''' <summary>As CR_sCarregaFiliais, restricted to the branches of the user's profiles when the
@@ -241,7 +244,9 @@ Namespace Global.CR77Lib
                                  " AND F.filNroFilial = PF.NroFilial AND F.filCodEmpresa = ? AND (F.filHabilitado = 0 OR F.filHabilitado IS NULL)" &
                                  " AND PF.CodPerfil IN (SELECT CodPerfil FROM SIS_USUARIO_PERFIL WHERE CodUsuario = ?) ORDER BY F.filNroFilial", HSIS.CodEmpresa, UCase(HSIS.UsrNome))
                 pCombo.AddItem(cLib.CR_fAjustaDireita(r(0), 4, "0") & " - " & S(r(1)))
+                pCombo.ItemData(pCombo.NewIndex) = CInt(r(0))
             Next
+            If pCombo.ListCount > 0 Then pCombo.ListIndex = 0
         End Sub
 
         ''' <summary>Fills pCombo with the person types ("code - name").</summary>

@@ -81,7 +81,7 @@ Namespace VBLibrary
 
         Friend Sub AddItem(ByVal item As Object, ByVal index As Object)
             Dim li As New VB6ListItem(If(item Is Nothing, "", CStr(item)))
-            If index Is Nothing OrElse TypeOf index Is System.Reflection.Missing Then
+            If index Is Nothing OrElse TypeOf index Is System.Reflection.Missing OrElse CInt(index) = -1 Then
                 NewIndex = mItems.Add(li)
             Else
                 Dim i As Integer = CInt(index)

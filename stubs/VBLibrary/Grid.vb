@@ -1,7 +1,7 @@
 ' Stands in for the MSFlexGrid of the VB6 compatibility layer (VBLibrary.VB6MSFlexGrid, VB6FlexGrid) on a
 ' read-only Windows Forms DataGridView: every VB6 cell (fixed ones included) is a DataGridView cell;
 ' fixed rows/columns are frozen and drawn in the fixed colours. Rows, Cols, FixedRows, FixedCols,
-' TextMatrix, Row/Col/Text, RowSel/ColSel, ColWidth (twips), ColAlignment/FixedAlignment/CellAlignment,
+' TextMatrix, Row/Col/Text, RowSel/ColSel, ColWidth and Height (twips), ColAlignment/FixedAlignment/CellAlignment,
 ' FormatString, AddItem/Clear and the Click/DblClick/SelChange events behave as in VB6.
 Imports System.ComponentModel
 
@@ -58,6 +58,13 @@ Namespace VBLibrary
         End Sub
 
         Public Property Appearance As MSFlexGridLib.AppearanceSettings
+
+        ''' <summary>VB6 Height, in twips: the callers size the grid's rows by it (Height / 230).</summary>
+        Public Shadows ReadOnly Property Height As Integer
+            Get
+                Return CInt(VB6Events.PixelsToTwips(MyBase.Height))
+            End Get
+        End Property
         Public Property AllowBigSelection As Boolean = True
         Public Property FocusRect As MSFlexGridLib.FocusRectSettings = MSFlexGridLib.FocusRectSettings.flexFocusLight
         Public Property GridColorFixed As Color = SystemColors.ControlDark

@@ -97,7 +97,9 @@ Public Class PiecesTests
         Try
             f.Show()
             Application.DoEvents()
-            f.cmdSalva.Enabled = False
+            ' Salva sits in the edit frame, which Atribui (inclusion) enables.
+            f.cmdAtribui.PerformClick()
+            Assert.False(f.cmdSalva.Enabled)
             f.chkGeraHist.Value = 0
             Application.DoEvents()
             Assert.True(f.cmdSalva.Enabled)

@@ -137,6 +137,8 @@ Public Class ScreensTests
     <Fact>
     Public Sub CargosParaSelecaoWebGuardaOsMarcados()
         Dim cnx = Entra()
+        ' As picking the company in the main window: points the job table (P_EmpCargo) at it.
+        Assert.True(CR77Lib.CR_f77IniciaEmpresa())
         Dim f As New f76CargoParaSelecao
         Try
             f.Show()
