@@ -447,6 +447,7 @@ Partial Friend Class f77CadBasico
       '
       Me.cbESClassTrabEstrangeiro.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
       Me.cbESClassTrabEstrangeiro.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+      Me.cbESClassTrabEstrangeiro.Items.AddRange(New Object() {"", "1 - Visto permanente", "2 - Visto temporário", "3 - Asilado", "4 - Refugiado", "5 - Solicitante de refúgio", "6 - Residente fora do Brasil", "7 - Deficiente físico e com mais de 51 anos", "8 - Com residência provisória e anistiado, em situação irregular", "9 - Permanência no Brasil em razão de filhos ou cônjuge brasileiros", "10 - Beneficiado pelo acordo entre países do Mercosul", "11 - Dependente de agente diplomático e/ou consular", "12 - Beneficiado pelo Tratado de Amizade com Portugal"})
       Me.cbESClassTrabEstrangeiro.Location = New System.Drawing.Point(8, 24)
       Me.cbESClassTrabEstrangeiro.Name = "cbESClassTrabEstrangeiro"
       Me.cbESClassTrabEstrangeiro.Size = New System.Drawing.Size(434, 21)

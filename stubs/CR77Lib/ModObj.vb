@@ -386,18 +386,18 @@ Namespace Global.CR77Lib
         End Sub
 
         Public Shared Sub CR_f77RacaCorBusca(ByVal pCodPessoa As Object, ByRef pRacaCor As Object)
-            Dim s As String = T("SELECT pffRacaCor FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
-            If s <> "" Then pRacaCor = s
+            Dim c As String = T("SELECT pffRacaCor FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
+            If c <> "" Then pRacaCor = c
         End Sub
 
         Public Shared Sub CR_f77CotaPNEBusca(ByVal pCodPessoa As Object, ByRef pCota As Object)
-            Dim s As String = T("SELECT pffCotaPNE FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
-            If s <> "" Then pCota = s
+            Dim c As String = T("SELECT pffCotaPNE FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
+            If c <> "" Then pCota = c
         End Sub
 
         Public Shared Sub CR_f77CotaPNPBusca(ByVal pCodPessoa As Object, ByRef pCota As Object)
-            Dim s As String = T("SELECT pffCotaPNP FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
-            If s <> "" Then pCota = s
+            Dim c As String = T("SELECT pffCotaPNP FROM PESSOA_FIS_FUNC WHERE pffCodPessoa = ?", CInt(Val(S(pCodPessoa))))
+            If c <> "" Then pCota = c
         End Sub
 
         Public Shared Function CR_f77BuscaEstabilidadePCD(ByVal pCodPessoa As Object) As String
