@@ -1394,7 +1394,7 @@ CREATE TABLE SITUACAO (
   PRIMARY KEY (cadCodDetAssunto)
 );
 
--- from /work/scratch/ddl/business.sql (tables of the business stand-ins)
+-- tables of the suite stand-ins (stubs/)
 CREATE TABLE IF NOT EXISTS PESSOA_PESS (pesCodPessoa INT NOT NULL PRIMARY KEY);
 CREATE TABLE IF NOT EXISTS PESSOA_FISICA (pfiCodPessoa INT NOT NULL PRIMARY KEY);
 CREATE TABLE IF NOT EXISTS PESSOA_JURIDICA (pjuCodPessoa INT NOT NULL PRIMARY KEY);
@@ -1445,7 +1445,7 @@ CREATE TABLE IF NOT EXISTS RACACOR (cadCodDetAssunto VARCHAR(10) NOT NULL PRIMAR
 CREATE TABLE IF NOT EXISTS TIPBENEF (cadCodDetAssunto VARCHAR(10) NOT NULL PRIMARY KEY, cadDenominacao VARCHAR(60));
 CREATE TABLE IF NOT EXISTS SIS_OPCAO_MODULO (NroModulo INT NOT NULL, NroOpcao INT NOT NULL, Valor VARCHAR(255), PRIMARY KEY (NroModulo, NroOpcao));
 
--- from /work/scratch/ddl/core.sql (tables of the core stand-ins)
+-- tables of the suite stand-ins (stubs/)
 CREATE TABLE IF NOT EXISTS SIS_USUARIO (
   Codigo VARCHAR(30) NOT NULL PRIMARY KEY,
   Nome VARCHAR(60),
@@ -1571,7 +1571,7 @@ CREATE TABLE IF NOT EXISTS LOTACAO_GPS (
   PRIMARY KEY (lgpCodEmpresa, lgpNroFilial, lgpCodLotacao, lgpCodGRPS)
 );
 
--- from /work/scratch/ddl/ownclasses.sql (tables of the ownclasses stand-ins)
+-- tables of the program's own data classes that its SQL names nowhere else
 CREATE TABLE IF NOT EXISTS TIPO_PESSOA (
   tppCodTipoPessoa VARCHAR(100) NOT NULL,
   tppDenominacao VARCHAR(100) NULL,
@@ -2012,13 +2012,13 @@ CREATE TABLE IF NOT EXISTS TRN_CURSO (crsCodEmpresa VARCHAR(3) NOT NULL, crsCodC
 CREATE TABLE IF NOT EXISTS DOCUMENTO_GRUPO (CodGrupo VARCHAR(10) NOT NULL PRIMARY KEY, Denominacao VARCHAR(100) NULL);
 CREATE TABLE IF NOT EXISTS SELECAO_RESCISAO (rscCodPessoa INT NOT NULL PRIMARY KEY, rscDataRescisao DATETIME NULL);
 
--- from /work/scratch/ddl/pieces.sql (tables of the pieces stand-ins)
+-- tables of the program's own screens that its SQL names nowhere else
 CREATE TABLE IF NOT EXISTS RES_CARGO_SELECAO_WEB (
   cswCodEmpresa VARCHAR(80),
   cswCodCargo VARCHAR(80)
 );
 
--- from /work/scratch/ddl/business.sql (tables of the business stand-ins)
+-- tables of the suite stand-ins (stubs/)
 ALTER TABLE PESSOA_PESS
   ADD COLUMN IF NOT EXISTS pesNomeExtenso VARCHAR(60),
   ADD COLUMN IF NOT EXISTS pesNroFilial INT,
@@ -2261,12 +2261,12 @@ ALTER TABLE RACACOR ADD COLUMN IF NOT EXISTS cadCodDetAssunto VARCHAR(10), ADD C
 ALTER TABLE TIPBENEF ADD COLUMN IF NOT EXISTS cadCodDetAssunto VARCHAR(10), ADD COLUMN IF NOT EXISTS cadDenominacao VARCHAR(60);
 ALTER TABLE SIS_OPCAO_MODULO ADD COLUMN IF NOT EXISTS Descricao VARCHAR(100);
 
--- from /work/scratch/ddl/controls.sql (tables of the controls stand-ins)
+-- tables of the suite stand-ins (stubs/)
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppPesFisJur SMALLINT NULL;
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppPesFisCadastro SMALLINT NULL;
 ALTER TABLE LOTACAO ADD COLUMN IF NOT EXISTS lotHabilitado INT NULL;
 
--- from /work/scratch/ddl/core.sql (tables of the core stand-ins)
+-- tables of the suite stand-ins (stubs/)
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppCodAgrupMatr VARCHAR(3), ADD COLUMN IF NOT EXISTS tppCodEspAgrupMatr VARCHAR(3),
   ADD COLUMN IF NOT EXISTS tppCadNorRed INT, ADD COLUMN IF NOT EXISTS tppTipoVinculo INT, ADD COLUMN IF NOT EXISTS tppTipoContrESocial VARCHAR(3);
 ALTER TABLE CES_CARGO ADD COLUMN IF NOT EXISTS CodCBO VARCHAR(10);
@@ -2281,7 +2281,7 @@ ALTER TABLE RELDOC_DETAL ADD COLUMN IF NOT EXISTS rldNomeArquivo VARCHAR(255);
 ALTER TABLE TIPO_MOVIMENTACAO ADD COLUMN IF NOT EXISTS tpmCodLegal VARCHAR(10), ADD COLUMN IF NOT EXISTS tpmIndEmpresa VARCHAR(1),
   ADD COLUMN IF NOT EXISTS tpmIndFilial VARCHAR(1), ADD COLUMN IF NOT EXISTS tpmConvenio VARCHAR(1);
 
--- from /work/scratch/ddl/ownclasses.sql (tables of the ownclasses stand-ins)
+-- tables of the program's own data classes that its SQL names nowhere else
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppCodTipoPessoa VARCHAR(100) NULL;
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppDenominacao VARCHAR(100) NULL;
 ALTER TABLE TIPO_PESSOA ADD COLUMN IF NOT EXISTS tppCodAgrupMatr VARCHAR(100) NULL;

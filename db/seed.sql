@@ -3,82 +3,82 @@
 -- Company 001 "ZenbeTra Demonstração Ltda" with branch 1 "Matriz"; a few rows of each code table.
 -- Loaded by db/load.sh after db/schema.sql.
 
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT INTO CONTROLE_GLOBAL (ctlUltColab) SELECT 0 FROM DUAL WHERE NOT EXISTS (SELECT * FROM CONTROLE_GLOBAL);
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Valor) VALUES (4, 0, '0'), (4, 1, '1'), (4, 6, '0'), (4, 7, '0'), (4, 9, '0'), (4, 13, '30');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Aprovação de admissão (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 0;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Lotes de informação de admissão (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 1;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Movimentação do quadro de vagas (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 6;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Requisição de pessoal obrigatória (1 = sim)' WHERE NroModulo = 4 AND NroOpcao = 7;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Vinculação de documentos com o colaborador' WHERE NroModulo = 4 AND NroOpcao = 9;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Dias para o término do processo seletivo' WHERE NroModulo = 4 AND NroOpcao = 13;
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao) VALUES ('001', '01', 'Administração'), ('001', '02', 'Produção');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Prazo indeterminado'), ('2', 'Prazo determinado');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO MAOOBRA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Direta'), ('2', 'Indireta');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO MOTCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Vaga nova'), ('2', 'Substituição');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO TIPOSAL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Mensalista'), ('2', 'Horista');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO CODRECEB (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Crédito em conta');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO ESTCIVIL (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Solteiro(a)'), ('2', 'Casado(a)');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO GRAUINST (cadCodDetAssunto, cadDenominacao) VALUES ('7', 'Ensino médio completo'), ('9', 'Superior completo');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO NACIONAL (cadCodDetAssunto, cadDenominacao) VALUES ('10', 'Brasileira');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO CAD_GRUPO_FATOR (CodGrupoFator, DenominacaoGrupo) VALUES ('G1', 'Competências gerais');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO CAD_FATOR (CodGrupoFator, CodFator, DenominacaoFator) VALUES ('G1', 'F1', 'Comunicação');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO CAD_FATOR_GRAU (CodGrupoFator, CodFator, CodGrau, Descricao, NroPontos) VALUES ('G1', 'F1', '1', 'Básico', 10), ('G1', 'F1', '2', 'Avançado', 20);
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (1, 'Candidato de Exemplo', '', 1, 1, 1);
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO PESSOA_FISICA (pfiCodPessoa, pfiSexo) VALUES (1, '1');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao)
  VALUES ('001', 0, '', 1, 1, 1, 'Candidato de Exemplo', 1, '1');
--- rows from /work/scratch/ddl/business.sql
+-- rows the stand-ins and screens need
 UPDATE CONTROLE_GLOBAL SET ctlUltColab = 1 WHERE ctlUltColab < 1;
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_USUARIO (Codigo, Nome, Senha, Nivel, NomeNivel, PrivilegioNivel) VALUES
  ('ADMIN', 'Administrador', '240BE518FABD2724DDB6F04EEB1DA5967448D7E831C08C8FA822809F74C720A9', 0, 'Administrador', '11111'),
  ('RECRUT', 'Recrutador', 'D66455DE5D54B0FCD361FCF5AB9BA009C1ED816DB4A8582B57F45D3972DA825A', 1, 'Usuário', '11111');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_USUARIO_PERFIL (CodUsuario, CodPerfil) VALUES ('ADMIN', 'ADMIN'), ('RECRUT', 'RECRUT');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio, CustomID) VALUES
  ('RECRUT', 4, 'RELAT', '00000', ''),
  ('RECRUT', 4, 'ENTRDESLIG', '00000', ''),
  ('RECRUT', 4, 'CANDIDATO', '11101', ''),
  ('RECRUT', 4, 'PROCSEL', '11111', '');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_RESTRICAO_EMPRESA (CodEmpresa, TipoRestricao) VALUES ('001', 0);
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO EMPRESA (empCodEmpresa, empRazaoSocial) VALUES ('001', 'ZenbeTra Demonstração Ltda');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO FILIAL (filCodEmpresa, filNroFilial, filNomeFilial, filHabilitado) VALUES ('001', 1, 'Matriz', 0);
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Valor) VALUES
  (4, 0, '0'), (4, 1, '1'), (4, 6, '0'), (4, 7, '0'), (4, 9, '0'), (4, 13, '30'),
  (9, 1, '6'), (9, 2, '0'), (9, 3, '0'), (9, 4, '0'), (9, 26, '0'), (6, 13, '0');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES
  (1, 'NumMatr', '0'), (2, 'ControleMatricula', '1'), (3, 'MatriculaPorAgrupamento', '0'),
  (4, 'CodCargoNumerico', '0'), (5, 'CodHorarioNumerico', '0'), (6, 'CodProcSeletivoNumerico', '0');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_MASCARA_EDICAO (Tipo, Codigo, Mascara, Formato) VALUES
  (3, 'global', '#########-#', '@@@@@@@@@-@'), (4, 'global', '##.###.###/####-##', '@@.@@@.@@@/@@@@-@@'),
  (5, 'global', '##.###.#####/##', '@@.@@@.@@@@@/@@'), (6, 'global', '###.###.###-##', '@@@.@@@.@@@-@@'),
@@ -86,7 +86,7 @@ INSERT IGNORE INTO SIS_MASCARA_EDICAO (Tipo, Codigo, Mascara, Formato) VALUES
  (9, 'global', '##.##.##', '@@.@@.@@'), (11, 'global', '####-##', '@@@@-@@'), (20, 'global', '#######', '@@@@@@@'),
  (13, 'global', '###############', '@@@@@@@@@@@@@@@'), (14, 'global', '###.#####.##-#', '@@@.@@@@@.@@-@'),
  (15, 'global', '###########', '@@@@@@@@@@@'), (19, 'global', '###############', '@@@@@@@@@@@@@@@');
--- rows from /work/scratch/ddl/core.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (1, 'Confirma a saída?'),
  (12, 'Confirma a exclusão do registro?'),
@@ -109,11 +109,11 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (1019, 'Erro na tradução do comando SQL.'),
  (1020, 'Tipo de banco de dados não informado.'),
  (1021, 'Registro já existe.');
--- rows from /work/scratch/ddl/ownclasses.sql
+-- rows the stand-ins and screens need
 INSERT IGNORE INTO TIPO_DEPEND (tdpTipoDepend, tdpDescTpDepend, tdpValidoIRRF, tdpIRRFLimiteIdade, tdpValidoSF, tdpSFLimiteIdade) VALUES
   ('01', 'Filho(a)', 1, 21, 1, 14), ('02', 'Conjuge', 1, 0, 0, 0), ('99', 'Dependente Transitorio', 0, 0, 0, 0);
 
--- ---- the program's own code tables and registers (db helper) ----
+-- ---- the program's own code tables and registers ----
 -- person types (tppCodTipoPessoa as the screens quote it)
 INSERT IGNORE INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppCodEspAgrupMatr, tppPesFisJur, tppPesFisCadastro) VALUES
  ('1', 'Empregado', '', 1, 1), ('2', 'Estagiário', '', 1, 1), ('3', 'Prestador de serviço', '', 2, 1);
