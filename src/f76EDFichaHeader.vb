@@ -104,7 +104,7 @@ Friend Class f76EDFichaHeader
     Private Sub sHabilitaEdicao()
         cmdInclui.Enabled = True
         cmdExclui.Enabled = True
-        CRTBAR1.CR_SetBarra(IIf(lfModoEdicao = 1, "20211", "10211"))
+        CRTBAR1.CR_SetBarra(IIf(lfModoEdicao = 1, "20211", "10111"))
     End Sub
 
     Private Sub lstFichas_Click() Handles lstFichas.Click

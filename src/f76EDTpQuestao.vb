@@ -113,7 +113,7 @@ Friend Class f76EDTpQuestao
             Loop
         End With
         lfModoEdicao = 2
-        CRTBAR1.CR_SetBarra("10211")
+        CRTBAR1.CR_SetBarra("10111")
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado

@@ -776,7 +776,6 @@ Partial Class sDepend
         Me.cmdImpVac.TabIndex = 26
         Me.cmdImpVac.Text = "Im&prime"
         Me.cmdImpVac.UseVisualStyleBackColor = False
-        Me.cmdImpVac.Visible = False
         '
         'txNomeDepVc
         '

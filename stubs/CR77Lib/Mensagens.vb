@@ -3,7 +3,8 @@
 ' log ZenbeTra.log in the session's temp folder.
 ' Under automation: when the environment variable ZENBETRA_MSG_LOG names a file, no box is shown;
 ' the message is appended to that file and the box's default button is returned (the first
-' button, or the second when the style asks for DefaultButton2).
+' button, or the second when the style asks for DefaultButton2). A box that asks Yes/No gets the
+' answer that ZENBETRA_MSG_ANSWER names (Yes or No) instead, when a test sets it.
 Imports CR77LibLogin
 
 Namespace Global.CR77Lib
@@ -36,6 +37,8 @@ Namespace Global.CR77Lib
                 System.IO.File.AppendAllText(arq, pTitulo & "|" & pTexto.Replace(vbCrLf, " / ") & vbLf)
                 Dim botoes As Integer = pEstilo And 7
                 Dim segundo As Boolean = (pEstilo And 256) <> 0
+                Dim resposta As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_ANSWER")
+                If (botoes = 3 OrElse botoes = 4) AndAlso resposta <> "" Then segundo = (resposta = "No")
                 Select Case botoes
                     Case 1 : Return If(segundo, MsgBoxResult.Cancel, MsgBoxResult.Ok)
                     Case 2 : Return If(segundo, MsgBoxResult.Retry, MsgBoxResult.Abort)

@@ -33,6 +33,17 @@ Public Class ScreensTests
         rs.Close()
     End Function
 
+    ''' <summary>Clicks Exclui on pBarra (offered for the record shown), answering Yes to the confirmation.</summary>
+    Private Shared Sub ExcluiConfirmando(ByVal pBarra As CRToolBar80.CRTBAR)
+        Assert.True(pBarra.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBExclui))
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
+        Try
+            Clica(pBarra, CRToolBar80.crEnumTBBotoes.crTBExclui)
+        Finally
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub GrupoDeQuestoesEIncluidoAlteradoEExcluido()
         Dim cnx = Entra()
@@ -52,6 +63,9 @@ Public Class ScreensTests
             f.txDenominacao.Text = "Grupo alterado"
             Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
             Assert.Equal(1, Conta(cnx, "SELECT COUNT(*) FROM RES_QUESTAO_GRUPO WHERE egrCodGrupo = 'TG' AND egrDenominacao = 'Grupo alterado'"))
+            f.lstGrupos.SelectedIndex = f.lstGrupos.FindString("TG - ")
+            ExcluiConfirmando(f.CRTBAR1)
+            Assert.Equal(0, Conta(cnx, "SELECT COUNT(*) FROM RES_QUESTAO_GRUPO WHERE egrCodGrupo = 'TG'"))
         Finally
             f.Dispose()
             cnx.Execute("DELETE FROM RES_QUESTAO_GRUPO WHERE egrCodGrupo = 'TG'")
@@ -59,7 +73,7 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
-    Public Sub TipoDeQuestaoGravaSeusTitulosDeColuna()
+    Public Sub TipoDeQuestaoGravaSeusTitulosDeColunaEExcluiComEles()
         Dim cnx = Entra()
         Dim f As New f76EDTpQuestao
         Dim codigo As String = ""
@@ -74,6 +88,18 @@ Public Class ScreensTests
             Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
             Assert.Equal(3, Conta(cnx, "SELECT etqNroColunas FROM RES_ENTRDESL_TPQUESTAO WHERE etqTipoQuestao = " & codigo))
             Assert.Equal(3, Conta(cnx, "SELECT COUNT(*) FROM RES_TPQUESTAO_TITCOL WHERE etcTipoQuestao = " & codigo))
+            ' Picked again, renamed with one column less and saved; then deleted with its titles.
+            f.lstTipos.SelectedIndex = f.lstTipos.FindString(codigo & " - ")
+            Assert.Equal("Satisfação", f.txDenominacao.Text)
+            f.txDenominacao.Text = "Satisfação geral"
+            f.txColunas.Text = "Ruim" & vbCrLf & "Bom"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal(2, Conta(cnx, "SELECT etqNroColunas FROM RES_ENTRDESL_TPQUESTAO WHERE etqTipoQuestao = " & codigo & " AND etqDenominacao = 'Satisfação geral'"))
+            Assert.Equal(2, Conta(cnx, "SELECT COUNT(*) FROM RES_TPQUESTAO_TITCOL WHERE etcTipoQuestao = " & codigo))
+            f.lstTipos.SelectedIndex = f.lstTipos.FindString(codigo & " - ")
+            ExcluiConfirmando(f.CRTBAR1)
+            Assert.Equal(0, Conta(cnx, "SELECT COUNT(*) FROM RES_ENTRDESL_TPQUESTAO WHERE etqTipoQuestao = " & codigo))
+            Assert.Equal(0, Conta(cnx, "SELECT COUNT(*) FROM RES_TPQUESTAO_TITCOL WHERE etcTipoQuestao = " & codigo))
         Finally
             f.Dispose()
             If codigo <> "" Then
@@ -84,9 +110,11 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
-    Public Sub QuestaoPedeGrupoETipoAntesDeGravar()
+    Public Sub QuestaoPedeGrupoETipoEEIncluidaAlteradaEExcluida()
         Dim cnx = Entra()
         cnx.Execute("DELETE FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901'")
+        cnx.Execute("INSERT INTO RES_QUESTAO_GRUPO (egrCodGrupo, egrDenominacao) VALUES ('TQ', 'Grupo da questão')")
+        cnx.Execute("INSERT INTO RES_ENTRDESL_TPQUESTAO (etqTipoQuestao, etqDenominacao, etqTipoResposta, etqNroColunas) VALUES (9904, 'Texto livre', 1, 0)")
         Dim f As New f76EDQuestoes
         Try
             f.Show()
@@ -97,8 +125,23 @@ Public Class ScreensTests
             ' Without group and type nothing is written.
             Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
             Assert.Equal(0, Conta(cnx, "SELECT COUNT(*) FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901'"))
+            f.cbGrupo.ListIndex = f.cbGrupo.FindStringExact("TQ - Grupo da questão")
+            f.cbTipo.ListIndex = f.cbTipo.FindStringExact("9904 - Texto livre")
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal(1, Conta(cnx, "SELECT COUNT(*) FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901' AND eqsCodGrupo = 'TQ' AND eqsTipoQuestao = 9904"))
+            f.lstQuestoes.SelectedIndex = f.lstQuestoes.FindString("9901 - ")
+            Assert.Equal("Por que saiu?", f.txTexto.Text)
+            f.txTexto.Text = "Por que pediu demissão?"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal(1, Conta(cnx, "SELECT COUNT(*) FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901' AND eqsTexto = 'Por que pediu demissão?'"))
+            f.lstQuestoes.SelectedIndex = f.lstQuestoes.FindString("9901 - ")
+            ExcluiConfirmando(f.CRTBAR1)
+            Assert.Equal(0, Conta(cnx, "SELECT COUNT(*) FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901'"))
         Finally
             f.Dispose()
+            cnx.Execute("DELETE FROM RES_ENTRDESL_QUESTAO WHERE eqsCodQuestao = '9901'")
+            cnx.Execute("DELETE FROM RES_QUESTAO_GRUPO WHERE egrCodGrupo = 'TQ'")
+            cnx.Execute("DELETE FROM RES_ENTRDESL_TPQUESTAO WHERE etqTipoQuestao = 9904")
         End Try
     End Sub
 
