@@ -93,93 +93,40 @@ Partial Friend Class f77LoteInfoAdm
 					Exit Sub
 				End If
 				Call sLimpaCampos()
-				txCampo(0).Text = fCampo("liaCodLote")
-				txCampo(1).Text = fCampo("liaDenomLote")
-				txCampo(2).Text = fCampo("liaCodEmpresa")
+				Call sMostraCamposLote(LIA_ds, txCampo, txeCampo, chkOpc, opOpc)
 				lblEmpresa.Caption = fCampo("empRazaoSocial")
-				txCampo(3).Text = fCampo("liaNroFilial")
 				lblFilial.Caption = fCampo("filNomeFilial")
 				lsCodLotac = fCampo("liaCodLotacao")
 				txCampo(4).Text = VB6Methods.Format6(lsCodLotac, "!" & Lotacformat, 0, 0)
 				lblLotac.Caption = fCampo("lotDenominacao")
-				txCampo(5).Text = fCampo("liaTipoPessoa")
 				lblTipoPessoa.Caption = fCampo("tppDenominacao")
-				txCampo(6).Text = fCampo("liaEstadoCivil")
 				lblEstCiv.Caption = fCampo("ECV")
-				txCampo(7).Text = fCampo("liaNacionalidade")
 				lblNacion.Caption = fCampo("NAC")
-				txCampo(8).Text = fCampo("liaGrauInstrucao")
 				lblGrauInstr.Caption = fCampo("GRI")
-				txCampo(9).Text = fCampo("liaEndRua")
-				txCampo(10).Text = fCampo("liaEndNumero")
-				txCampo(11).Text = fCampo("liaEndComplem")
-				txCampo(12).Text = fCampo("liaEndBairro")
-				txCampo(13).Text = fCampo("liaEndCidade")
-				txCampo(14).Text = fCampo("liaEndEstado")
-				txCampo(15).Text = fCampo("liaTipoContrato")
 				lblTpContr.Caption = fCampo("TPC")
-				txCampo(16).Text = fCampo("liaMotivoContrato")
 				lblMotivo.Caption = fCampo("MOC")
-				txCampo(17).Text = fCampo("liaTipoSalario")
 				lblTpSal.Caption = fCampo("TPS")
-				txCampo(18).Text = fCampo("liaCodRecebimento")
 				lblCdReceb.Caption = fCampo("CRB")
-				txCampo(19).Text = fCampo("liaCodGRPS")
-				txCampo(20).Text = fCampo("liaCodMaoObra")
 				lblMaoObra.Caption = fCampo("MAO")
-				txCampo(21).Text = fCampo("liaCodBancoPgto")
 				lblBanco.Caption = fCampo("bcoNomeBanco")
-				txCampo(22).Text = fCampo("liaCategTrab")
-				txCampo(23).Text = fCampo("liaClasseContrib")
-				txCampo(24).Text = fCampo("liaOcorrencia")
-				txCampo(25).Text = fCampo("liaCodSindicato")
-				txCampo(26).Text = fCampo("liaCodHorario")
-				txCampo(27).Text = fCampo("liaDiasVlTransp")
 				txCampo(29).Text = fCampo("liaTipoBeneficiario")
 				txCampo(30).Text = fCampo("liaCodAlojamento")
 				txCampo(31).Text = fCampo("liaCodSubcontratado")
 				lblNomeSubContratado.Caption = fCampo("SUB")
-				txCampo(34).Text = fCampo("liaMotivoHistSalario")
 				lblHistAdm.Caption = fCampo("HSL")
-				txCampo(35).Text = fCampo("liaRAISTpAdmissao")
 				lblTpAdmRAIS.Caption = fCampo("TAR")
-				txCampo(36).Text = fCampo("liaRAISTpSalario")
 				lblTpSalRAIS.Caption = fCampo("TSR")
-				txCampo(37).Text = fCampo("liaRAISTpVinculo")
 				lblVinculo.Caption = fCampo("VIR")
-				txCampo(38).Text = fCampo("liaRacaCor")
 				lblRacaCor.Caption = fCampo("RCCO")
-				txCampo(39).Text = fCampo("liaFGTSTpAdmissao")
 				lblTpAdmFGTS.Caption = fCampo("TAF")
-				txCampo(40).Text = fCampo("liaFGTSCodBanco")
-				txCampo(41).Text = fCampo("liaCAGEDTpAdmissao")
 				lblTpAdmCAGED.Caption = fCampo("TAC")
-				txCampo(42).Text = fCampo("liaNroPontosBeneficio")
 
-				' CEP and the three contract dates take their masks before the text.
-				txeCampo(0).Mask = "#####-###"
-				txeCampo(0).Text = fCampo("liaEndCEP")
-				For i = 1 To 3
-					txeCampo(i).Mask = "##/##/####"
-				Next
-				txeCampo(1).Text = fData("liaDtInicioContrato")
-				txeCampo(2).Text = fData("liaDtTerminoContrato")
-				txeCampo(3).Text = fData("liaDtTermProrrogContr")
+				txeCampo(3).Mask = "##/##/####"
+				txeCampo(3).Text = fDataLote(LIA_ds, "liaDtTermProrrogContr")
 
-				chkOpc(0).Value = IIf(fCampo("liaGeraHistLot") = "1", 1, 0)
-				chkOpc(2).Value = Val(fCampo("liaRAISPartcipa"))
 				chkOpc(4).Value = Val(fCampo("liaRequisVaga"))
 				chkOpc(5).Value = Val(fCampo("liaDireitoBaixada"))
 				chkOpc(6).Value = Val(fCampo("liaAlojar"))
-				' Sex: "" not informed, "0" male, "1" female.
-				chkOpc(1).Value = IIf(fCampo("liaSexo") = "", 0, 1)
-				If fCampo("liaSexo") <> "" Then opOpc(IIf(fCampo("liaSexo") = "1", 1, 0)).Value = True
-				' RAIS commission: 0 none, 1 pure, 2 mixed.
-				Select Case Val(fCampo("liaRAISComissao"))
-					Case 1 : opOpc(4).Value = True
-					Case 2 : opOpc(5).Value = True
-					Case Else : opOpc(6).Value = True
-				End Select
 
 
 				lCodPessoaSup = Val(fCampo("liaCodPessoaSuperv"))
@@ -239,52 +186,12 @@ Trata_Erro:
 		With oLoteInfo
 			.CodLote = Trim(txCampo(0).Text)
 			.BuscaChave()
-			.DenomLote = txCampo(1).Text
-			.CodEmpresa = txCampo(2).Text
-			.NroFilial = Val(txCampo(3).Text)
+			Call sGravaCamposLote(oLoteInfo, txCampo, txeCampo, chkOpc, opOpc)
 			.CodLotacao = lsCodLotac
-			.GeraHistLot = CStr(chkOpc(0).Value)
-			.TipoPessoa = txCampo(5).Text
-			.EstadoCivil = txCampo(6).Text
-			.Nacionalidade = txCampo(7).Text
-			.GrauInstrucao = txCampo(8).Text
-			.EndRua = txCampo(9).Text
-			.EndNumero = txCampo(10).Text
-			.EndComplem = txCampo(11).Text
-			.EndBairro = txCampo(12).Text
-			.EndCidade = txCampo(13).Text
-			.EndEstado = txCampo(14).Text
-			.EndCEP = CRLib80.CRBiblioteca.GetTextBoxValue(txeCampo(0))
-			.TipoContrato = txCampo(15).Text
-			.MotivoContrato = txCampo(16).Text
-			.TipoSalario = txCampo(17).Text
-			.CodRecebimento = txCampo(18).Text
-			.CodGRPS = Val(txCampo(19).Text)
-			.CodMaoObra = txCampo(20).Text
-			.CodBancoPgto = txCampo(21).Text
-			.CategTrab = txCampo(22).Text
-			.ClasseContrib = txCampo(23).Text
-			.Ocorrencia = txCampo(24).Text
-			.CodSindicato = txCampo(25).Text
-			.CodHorario = txCampo(26).Text
-			.DiasVlTransp = Val(txCampo(27).Text)
-			.CodCargo = txCampo(28).Text
 			.TipoBeneficiario = txCampo(29).Text
 			.CodAlojamento = txCampo(30).Text
 			.CodSubcontratado = txCampo(31).Text
-			.ValorSalario = CDbl(txCampo(33).Text)
-			.MotivoHistSalario = txCampo(34).Text
-			.RAISTpAdmissao = txCampo(35).Text
-			.RAISTpSalario = txCampo(36).Text
-			.RAISTpVinculo = txCampo(37).Text
-			.RacaCor = txCampo(38).Text
-			.FGTSTpAdmissao = txCampo(39).Text
-			.FGTSCodBanco = txCampo(40).Text
-			.CAGEDTpAdmissao = txCampo(41).Text
-			.NroPontosBeneficio = Val(txCampo(42).Text)
-			.DtInicioContrato = fDataTela(1)
-			.DtTerminoContrato = fDataTela(2)
-			.DtTermProrrogContr = fDataTela(3)
+			.DtTermProrrogContr = fDataTelaLote(txeCampo(3))
 			.CodTabSalarial = sCodTabela
 			.DtVigTabSal = dDataVigencia
 			.NivelSalarial = iNroNivel
@@ -293,13 +200,6 @@ Trata_Erro:
 			.RequisVaga = chkOpc(4).Value
 			.DireitoBaixada = chkOpc(5).Value
 			.Alojar = chkOpc(6).Value
-			.RAISPartcipa = chkOpc(2).Value
-			If chkOpc(1).Value = 0 Then
-				.Sexo = ""
-			Else
-				.Sexo = IIf(opOpc(1).Value, "1", "0")
-			End If
-			.RAISComissao = IIf(opOpc(4).Value, 1, IIf(opOpc(5).Value, 2, 0))
 			.CodPessoaSuperv = IIf(lCodPessoaSup > 0, lCodPessoaSup, 0)
 
 			.Salva(IIf(S_ZenbeTra.S_Filhacad(1).Modo = 1, 1, 2))
@@ -326,19 +226,7 @@ Trata_Erro:
 
 	''' <summary>The column of the current LOTE_INFO_ADM row as text ("" for NULL).</summary>
 	Private Function fCampo(ByVal pNome As String) As String
-		fCampo = Trim(CStr(LIA_ds.Fields(pNome).Value & ""))
-	End Function
-
-	''' <summary>A date column as dd/mm/yyyy ("" for NULL).</summary>
-	Private Function fData(ByVal pNome As String) As String
-		If IsDBNull(LIA_ds.Fields(pNome).Value) Then Return ""
-		Return VB6Methods.Format6(LIA_ds.Fields(pNome).Value, "dd/mm/yyyy", 0, 0)
-	End Function
-
-	''' <summary>The date typed in txeCampo(pIndice), "" when left blank.</summary>
-	Private Function fDataTela(ByVal pIndice As Short) As String
-		If CRLib80.CRBiblioteca.GetTextBoxValue(txeCampo(pIndice)) = "" Then Return ""
-		Return txeCampo(pIndice).FormattedText
+		fCampo = fCampoLote(LIA_ds, pNome)
 	End Function
 
 End Class
