@@ -34,7 +34,7 @@ Public Class ScreensTests
     End Function
 
     ''' <summary>Clicks Exclui on pBarra (offered for the record shown), answering Yes to the confirmation.</summary>
-    Private Shared Sub ExcluiConfirmando(ByVal pBarra As CRToolBar80.CRTBAR)
+    Friend Shared Sub ExcluiConfirmando(ByVal pBarra As CRToolBar80.CRTBAR)
         Assert.True(pBarra.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBExclui))
         Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
         Try
