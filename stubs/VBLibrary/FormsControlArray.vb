@@ -102,7 +102,9 @@ Namespace VBLibrary
                 For Each f As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
                     If GetType(IVB6ControlArray).IsAssignableFrom(f.FieldType) Then
                         Dim arr As IVB6ControlArray = TryCast(f.GetValue(owner), IVB6ControlArray)
-                        If arr IsNot Nothing Then arr.BindTo(owner, f.Name)
+                        ' a WithEvents array is stored in a field _<array> behind its property <array>
+                        Dim wev As System.Runtime.CompilerServices.AccessedThroughPropertyAttribute = f.GetCustomAttribute(Of System.Runtime.CompilerServices.AccessedThroughPropertyAttribute)()
+                        If arr IsNot Nothing Then arr.BindTo(owner, If(wev Is Nothing, f.Name, wev.PropertyName))
                     End If
                 Next
                 t = t.BaseType
