@@ -303,7 +303,9 @@ Namespace VBLibrary
             End Get
         End Property
 
-        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbTwips
+        ''' <summary>The form's scale: by default the pixels its controls are placed and sized in, so that
+        ''' ScaleWidth/ScaleHeight and the controls' Left/Top/Width/Height agree.</summary>
+        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbPixels
 
         Public Property ScaleWidth As Single
             Get
