@@ -77,9 +77,9 @@ Friend Module LoteInfoAdmTela
 
 		chkOpc(0).Value = IIf(fCampoLote(pDs, "liaGeraHistLot") = "1", 1, 0)
 		chkOpc(2).Value = Val(fCampoLote(pDs, "liaRAISPartcipa"))
-		' Sex: "" not informed, "0" male, "1" female.
-		chkOpc(1).Value = IIf(fCampoLote(pDs, "liaSexo") = "", 0, 1)
-		If fCampoLote(pDs, "liaSexo") <> "" Then opOpc(IIf(fCampoLote(pDs, "liaSexo") = "1", 1, 0)).Value = True
+		' Sex: "9" not informed (as the readers of the batch take it), "0" male, "1" female.
+		chkOpc(1).Value = IIf(fCampoLote(pDs, "liaSexo") = "9", 0, 1)
+		If fCampoLote(pDs, "liaSexo") <> "9" Then opOpc(IIf(fCampoLote(pDs, "liaSexo") = "1", 1, 0)).Value = True
 		' RAIS commission: 0 none, 1 pure, 2 mixed.
 		Select Case Val(fCampoLote(pDs, "liaRAISComissao"))
 			Case 1 : opOpc(4).Value = True
@@ -135,7 +135,7 @@ Friend Module LoteInfoAdmTela
 			.DtTerminoContrato = fDataTelaLote(txeCampo(2))
 			.RAISPartcipa = chkOpc(2).Value
 			If chkOpc(1).Value = 0 Then
-				.Sexo = ""
+				.Sexo = "9"
 			Else
 				.Sexo = IIf(opOpc(1).Value, "1", "0")
 			End If
