@@ -316,11 +316,12 @@ TrataErro:
 	
 	Private Sub cmdImpVac_Click() Handles cmdImpVac.Click
 		With f76CadDependSFImp
-			.CR_Candidato = P_colCandidato
-			.CR_CodPessoa = P_colCodPessoa
-			.CR_Matricula = P_colNroMatric
-			.CR_NroFilial = P_colNroFilial
-			.CR_CodAgrupMatr = P_colCodAgrupMatr
+			' The pre-registered person shown: its code (the matrícula typed), branch and grouping.
+			.CR_Candidato = 0
+			.CR_CodPessoa = lCodPessoa
+			.CR_Matricula = P_CodPreCad
+			.CR_NroFilial = oPreCadAdm.NroFilial
+			.CR_CodAgrupMatr = oPreCadAdm.CodAgrupMatr
 			.CR_Exibe()
 		End With
 	End Sub
