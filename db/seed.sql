@@ -20,7 +20,7 @@ UPDATE SIS_OPCAO_MODULO SET Descricao = 'Vinculação de documentos com o colabo
 -- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Dias para o término do processo seletivo' WHERE NroModulo = 4 AND NroOpcao = 13;
 -- rows the stand-ins and screens need
-INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao) VALUES ('001', '01', 'Administração'), ('001', '02', 'Produção');
+INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao, lotHabilitado) VALUES ('001', '01', 'Administração', 0), ('001', '02', 'Produção', 0);
 -- rows the stand-ins and screens need
 INSERT IGNORE INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Prazo indeterminado'), ('2', 'Prazo determinado');
 -- rows the stand-ins and screens need
@@ -210,3 +210,42 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- Admissão Coletiva: medical exam codes (the opinions are PARECMED above) and a document category with its document
+INSERT IGNORE INTO EXAME_MEDICO (exmCodEmpresa, exmCodExameMedico, exmDenominacao) VALUES ('001', 'CLI', 'Exame Clínico'), ('001', 'ACV', 'Acuidade Visual');
+INSERT INTO RELDOC_HEADER (rlhCodident, rlhDenominacao) VALUES ('CTR', 'Contratação');
+INSERT INTO RELDOC_DETAL (rldCodIdent, rldCodDetal, rldDenominacao, rldNomeArquivo, rldNroModulo, rldNivelAcesso, rldIdDono, rldCodPerfil) VALUES ('CTR', 1, 'Contrato de Trabalho', 'CONTRATO.RPT', 4, 0, 0, '');
+-- messages of Admissão Coletiva
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'O nome deve ser informado.'),
+ (30, 'Máscara de edição do CNPJ (CGC) não cadastrada.'),
+ (31, 'Máscara de edição do CEI não cadastrada.'),
+ (32, 'Máscara de edição do CPF não cadastrada.'),
+ (45, 'Tipo de pessoa não encontrado.'),
+ (118, 'Data da vacina inválida.'),
+ (124, 'Informe o tipo da vacina e um número de dose maior que zero.'),
+ (128, 'A matrícula não pode ser negativa.'),
+ (168, 'A matrícula deve ser numérica.'),
+ (193, 'Feche as telas de cadastro abertas antes de continuar.'),
+ (216, 'Não existem funções a serem impressas.'),
+ (217, 'Não existem riscos a serem impressos.'),
+ (218, 'Preencha os campos da ficha do pré-cadastro para excluir o risco.'),
+ (219, 'Tipo de estrutura física não encontrado para a empresa; a estrutura foi ignorada.'),
+ (276, 'CPF inválido. Confirma assim mesmo?'),
+ (278, 'PIS inválido. Confirma assim mesmo?'),
+ (283, 'A suspensão e o reinício do salário-família não podem ser no mesmo mês.'),
+ (313, 'A matrícula deve ser informada.'),
+ (346, 'Informe antes o código do sindicato.'),
+ (349, 'Valor numérico inválido.'),
+ (394, 'Nenhum documento foi selecionado.'),
+ (423, 'Registro não encontrado para alteração.'),
+ (429, 'Informe o nome, ou parte dele, a pesquisar.'),
+ (457, 'A matrícula não está na lista carregada. Carregar a lista a partir dela?'),
+ (466, 'Matrícula inválida: o maior número aceito é 2.147.483.647.'),
+ (475, 'O código do benefício deve ser informado.'),
+ (476, 'O código do plano deve ser informado.'),
+ (517, 'Informe a identificação do usuário.'),
+ (518, 'Informe a senha do usuário.'),
+ (520, 'A senha deve ter no mínimo 6 caracteres.'),
+ (540, 'Não há valores cadastrados para este benefício, plano e tipo de beneficiário.'),
+ (606, 'Não há níveis de lotação cadastrados.'),
+ (968, 'A lista negra (parâmetro global 1001) não foi informada.');
