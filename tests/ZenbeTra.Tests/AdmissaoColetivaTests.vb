@@ -1,0 +1,184 @@
+' Admissão Coletiva (jobs 28-32) behind the licence: the summary that ends a collective admission,
+' the batch's sex left "not informed", the functional data typed on sCadFunc and the vaccines print
+' of the pre-registered person shown.
+' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
+' named by ZENBETRA_MSG_LOG.
+Imports ZenbeTra
+
+Public Class AdmissaoColetivaTests
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_coletiva_msgs.txt"))
+    End Sub
+
+    Private Shared Function Entra() As ADODB.Connection
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        CR77LibLogin.HSIS.CustomID = "CST0001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    Private Shared Function Valor(ByVal cnx As ADODB.Connection, ByVal pSql As String) As String
+        Dim rs = cnx.Execute(pSql)
+        Valor = If(rs.EOF, "", CStr(rs.Fields(0).Value & ""))
+        rs.Close()
+    End Function
+
+    <Fact>
+    Public Sub ResumoDaAdmissaoColetivaAbreComALista()
+        Entra()
+        ' As sSelAdm ends a collective admission: the log of the run, then its summary, modal.
+        IO.File.WriteAllLines(CR77LibLogin.HSIS.DiretorioTemp & "ADMMASSA" & Format(CR77LibLogin.HSIS.NroEstacao, "00") & ".LOG", {"Admitido: Ana", "Admitido: Bruno"})
+        S_ZenbeTra.P_TipoResumo = 1
+        Dim f As New sResumo
+        Dim visto As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               ' A box (no Courier New font on the machine) is answered first.
+                               Dim box = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x IsNot f AndAlso x.Modal)
+                               If box IsNot Nothing Then box.Close() : Return
+                               t.Stop()
+                               visto = f.ClientRectangle.Contains(f.List1.Bounds) & " " & f.ClientRectangle.Contains(f.cmdOK.Bounds) & " " & (f.List1.Height > 0)
+                               f.cmdOK.PerformClick()
+                           End Sub
+        t.Start()
+        Try
+            f.Show(1)
+            Assert.Equal("True True True", visto)
+        Finally
+            t.Stop()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoteComSexoNaoInformadoGravaNoveEOMostraDesmarcado()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T29'")
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        Dim f As New sLoteInfoAdm
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.cmdoper(1).PerformClick()
+            Application.DoEvents()
+            f.txCampo(0).Text = "T29"
+            f.txCampo(1).Focus()
+            Application.DoEvents()
+            f.txCampo(1).Text = "Lote sem sexo"
+            f.txCampo(2).Text = "001"
+            f.txCampo(3).Text = "1"
+            f.txCampo(5).Text = "1"
+            f.txCampo(33).Text = "1500"
+            f.txCampo(34).Text = "01"
+            Assert.Equal(0, CInt(f.chkOpc(1).Value))
+            f.cmdoper(4).PerformClick()
+            Application.DoEvents()
+            ' 9 is "not informed" for the readers of the batch (Seleção de Inativos, sCadBasico).
+            Assert.Equal("9", Valor(cnx, "SELECT liaSexo FROM LOTE_INFO_ADM WHERE liaCodLote = 'T29'"))
+            Dim o As New oLoteInfoAdm
+            CR77LibLogin.SetaConexao(o.BD)
+            o.TipoBanco = CR77LibLogin.HSIS.BDClasse
+            o.CodLote = "T29"
+            o.MontaSet()
+            Assert.False(o.Sexo <> 9)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T29'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CadastroFuncionalSalvaODigitadoESaiPeloBotao()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Funcional'")
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        ' As the menu Manutenção / Pré-Cadastro opens it: a new pre-registration, saved by name.
+        Dim p As sPessAcesso = Global.ZenbeTra.My.MyProject.Forms.sPessAcesso
+        Try
+            p.Show()
+            Application.DoEvents()
+            p.cmdInclui.PerformClick()
+            p.txNome.Text = "Teste Funcional"
+            p.cmdSalva.PerformClick()
+            Application.DoEvents()
+            Dim cod As String = Valor(cnx, "SELECT prcCodPreCad FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Funcional'")
+            Assert.NotEqual("", cod)
+            For Each b In Application.OpenForms.OfType(Of sCadBasico)().ToList()
+                b.Dispose()
+            Next
+            p.cmdCadastros(1).PerformClick()
+            Application.DoEvents()
+            Dim c As sCadFunc = Application.OpenForms.OfType(Of sCadFunc)().Single()
+            Assert.False(c.cmdOper(1).Enabled)
+            c.txCampo(0).Text = "01"
+            ' Typing is a change: Salva is offered.
+            Assert.True(c.cmdOper(1).Enabled)
+            For Each i In {1, 2, 3, 4, 6, 10, 11, 16, 22, 30}
+                c.txCampo(i).Text = "1"
+            Next
+            c.txCampo(5).Text = "2100"
+            c.txCampo(21).Text = "2100"
+            c.txCampo(7).Text = "001"
+            For Each i In {0, 3, 5}
+                c.txeCampo(i).Mask = "##/##/####"
+                c.txeCampo(i).Text = "02/03/2026"
+            Next
+            c.cmdOper(1).PerformClick()
+            Application.DoEvents()
+            Assert.Equal(2100, CDbl(Valor(cnx, "SELECT prcValorSalario FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = " & cod)))
+            c.cmdOper(0).PerformClick()
+            Application.DoEvents()
+            Assert.True(c.IsDisposed OrElse Not c.Visible)
+        Finally
+            For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is sCadFunc OrElse TypeOf x Is sCadBasico).ToList()
+                f.Dispose()
+            Next
+            p.Dispose()
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Funcional'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VacinasImprimeOPreCadastroMostrado()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9720")
+        cnx.Execute("DELETE FROM DEPENDENTE_ADM WHERE dpaCodPreCad = 9720")
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa) VALUES (9720, '001', 1, '', 'Teste Vacina', '1')")
+        cnx.Execute("INSERT INTO DEPENDENTE_ADM (dpaBenefAssMedica, dpaBenefPenJudic, dpaBeneficiario, dpaCPFNumeroDigito, dpaCodPreCad, dpaDataNascDep, dpaEstadoCivil, dpaEstudante, dpaIdPrevind, dpaNomeDepend, dpaNomeMae, dpaNroDepend, dpaSexoDepend, dpaTipoBeneficiario, dpaTipoDepend) VALUES (0, 0, 0, '', 9720, '2015-10-10', '', 0, 0, 'Filho Vacina', '', 1, '0', '1', '01')")
+        Dim d As New sDepend
+        Try
+            d.Show()
+            Application.DoEvents()
+            d.txNroMatric.Text = "9720"
+            d.cmdMostra.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Teste Vacina", d.txExibeNome.Caption)
+            ' The dependent picked in the grid opens the vaccines tab.
+            d.grDep.Row = 1
+            d.grDep.Col = 0
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.grDep, {EventArgs.Empty})
+            d.SSTab1.Tab = 2
+            Application.DoEvents()
+            d.cmdImpVac.PerformClick()
+            Application.DoEvents()
+            Dim i As f76CadDependSFImp = Application.OpenForms.OfType(Of f76CadDependSFImp)().Single()
+            Try
+                i.optOpc(2).Value = True
+                i.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBImprime)
+                Application.DoEvents()
+                Dim job As String = CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho
+                Assert.Contains("{MATRICULA_EXTERNA.mteNroFilial} = 1 ", job)
+                Assert.Contains("{MATRICULA_EXTERNA.mteNroMatrExterno} = 9720", job)
+            Finally
+                i.Dispose()
+            End Try
+        Finally
+            d.Dispose()
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9720")
+            cnx.Execute("DELETE FROM DEPENDENTE_ADM WHERE dpaCodPreCad = 9720")
+        End Try
+    End Sub
+
+End Class
