@@ -1,6 +1,6 @@
 ' Stands in for CRSelEmp80 (the suite's company selector control, CREMP): a list of the companies of
-' EMPRESA ("code - name"); choosing one sets CR_CodEmpresa and raises Resposta(True); Erro reports a
-' database error.
+' EMPRESA ("code - name"); choosing one sets CR_CodEmpresa and raises Resposta(True), as CR_Carrega
+' does when it selects the preset company; Erro reports a database error.
 Namespace CRSelEmp80
 
     Public Enum crEnumModoCargaDeEmpresa
@@ -38,13 +38,13 @@ Namespace CRSelEmp80
             AddHandler cbEmpresa.GotFocus, Sub() OnGotFocus(EventArgs.Empty)
         End Sub
 
-        ''' <summary>(Re)loads the companies, keeping the chosen one when it is still listed.</summary>
+        ''' <summary>(Re)loads the companies, keeping the chosen one when it is still listed (raising Resposta).</summary>
         Public Sub CR_Carrega(Optional ByVal pModo As crEnumModoCargaDeEmpresa = crEnumModoCargaDeEmpresa.crEMPCargaNormal)
             Dim atual As String = CR_CodEmpresa
             mCarregado = False
             mCodigos.Clear() : cbEmpresa.Items.Clear()
             Carrega()
-            If atual <> "" Then CR_SetEmpresa(atual)
+            If atual <> "" AndAlso CR_SetEmpresa(atual) Then RaiseEvent Resposta(True)
         End Sub
 
         Private Sub Carrega()
