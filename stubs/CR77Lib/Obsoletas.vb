@@ -15,7 +15,7 @@ Namespace Global.CRObsoletas
             Next
         End Sub
 
-        ''' <summary>Fills a list with "code - name" of the companies the user may use.</summary>
+        ''' <summary>Fills a list with "code - name" of the companies the user may use, ticking pCodEmpresa.</summary>
         Public Sub CR_sCarregaEmpresasLstBox(ByVal pLista As Object, ByVal pUsuario As String, ByVal pNivel As Integer, ByVal pCodEmpresa As String)
             pLista.Clear()
             Dim sql As String = "SELECT empCodEmpresa, empRazaoSocial FROM EMPRESA"
@@ -28,6 +28,7 @@ Namespace Global.CRObsoletas
             End If
             For Each r In l
                 pLista.AddItem(Global.CR77Lib.o77CRLib.S(r(0)) & " - " & Global.CR77Lib.o77CRLib.S(r(1)))
+                If Trim(Global.CR77Lib.o77CRLib.S(r(0))) = Trim(pCodEmpresa) Then pLista.Selected(pLista.NewIndex) = True
             Next
         End Sub
 
