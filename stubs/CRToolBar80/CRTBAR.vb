@@ -80,7 +80,8 @@ Namespace CRToolBar80
         CR_TBBTNSair = 8
     End Enum
 
-    ''' <summary>Button states: the digits of CR_SetBarra.</summary>
+    ''' <summary>Button states: the digits of CR_SetBarra. CRTB_BOTAOSEMLUZ (shown unlit) is a clickable
+    ''' button: its caller sets it on Salvar when an edit was made.</summary>
     Public Enum crEnumTBBotaoStatus
         crTBInvisivel = 0
         crTBEnabled = 1
@@ -96,6 +97,7 @@ Namespace CRToolBar80
         bHabilitar = 1
         crTB_ENABLE = 1
         CRTB_BOTAOLIGADO = 1
+        CRTB_BOTAOSEMLUZ = 1
         CTE_BOTAO_STATUS_HABILITADO = 1
         TBDesbloqueado = 1
         ccrEnabled = 1
@@ -108,7 +110,6 @@ Namespace CRToolBar80
         crTB_DISABLE = 2
         crStatusDisabled = 2
         enumTBBotaoInativado = 2
-        CRTB_BOTAOSEMLUZ = 2
     End Enum
 
 
