@@ -1,6 +1,7 @@
 ' Stands in for CRPLst80 (the suite's pick list control, PL): invisible on its form; Ativa opens a
 ' list of the codes of a table, filled by its SQL on the session connection, and hands back the
-' chosen row in Retorno1..Retorno4, raising Change(Indice, True) (False when the user gives up).
+' chosen row in Retorno1..Retorno4, raising Change(Indice, True) (False when the user gives up);
+' each list is made of what its caller sets for it, the previous list's table, columns and orders forgotten.
 ' Sql is the FROM part ("TABLE WHERE ...") for Campo1..Campo4, SqlOrdCod / SqlOrdAlfa the ORDER BY
 ' for the code and name orders. A list of Tipo 1 (or one with no Campo1) is a code table of the
 ' suite (columns cadCodDetAssunto, cadDenominacao), Sql holding the table name. A list of Tipo 2 lists
@@ -199,6 +200,7 @@ Namespace CRPLst80
                     f.Carrega(False)
                 Catch ex As Exception
                     RaiseEvent TrapError(16, Err.Number, ex.Message, "PL.Ativa - " & Titulo)
+                    Limpa()
                     Exit Sub
                 End Try
                 ok = (f.ShowDialog() = DialogResult.OK AndAlso f.Escolha IsNot Nothing)
@@ -210,7 +212,16 @@ Namespace CRPLst80
                     Retorno4 = If(v.Length > 3, v(3), "")
                 End If
             End Using
+            Limpa()
             RaiseEvent Change(Indice, ok)
+        End Sub
+
+        ''' <summary>Forgets the list just shown (table, columns, orders, titles), so the next list
+        ''' is made only of what its caller sets.</summary>
+        Private Sub Limpa()
+            Tipo = 0 : Titulo = "" : Sql = "" : SqlOrdCod = "" : SqlOrdAlfa = ""
+            Campo1 = "" : Campo2 = "" : Campo3 = "" : Campo4 = ""
+            TituloCol1 = "" : TituloCol2 = "" : TituloCol3 = "" : TituloCol4 = ""
         End Sub
 
         Friend Function Conexao() As ADODB.Connection
