@@ -1,7 +1,7 @@
 ' Stands in for the VB6 list controls and the masked edit box of the VB6 compatibility layer (VBLibrary):
 ' ComboBox, ListBox, CheckedListBox (VB6 ListBox of checkbox style) and MaskEdBox, on the Windows Forms
 ' controls of their kind, with AddItem, ItemData, List, ListIndex, ListCount, NewIndex, Selected, SelCount,
-' Style, Mask/FormattedText and the VB6 events (Click on selection, Change on edit, ItemCheck ...).
+' Style, Mask/FormattedText/ClipText and the VB6 events (Click on selection, Change on edit, ItemCheck ...).
 Imports System.ComponentModel
 
 Namespace VBLibrary
@@ -335,6 +335,20 @@ Namespace VBLibrary
                 Dim p As MaskedTextProvider = MaskedTextProvider
                 If p Is Nothing Then Return Text
                 Return p.ToString(True, True)
+            End Get
+        End Property
+
+        ''' <summary>VB6 ClipText: the characters typed, without the mask's literals and prompts.</summary>
+        Public ReadOnly Property ClipText As String
+            Get
+                If String.IsNullOrEmpty(Mask) Then Return Text
+                Dim p As MaskedTextProvider = MaskedTextProvider
+                If p Is Nothing Then Return Text
+                Dim s As New System.Text.StringBuilder
+                For i As Integer = 0 To p.Length - 1
+                    If p.IsEditPosition(i) AndAlso Not p.IsAvailablePosition(i) Then s.Append(p(i))
+                Next
+                Return s.ToString()
             End Get
         End Property
 
