@@ -105,7 +105,7 @@ Friend Class f76EDFichaIndiv
             .CodEmpresa = HSIS.CodEmpresa
             .CodPessoa = S_rscCodPessoa
             .CodFicha = S_rscCodFicha
-            .NroFicha = 1
+            .NroFicha = 0
             .CodQuestao = pCodQuestao
             .TotalSet = False
             .MontaSet()
@@ -126,7 +126,7 @@ Friend Class f76EDFichaIndiv
                         .CodEmpresa = HSIS.CodEmpresa
                         .CodPessoa = S_rscCodPessoa
                         .CodFicha = S_rscCodFicha
-                        .NroFicha = 1
+                        .NroFicha = 0
                         .CodQuestao = lQuestoes(i)
                         .ColunaResposta = 0
                         .TextoResposta1 = ""
@@ -151,7 +151,7 @@ Friend Class f76EDFichaIndiv
                     .CodEmpresa = HSIS.CodEmpresa
                     .CodPessoa = S_rscCodPessoa
                     .CodFicha = S_rscCodFicha
-                    .NroFicha = 1
+                    .NroFicha = 0
                     .Exclui(0)
                 End With
                 oAudit.CR_Registra("Ficha Entrevista/Exclui/Matr: " & S_rscMatricula & "/Ficha: " & S_rscCodFicha)
