@@ -33,6 +33,7 @@ Friend Class f76EDFichaHeader
     Protected Overrides Sub InitializeComponents()
         Me.ObjectIsInitializing = True
         Me.Text = "Montagem da Ficha de Entrevista"
+        Me.MDIChild = True
         Me.ClientSize = New System.Drawing.Size(760, 380)
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lstFichas = New VBLibrary.VB6ListBox With {.Location = New System.Drawing.Point(8, 48), .Size = New System.Drawing.Size(200, 320)}

@@ -27,6 +27,7 @@ Friend Class f76EDGrpQuestao
     Protected Overrides Sub InitializeComponents()
         Me.ObjectIsInitializing = True
         Me.Text = "Grupos de Questões"
+        Me.MDIChild = True
         Me.ClientSize = New System.Drawing.Size(560, 250)
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lstGrupos = New VBLibrary.VB6ListBox With {.Location = New System.Drawing.Point(8, 48), .Size = New System.Drawing.Size(220, 190)}

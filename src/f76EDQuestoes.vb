@@ -31,6 +31,7 @@ Friend Class f76EDQuestoes
     Protected Overrides Sub InitializeComponents()
         Me.ObjectIsInitializing = True
         Me.Text = "Cadastro de Questões"
+        Me.MDIChild = True
         Me.ClientSize = New System.Drawing.Size(620, 300)
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lstQuestoes = New VBLibrary.VB6ListBox With {.Location = New System.Drawing.Point(8, 48), .Size = New System.Drawing.Size(240, 240)}

@@ -31,6 +31,7 @@ Friend Class f76EDTpQuestao
     Protected Overrides Sub InitializeComponents()
         Me.ObjectIsInitializing = True
         Me.Text = "Tipos de Questões"
+        Me.MDIChild = True
         Me.ClientSize = New System.Drawing.Size(560, 330)
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lstTipos = New VBLibrary.VB6ListBox With {.Location = New System.Drawing.Point(8, 48), .Size = New System.Drawing.Size(220, 270)}
