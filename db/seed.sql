@@ -210,3 +210,12 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- messages of the Entrevista de Desligamento screens
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'Denominação ou dado obrigatório não informado.'),
+ (45, 'Registro não encontrado.'),
+ (128, 'Matrícula não encontrada.'),
+ (130, 'Competência não informada ou inválida.'),
+ (264, 'Tipo de pessoa não informado.'),
+ (466, 'Matrícula inválida.'),
+ (493, 'Nenhuma ficha preenchida para o período e a seleção informados.');
