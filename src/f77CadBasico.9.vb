@@ -177,6 +177,9 @@ Trata_Erro:
         CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
         CRTBAR1.CR_SetBarra("1002202")
         SSTab1.Enabled = False
+        CR77Lib.oModObj.CR_sCarregaFiliais(cbFilial, 2)
+        CR77LibLogin.SetaConexao(oPessoaDefic.BDConexao)
+        oPessoaDefic.BDClasse = HSIS.BDClasse
         iCandidato = IIf(HSIS.IndCandidato, 1, 0)
         With CRLibMatric.MATRIC
             .Candidato = iCandidato
@@ -224,7 +227,7 @@ Trata_Erro:
                     CRTBAR1.CR_SetBarra("1002202")
                 End If
             Case "SALVA"
-                If fSalvaTela() Then Exibe()
+                If fSalvaTela() Then iModoEdicao = 0 : Exibe()
             Case "IMPRIME"
                 With f76CadPessoalImp
                     .CR_CodPessoa = lCodPessoa
