@@ -552,6 +552,14 @@ Partial Class f77CadBasico
             End If
         End If
 
+        ' A candidate's data, admission and résumé take the places of the functional data and the
+        ' dependents, which serve the other groups chkAcColab picks; preferences are CST0003's.
+        cmdDadosCandidato.Visible = (iCandidato = 1)
+        cmdAdmissao.Visible = (iCandidato = 1)
+        cmdCurriculo.Visible = (iCandidato = 1)
+        cmdDadosFuncionais.Visible = (iCandidato <> 1)
+        cmdDependentes.Visible = (iCandidato <> 1)
+        cmdPreferencias.Visible = (CR77LibLogin.HSIS.CustomID = "CST0003")
         cmdDadosFuncionais.Enabled = True
         cmdDadosCandidato.Enabled = True
         cmdExtensao.Enabled = True
