@@ -400,7 +400,7 @@ GenericError:
             .TransfEstado = IIf(opTransfEstado(1).Value, 1, 0)
             .TransfPais = IIf(opTransfPais(1).Value, 1, 0)
             .Empregado = IIf(opSitAtual(1).Value, 1, 0)
-            .DtRegistro = txeDtRegistro.Text
+            .DtRegistro = txeDtRegistro.FormattedText
             .RecomendPor = txRecomend.Text
             .NroVaga = txNroVaga.Text
             sObs = txObservacao.Text
@@ -415,7 +415,7 @@ GenericError:
             .TipoSalario = txTipoSalario.Text
             .Salario = CDbl("0" & Trim(txSalario.Text))
             .CodHorario = txCodHorario.Text
-            .DataRecrutamento = txeDataRecrutamento.Text
+            .DataRecrutamento = txeDataRecrutamento.FormattedText
             .DireitoBaixada = chkDireitoBaixada.Value
             .RequisVaga = chkRequisVaga.Value
             .Alojar = chkAlojar.Value
@@ -443,13 +443,13 @@ GenericError:
             .ObservacaoFase7 = Mid(sObs, 1501, 250) : .ObservacaoFase8 = Mid(sObs, 1751, 250)
             .ObservacaoFase9 = Mid(sObs, 2001, 250) : .ObservacaoFase10 = Mid(sObs, 2251, 250)
             .NumeroIF = txNumeroIF.Text
-            .DataSolicCracha = txeDataSolicCracha.Text
+            .DataSolicCracha = txeDataSolicCracha.FormattedText
             .Cracha = chkCracha.Value
             .AutorizDirigir = chkAutorizDirigir.Value
-            .DataLibCracha = txeDataLibCracha.Text
-            .DataEntrFuncArea = txeDataEntrFuncArea.Text
-            .DataProtocoloIF = txeDataProtIF.Text
-            .DataAssinContr = txeDataAssinContr.Text
+            .DataLibCracha = txeDataLibCracha.FormattedText
+            .DataEntrFuncArea = txeDataEntrFuncArea.FormattedText
+            .DataProtocoloIF = txeDataProtIF.FormattedText
+            .DataAssinContr = txeDataAssinContr.FormattedText
             sObs = txObservacaoSolicIF.Text
             .ObservacaoSolic1 = VB.Left(sObs, 250) : .ObservacaoSolic2 = Mid(sObs, 251, 250)
             .ObservacaoSolic3 = Mid(sObs, 501, 250) : .ObservacaoSolic4 = Mid(sObs, 751, 250)

@@ -61,6 +61,25 @@ Public Class CadastroCandidatosTests
         Next
     End Sub
 
+    ''' <summary>Writes candidate pCod (named "CadCand " and pCod) as a natural person of type 1, branch 1.</summary>
+    Private Shared Sub Pessoa(ByVal cnx As ADODB.Connection, ByVal pCod As Integer)
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (" & pCod & ", 'CadCand " & pCod & "', '1', 1, " & pCod & ", 1)")
+        cnx.Execute("INSERT INTO PESSOA_FISICA (pfiCodPessoa) VALUES (" & pCod & ")")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao)" &
+                    " VALUES ('001', 0, '', 1, " & pCod & ", " & pCod & ", 'CadCand " & pCod & "', 1, '1')")
+    End Sub
+
+    ''' <summary>Opens f77CadBasico and finds candidate pCod by its registration number, as a user does.</summary>
+    Private Shared Function Acha(ByVal pCod As Integer) As f77CadBasico
+        Dim f As New f77CadBasico
+        f.Show()
+        Application.DoEvents()
+        f.CRMATR1.txMatricula.Text = CStr(pCod)
+        f.CRMATR1.cmdBusca.PerformClick()
+        Application.DoEvents()
+        Return f
+    End Function
+
     <Fact>
     Public Sub CandidatoRegistradoPeloCadastroBasicoMostraOsBotoesDoCandidato()
         Dim cnx = Entra()
@@ -84,10 +103,41 @@ Public Class CadastroCandidatosTests
             Assert.Equal("Rua das Flores", Valor(cnx, "SELECT pesEndRua FROM PESSOA_PESS WHERE pesCodPessoa = " & cod))
             ' Saved, the person is shown as when found: Incluir again, and the candidate's buttons.
             Assert.Equal("Edição", f.stBar.Panels(1).Text)
-            Assert.True(f.cmdDadosCandidato.Enabled)
+            Assert.True(f.cmdDadosCandidato.Enabled AndAlso f.cmdDadosCandidato.Visible AndAlso f.cmdAdmissao.Visible AndAlso Not f.cmdDadosFuncionais.Visible)
             Assert.DoesNotContain("Conexão", IO.File.ReadAllText(Msgs))
         Finally
             Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DadosDoCandidatoGravamDatasEPretensaoEIniciamOProcesso()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9951)
+        Dim cliente As String = CR77LibLogin.HSIS.CustomID
+        ' The vacancy tab, which holds "Salva e Inicializa Processo Atual", is shown to customer CST0027 only.
+        CR77LibLogin.HSIS.CustomID = "CST0027"
+        Dim f As f77CadBasico = Acha(9951)
+        Try
+            f.cmdDadosCandidato.PerformClick()
+            Application.DoEvents()
+            Dim c As f76CadCandidatoNew = Application.OpenForms.OfType(Of f76CadCandidatoNew)().First(Function(x) x.Visible)
+            c.txRemMinPretend.Text = "3000"
+            c.txeDtRegistro.Text = "10/03/2025"
+            Clica(c.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("2025-03-10/3000", Valor(cnx, "SELECT CONCAT(DATE(pcaDtRegistro), '/', ROUND(pcaRemMinPretend)) FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9951"))
+            c.SSTab1.Tab = 2
+            c.txCdProcesso.Text = "PS51"
+            c.txeDataRecrutamento.Text = "05/03/2025"
+            c.cmdSalvaInicProcAtual.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("2025-03-05", Valor(cnx, "SELECT DATE_FORMAT(pcpDataRecrutamento, '%Y-%m-%d') FROM PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa = 9951 AND pcpCodProcSeletivo = 'PS51'"))
+            c.Dispose()
+        Finally
+            CR77LibLogin.HSIS.CustomID = cliente
             f.Dispose()
             Limpa(cnx)
         End Try
