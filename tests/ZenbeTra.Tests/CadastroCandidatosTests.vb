@@ -1,0 +1,146 @@
+' Cadastros > Candidatos (issue 15): registering candidates in f77CadBasico, their candidate data
+' and their admission, each through the screens as the program opens them.
+' Needs db/load.sh run first (seed user ADMIN / admin123, company 001 with branch 1, person type 1).
+' Message boxes go to the file named by ZENBETRA_MSG_LOG and get their default answer.
+Imports ZenbeTra
+
+Public Class CadastroCandidatosTests
+
+    Private Shared ReadOnly Msgs As String = IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_cadcand_msgs.txt")
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Msgs)
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
+    End Sub
+
+    ''' <summary>Signs in and sets up the session as MDIZenbeTra's load does for the recruitment module.</summary>
+    Private Shared Function Entra() As ADODB.Connection
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        CR77LibLogin.HSIS.IndCandidato = True
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        S_ZenbeTra.oCadPes = New CRCadPes80.CRCadastroDePessoal With {.CR_iDBClasse = CR77LibLogin.HSIS.BDClasse, .CR_iDBConectStr = CR77LibLogin.HSIS.BDCnxString}
+        Assert.True(S_ZenbeTra.oCadPes.CR_Conecta())
+        IO.File.WriteAllText(Msgs, "")
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    Private Shared Function Valor(ByVal cnx As ADODB.Connection, ByVal pSql As String) As String
+        Dim rs = cnx.Execute(pSql)
+        Valor = If(rs.EOF, "", CStr(rs.Fields(0).Value))
+        rs.Close()
+    End Function
+
+    Private Shared Sub Clica(ByVal pBarra As CRToolBar80.CRTBAR, ByVal pBotao As CRToolBar80.crEnumTBBotoes)
+        pBarra.CR_ClicaBotao(pBotao)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Incluir, person type 1, the name, Gera: as a user registers a candidate.</summary>
+    Private Shared Sub Gera(ByVal f As f77CadBasico, ByVal pNome As String)
+        Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crtbInclui)
+        f.CRTPES1.cbTipo.SelectedIndex = f.CRTPES1.cbTipo.FindString("1 ")
+        f.chkAutomatica.Value = 1
+        f.txNome.Text = pNome
+        f.cmdGera.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Deletes the people this class registers (their names start with "CadCand ").</summary>
+    Private Shared Sub Limpa(ByVal cnx As ADODB.Connection)
+        Dim rs = cnx.Execute("SELECT mteCodPessoa FROM MATRICULA_EXTERNA WHERE mteNomeExtenso LIKE 'CadCand %'")
+        Dim cods As New List(Of String)
+        Do While Not rs.EOF : cods.Add(CStr(rs.Fields(0).Value)) : rs.MoveNext() : Loop
+        rs.Close()
+        For Each c In cods
+            For Each t In {"MATRICULA_EXTERNA WHERE mteCodPessoa", "PESSOA_PESS WHERE pesCodPessoa", "PESSOA_FISICA WHERE pfiCodPessoa", "PESSOA_FUNC WHERE pfuCodPessoa",
+                           "PESSOA_FIS_FUNC WHERE pffCodPessoa", "PESSOA_CANDIDATO WHERE pcaCodPessoa", "PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa"}
+                cnx.Execute("DELETE FROM " & t & " = " & c)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>Writes candidate pCod (named "CadCand " and pCod) as a natural person of type 1, branch 1.</summary>
+    Private Shared Sub Pessoa(ByVal cnx As ADODB.Connection, ByVal pCod As Integer)
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (" & pCod & ", 'CadCand " & pCod & "', '1', 1, " & pCod & ", 1)")
+        cnx.Execute("INSERT INTO PESSOA_FISICA (pfiCodPessoa) VALUES (" & pCod & ")")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao)" &
+                    " VALUES ('001', 0, '', 1, " & pCod & ", " & pCod & ", 'CadCand " & pCod & "', 1, '1')")
+    End Sub
+
+    ''' <summary>Opens f77CadBasico and finds candidate pCod by its registration number, as a user does.</summary>
+    Private Shared Function Acha(ByVal pCod As Integer) As f77CadBasico
+        Dim f As New f77CadBasico
+        f.Show()
+        Application.DoEvents()
+        f.CRMATR1.txMatricula.Text = CStr(pCod)
+        f.CRMATR1.cmdBusca.PerformClick()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CandidatoRegistradoPeloCadastroBasicoMostraOsBotoesDoCandidato()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
+        Dim f As New f77CadBasico
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' An empty name is refused, after the confirmation that no CPF was typed.
+            Gera(f, "")
+            Assert.EndsWith("Crítica|" & CR77Lib.cErr.CR_TextoMsg(14) & vbLf, IO.File.ReadAllText(Msgs))
+            Assert.True(f.frInclusao.Visible)
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Gera(f, "CadCand Ana")
+            Assert.False(f.frInclusao.Visible)
+            Dim cod As String = Valor(cnx, "SELECT mteCodPessoa FROM MATRICULA_EXTERNA WHERE mteNomeExtenso = 'CadCand Ana' AND mteCandidato = 1 AND mteNroFilial = 1")
+            Assert.NotEqual("", cod)
+            f.txCampo(22).Text = "Rua das Flores"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("Rua das Flores", Valor(cnx, "SELECT pesEndRua FROM PESSOA_PESS WHERE pesCodPessoa = " & cod))
+            ' Saved, the person is shown as when found: Incluir again, and the candidate's buttons.
+            Assert.Equal("Edição", f.stBar.Panels(1).Text)
+            Assert.True(f.cmdDadosCandidato.Enabled AndAlso f.cmdDadosCandidato.Visible AndAlso f.cmdAdmissao.Visible AndAlso Not f.cmdDadosFuncionais.Visible)
+            Assert.DoesNotContain("Conexão", IO.File.ReadAllText(Msgs))
+        Finally
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DadosDoCandidatoGravamDatasEPretensaoEIniciamOProcesso()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9951)
+        Dim cliente As String = CR77LibLogin.HSIS.CustomID
+        ' The vacancy tab, which holds "Salva e Inicializa Processo Atual", is shown to customer CST0027 only.
+        CR77LibLogin.HSIS.CustomID = "CST0027"
+        Dim f As f77CadBasico = Acha(9951)
+        Try
+            f.cmdDadosCandidato.PerformClick()
+            Application.DoEvents()
+            Dim c As f76CadCandidatoNew = Application.OpenForms.OfType(Of f76CadCandidatoNew)().First(Function(x) x.Visible)
+            c.txRemMinPretend.Text = "3000"
+            c.txeDtRegistro.Text = "10/03/2025"
+            Clica(c.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("2025-03-10/3000", Valor(cnx, "SELECT CONCAT(DATE(pcaDtRegistro), '/', ROUND(pcaRemMinPretend)) FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9951"))
+            c.SSTab1.Tab = 2
+            c.txCdProcesso.Text = "PS51"
+            c.txeDataRecrutamento.Text = "05/03/2025"
+            c.cmdSalvaInicProcAtual.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("2025-03-05", Valor(cnx, "SELECT DATE_FORMAT(pcpDataRecrutamento, '%Y-%m-%d') FROM PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa = 9951 AND pcpCodProcSeletivo = 'PS51'"))
+            c.Dispose()
+        Finally
+            CR77LibLogin.HSIS.CustomID = cliente
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
+End Class
