@@ -210,3 +210,12 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- processos e lotes: a bonus table of company 001 with its values and rubrics (f77GratifPessoa, sGratPess)
+INSERT INTO GRATIFICACAO (gtfCodEmpresa, gtfCodTabela, gtfDataVigencia, gtfDenominacao) VALUES ('001', 'T01', '2026-01-01', 'Gratificações de produção');
+INSERT INTO GRATIF_VALOR (gvlCodEmpresa, gvlCodTabela, gvlDataVigencia, gvlCodGratificacao, gvlDenominacao, gvlValorGratificacao) VALUES
+ ('001', 'T01', '2026-01-01', 'G01', 'Gratificação de função', 300), ('001', 'T01', '2026-01-01', 'G02', 'Prêmio de assiduidade', 80);
+INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubHabilitada, rubTipo) VALUES
+ ('001', '101', 'Gratificação de função', 0, 'P'), ('001', '102', 'Prêmio de assiduidade', 0, 'P');
+-- processos e lotes: a user field of person type 1 (f77EdCadCmpoUsuario, sEdCadCmpus)
+INSERT IGNORE INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo, ecuUsuTamanhoCampo, ecuUsuTipoCampo, ecuUsuDecimais) VALUES (10, 'Número do calçado', 2, 2, 0);
+INSERT IGNORE INTO CAMPO_USUARIO_TIPOPESSOA (cmpUsuNroSeql, cmpUsuTipoPessoa) VALUES (10, '1');
