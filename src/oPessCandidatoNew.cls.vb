@@ -1807,7 +1807,7 @@ L2:
         mvarCn.Execute(wSQL & wSQL2, , ADODB.CommandTypeEnum.adCmdUnspecified)
 
         wSQL = "DELETE FROM EXAME_MEDICO_PESSOA"
-        wSQL = wSQL & " WHERE expCodPessoa IN"
+        wSQL = wSQL & " WHERE empCodPessoa IN"
         mvarCn.Execute(wSQL & wSQL2, , ADODB.CommandTypeEnum.adCmdUnspecified)
 
         wSQL = "DELETE FROM SAU_EXAME_AUDIOMETRICO"
