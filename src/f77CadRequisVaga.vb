@@ -30,13 +30,13 @@ Partial Friend Class f77CadRequisVaga
     Private P_crgCodGrupoCd1 As String
     Private lsCodSind As String
     Private mCodCargo As String
-    Private oCargoClasse As o76GrupoClasseCargo
+    Private oCargoClasse As New o76GrupoClasseCargo
     Private sCodTabRef As String
     Private dDataVigRef As Object
     Private iNroNiveisRef As Short
     Private vFaixa() As Double
-    Private oTabRef As o76TabSalRef
-    Private oTabSal As o76TabelaSalarial
+    Private oTabRef As New o76TabSalRef
+    Private oTabSal As New o76TabelaSalarial
     Private lfLoading As Boolean
 
 #Region "Windows Form Designer generated code "
