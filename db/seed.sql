@@ -219,3 +219,12 @@ INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubHabilit
 -- processos e lotes: a user field of person type 1 (f77EdCadCmpoUsuario, sEdCadCmpus)
 INSERT IGNORE INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo, ecuUsuTamanhoCampo, ecuUsuTipoCampo, ecuUsuDecimais) VALUES (10, 'Número do calçado', 2, 2, 0);
 INSERT IGNORE INTO CAMPO_USUARIO_TIPOPESSOA (cmpUsuNroSeql, cmpUsuTipoPessoa) VALUES (10, '1');
+-- messages of processos, lotes e requisições
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'Denominação de preenchimento obrigatório.'),
+ (45, 'Tipo de pessoa não cadastrado.'),
+ (309, 'Requisição vinculada a um processo seletivo: não pode ser excluída.'),
+ (346, 'Informe o código do sindicato antes de escolher o cargo.'),
+ (475, 'Benefício não informado.'),
+ (476, 'Plano do benefício não informado.'),
+ (540, 'Nenhuma faixa de valor cadastrada para o plano e o tipo de beneficiário.');
