@@ -212,10 +212,26 @@ INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1'
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 -- messages of the Entrevista de Desligamento screens
 INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
- (14, 'Denominação ou dado obrigatório não informado.'),
+ (14, 'Nome ou denominação não informado.'),
  (45, 'Registro não encontrado.'),
  (128, 'Matrícula não encontrada.'),
  (130, 'Competência não informada ou inválida.'),
  (264, 'Tipo de pessoa não informado.'),
  (466, 'Matrícula inválida.'),
  (493, 'Nenhuma ficha preenchida para o período e a seleção informados.');
+-- processos e lotes: a bonus table of company 001 with its values and rubrics (f77GratifPessoa, sGratPess)
+INSERT INTO GRATIFICACAO (gtfCodEmpresa, gtfCodTabela, gtfDataVigencia, gtfDenominacao) VALUES ('001', 'T01', '2026-01-01', 'Gratificações de produção');
+INSERT INTO GRATIF_VALOR (gvlCodEmpresa, gvlCodTabela, gvlDataVigencia, gvlCodGratificacao, gvlDenominacao, gvlValorGratificacao) VALUES
+ ('001', 'T01', '2026-01-01', 'G01', 'Gratificação de função', 300), ('001', 'T01', '2026-01-01', 'G02', 'Prêmio de assiduidade', 80);
+INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubHabilitada, rubTipo) VALUES
+ ('001', '101', 'Gratificação de função', 0, 'P'), ('001', '102', 'Prêmio de assiduidade', 0, 'P');
+-- processos e lotes: a user field of person type 1 (f77EdCadCmpoUsuario, sEdCadCmpus)
+INSERT IGNORE INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo, ecuUsuTamanhoCampo, ecuUsuTipoCampo, ecuUsuDecimais) VALUES (10, 'Número do calçado', 2, 2, 0);
+INSERT IGNORE INTO CAMPO_USUARIO_TIPOPESSOA (cmpUsuNroSeql, cmpUsuTipoPessoa) VALUES (10, '1');
+-- messages of processos, lotes e requisições
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (309, 'Requisição vinculada a um processo seletivo: não pode ser excluída.'),
+ (346, 'Informe o código do sindicato antes de escolher o cargo.'),
+ (475, 'Benefício não informado.'),
+ (476, 'Plano do benefício não informado.'),
+ (540, 'Nenhuma faixa de valor cadastrada para o plano e o tipo de beneficiário.');
