@@ -1080,8 +1080,8 @@ CREATE TABLE RES_FASES_SELECAO (
 CREATE TABLE RES_IDENTIFICACAO (
   idsCodEmpresa VARCHAR(80),
   idsCodIdent VARCHAR(80),
-  idsDataIdent DATETIME,
-  idsDescricao TEXT
+  idsDescricao TEXT,
+  idsDataIdent DATETIME
 );
 CREATE TABLE RES_IDENT_ATR (
   iasAbreParentese INT,
