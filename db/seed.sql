@@ -210,3 +210,9 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- seleção: attributes of a selection of candidates (Identificação), each naming the table and column it reads
+INSERT INTO TRN_ATRIBUTO (atrCodAtributo, atrDenominacao, atrTipoAtributo, atrTamanho, atrDecimais, atrTabelaOrigem, atrChave, atrNomeInterno, atrPickList) VALUES
+ (1, 'Nome', 0, 60, 0, 'PESSOA_PESS', 'pesCodPessoa', 'pesNomeExtenso', 0),
+ (2, 'Sexo', 0, 1, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiSexo', 0),
+ (5, 'Data de nascimento', 2, 10, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiDataNascim', 0),
+ (6, 'Grau de instrução', 0, 2, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiGrauInstrucao', 5);

@@ -658,12 +658,13 @@ Namespace Global.CR77Lib
             Return T("SELECT Descricao FROM CAD_FATOR_GRAU WHERE CodGrupoFator = ? AND CodFator = ? AND CodGrau = ?", S(pCodGrupo), S(pCodFator), S(pCodGrau))
         End Function
 
-        ''' <summary>Kind, size, decimals, caption and pick list of an identification attribute.</summary>
+        ''' <summary>Kind, size, decimals, caption and pick list of an identification attribute (the number of
+        ''' the list its values are picked from, 0 for none).</summary>
         Public Shared Function CR_f76GetAtributo(ByVal pCodAtributo As Integer, ByRef pTipo As Object, ByRef pTamanho As Object, ByRef pDecimais As Object,
                                                  ByRef pLegenda As Object, ByRef pPickList As Object) As Boolean
-            Dim r = Linha("SELECT atrTipoAtributo, atrTamanho, atrDecimais, atrDenominacao, atrTabelaOrigem FROM TRN_ATRIBUTO WHERE atrCodAtributo = ?", pCodAtributo)
+            Dim r = Linha("SELECT atrTipoAtributo, atrTamanho, atrDecimais, atrDenominacao, atrPickList FROM TRN_ATRIBUTO WHERE atrCodAtributo = ?", pCodAtributo)
             If r Is Nothing Then Return False
-            pTipo = CInt(Val(S(r(0)))) : pTamanho = CInt(Val(S(r(1)))) : pDecimais = CInt(Val(S(r(2)))) : pLegenda = S(r(3)) : pPickList = S(r(4))
+            pTipo = CInt(Val(S(r(0)))) : pTamanho = CInt(Val(S(r(1)))) : pDecimais = CInt(Val(S(r(2)))) : pLegenda = S(r(3)) : pPickList = CInt(Val(S(r(4))))
             Return True
         End Function
 
