@@ -216,3 +216,26 @@ INSERT INTO TRN_ATRIBUTO (atrCodAtributo, atrDenominacao, atrTipoAtributo, atrTa
  (2, 'Sexo', 0, 1, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiSexo', 0),
  (5, 'Data de nascimento', 2, 10, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiDataNascim', 0),
  (6, 'Grau de instrução', 0, 2, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiGrauInstrucao', 5);
+-- messages of seleção and relatórios
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'Campo não informado.'),
+ (32, 'Máscara de edição do CPF não cadastrada.'),
+ (45, 'Registro não encontrado.'),
+ (128, 'Matrícula não encontrada.'),
+ (152, 'Descrição não informada.'),
+ (168, 'Valor numérico inválido.'),
+ (190, 'Nenhum item selecionado.'),
+ (216, 'Erro na impressão do relatório (erro 20506).'),
+ (217, 'O relatório não pôde ser impresso, nem depois de limpas as fórmulas (erro 20510).'),
+ (218, 'Nome do arquivo do relatório não informado ou inválido (erro 20504).'),
+ (219, 'Erro em fórmula do relatório (erro 20515).'),
+ (394, 'Nenhum documento selecionado para impressão.'),
+ (426, 'Atributo não informado.'),
+ (435, 'Código da identificação não informado.'),
+ (438, 'Atributos: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (439, 'Atributos: a última condição não pode ter ligação (E/OU).'),
+ (440, 'Fatores: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (441, 'Fatores: a última condição não pode ter ligação (E/OU).'),
+ (442, 'Parênteses não conferem: um parêntese é fechado sem ter sido aberto ou fica aberto.'),
+ (453, 'Atributos: a ligação OU só é aceita dentro de parênteses.'),
+ (472, 'Erro na impressão do relatório (erro 20507).');
