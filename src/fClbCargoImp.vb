@@ -192,7 +192,7 @@ Trata_Erro:
     Private Sub opCargo_Click(ByRef Index As Short)
         If Me.opCargo(0).Value = True Then
             txCargo.Text = ""
-            P_ccrCargo = 0
+            P_ecrCargo = 0
             cmdPlist.Enabled = False
         Else
             cmdPlist.Enabled = True
