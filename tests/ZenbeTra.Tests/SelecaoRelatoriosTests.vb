@@ -1,0 +1,178 @@
+' Seleção and Relatórios (jobs 15, 21, 22) through the main window's menus: Identificação saves its
+' header and runs two criteria on seeded attributes into its list; the report dialogs hand the
+' selection last chosen on screen to the report manager stand-in. Pick lists and modal dialogs are
+' answered by a timer once on screen.
+' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
+' named by ZENBETRA_MSG_LOG.
+Imports ZenbeTra
+
+Public Class SelecaoRelatoriosTests
+
+    Private Shared ReadOnly Mensagens As String = IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_selrel_msgs.txt")
+
+    Private Shared Function Entra() As ADODB.Connection
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Mensagens)
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        CR77Lib.P_EmpCargo = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    Private Shared Function Menu() As MDIZenbeTra
+        Return DirectCast(CR77LibView.FMDI, MDIZenbeTra)
+    End Function
+
+    Private Shared Function Aberta(Of T As Form)() As T
+        Application.DoEvents()
+        Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Once a form named (or of a type named) pNome is on screen (a modal opened next),
+    ''' runs pAcao on it.</summary>
+    Private Shared Sub AoAbrir(ByVal pNome As String, ByVal pAcao As Action(Of Form))
+        Dim t As New Timer With {.Interval = 50}
+        Dim inicio As Date = Now
+        AddHandler t.Tick, Sub()
+                               Dim f As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) (x.Name = pNome OrElse x.GetType().Name = pNome) AndAlso x.Visible)
+                               If f Is Nothing AndAlso (Now - inicio).TotalSeconds < 15 Then Exit Sub
+                               t.Stop() : t.Dispose()
+                               If f IsNot Nothing Then pAcao(f)
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Answers the next pick list with the row of code pCodigo.</summary>
+    Private Shared Sub Escolhe(ByVal pCodigo As String)
+        AoAbrir("fPickList", Sub(f)
+                                 Dim pl = DirectCast(f, CRPLst80.fPickList)
+                                 pl.Busca.Text = pCodigo
+                                 pl.cmdOK.PerformClick()
+                             End Sub)
+    End Sub
+
+    Private Shared Function Imprime(ByVal pBarra As CRToolBar80.CRTBAR) As String
+        CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho = ""
+        pBarra.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBImprime)
+        Application.DoEvents()
+        For Each p In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "CRRelPreview").ToList()
+            p.Close()
+        Next
+        Return CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho
+    End Function
+
+    Private Shared Function Valor(ByVal cnx As ADODB.Connection, ByVal pSql As String) As String
+        Dim rs = cnx.Execute(pSql)
+        Valor = If(rs.EOF OrElse IsDBNull(rs.Fields(0).Value), "", CStr(rs.Fields(0).Value))
+        rs.Close()
+    End Function
+
+    ''' <summary>One criterion through fEdAtributo: the seeded attribute pAtributo, condition index
+    ''' pCond of its list, value and link (optLig index: 0 none, 1 E).</summary>
+    Private Shared Sub Criterio(ByVal s As f76SelecaoNovo, ByVal pAtributo As String, ByVal pCond As Integer, ByVal pValor As String, ByVal pLig As Integer)
+        AoAbrir("fEdAtributo", Sub(f)
+                                   Dim e = DirectCast(f, fEdAtributo)
+                                   Escolhe(pAtributo)
+                                   e.cmdPlist.PerformClick()
+                                   e.cbCond.ListIndex = pCond
+                                   e.txValor.Text = pValor
+                                   e.optLig(pLig).Value = True
+                                   e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+                               End Sub)
+        s.cmdIncluiAtr.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub IdentificacaoGuardaDescricaoEDataESelecionaPelosAtributosSemeados()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (9951, 'Zulmira Alves', '', 1, 9951, 1), (9952, 'Zulmiro Braga', '', 1, 9952, 1), (9953, 'Zélia Zulmira', '', 1, 9953, 1)")
+        cnx.Execute("INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiSexo) VALUES (9951, '2'), (9952, '1'), (9953, '2')")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('001', 0, '', 1, 9951, 9951, 'Zulmira Alves', 1, '1'), ('001', 0, '', 1, 9952, 9952, 'Zulmiro Braga', 1, '1'), ('001', 0, '', 1, 9953, 9953, 'Zélia Zulmira', 1, '1')")
+        S_Priv.IdentifCand = "11111"
+        Try
+            Menu().mnuSelOpc(0).PerformClick()
+            Dim s = Aberta(Of f76SelecaoNovo)()
+            s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
+            s.txCdIdent.Text = "TS1"
+            s.txeDataIdent.Text = "15/12/2026"
+            ' Saved without a description: refused with its message as text.
+            IO.File.Delete(Mensagens)
+            s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Contains("Descrição não informada.", IO.File.ReadAllText(Mensagens))
+            s.txDescr.Text = "Mulheres chamadas Zulm"
+            s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("Mulheres chamadas Zulm|2026-12-15", Valor(cnx, "SELECT CONCAT(idsDescricao, '|', DATE(idsDataIdent)) FROM RES_IDENTIFICACAO WHERE idsCodIdent = 'TS1'"))
+            ' Sexo = 2 E Nome começa com "Zulm".
+            Criterio(s, "2", 0, "2", 1)
+            Criterio(s, "1", 6, "Zulm", 0)
+            Assert.Equal("2|0|2|1 ; 1|6|Zulm|0", Valor(cnx, "SELECT GROUP_CONCAT(CONCAT(iasCodAtributo, '|', iasCondicao, '|', iasValorAtributo, '|', iasLigacao) ORDER BY iasNroSequencial SEPARATOR ' ; ') FROM RES_IDENT_ATR WHERE iasCodIdent = 'TS1'"))
+            s.cmdVerifica.PerformClick()
+            s.cmdExecuta.PerformClick()
+            Dim x = Aberta(Of fExecSelecaoNv)()
+            x.cmdExecuta.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("9951", Valor(cnx, "SELECT GROUP_CONCAT(rrpCodPessoa) FROM RES_RESULT_PESQ WHERE rrpCodPessoa BETWEEN 9951 AND 9953"))
+            ' The box asking to clear the list first is answered Sim.
+            AoAbrir("MessageBoxForm", Sub(b) b.Controls.OfType(Of Button)().OrderBy(Function(c) c.Left).First().PerformClick())
+            x.cmdRegistra.PerformClick()
+            Assert.Equal("9951", Valor(cnx, "SELECT GROUP_CONCAT(psqCodPessoa) FROM PESQ_CAND WHERE psqCodPesq = 'TS1'"))
+        Finally
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(y) TypeOf y Is fExecSelecaoNv OrElse TypeOf y Is f76SelecaoNovo).ToList()
+                f.Dispose()
+            Next
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    Private Shared Sub Limpa(ByVal cnx As ADODB.Connection)
+        For Each t In {"RES_IDENT_ATR WHERE iasCodIdent = 'TS1'", "RES_IDENTIFICACAO WHERE idsCodIdent = 'TS1'", "PESQ_CAND WHERE psqCodPesq = 'TS1'",
+                       "RES_RESULT_PESQ WHERE rrpCodPessoa BETWEEN 9951 AND 9953", "MATRICULA_EXTERNA WHERE mteCodPessoa BETWEEN 9951 AND 9953",
+                       "PESSOA_FISICA WHERE pfiCodPessoa BETWEEN 9951 AND 9953", "PESSOA_PESS WHERE pesCodPessoa BETWEEN 9951 AND 9953"}
+            cnx.Execute("DELETE FROM " & t)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ColaboradoresPorCargoImprimeOCargoEscolhidoPorUltimo()
+        Entra()
+        Menu().mnuRelOpc(1).PerformClick()
+        Dim f = Aberta(Of fClbCargoImp)()
+        Try
+            f.opCargo(1).Value = True
+            Escolhe("3")
+            f.cmdPlist.PerformClick()
+            Assert.Contains("{CES_CARGO.CodCargo} = '3'", Imprime(f.CRTBAR1))
+            ' "Todos" and back to "Cargo Específico" without a new pick: the blank box prints no position 3.
+            f.opCargo(0).Value = True
+            f.opCargo(1).Value = True
+            Assert.Equal("", f.txCargo.Text)
+            Assert.DoesNotContain("CodCargo} = '3'", Imprime(f.CRTBAR1))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ListaDeClassificacaoListaOsCargosDepoisDeUmProcesso()
+        Entra()
+        Menu().mnuRelOpc(2).PerformClick()
+        Dim f = Aberta(Of f77ListaClassifCandImp)()
+        Try
+            ' The screen opens on "Processo Seletivo Específico".
+            Escolhe("1")
+            f.cmdPlist(1).PerformClick()
+            Assert.Contains("PSLCODPROCSELETIVO} = '1'", Imprime(f.CRTBAR1))
+            f.opCargo(1).Value = True
+            Escolhe("3")
+            f.cmdPlist(0).PerformClick()
+            Assert.Equal("3 - Operador de Produção", f.txCargo.Text)
+            Assert.Contains("{CES_CARGO.CodCargo} = '3'", Imprime(f.CRTBAR1))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+End Class
