@@ -1,14 +1,16 @@
 ' Stand-in for the database-class constants of CRDater80 (suite date-picker library), compared with
-' HSIS.BDClasse. Numbered as the program's own SQL branches read the class (1 Oracle, 2 SQL Server);
-' the other classes get numbers of their own.
+' HSIS.BDClasse. Numbered as the program's own SQL branches read the class: where its screens sort
+' position codes as numbers, class 0 takes Val(), 1 (Oracle) TO_NUMBER and 2 to 4 CAST(.. AS INT),
+' and f77ListaClassifCandImp gives those same sorts to srSQLServer, srOracle and srMySQL/srMariaDB/
+' srPostgreSQL.
 Namespace Global.CRDater80
 
     Public Enum crEnumBDs
+        srSQLServer = 0
         srOracle = 1
-        srSQLServer = 2
-        srMySQL = 5
-        srMariaDB = 6
-        srPostgreSQL = 7
+        srMySQL = 2
+        srMariaDB = 3
+        srPostgreSQL = 4
     End Enum
 
 End Namespace

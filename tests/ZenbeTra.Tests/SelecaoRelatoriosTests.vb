@@ -157,7 +157,9 @@ Public Class SelecaoRelatoriosTests
 
     <Fact>
     Public Sub ListaDeClassificacaoListaOsCargosDepoisDeUmProcesso()
-        Entra()
+        Dim cnx = Entra()
+        ' Position codes sorted as numbers (installation switch): the list still opens.
+        cnx.Execute("UPDATE PARAMETRO_INSTALACAO SET parInsConteudoParam = '1' WHERE parInsNomeParametro = 'CodCargoNumerico'")
         Menu().mnuRelOpc(2).PerformClick()
         Dim f = Aberta(Of f77ListaClassifCandImp)()
         Try
@@ -172,6 +174,7 @@ Public Class SelecaoRelatoriosTests
             Assert.Contains("{CES_CARGO.CodCargo} = '3'", Imprime(f.CRTBAR1))
         Finally
             f.Dispose()
+            cnx.Execute("UPDATE PARAMETRO_INSTALACAO SET parInsConteudoParam = '0' WHERE parInsNomeParametro = 'CodCargoNumerico'")
         End Try
     End Sub
 
