@@ -213,8 +213,6 @@ INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opçã
 -- messages of the Entrevista de Desligamento screens
 INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (14, 'Nome ou denominação não informado.'),
- (45, 'Registro não encontrado.'),
- (128, 'Matrícula não encontrada.'),
  (130, 'Competência não informada ou inválida.'),
  (264, 'Tipo de pessoa não informado.'),
  (466, 'Matrícula inválida.'),
@@ -235,3 +233,31 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (475, 'Benefício não informado.'),
  (476, 'Plano do benefício não informado.'),
  (540, 'Nenhuma faixa de valor cadastrada para o plano e o tipo de beneficiário.');
+-- seleção: attributes of a selection of candidates (Identificação), each naming the table and column it reads
+INSERT INTO TRN_ATRIBUTO (atrCodAtributo, atrDenominacao, atrTipoAtributo, atrTamanho, atrDecimais, atrTabelaOrigem, atrChave, atrNomeInterno, atrPickList) VALUES
+ (1, 'Nome', 0, 60, 0, 'PESSOA_PESS', 'pesCodPessoa', 'pesNomeExtenso', 0),
+ (2, 'Sexo', 0, 1, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiSexo', 0),
+ (5, 'Data de nascimento', 2, 10, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiDataNascim', 0),
+ (6, 'Grau de instrução', 0, 2, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiGrauInstrucao', 5);
+-- messages of seleção and relatórios
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (32, 'Máscara de edição do CPF não cadastrada.'),
+ (45, 'Registro não encontrado.'),
+ (128, 'Matrícula não encontrada.'),
+ (152, 'Descrição não informada.'),
+ (168, 'Valor numérico inválido.'),
+ (190, 'Nenhum item selecionado.'),
+ (216, 'Erro na impressão do relatório (erro 20506).'),
+ (217, 'O relatório não pôde ser impresso, nem depois de limpas as fórmulas (erro 20510).'),
+ (218, 'Nome do arquivo do relatório não informado ou inválido (erro 20504).'),
+ (219, 'Erro em fórmula do relatório (erro 20515).'),
+ (394, 'Nenhum documento selecionado para impressão.'),
+ (426, 'Atributo não informado.'),
+ (435, 'Código da identificação não informado.'),
+ (438, 'Atributos: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (439, 'Atributos: a última condição não pode ter ligação (E/OU).'),
+ (440, 'Fatores: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (441, 'Fatores: a última condição não pode ter ligação (E/OU).'),
+ (442, 'Parênteses não conferem: um parêntese é fechado sem ter sido aberto ou fica aberto.'),
+ (453, 'Atributos: a ligação OU só é aceita dentro de parênteses.'),
+ (472, 'Erro na impressão do relatório (erro 20507).');
