@@ -86,6 +86,8 @@ Partial Friend Class f76CadFuncional
         End If
         ' Candidate values run after the requisition values and override them only where the
         ' candidate field is non-blank.
+        SetaConexao(oCandidato.BD)
+        oCandidato.TipoBanco = HSIS.BDClasse
         With oCandidato
             .CodPessoa = pCodPessoa
             .TotalSet = False

@@ -250,6 +250,20 @@ Namespace VBLibrary
 
         Protected Overrides Sub OnCheckStateChanged(e As EventArgs)
             MyBase.OnCheckStateChanged(e)
+            RaiseClick(e)
+        End Sub
+
+        ' Mono's Checked setter raises CheckedChanged alone; a change raising both is told once.
+        Private mClickState As CheckState = CheckState.Unchecked
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            RaiseClick(e)
+        End Sub
+
+        Private Sub RaiseClick(e As EventArgs)
+            If CheckState = mClickState Then Return
+            mClickState = CheckState
             If VB6Events.Raise(Me) Then RaiseEvent Click(Me, e)
         End Sub
     End Class

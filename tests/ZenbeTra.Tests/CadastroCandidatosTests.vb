@@ -143,4 +143,54 @@ Public Class CadastroCandidatosTests
         End Try
     End Sub
 
+    ''' <summary>Admits candidate pCod from f77CadBasico's Admissão: branch 1, type 1, the number typed
+    ''' (pMatricula) or automatic (""), Salvar; the functional data screen it opens then is closed.</summary>
+    Private Shared Sub Admite(ByVal pCod As Integer, ByVal pMatricula As String)
+        Dim f As f77CadBasico = Acha(pCod)
+        Try
+            f.cmdAdmissao.PerformClick()
+            Application.DoEvents()
+            Dim a As f76CadAdmissao = Application.OpenForms.OfType(Of f76CadAdmissao)().First(Function(x) x.Visible)
+            a.CRFILIAL1.cbFilial.SelectedIndex = a.CRFILIAL1.cbFilial.FindString("1 ")
+            a.CRTPES1.cbTipo.SelectedIndex = a.CRTPES1.cbTipo.FindString("1 ")
+            ' Ticked as an assistive tool does it (Checked, not CheckState).
+            a.chkAutomatica.Checked = (pMatricula = "")
+            a.txMatricula.Text = pMatricula
+            Clica(a.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+        Finally
+            For Each c In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is f76CadFuncional OrElse TypeOf x Is f76CadAdmissao).ToList()
+                c.Dispose()
+            Next
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdmissaoComNumeroDigitadoEAutomatico()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9961)
+        Pessoa(cnx, 9962)
+        ' A box shown outside the message layer (MsgBox6) is counted and closed.
+        Dim caixas As Integer = 0
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                    caixas += 1 : m.Close()
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            Admite(9961, "9961")
+            Admite(9962, "")
+            Assert.Equal(0, caixas)
+            Assert.Equal("9961/0", Valor(cnx, "SELECT CONCAT(mteNroMatrExterno, '/', mteCandidato) FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 9961 AND mteCodEmpresa = '001'"))
+            Assert.Equal("0", Valor(cnx, "SELECT mteCandidato FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 9962 AND mteCodEmpresa = '001'"))
+            Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs).Replace("Erro 733", ""))
+        Finally
+            tm.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
 End Class
