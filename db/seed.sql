@@ -210,3 +210,21 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- messages of Cadastros > Candidatos
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'Campo obrigatório não informado.'),
+ (30, 'Máscara de edição do CGC não cadastrada.'),
+ (31, 'Máscara de edição do CEI não cadastrada.'),
+ (32, 'Máscara de edição do CPF não cadastrada.'),
+ (134, 'Filial não informada.'),
+ (190, 'Nenhum item selecionado.'),
+ (264, 'Tipo de pessoa não informado.'),
+ (272, 'Selecione apenas um cadastro.'),
+ (276, 'CPF não informado ou com dígito verificador inválido. Continua assim mesmo?'),
+ (278, 'PIS com dígito verificador inválido. Continua assim mesmo?'),
+ (466, 'Matrícula inválida.'),
+ (600, 'O tipo de pessoa não corresponde à natureza (física/jurídica) ou ao tipo de cadastro da pessoa.'),
+ (686, 'A matrícula já existe para outro tipo de pessoa no mesmo agrupamento de matrícula.'),
+ (687, 'Há uma janela aberta a partir deste cadastro com alterações não salvas: conclua-a antes de sair.'),
+ (748, 'Este candidato já está reservado em outra aprovação de admissão. Deseja abandonar a exibição?'),
+ (968, 'Parâmetro global 1001 (lista de empresas para a consulta da lista negra) não informado.');
