@@ -261,3 +261,16 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (442, 'Parênteses não conferem: um parêntese é fechado sem ter sido aberto ou fica aberto.'),
  (453, 'Atributos: a ligação OU só é aceita dentro de parênteses.'),
  (472, 'Erro na impressão do relatório (erro 20507).');
+-- messages of Cadastros > Candidatos
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (30, 'Máscara de edição do CGC não cadastrada.'),
+ (31, 'Máscara de edição do CEI não cadastrada.'),
+ (134, 'Filial não informada.'),
+ (272, 'Selecione apenas um cadastro.'),
+ (276, 'CPF não informado ou com dígito verificador inválido. Continua assim mesmo?'),
+ (278, 'PIS com dígito verificador inválido. Continua assim mesmo?'),
+ (600, 'O tipo de pessoa não corresponde à natureza (física/jurídica) ou ao tipo de cadastro da pessoa.'),
+ (686, 'A matrícula já existe para outro tipo de pessoa no mesmo agrupamento de matrícula.'),
+ (687, 'Há uma janela aberta a partir deste cadastro com alterações não salvas: conclua-a antes de sair.'),
+ (748, 'Este candidato já está reservado em outra aprovação de admissão. Deseja abandonar a exibição?'),
+ (968, 'Parâmetro global 1001 (lista de empresas para a consulta da lista negra) não informado.');
