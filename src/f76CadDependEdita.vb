@@ -94,6 +94,7 @@ Partial Friend Class f76CadDependEdita
                 VB6Methods.Unload6(Me)
             Case "IMPRIME"
                 With f76CadDependImp
+                    .CR_Candidato = IIf(CR77LibLogin.HSIS.IndCandidato, 1, 0)
                     .CR_CodPessoa = mCodPessoa
                     .CR_Matricula = mMatricula
                     .CR_NroFilial = mNroFilial
@@ -207,7 +208,7 @@ Trata_Err:
                 ' error.
                 txNroSeqlDP.Enabled = True
                 txNroSeqlDP.SetFocus()
-                Me.CRTBAR1.CR_SetBarra("0002100")
+                Me.CRTBAR1.CR_SetBarra("0002101")
                 lfModoEdicao = 1
                 lfLoading = False
 
@@ -254,13 +255,13 @@ Trata_Err:
 
                     lfTpDepESocialSetado = False
                     ' When the stored record has no eSocial dependent type, one is derived from
-                    ' the dependent type. The flag records that the value was filled in rather
-                    ' than read.
+                    ' the dependent type. The flag records that a value was filled in rather
+                    ' than read (none when the dependent type names no eSocial type).
                     If txESTpDepESocial.Text = "" Then
                         CR77Lib.oModObj.CR_fGetTpDepESocial(txTipoDepend.Text, lsTpDepESocial, lsESTpDepESocialDescr)
                         txESTpDepESocial.Text = lsTpDepESocial
                         lblESTpDepESocial.Caption = lsESTpDepESocialDescr
-                        lfTpDepESocialSetado = True
+                        lfTpDepESocialSetado = (lsTpDepESocial <> "")
                     End If
 
                     ' SexoDepend indexes the control array built in InitializeComponents as
@@ -354,7 +355,7 @@ Trata_Err:
                 End With
                 ' The number of an existing dependent is its key and cannot be edited.
                 txNroSeqlDP.Enabled = False
-                Me.CRTBAR1.CR_SetBarra("0002200")
+                Me.CRTBAR1.CR_SetBarra("0002201")
 
                 ' This must come after the general toolbar state set just above, so that a derived
                 ' eSocial type leaves the toolbar in this state.

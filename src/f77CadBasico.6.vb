@@ -714,6 +714,7 @@ Partial Friend Class f77CadBasico
             .CR_NomePessoa = sNomePessoa
             .CR_NroFilial = iNroFilial
             .CR_CodAgrupMatr = sCodAgrupMatr
+            .CR_ModoEdicao = 1
             lRet = .CR_Exibe
         End With
     End Sub

@@ -152,6 +152,12 @@ Namespace VBLibrary
             RaiseEvent Activate(Me, e)
         End Sub
 
+        Protected Overrides Sub OnShown(e As EventArgs)
+            ' Mono's ShowDialog disables every open form, this one too when VB6 Load already opened it
+            If mInDialog AndAlso Not Enabled Then Enabled = True
+            MyBase.OnShown(e)
+        End Sub
+
         ''' <summary>VB6 Unload statement: QueryUnload, then (for the MDI form) the children's unload, then Unload;
         ''' any of them may cancel. Then the form closes and is disposed. A form never loaded is just disposed.
         ''' Returns False when a handler cancelled.</summary>

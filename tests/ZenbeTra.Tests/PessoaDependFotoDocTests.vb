@@ -1,0 +1,144 @@
+' Issue 16: the dependents, photos and documents of a person found on Cadastros > Candidatos
+' (f77CadBasico), each screen opened by its button there. Modal screens are worked on by a timer
+' once they are on screen (any modal left after 15 s is closed, so nothing hangs).
+' Needs db/load.sh run first (seed user ADMIN / admin123, company 001, person type 1 = física).
+Imports ZenbeTra
+
+Public Class PessoaDependFotoDocTests
+
+    Shared Sub New()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_i16_msgs.txt"))
+    End Sub
+
+    Private Shared Function Entra() As ADODB.Connection
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        CR77LibLogin.HSIS.IndCandidato = True
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        S_ZenbeTra.oCadPes = New CRCadPes80.CRCadastroDePessoal With {.CR_iDBClasse = CR77LibLogin.HSIS.BDClasse, .CR_iDBConectStr = CR77LibLogin.HSIS.BDCnxString}
+        Assert.True(S_ZenbeTra.oCadPes.CR_Conecta())
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    ''' <summary>Deletes candidate pCod and, when pCria, inserts it again as a natural person.</summary>
+    Private Shared Sub Pessoa(ByVal cnx As ADODB.Connection, ByVal pCod As Integer, ByVal pCria As Boolean)
+        For Each s In {"DEPENDENTE WHERE depCodPessoa = ", "MATRICULA_EXTERNA WHERE mteCodPessoa = ", "PESSOA_FIS_FUNC WHERE pffCodPessoa = ",
+                       "PESSOA_FUNC WHERE pfuCodPessoa = ", "PESSOA_FISICA WHERE pfiCodPessoa = ", "PESSOA_PESS WHERE pesCodPessoa = "}
+            cnx.Execute("DELETE FROM " & s & pCod)
+        Next
+        If Not pCria Then Exit Sub
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (" & pCod & ", 'Pessoa Teste', '1', 1, " & pCod & ", 1)")
+        cnx.Execute("INSERT INTO PESSOA_FISICA (pfiCodPessoa) VALUES (" & pCod & ")")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao)" &
+                    " VALUES ('001', 0, '', 1, " & pCod & ", " & pCod & ", 'Pessoa Teste', 1, '1')")
+        cnx.Execute("INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuCodLotacao, pfuObservacao) VALUES (" & pCod & ", '01', '')")
+        cnx.Execute("INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario) VALUES (" & pCod & ", '1', 1500.5)")
+    End Sub
+
+    ''' <summary>Shows f77CadBasico with person pCod found by its Matrícula.</summary>
+    Private Shared Function Cadastro(ByVal pCod As Integer) As f77CadBasico
+        Dim f As New f77CadBasico
+        f.Show()
+        Application.DoEvents()
+        f.CRMATR1.txMatricula.Text = CStr(pCod)
+        f.CRMATR1.cmdBusca.PerformClick()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Runs pAbre, which must show the modal T; pAcao works on T once visible, then T is
+    ''' closed if still open.</summary>
+    Private Shared Sub NaModal(Of T As Form)(ByVal pAbre As Action, ByVal pAcao As Action(Of T))
+        Dim erro As Exception = Nothing
+        Dim visto As Boolean = False
+        Dim inicio As Date = Now
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                If (Now - inicio).TotalSeconds > 15 Then
+                                    For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                                        m.Close()
+                                    Next
+                                    Exit Sub
+                                End If
+                                If visto Then Exit Sub
+                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                If f Is Nothing Then Exit Sub
+                                visto = True
+                                Try
+                                    pAcao(f)
+                                Catch ex As Exception
+                                    erro = ex
+                                End Try
+                                If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                            End Sub
+        tm.Start()
+        Try
+            pAbre()
+        Finally
+            tm.Stop()
+            tm.Dispose()
+        End Try
+        If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
+        Assert.True(visto, GetType(T).Name & " did not open")
+    End Sub
+
+    ''' <summary>The toolbar's buttons as shown: caption and + (enabled) or - (disabled).</summary>
+    Private Shared Function Barra(ByVal pBarra As CRToolBar80.CRTBAR) As String
+        Return String.Join(" ", pBarra.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Select(Function(i) i.Text & If(i.Enabled, "+", "-")))
+    End Function
+
+    ''' <summary>Clicks the toolbar button pTitulo as a user does: only when it is shown and enabled.</summary>
+    Private Shared Sub Clica(ByVal pBarra As CRToolBar80.CRTBAR, ByVal pTitulo As String)
+        Dim b = pBarra.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = pTitulo)
+        Assert.True(b.Available AndAlso b.Enabled, pTitulo & " is off: " & Barra(pBarra))
+        b.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types pTexto into pCampo and presses Enter.</summary>
+    Private Shared Sub Digita(ByVal pCampo As Control, ByVal pTexto As String)
+        pCampo.Text = pTexto
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pCampo, {New KeyPressEventArgs(ChrW(13))})
+    End Sub
+
+    <Fact>
+    Public Sub DependentesIncluidosEImpressosPeloBotaoDoCadastro()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9861, True)
+        Dim log As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_LOG")
+        Dim f = Cadastro(9861)
+        Try
+            ' (the designer hides the button; showing it belongs to the issue on registering candidates)
+            f.cmdDependentes.Visible = True
+            NaModal(Of f76CadDependEdita)(Sub() f.cmdDependentes.PerformClick(),
+                Sub(d)
+                    Assert.Equal("Salvar- Cancelar+ Imprimir+ Sair+", Barra(d.CRTBAR1))
+                    Assert.Equal("1", d.txNroSeqlDP.Text)
+                    d.txNomeDP.Text = "Lia Teste"
+                    IO.File.WriteAllText(log, "")
+                    Digita(d.txTipoDepend, "77")
+                    Assert.Contains("Crítica|Código", IO.File.ReadAllText(log))
+                    Digita(d.txTipoDepend, "01")
+                    d.txeDataNascDep.Text = "01/02/2015"
+                    Clica(d.CRTBAR1, "Salvar")
+                    d.cmdIncluiProximo.PerformClick()
+                    Assert.Equal("2", d.txNroSeqlDP.Text)
+                    d.txNomeDP.Text = "Rui Teste"
+                    Digita(d.txTipoDepend, "02")
+                    Clica(d.CRTBAR1, "Salvar")
+                    Clica(d.CRTBAR1, "Imprimir")
+                    Dim p = Application.OpenForms.OfType(Of f76CadDependImp)().First(Function(x) x.Visible)
+                    Clica(p.CRTBAR1, "Imprimir")
+                    Assert.Contains("{MATRICULA_EXTERNA.mteCandidato} = 1", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                    p.Close()
+                    Clica(d.CRTBAR1, "Sair")
+                End Sub)
+            Dim rs = cnx.Execute("SELECT GROUP_CONCAT(CONCAT(depNroDepend, depNomeDepend, depTipoDepend) ORDER BY depNroDepend) FROM DEPENDENTE WHERE depCodPessoa = 9861")
+            Assert.Equal("1Lia Teste01,2Rui Teste02", CStr(rs.Fields(0).Value))
+        Finally
+            f.Dispose()
+            Pessoa(cnx, 9861, False)
+        End Try
+    End Sub
+
+End Class
