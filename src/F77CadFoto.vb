@@ -350,7 +350,11 @@ Erro:
     ''' </summary>
     Public Function SaveJPG(ByVal pict As Image, ByVal filename As String, Optional ByVal quality As Byte = 80) As Integer
         On Error GoTo Err_
-        pict.Save(filename, System.Drawing.Imaging.ImageFormat.Jpeg)
+        ' Written through a file stream: the image's own Save hands the path to the native library,
+        ' which takes a backslash path ("<temp>\xx.jpg") literally.
+        Using st As New System.IO.FileStream(filename, System.IO.FileMode.Create)
+            pict.Save(st, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
         SaveJPG = 0
         Exit Function
 Err_:

@@ -512,6 +512,7 @@ Inclui_Erro:
 
             CadFoto.CR_iCodPessoa = lCodPessoa
             Load6(CadFoto)
+            CadFoto.CR_Exibe()
 
             ' The photo on this form is reloaded only while iNenhumColab is 0. The flag is reset
             ' afterwards.

@@ -141,4 +141,55 @@ Public Class PessoaDependFotoDocTests
         End Try
     End Sub
 
+    ''' <summary>Answers the next file dialog with pArquivo (Mono's dialog form: file name box, then its
+    ''' accept button).</summary>
+    Private Shared Sub RespondeArquivo(ByVal pArquivo As String)
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim d = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
+                                If d Is Nothing Then Exit Sub
+                                tm.Stop()
+                                Todos(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pArquivo
+                                d.AcceptButton.PerformClick()
+                            End Sub
+        tm.Start()
+    End Sub
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    <Fact>
+    Public Sub FotoGeradaPeloGerenciadorDoCadastroEWebcamSemCamera()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9862, True)
+        cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862")
+        Dim jpg As String = IO.Path.Combine(IO.Path.GetTempPath(), "foto9862.jpg")
+        Using b As New Drawing.Bitmap(60, 80)
+            b.Save(jpg, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f = Cadastro(9862)
+        Try
+            NaModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
+                Sub(c)
+                    Assert.False(c.cmdRemoveFoto.Enabled)
+                    RespondeArquivo(jpg)
+                    c.cmdAdiciona.PerformClick()
+                    Assert.Equal("1", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862 AND LENGTH(pesFoto) > 0").Fields(0).Value))
+                    ' The webcam: the device picker opens with no camera and OK off; cancelling it
+                    ' closes the capture screen.
+                    NaModal(Of fWCDevices)(Sub() c.cmdCapta.PerformClick(),
+                                           Sub(w) Assert.False(w.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").Enabled))
+                    Assert.False(Application.OpenForms.OfType(Of fCaptaWC)().Any(Function(x) x.Visible))
+                    c.cmdRemoveFoto.PerformClick()
+                    Assert.Equal("0", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862").Fields(0).Value))
+                    Clica(c.CRTBAR1, "Sair")
+                End Sub)
+        Finally
+            f.Dispose()
+            Pessoa(cnx, 9862, False)
+            IO.File.Delete(jpg)
+        End Try
+    End Sub
+
 End Class
