@@ -14,8 +14,7 @@ Public Class OwnClassesTests
 
     Private Shared Function Sessao() As ADODB.Connection
         If CR77LibLogin.HSIS.BDConexao Is Nothing OrElse CR77LibLogin.HSIS.BDConexao.State <> ADODB.ObjectStateEnum.adStateOpen Then
-            CR77LibLogin.HSIS.BDConexao = New ADODB.Connection
-            CR77LibLogin.HSIS.BDConexao.Open("Provider=SQLOLEDB;Data Source=127.0.0.1;Initial Catalog=zenbetra;User ID=zenbetra;Password=zenbetra")
+            CR77LibLogin.HSIS.AbreConexao()
         End If
         Return CR77LibLogin.HSIS.BDConexao
     End Function
