@@ -210,42 +210,86 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- messages of the Entrevista de Desligamento screens
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (14, 'Nome ou denominação não informado.'),
+ (130, 'Competência não informada ou inválida.'),
+ (264, 'Tipo de pessoa não informado.'),
+ (466, 'Matrícula inválida.'),
+ (493, 'Nenhuma ficha preenchida para o período e a seleção informados.');
+-- processos e lotes: a bonus table of company 001 with its values and rubrics (f77GratifPessoa, sGratPess)
+INSERT INTO GRATIFICACAO (gtfCodEmpresa, gtfCodTabela, gtfDataVigencia, gtfDenominacao) VALUES ('001', 'T01', '2026-01-01', 'Gratificações de produção');
+INSERT INTO GRATIF_VALOR (gvlCodEmpresa, gvlCodTabela, gvlDataVigencia, gvlCodGratificacao, gvlDenominacao, gvlValorGratificacao) VALUES
+ ('001', 'T01', '2026-01-01', 'G01', 'Gratificação de função', 300), ('001', 'T01', '2026-01-01', 'G02', 'Prêmio de assiduidade', 80);
+INSERT INTO RUBRICA (rubCodEmpresa, rubCodigoRubrica, rubDenominacao, rubHabilitada, rubTipo) VALUES
+ ('001', '101', 'Gratificação de função', 0, 'P'), ('001', '102', 'Prêmio de assiduidade', 0, 'P');
+-- processos e lotes: a user field of person type 1 (f77EdCadCmpoUsuario, sEdCadCmpus)
+INSERT IGNORE INTO ESTRUT_CAMPO_USUARIO (ecuUsuNroSeql, ecuUsuNomeCampo, ecuUsuTamanhoCampo, ecuUsuTipoCampo, ecuUsuDecimais) VALUES (10, 'Número do calçado', 2, 2, 0);
+INSERT IGNORE INTO CAMPO_USUARIO_TIPOPESSOA (cmpUsuNroSeql, cmpUsuTipoPessoa) VALUES (10, '1');
+-- messages of processos, lotes e requisições
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (309, 'Requisição vinculada a um processo seletivo: não pode ser excluída.'),
+ (346, 'Informe o código do sindicato antes de escolher o cargo.'),
+ (475, 'Benefício não informado.'),
+ (476, 'Plano do benefício não informado.'),
+ (540, 'Nenhuma faixa de valor cadastrada para o plano e o tipo de beneficiário.');
+-- seleção: attributes of a selection of candidates (Identificação), each naming the table and column it reads
+INSERT INTO TRN_ATRIBUTO (atrCodAtributo, atrDenominacao, atrTipoAtributo, atrTamanho, atrDecimais, atrTabelaOrigem, atrChave, atrNomeInterno, atrPickList) VALUES
+ (1, 'Nome', 0, 60, 0, 'PESSOA_PESS', 'pesCodPessoa', 'pesNomeExtenso', 0),
+ (2, 'Sexo', 0, 1, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiSexo', 0),
+ (5, 'Data de nascimento', 2, 10, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiDataNascim', 0),
+ (6, 'Grau de instrução', 0, 2, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiGrauInstrucao', 5);
+-- messages of seleção and relatórios
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (32, 'Máscara de edição do CPF não cadastrada.'),
+ (45, 'Registro não encontrado.'),
+ (128, 'Matrícula não encontrada.'),
+ (152, 'Descrição não informada.'),
+ (168, 'Valor numérico inválido.'),
+ (190, 'Nenhum item selecionado.'),
+ (216, 'Erro na impressão do relatório (erro 20506).'),
+ (217, 'O relatório não pôde ser impresso, nem depois de limpas as fórmulas (erro 20510).'),
+ (218, 'Nome do arquivo do relatório não informado ou inválido (erro 20504).'),
+ (219, 'Erro em fórmula do relatório (erro 20515).'),
+ (394, 'Nenhum documento selecionado para impressão.'),
+ (426, 'Atributo não informado.'),
+ (435, 'Código da identificação não informado.'),
+ (438, 'Atributos: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (439, 'Atributos: a última condição não pode ter ligação (E/OU).'),
+ (440, 'Fatores: toda condição, menos a última, deve ter ligação (E/OU).'),
+ (441, 'Fatores: a última condição não pode ter ligação (E/OU).'),
+ (442, 'Parênteses não conferem: um parêntese é fechado sem ter sido aberto ou fica aberto.'),
+ (453, 'Atributos: a ligação OU só é aceita dentro de parênteses.'),
+ (472, 'Erro na impressão do relatório (erro 20507).');
+-- messages of Cadastros > Candidatos
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (30, 'Máscara de edição do CGC não cadastrada.'),
+ (31, 'Máscara de edição do CEI não cadastrada.'),
+ (134, 'Filial não informada.'),
+ (272, 'Selecione apenas um cadastro.'),
+ (276, 'CPF não informado ou com dígito verificador inválido. Continua assim mesmo?'),
+ (278, 'PIS com dígito verificador inválido. Continua assim mesmo?'),
+ (600, 'O tipo de pessoa não corresponde à natureza (física/jurídica) ou ao tipo de cadastro da pessoa.'),
+ (686, 'A matrícula já existe para outro tipo de pessoa no mesmo agrupamento de matrícula.'),
+ (687, 'Há uma janela aberta a partir deste cadastro com alterações não salvas: conclua-a antes de sair.'),
+ (748, 'Este candidato já está reservado em outra aprovação de admissão. Deseja abandonar a exibição?'),
+ (968, 'Parâmetro global 1001 (lista de empresas para a consulta da lista negra) não informado.');
 -- Admissão Coletiva: medical exam codes (the opinions are PARECMED above) and a document category with its document
 INSERT IGNORE INTO EXAME_MEDICO (exmCodEmpresa, exmCodExameMedico, exmDenominacao) VALUES ('001', 'CLI', 'Exame Clínico'), ('001', 'ACV', 'Acuidade Visual');
 INSERT INTO RELDOC_HEADER (rlhCodident, rlhDenominacao) VALUES ('CTR', 'Contratação');
 INSERT INTO RELDOC_DETAL (rldCodIdent, rldCodDetal, rldDenominacao, rldNomeArquivo, rldNroModulo, rldNivelAcesso, rldIdDono, rldCodPerfil) VALUES ('CTR', 1, 'Contrato de Trabalho', 'CONTRATO.RPT', 4, 0, 0, '');
 -- messages of Admissão Coletiva
 INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
- (14, 'O nome deve ser informado.'),
- (30, 'Máscara de edição do CNPJ (CGC) não cadastrada.'),
- (31, 'Máscara de edição do CEI não cadastrada.'),
- (32, 'Máscara de edição do CPF não cadastrada.'),
- (45, 'Tipo de pessoa não encontrado.'),
  (118, 'Data da vacina inválida.'),
  (124, 'Informe o tipo da vacina e um número de dose maior que zero.'),
- (128, 'A matrícula não pode ser negativa.'),
- (168, 'A matrícula deve ser numérica.'),
  (193, 'Feche as telas de cadastro abertas antes de continuar.'),
- (216, 'Não existem funções a serem impressas.'),
- (217, 'Não existem riscos a serem impressos.'),
- (218, 'Preencha os campos da ficha do pré-cadastro para excluir o risco.'),
- (219, 'Tipo de estrutura física não encontrado para a empresa; a estrutura foi ignorada.'),
- (276, 'CPF inválido. Confirma assim mesmo?'),
- (278, 'PIS inválido. Confirma assim mesmo?'),
  (283, 'A suspensão e o reinício do salário-família não podem ser no mesmo mês.'),
  (313, 'A matrícula deve ser informada.'),
- (346, 'Informe antes o código do sindicato.'),
  (349, 'Valor numérico inválido.'),
- (394, 'Nenhum documento foi selecionado.'),
  (423, 'Registro não encontrado para alteração.'),
  (429, 'Informe o nome, ou parte dele, a pesquisar.'),
  (457, 'A matrícula não está na lista carregada. Carregar a lista a partir dela?'),
- (466, 'Matrícula inválida: o maior número aceito é 2.147.483.647.'),
- (475, 'O código do benefício deve ser informado.'),
- (476, 'O código do plano deve ser informado.'),
  (517, 'Informe a identificação do usuário.'),
  (518, 'Informe a senha do usuário.'),
  (520, 'A senha deve ter no mínimo 6 caracteres.'),
- (540, 'Não há valores cadastrados para este benefício, plano e tipo de beneficiário.'),
- (606, 'Não há níveis de lotação cadastrados.'),
- (968, 'A lista negra (parâmetro global 1001) não foi informada.');
+ (606, 'Não há níveis de lotação cadastrados.');
