@@ -88,7 +88,7 @@ INSERT IGNORE INTO SIS_MASCARA_EDICAO (Tipo, Codigo, Mascara, Formato) VALUES
  (15, 'global', '###########', '@@@@@@@@@@@'), (19, 'global', '###############', '@@@@@@@@@@@@@@@');
 -- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
- (1, 'Confirma a saída?'),
+ (1, 'Há alterações não salvas. Deseja salvá-las antes de sair?'),
  (12, 'Confirma a exclusão do registro?'),
  (13, 'Campo de preenchimento obrigatório.'),
  (15, 'Matrícula já cadastrada.'),
