@@ -347,6 +347,8 @@ Partial Friend Class f76CadCandidatoNew
                 SSTab1.TabEnabled(3) = True
 
                 lfLoading = False
+                ' Shown as stored (after opening, Salvar or Cancelar), nothing is left to save.
+                CRTBAR1.CR_SetBarra("000220")
 
             End If
 

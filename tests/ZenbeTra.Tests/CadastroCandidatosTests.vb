@@ -129,6 +129,8 @@ Public Class CadastroCandidatosTests
             c.txeDtRegistro.Text = "10/03/2025"
             Clica(c.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
             Assert.Equal("2025-03-10/3000", Valor(cnx, "SELECT CONCAT(DATE(pcaDtRegistro), '/', ROUND(pcaRemMinPretend)) FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9951"))
+            ' Saved, nothing is left to save: closing the window does not ask to save again.
+            Assert.False(c.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva))
             c.SSTab1.Tab = 2
             c.txCdProcesso.Text = "PS51"
             c.txeDataRecrutamento.Text = "05/03/2025"
