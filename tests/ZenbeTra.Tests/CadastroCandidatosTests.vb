@@ -191,6 +191,8 @@ Public Class CadastroCandidatosTests
             Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs).Replace("Erro 733", ""))
         Finally
             tm.Dispose()
+            ' The admission leaves the session flagged as coming from recruitment.
+            CR77Lib.I_AdmRecr = False
             Limpa(cnx)
         End Try
     End Sub
