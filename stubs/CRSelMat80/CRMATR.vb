@@ -40,7 +40,8 @@ Namespace CRSelMat80
         crSituacaoDemitida = 2
     End Enum
 
-    ''' <summary>Settings read by CR_fStartMATRIC when it starts a selector.</summary>
+    ''' <summary>Settings of the selectors CR_fStartMATRIC starts: each search reads them as they are then
+    ''' (f77CadBasico's group options change MATRIC.Candidato after the start).</summary>
     Public Class cMatricConfig
         Public Candidato As Short
         Public Cadastro As crEnumTipoCadastro
@@ -148,8 +149,7 @@ Namespace CRSelMat80
         End Property
 
         Friend Sub Configura(ByVal pCfg As cMatricConfig)
-            mCfg = New cMatricConfig With {.Candidato = pCfg.Candidato, .Cadastro = pCfg.Cadastro, .Pessoa = pCfg.Pessoa,
-                                          .Situacao = pCfg.Situacao, .PermiteSelecao = pCfg.PermiteSelecao, .TituloQuadro = pCfg.TituloQuadro}
+            mCfg = pCfg
             lblQuadro.Text = mCfg.TituloQuadro
             CR_Reset()
         End Sub
