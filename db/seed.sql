@@ -210,3 +210,7 @@ INSERT IGNORE INTO PARECMED (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Apt
 INSERT IGNORE INTO TPAPRDEF (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
 INSERT IGNORE INTO CST_DISCIPLINA (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Segurança do trabalho'), ('2', 'Qualidade');
 INSERT IGNORE INTO CARGO (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Opção 1'), ('2', 'Opção 2');
+-- documents of a person (Cadastros > Candidatos > Documentos): one group, one document type kept in a folder, the viewers
+INSERT IGNORE INTO DOCUMENTO_GRUPO (CodGrupo, Denominacao) VALUES ('01', 'Identificação');
+INSERT INTO DOCUMENTO_DETALHE (CodDocumento, CodGrupo, CodIdentificacao, Denominacao, Localizacao) VALUES ('RG', '01', 'RG', 'Carteira de identidade', '/tmp/zenbetra/documentos/');
+INSERT INTO DOCUMENTO_PARAMETROS (TipoArquivo, programaVisualizador) VALUES ('pdf', 'xdg-open'), ('jpg', 'xdg-open');

@@ -130,7 +130,9 @@ Friend Class f77CadDocumentoNewC
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
 
-        CRMATR1.CR_SetPessoa(mCodPessoa)
+        ' The selector shows the person without raising Resposta, so its answer is handed to the
+        ' handler here, which lists the person's documents.
+        CRMATR1_Resposta(CRMATR1.CR_SetPessoa(mCodPessoa))
 
         Me.Show()
         Me.ZOrder()
@@ -217,7 +219,9 @@ L1:     Resume L0
                 ' copy.
                 lsNomeDoc = lblLocalDoc.Caption & "." & lsExtDoc
 
-                Call FileCopy(lsOrigDoc, lsNomeDoc)
+                ' The file is read by the name as chosen: the upper-cased copy names no file where
+                ' names are case-sensitive.
+                Call FileCopy(.FileName, lsNomeDoc)
             End With
 
             VB6Methods.MsgBox6("Arquivo gerado com sucesso!", MsgBoxStyle.Information)

@@ -288,7 +288,9 @@ TrataErro:
         '
         lResp = True
         '
-        CRMATR1.CR_SetPessoa(mCodPessoa)
+        ' The selector shows the person without raising Resposta, so its answer is handed to the
+        ' handler here, which lists the person's documents.
+        CRMATR1_Resposta(CRMATR1.CR_SetPessoa(mCodPessoa))
         '
         ' Exibe Form
         '

@@ -150,7 +150,7 @@ Namespace Global.CR77Lib
         ''' text, or a variable). True when a row was found.</summary>
         Public Shared Function CR_f77GetGenerica(ByVal pTabela As String, ByVal pCampo As String, ByVal pCampo2 As String, ByVal pSeparador As String,
                                                  ByVal pWhere As String, ByVal pMostraMsg As Boolean, ByVal pCampoRet As String, ByRef pDestino As Object) As Boolean
-            Dim sql As String = "SELECT " & Nome(pCampoRet) & " FROM " & Nome(pTabela) & If(Trim(pWhere) <> "", " WHERE " & pWhere, "")
+            Dim sql As String = "SELECT " & Nome(pCampo) & " FROM " & Nome(pTabela) & If(Trim(pWhere) <> "", " WHERE " & pWhere, "")
             Dim r = Linha(sql)
             If r Is Nothing Then
                 If pMostraMsg Then cErr.CR_Mostra("Registro não encontrado em " & pTabela & ".", 16, "Consulta")

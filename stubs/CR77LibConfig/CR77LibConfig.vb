@@ -16,7 +16,8 @@ Namespace Global.CR77LibConfig
                 Return 0
             End Get
             Set(ByVal value As Integer)
-                Dim dlg As FileDialog = If(value = 2, CType(New SaveFileDialog, FileDialog), New OpenFileDialog)
+                ' (the save dialog asks nothing about an existing file: VB6 asked only when a flag no caller sets said so)
+                Dim dlg As FileDialog = If(value = 2, CType(New SaveFileDialog With {.OverwritePrompt = False}, FileDialog), New OpenFileDialog)
                 Using dlg
                     dlg.Title = DialogTitle
                     dlg.InitialDirectory = InitDir

@@ -142,18 +142,25 @@ Public Class PessoaDependFotoDocTests
     End Sub
 
     ''' <summary>Answers the next file dialog with pArquivo (Mono's dialog form: file name box, then its
-    ''' accept button).</summary>
-    Private Shared Sub RespondeArquivo(ByVal pArquivo As String)
+    ''' accept button), then closes the message boxes shown, until the returned timer is stopped.</summary>
+    Private Shared Function RespondeArquivo(ByVal pArquivo As String) As Timer
         Dim tm As New Timer With {.Interval = 100}
+        Dim n As Integer = 0
         AddHandler tm.Tick, Sub()
+                                Dim mb = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                If mb IsNot Nothing Then mb.Close() : Exit Sub
                                 Dim d = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
-                                If d Is Nothing Then Exit Sub
-                                tm.Stop()
+                                If d Is Nothing OrElse pArquivo Is Nothing Then Exit Sub
+                                ' (a second for the dialog's thumbnail thread: accepting while it runs hangs Mono's dialog)
+                                n += 1
+                                If n < 10 Then Exit Sub
                                 Todos(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pArquivo
+                                pArquivo = Nothing
                                 d.AcceptButton.PerformClick()
                             End Sub
         tm.Start()
-    End Sub
+        Return tm
+    End Function
 
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
@@ -173,8 +180,9 @@ Public Class PessoaDependFotoDocTests
             NaModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
                 Sub(c)
                     Assert.False(c.cmdRemoveFoto.Enabled)
-                    RespondeArquivo(jpg)
+                    Dim tm = RespondeArquivo(jpg)
                     c.cmdAdiciona.PerformClick()
+                    tm.Stop()
                     Assert.Equal("1", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862 AND LENGTH(pesFoto) > 0").Fields(0).Value))
                     ' The webcam: the device picker opens with no camera and OK off; cancelling it
                     ' closes the capture screen.
@@ -189,6 +197,59 @@ Public Class PessoaDependFotoDocTests
             f.Dispose()
             Pessoa(cnx, 9862, False)
             IO.File.Delete(jpg)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DocumentosDaPessoaListadosEmArvore()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9863, True)
+        IO.Directory.CreateDirectory("/tmp/zenbetra/documentos")
+        IO.File.WriteAllText("/tmp/zenbetra/documentos/RG.pdf", "RG")
+        Dim f = Cadastro(9863)
+        Try
+            f.cmdDocumentos.PerformClick()
+            Dim d = Application.OpenForms.OfType(Of f77CadDocumento)().First(Function(x) x.Visible)
+            Dim g = d.TWDocumento.Nodes("F01")
+            Assert.Equal("01 - Identificação", g.Text)
+            ' The candidate's document whose file is in the group's folder shows as present (17).
+            Assert.Equal(17, CInt(d.TWDocumento.Nodes("F01LRG").Image))
+            d.Close()
+        Finally
+            f.Dispose()
+            Pessoa(cnx, 9863, False)
+            IO.File.Delete("/tmp/zenbetra/documentos/RG.pdf")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoVinculadoPelaTelaDaOpcaoRotVincDocColab()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9864, True)
+        Dim orig As String = IO.Path.Combine(IO.Path.GetTempPath(), "rg9864.pdf")
+        IO.File.WriteAllText(orig, "RG")
+        Dim f = Cadastro(9864)
+        S_ZenbeTra.A_Opcoes.RotVincDocColab = 1
+        Try
+            f.cmdDocumentos.PerformClick()
+            Dim d = Application.OpenForms.OfType(Of f77CadDocumentoNewC)().First(Function(x) x.Visible)
+            d.cboTpDoc.ListIndex = 0
+            d.lstDenomDocumento.ListIndex = 0
+            Assert.StartsWith("/tmp/zenbetra/documentos/\RG_", d.lblLocalDoc.Caption)
+            Dim tm = RespondeArquivo(orig)
+            d.cmdVincula.PerformClick()
+            tm.Stop()
+            Assert.Equal(" - Carteira De Identidade", d.lstDocsColab.List(0))
+            Assert.Contains("RG_", d.lstDocsColab.List(1))
+            d.Close()
+        Finally
+            S_ZenbeTra.A_Opcoes.RotVincDocColab = 0
+            f.Dispose()
+            Pessoa(cnx, 9864, False)
+            IO.File.Delete(orig)
+            For Each a In IO.Directory.GetFiles("/tmp/zenbetra/documentos", "RG_*")
+                IO.File.Delete(a)
+            Next
         End Try
     End Sub
 
