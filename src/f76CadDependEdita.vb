@@ -94,7 +94,6 @@ Partial Friend Class f76CadDependEdita
                 VB6Methods.Unload6(Me)
             Case "IMPRIME"
                 With f76CadDependImp
-                    .CR_Candidato = IIf(CR77LibLogin.HSIS.IndCandidato, 1, 0)
                     .CR_CodPessoa = mCodPessoa
                     .CR_Matricula = mMatricula
                     .CR_NroFilial = mNroFilial

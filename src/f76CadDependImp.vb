@@ -56,7 +56,9 @@ Partial Friend Class f76CadDependImp
         ' The result is set to True before Show. If Show raises an error, the handler reports it
         ' and returns False.
         CR_Exibe = True
-        Me.Show()
+        ' Shown modally: its caller, the dependents screen, is modal, and a window shown modeless
+        ' from it would stay disabled behind it.
+        Me.Show(1)
 
         Exit Function
 

@@ -35,11 +35,17 @@ Public Class PessoaDependFotoDocTests
         cnx.Execute("INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffNroRegistro, pffValorSalario) VALUES (" & pCod & ", '1', 1500.5)")
     End Sub
 
-    ''' <summary>Shows f77CadBasico with person pCod found by its Matrícula.</summary>
-    Private Shared Function Cadastro(ByVal pCod As Integer) As f77CadBasico
+    ''' <summary>Shows f77CadBasico with person pCod found by its Matrícula (among the employees when
+    ''' pColaborador: the first option of chkAcColab).</summary>
+    Private Shared Function Cadastro(ByVal pCod As Integer, Optional ByVal pColaborador As Boolean = False) As f77CadBasico
         Dim f As New f77CadBasico
         f.Show()
         Application.DoEvents()
+        If pColaborador Then
+            f.chkAcColab(0).Checked = True
+            ' (the selector takes the group only when started again: chkAcColab_Click sets MATRIC alone)
+            CRSelMat80.CRLibMatric.CR_fStartMATRIC(f.CRMATR1)
+        End If
         f.CRMATR1.txMatricula.Text = CStr(pCod)
         f.CRMATR1.cmdBusca.PerformClick()
         Application.DoEvents()
@@ -105,11 +111,11 @@ Public Class PessoaDependFotoDocTests
     Public Sub DependentesIncluidosEImpressosPeloBotaoDoCadastro()
         Dim cnx = Entra()
         Pessoa(cnx, 9861, True)
+        cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa = 9861")
         Dim log As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_LOG")
-        Dim f = Cadastro(9861)
+        Dim f = Cadastro(9861, True)
         Try
-            ' (the designer hides the button; showing it belongs to the issue on registering candidates)
-            f.cmdDependentes.Visible = True
+            Assert.True(f.cmdDependentes.Visible)
             NaModal(Of f76CadDependEdita)(Sub() f.cmdDependentes.PerformClick(),
                 Sub(d)
                     Assert.Equal("Salvar- Cancelar+ Imprimir+ Sair+", Barra(d.CRTBAR1))
@@ -126,11 +132,12 @@ Public Class PessoaDependFotoDocTests
                     d.txNomeDP.Text = "Rui Teste"
                     Digita(d.txTipoDepend, "02")
                     Clica(d.CRTBAR1, "Salvar")
-                    Clica(d.CRTBAR1, "Imprimir")
-                    Dim p = Application.OpenForms.OfType(Of f76CadDependImp)().First(Function(x) x.Visible)
-                    Clica(p.CRTBAR1, "Imprimir")
-                    Assert.Contains("{MATRICULA_EXTERNA.mteCandidato} = 1", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
-                    p.Close()
+                    NaModal(Of f76CadDependImp)(Sub() Clica(d.CRTBAR1, "Imprimir"),
+                        Sub(p)
+                            Clica(p.CRTBAR1, "Imprimir")
+                            Assert.Contains("{MATRICULA_EXTERNA.mteCandidato} = 0", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                            Clica(p.CRTBAR1, "Sair")
+                        End Sub)
                     Clica(d.CRTBAR1, "Sair")
                 End Sub)
             Dim rs = cnx.Execute("SELECT GROUP_CONCAT(CONCAT(depNroDepend, depNomeDepend, depTipoDepend) ORDER BY depNroDepend) FROM DEPENDENTE WHERE depCodPessoa = 9861")
