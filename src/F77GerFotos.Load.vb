@@ -17,7 +17,7 @@ Partial Friend Class F77GerFotos
         Me.Icon = CR77LibView.FMDI.Icon
 
         CRTBAR1.CR_MostraTitulo(CR77LibLogin.HSIS.MostraTituloTBar)
-        CRTBAR1.CR_SetBarra("0000001")
+        CRTBAR1.CR_SetBarra("0000000")
 
         mStrConexao = CR77LibLogin.HSIS.BDCnxString
         mTmpPath = CR77LibLogin.HSIS.DiretorioTemp

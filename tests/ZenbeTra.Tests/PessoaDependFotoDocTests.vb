@@ -186,6 +186,7 @@ Public Class PessoaDependFotoDocTests
         Try
             NaModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
                 Sub(c)
+                    Assert.Equal("Sair+", Barra(c.CRTBAR1))
                     Assert.False(c.cmdRemoveFoto.Enabled)
                     Dim tm = RespondeArquivo(jpg)
                     c.cmdAdiciona.PerformClick()
