@@ -14,6 +14,7 @@ Public Class fWCDevices
         For Each d In mDevs
             mLista.Items.Add(d.Name)
         Next
+        If mDevs.Count = 0 Then Text = "Câmeras: nenhuma encontrada"
         Dim ok As New Button With {.Text = "OK", .Dock = DockStyle.Bottom, .Enabled = mDevs.Count > 0}
         Dim cancela As New Button With {.Text = "Cancelar", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.Cancel}
         AddHandler ok.Click, Sub()

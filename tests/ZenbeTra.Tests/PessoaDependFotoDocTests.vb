@@ -195,7 +195,10 @@ Public Class PessoaDependFotoDocTests
                     ' The webcam: the device picker opens with no camera and OK off; cancelling it
                     ' closes the capture screen.
                     NaModal(Of fWCDevices)(Sub() c.cmdCapta.PerformClick(),
-                                           Sub(w) Assert.False(w.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").Enabled))
+                                           Sub(w)
+                                               Assert.Equal("Câmeras: nenhuma encontrada", w.Text)
+                                               Assert.False(w.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").Enabled)
+                                           End Sub)
                     Assert.False(Application.OpenForms.OfType(Of fCaptaWC)().Any(Function(x) x.Visible))
                     c.cmdRemoveFoto.PerformClick()
                     Assert.Equal("0", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862").Fields(0).Value))
