@@ -293,3 +293,15 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (518, 'Informe a senha do usuário.'),
  (520, 'A senha deve ter no mínimo 6 caracteres.'),
  (606, 'Não há níveis de lotação cadastrados.');
+-- documents of a person (Cadastros > Candidatos > Documentos): one group, one document type kept in a folder, the viewers
+INSERT IGNORE INTO DOCUMENTO_GRUPO (CodGrupo, Denominacao) VALUES ('01', 'Identificação');
+INSERT INTO DOCUMENTO_DETALHE (CodDocumento, CodGrupo, CodIdentificacao, Denominacao, Localizacao) VALUES ('RG', '01', 'RG', 'Carteira de identidade', '/tmp/zenbetra/documentos/');
+INSERT INTO DOCUMENTO_PARAMETROS (TipoArquivo, programaVisualizador) VALUES ('pdf', 'xdg-open'), ('jpg', 'xdg-open');
+-- messages of the dependents, photos and documents of a person (Cadastros > Candidatos)
+INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
+ (21, 'Mês da competência inválido: informe de 01 a 12.'),
+ (754, 'Máscara de edição do Registro de Identidade Civil (RIC) não cadastrada.'),
+ (1005, 'Cadastro de fotos sem conexão com o banco de dados.'),
+ (1013, 'Erro na tradução do comando SQL da seleção.'),
+ (1034, 'Nenhuma pessoa informada para a foto.'),
+ (1036, 'Diretório temporário não informado.');
