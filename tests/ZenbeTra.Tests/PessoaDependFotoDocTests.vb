@@ -41,11 +41,7 @@ Public Class PessoaDependFotoDocTests
         Dim f As New f77CadBasico
         f.Show()
         Application.DoEvents()
-        If pColaborador Then
-            f.chkAcColab(0).Checked = True
-            ' (the selector takes the group only when started again: chkAcColab_Click sets MATRIC alone)
-            CRSelMat80.CRLibMatric.CR_fStartMATRIC(f.CRMATR1)
-        End If
+        If pColaborador Then f.chkAcColab(0).Checked = True
         f.CRMATR1.txMatricula.Text = CStr(pCod)
         f.CRMATR1.cmdBusca.PerformClick()
         Application.DoEvents()
