@@ -65,33 +65,6 @@ Public Class EntrevistaDesligamentoTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
-    ''' <summary>Runs pAbre, which opens a modal T; pAcao acts on T once it is visible, then T is closed
-    ''' unless pAcao closed it. A failure inside pAcao is thrown once pAbre has returned.</summary>
-    Private Shared Sub NoModal(Of T As Form)(ByVal pAbre As Action, ByVal pAcao As Action(Of T))
-        Dim erro As Exception = Nothing
-        Dim visto As Boolean = False
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If visto OrElse f Is Nothing Then Exit Sub
-                                visto = True
-                                Try
-                                    pAcao(f)
-                                Catch ex As Exception
-                                    erro = ex
-                                End Try
-                                If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                            End Sub
-        tm.Start()
-        Try
-            pAbre()
-        Finally
-            tm.Dispose()
-        End Try
-        If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
-        Assert.True(visto, GetType(T).Name & " did not open")
-    End Sub
-
     ''' <summary>Clicks the tree node whose text starts with pInicio, as a user does.</summary>
     Private Shared Sub ClicaNo(ByVal tv As TreeView, ByVal pInicio As String)
         Dim n = tv.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(x) x.Text.StartsWith(pInicio))
@@ -111,7 +84,7 @@ Public Class EntrevistaDesligamentoTests
             g.cmdBusca.PerformClick()
             Assert.Equal({"99410 - Ana Teste", "99420 - Bruno Teste"}, CType(g.TWSRsc, TreeView).Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
             ' The batch pick list offers the batch of that competência; picked, it lands in the screen.
-            NoModal(Of CRPLst80.fPickList)(Sub() g.cmdPlst(0).PerformClick(), Sub(pl) pl.cmdOK.PerformClick())
+            ScreenOpenTests.NoModal(Of CRPLst80.fPickList)(Sub() g.cmdPlst(0).PerformClick(), Sub(pl) pl.cmdOK.PerformClick())
             Assert.Equal("TLOTE", g.txIdProc.Text)
         Finally
             Sai(mdi)
@@ -127,14 +100,14 @@ Public Class EntrevistaDesligamentoTests
             g.txeDataCompet.Text = "2031/11"
             g.cmdBusca.PerformClick()
             ClicaNo(g.TWSRsc, "99420 ")
-            NoModal(Of f76EDFichaIndiv)(Sub() g.cmdEdita.PerformClick(),
+            ScreenOpenTests.NoModal(Of f76EDFichaIndiv)(Sub() g.cmdEdita.PerformClick(),
                                         Sub(f)
                                             Dim cb = f.pnlQuestoes.Controls.OfType(Of VBLibrary.VB6ComboBox)().Single()
                                             cb.SelectedIndex = cb.FindStringExact("Bom")
                                             f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
                                         End Sub)
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM RES_ENTRDESL_INDIV WHERE einCodpessoa = 9942 AND einCodFicha = 'TD' AND einColunaResposta = 2"))
-            NoModal(Of f76EDFichaIndiv)(Sub() g.cmdEdita.PerformClick(),
+            ScreenOpenTests.NoModal(Of f76EDFichaIndiv)(Sub() g.cmdEdita.PerformClick(),
                                         Sub(f) Assert.Equal("Bom", f.pnlQuestoes.Controls.OfType(Of VBLibrary.VB6ComboBox)().Single().Text))
             Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
             Try

@@ -48,42 +48,6 @@ Public Class PessoaDependFotoDocTests
         Return f
     End Function
 
-    ''' <summary>Runs pAbre, which must show the modal T; pAcao works on T once visible, then T is
-    ''' closed if still open.</summary>
-    Private Shared Sub NaModal(Of T As Form)(ByVal pAbre As Action, ByVal pAcao As Action(Of T))
-        Dim erro As Exception = Nothing
-        Dim visto As Boolean = False
-        Dim inicio As Date = Now
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                If (Now - inicio).TotalSeconds > 15 Then
-                                    For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
-                                        m.Close()
-                                    Next
-                                    Exit Sub
-                                End If
-                                If visto Then Exit Sub
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Exit Sub
-                                visto = True
-                                Try
-                                    pAcao(f)
-                                Catch ex As Exception
-                                    erro = ex
-                                End Try
-                                If Not f.IsDisposed AndAlso f.Visible Then f.Close()
-                            End Sub
-        tm.Start()
-        Try
-            pAbre()
-        Finally
-            tm.Stop()
-            tm.Dispose()
-        End Try
-        If erro IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(erro).Throw()
-        Assert.True(visto, GetType(T).Name & " did not open")
-    End Sub
-
     ''' <summary>The toolbar's buttons as shown: caption and + (enabled) or - (disabled).</summary>
     Private Shared Function Barra(ByVal pBarra As CRToolBar80.CRTBAR) As String
         Return String.Join(" ", pBarra.Controls.OfType(Of ToolStrip)().First().Items.Cast(Of ToolStripItem)().Where(Function(i) i.Available).Select(Function(i) i.Text & If(i.Enabled, "+", "-")))
@@ -112,7 +76,7 @@ Public Class PessoaDependFotoDocTests
         Dim f = Cadastro(9861, True)
         Try
             Assert.True(f.cmdDependentes.Visible)
-            NaModal(Of f76CadDependEdita)(Sub() f.cmdDependentes.PerformClick(),
+            ScreenOpenTests.NoModal(Of f76CadDependEdita)(Sub() f.cmdDependentes.PerformClick(),
                 Sub(d)
                     Assert.Equal("Salvar- Cancelar+ Imprimir+ Sair+", Barra(d.CRTBAR1))
                     Assert.Equal("1", d.txNroSeqlDP.Text)
@@ -128,7 +92,7 @@ Public Class PessoaDependFotoDocTests
                     d.txNomeDP.Text = "Rui Teste"
                     Digita(d.txTipoDepend, "02")
                     Clica(d.CRTBAR1, "Salvar")
-                    NaModal(Of f76CadDependImp)(Sub() Clica(d.CRTBAR1, "Imprimir"),
+                    ScreenOpenTests.NoModal(Of f76CadDependImp)(Sub() Clica(d.CRTBAR1, "Imprimir"),
                         Sub(p)
                             Clica(p.CRTBAR1, "Imprimir")
                             Assert.Contains("{MATRICULA_EXTERNA.mteCandidato} = 0", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
@@ -180,7 +144,7 @@ Public Class PessoaDependFotoDocTests
         End Using
         Dim f = Cadastro(9862)
         Try
-            NaModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
+            ScreenOpenTests.NoModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
                 Sub(c)
                     Assert.Equal("Sair+", Barra(c.CRTBAR1))
                     Assert.False(c.cmdRemoveFoto.Enabled)
@@ -190,7 +154,7 @@ Public Class PessoaDependFotoDocTests
                     Assert.Equal("1", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862 AND LENGTH(pesFoto) > 0").Fields(0).Value))
                     ' The webcam: the device picker opens with no camera and OK off; cancelling it
                     ' closes the capture screen.
-                    NaModal(Of fWCDevices)(Sub() c.cmdCapta.PerformClick(),
+                    ScreenOpenTests.NoModal(Of fWCDevices)(Sub() c.cmdCapta.PerformClick(),
                                            Sub(w)
                                                Assert.Equal("Câmeras: nenhuma encontrada", w.Text)
                                                Assert.False(w.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").Enabled)
