@@ -91,7 +91,7 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (1, 'Há alterações não salvas. Deseja salvá-las antes de sair?'),
  (12, 'Confirma a exclusão do registro?'),
  (13, 'Campo de preenchimento obrigatório.'),
- (15, 'Matrícula já cadastrada.'),
+ (15, 'Registro já cadastrado: código ou matrícula em uso.'),
  (22, 'Data inválida.'),
  (24, 'Código não informado.'),
  (28, 'Máscara de conta corrente não cadastrada.'),
