@@ -15,15 +15,10 @@ Public Class CadastroCandidatosTests
 
     ''' <summary>Signs in and sets up the session as MDIZenbeTra's load does for the recruitment module.</summary>
     Private Shared Function Entra() As ADODB.Connection
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        CR77LibLogin.HSIS.IndCandidato = True
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = OpenFromPlaceTests.Entra()
         S_ZenbeTra.P_colUsrPrivInd = "11111"
-        S_ZenbeTra.oCadPes = New CRCadPes80.CRCadastroDePessoal With {.CR_iDBClasse = CR77LibLogin.HSIS.BDClasse, .CR_iDBConectStr = CR77LibLogin.HSIS.BDCnxString}
-        Assert.True(S_ZenbeTra.oCadPes.CR_Conecta())
         IO.File.WriteAllText(Msgs, "")
-        Return CR77LibLogin.HSIS.BDConexao
+        Return cnx
     End Function
 
     Private Shared Function Valor(ByVal cnx As ADODB.Connection, ByVal pSql As String) As String

@@ -12,7 +12,7 @@ Public Class OpenFromPlaceTests
     End Sub
 
     ''' <summary>Signs in and sets up the personnel registry as MDIZenbeTra's load does.</summary>
-    Private Shared Function Entra() As ADODB.Connection
+    Friend Shared Function Entra() As ADODB.Connection
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         CR77LibLogin.HSIS.IndCandidato = True

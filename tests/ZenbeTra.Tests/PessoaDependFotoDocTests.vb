@@ -10,16 +10,6 @@ Public Class PessoaDependFotoDocTests
         Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_i16_msgs.txt"))
     End Sub
 
-    Private Shared Function Entra() As ADODB.Connection
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        CR77LibLogin.HSIS.IndCandidato = True
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        S_ZenbeTra.oCadPes = New CRCadPes80.CRCadastroDePessoal With {.CR_iDBClasse = CR77LibLogin.HSIS.BDClasse, .CR_iDBConectStr = CR77LibLogin.HSIS.BDCnxString}
-        Assert.True(S_ZenbeTra.oCadPes.CR_Conecta())
-        Return CR77LibLogin.HSIS.BDConexao
-    End Function
-
     ''' <summary>Deletes candidate pCod and, when pCria, inserts it again as a natural person.</summary>
     Private Shared Sub Pessoa(ByVal cnx As ADODB.Connection, ByVal pCod As Integer, ByVal pCria As Boolean)
         For Each s In {"DEPENDENTE WHERE depCodPessoa = ", "MATRICULA_EXTERNA WHERE mteCodPessoa = ", "PESSOA_FIS_FUNC WHERE pffCodPessoa = ",
@@ -69,7 +59,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DependentesIncluidosEImpressosPeloBotaoDoCadastro()
-        Dim cnx = Entra()
+        Dim cnx = OpenFromPlaceTests.Entra()
         Pessoa(cnx, 9861, True)
         cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa = 9861")
         Dim log As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_LOG")
@@ -135,7 +125,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub FotoGeradaPeloGerenciadorDoCadastroEWebcamSemCamera()
-        Dim cnx = Entra()
+        Dim cnx = OpenFromPlaceTests.Entra()
         Pessoa(cnx, 9862, True)
         cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862")
         Dim jpg As String = IO.Path.Combine(IO.Path.GetTempPath(), "foto9862.jpg")
@@ -173,7 +163,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DocumentosDaPessoaListadosEmArvore()
-        Dim cnx = Entra()
+        Dim cnx = OpenFromPlaceTests.Entra()
         Pessoa(cnx, 9863, True)
         IO.Directory.CreateDirectory("/tmp/zenbetra/documentos")
         IO.File.WriteAllText("/tmp/zenbetra/documentos/RG.pdf", "RG")
@@ -195,7 +185,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DocumentoVinculadoPelaTelaDaOpcaoRotVincDocColab()
-        Dim cnx = Entra()
+        Dim cnx = OpenFromPlaceTests.Entra()
         Pessoa(cnx, 9864, True)
         Dim orig As String = IO.Path.Combine(IO.Path.GetTempPath(), "rg9864.pdf")
         IO.File.WriteAllText(orig, "RG")
