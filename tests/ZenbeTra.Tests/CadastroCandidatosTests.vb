@@ -9,13 +9,13 @@ Public Class CadastroCandidatosTests
     Private Shared ReadOnly Msgs As String = IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_cadcand_msgs.txt")
 
     Shared Sub New()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Msgs)
         Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
     End Sub
 
     ''' <summary>Signs in and sets up the session as MDIZenbeTra's load does for the recruitment module.</summary>
     Private Shared Function Entra() As ADODB.Connection
         Dim cnx = OpenFromPlaceTests.Entra()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Msgs)
         S_ZenbeTra.P_colUsrPrivInd = "11111"
         IO.File.WriteAllText(Msgs, "")
         Return cnx

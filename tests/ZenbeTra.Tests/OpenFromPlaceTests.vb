@@ -7,12 +7,10 @@ Imports ZenbeTra
 
 Public Class OpenFromPlaceTests
 
-    Shared Sub New()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_openplace_msgs.txt"))
-    End Sub
-
-    ''' <summary>Signs in and sets up the personnel registry as MDIZenbeTra's load does.</summary>
+    ''' <summary>Signs in and sets up the personnel registry as MDIZenbeTra's load does (a caller of
+    ''' another class points the message log at its own file after it).</summary>
     Friend Shared Function Entra() As ADODB.Connection
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_openplace_msgs.txt"))
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         CR77LibLogin.HSIS.IndCandidato = True

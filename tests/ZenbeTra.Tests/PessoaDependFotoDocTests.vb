@@ -6,9 +6,10 @@ Imports ZenbeTra
 
 Public Class PessoaDependFotoDocTests
 
-    Shared Sub New()
+    Private Shared Function Entra() As ADODB.Connection
+        Entra = OpenFromPlaceTests.Entra()
         Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_i16_msgs.txt"))
-    End Sub
+    End Function
 
     ''' <summary>Deletes candidate pCod and, when pCria, inserts it again as a natural person.</summary>
     Private Shared Sub Pessoa(ByVal cnx As ADODB.Connection, ByVal pCod As Integer, ByVal pCria As Boolean)
@@ -59,7 +60,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DependentesIncluidosEImpressosPeloBotaoDoCadastro()
-        Dim cnx = OpenFromPlaceTests.Entra()
+        Dim cnx = Entra()
         Pessoa(cnx, 9861, True)
         cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa = 9861")
         Dim log As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_LOG")
@@ -125,7 +126,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub FotoGeradaPeloGerenciadorDoCadastroEWebcamSemCamera()
-        Dim cnx = OpenFromPlaceTests.Entra()
+        Dim cnx = Entra()
         Pessoa(cnx, 9862, True)
         cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862")
         Dim jpg As String = IO.Path.Combine(IO.Path.GetTempPath(), "foto9862.jpg")
@@ -163,7 +164,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DocumentosDaPessoaListadosEmArvore()
-        Dim cnx = OpenFromPlaceTests.Entra()
+        Dim cnx = Entra()
         Pessoa(cnx, 9863, True)
         IO.Directory.CreateDirectory("/tmp/zenbetra/documentos")
         IO.File.WriteAllText("/tmp/zenbetra/documentos/RG.pdf", "RG")
@@ -185,7 +186,7 @@ Public Class PessoaDependFotoDocTests
 
     <Fact>
     Public Sub DocumentoVinculadoPelaTelaDaOpcaoRotVincDocColab()
-        Dim cnx = OpenFromPlaceTests.Entra()
+        Dim cnx = Entra()
         Pessoa(cnx, 9864, True)
         Dim orig As String = IO.Path.Combine(IO.Path.GetTempPath(), "rg9864.pdf")
         IO.File.WriteAllText(orig, "RG")

@@ -7,11 +7,8 @@ Imports ZenbeTra
 
 Public Class ScreensTests
 
-    Shared Sub New()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_screens_msgs.txt"))
-    End Sub
-
     Private Shared Function Entra() As ADODB.Connection
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_screens_msgs.txt"))
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
