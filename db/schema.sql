@@ -555,6 +555,8 @@ CREATE TABLE LOTACAO_TIME (
   ltmCodTime VARCHAR(80)
 );
 CREATE TABLE LOTE_INFO_ADM (
+  liaCodLote VARCHAR(80),
+  liaDenomLote VARCHAR(80),
   liaAlojar INT,
   liaCAGEDTpAdmissao VARCHAR(80),
   liaCategTrab VARCHAR(80),
@@ -567,14 +569,12 @@ CREATE TABLE LOTE_INFO_ADM (
   liaCodGRPS INT,
   liaCodHorario VARCHAR(80),
   liaCodLotacao VARCHAR(80),
-  liaCodLote VARCHAR(80),
   liaCodMaoObra VARCHAR(80),
   liaCodPessoaSuperv INT,
   liaCodRecebimento VARCHAR(80),
   liaCodSindicato VARCHAR(80),
   liaCodSubContratado VARCHAR(80),
   liaCodTabSalarial VARCHAR(80),
-  liaDenomLote VARCHAR(80),
   liaDiasVlTransp INT,
   liaDireitoBaixada INT,
   liaDtInicioContrato DATETIME,

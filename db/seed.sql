@@ -77,7 +77,8 @@ INSERT IGNORE INTO SIS_OPCAO_MODULO (NroModulo, NroOpcao, Valor) VALUES
 -- rows the stand-ins and screens need
 INSERT IGNORE INTO PARAMETRO_INSTALACAO (parInsNroSequencial, parInsNomeParametro, parInsConteudoParam) VALUES
  (1, 'NumMatr', '0'), (2, 'ControleMatricula', '1'), (3, 'MatriculaPorAgrupamento', '0'),
- (4, 'CodCargoNumerico', '0'), (5, 'CodHorarioNumerico', '0'), (6, 'CodProcSeletivoNumerico', '0');
+ (4, 'CodCargoNumerico', '0'), (5, 'CodHorarioNumerico', '0'), (6, 'CodProcSeletivoNumerico', '0'),
+ (7, 'LotacaoNroQuebras', '3'), (8, 'LotacaoPosicoes1', '2'), (9, 'LotacaoPosicoes2', '4'), (10, 'LotacaoPosicoes3', '6');
 -- rows the stand-ins and screens need
 INSERT IGNORE INTO SIS_MASCARA_EDICAO (Tipo, Codigo, Mascara, Formato) VALUES
  (3, 'global', '#########-#', '@@@@@@@@@-@'), (4, 'global', '##.###.###/####-##', '@@.@@@.@@@/@@@@-@@'),

@@ -4,7 +4,8 @@
 ' each list is made of what its caller sets for it, the previous list's table, columns and orders forgotten.
 ' Sql is the FROM part ("TABLE WHERE ...") for Campo1..Campo4, SqlOrdCod / SqlOrdAlfa the ORDER BY
 ' for the code and name orders. A list of Tipo 1 (or one with no Campo1) is a code table of the
-' suite (columns cadCodDetAssunto, cadDenominacao), Sql holding the table name. A list of Tipo 2 lists
+' suite (columns cadCodDetAssunto, cadDenominacao), Sql holding the table name; a table named alone,
+' with no Campo1 and no such columns, is listed by its own first two columns (code and name). A list of Tipo 2 lists
 ' the enabled lotações (LOTACAO) of CodEmpresa, only those of the user's profiles (SIS_PERFIL_LOTACAO)
 ' when Restricao is 3 and the user (UserID) is not of level 0 (UserGrupo).
 Namespace CRPLst80
@@ -147,7 +148,7 @@ Namespace CRPLst80
             If Tipo = crEnumTipoPickList.crPLTLotacao Then
                 l.Add("lotCodLotacao") : l.Add("lotDenominacao")
             ElseIf Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "" Then
-                l.Add("cadCodDetAssunto") : l.Add("cadDenominacao")
+                l.AddRange(ColunasDaTabela())
             Else
                 For Each c In {Campo1, Campo2, Campo3, Campo4}
                     If Trim(c) <> "" Then l.Add(c)
@@ -156,14 +157,34 @@ Namespace CRPLst80
             Return l
         End Function
 
+        ''' <summary>A code table's code and name columns; for a table named alone (Sql with no
+        ''' condition) that has none, its own first two columns.</summary>
+        Private Function ColunasDaTabela() As String()
+            Dim fonte As String = Trim(Sql)
+            If Tipo <> crEnumTipoPickList.crPLlstCaracTodos AndAlso fonte <> "" AndAlso Not fonte.Contains(" ") Then
+                Dim rs As New ADODB.Recordset
+                rs.Open("SELECT * FROM " & fonte & " WHERE 1 = 0", Conexao())
+                Try
+                    Dim nomes As New List(Of String)
+                    For i As Integer = 0 To rs.Fields.Count - 1
+                        nomes.Add(rs.Fields(i).Name)
+                    Next
+                    If nomes.Count >= 2 AndAlso Not nomes.Contains("cadCodDetAssunto", StringComparer.OrdinalIgnoreCase) Then Return {nomes(0), nomes(1)}
+                Finally
+                    rs.Close()
+                End Try
+            End If
+            Return {"cadCodDetAssunto", "cadDenominacao"}
+        End Function
+
         ''' <summary>The SELECT run for the list in one of its two orders.</summary>
         Friend Function MontaSql(ByVal pOrdemAlfa As Boolean) As String
             Dim cols As List(Of String) = Colunas()
             Dim fonte As String = Trim(Sql)
             If fonte.StartsWith("SELECT ", StringComparison.OrdinalIgnoreCase) Then Return fonte
             Dim ordem As String
-            If cols(0) = "cadCodDetAssunto" AndAlso (Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "") Then
-                ordem = If(pOrdemAlfa, "ORDER BY cadDenominacao ASC", "ORDER BY cadCodDetAssunto ASC")
+            If Tipo = crEnumTipoPickList.crPLlstCaracTodos OrElse Trim(Campo1) = "" Then
+                ordem = "ORDER BY " & If(pOrdemAlfa, cols(1), cols(0)) & " ASC"
             Else
                 ordem = If(pOrdemAlfa AndAlso Trim(SqlOrdAlfa) <> "", SqlOrdAlfa, SqlOrdCod)
             End If

@@ -1,6 +1,6 @@
 ' Admissão Coletiva (jobs 28-32) behind the licence: the summary that ends a collective admission,
-' the batch's sex left "not informed", the functional data typed on sCadFunc and the vaccines print
-' of the pre-registered person shown.
+' the batch's sex left "not informed", the functional data typed on sCadFunc, the vaccines print
+' of the pre-registered person shown and the certificate print (ASO) of a pre-registered person's exam.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -178,6 +178,43 @@ Public Class AdmissaoColetivaTests
             d.Dispose()
             cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9720")
             cnx.Execute("DELETE FROM DEPENDENTE_ADM WHERE dpaCodPreCad = 9720")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AtestadoDoExameDoPreCadastroChegaAoGerenciadorDeRelatorios()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T26'")
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9726")
+        cnx.Execute("DELETE FROM EXAME_MEDICO_PESSOA_ADM WHERE epaCodPreCad = 9726")
+        cnx.Execute("INSERT INTO LOTE_INFO_ADM (liaCodLote, liaDenomLote, liaCodEmpresa) VALUES ('T26', 'Lote ASO', '001')")
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa, prcCodLote, prcCodLotacao) VALUES (9726, '001', 1, '', 'Teste ASO', '1', 'T26', '01')")
+        cnx.Execute("INSERT INTO EXAME_MEDICO_PESSOA_ADM (epaCodExameMedico, epaCodPreCad, epaDataExame, epaParecer) VALUES ('AUD', 9726, '2026-03-05', '1')")
+        Dim f As New s_ImpASO
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' The batch list is given only its table: the batch picked lands in the filter.
+            ScreenOpenTests.NoModal(Of CRPLst80.fPickList)(Sub() f.cmdPList(0).PerformClick(),
+                                                           Sub(pl)
+                                                               pl.Lista.Items.Cast(Of ListViewItem)().Single(Function(it) it.Text = "T26").Selected = True
+                                                               pl.cmdOK.PerformClick()
+                                                           End Sub)
+            Assert.Equal("T26", f.txLote.Text)
+            f.cbTpExame.ListIndex = 1
+            CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho = ""
+            f.cmdImprime.PerformClick()
+            Application.DoEvents()
+            Assert.Contains("ropaso", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+            Assert.Equal("9726 AUD", Valor(cnx, "SELECT CONCAT(CodPessoa, ' ', CodExameMedico) FROM SAU_ASO"))
+        Finally
+            For Each p In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Name = "CRRelPreview").ToList()
+                p.Dispose()
+            Next
+            f.Dispose()
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T26'")
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9726")
+            cnx.Execute("DELETE FROM EXAME_MEDICO_PESSOA_ADM WHERE epaCodPreCad = 9726")
         End Try
     End Sub
 
