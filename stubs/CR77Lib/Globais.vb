@@ -367,12 +367,13 @@ Namespace Global.CR77Lib
     End Class
 
     ''' <summary>The calendar: a month calendar dialog returning the date picked (dd/mm/yyyy), or
-    ''' pData unchanged when cancelled.</summary>
+    ''' pData unchanged when cancelled. Mono's MonthCalendar sizes its day cells from its font and
+    ''' draws no day where the text does not fit them: at the default 8.25 pt no day shows, at 8 pt all.</summary>
     Public Class cCalend
         Public Shared Function CR_GetData(ByVal pData As String) As String
             Using f As New Form With {.Text = "Calendário", .FormBorderStyle = FormBorderStyle.FixedDialog, .StartPosition = FormStartPosition.CenterScreen,
                                       .MaximizeBox = False, .MinimizeBox = False, .ClientSize = New Size(250, 215)}
-                Dim cal As New MonthCalendar With {.Left = 10, .Top = 10, .MaxSelectionCount = 1}
+                Dim cal As New MonthCalendar With {.Left = 10, .Top = 10, .MaxSelectionCount = 1, .Font = New Font(f.Font.FontFamily, 8.0F)}
                 Dim d As Date
                 If cLib.LeData(pData, d) Then cal.SetDate(d)
                 Dim ok As New Button With {.Text = "OK", .Left = 80, .Top = 180, .Width = 75, .DialogResult = DialogResult.OK}
