@@ -334,7 +334,7 @@ ErrorHandler:
                     oErr.CR_Msg(22, 16, "Crítica")
                     Exit Sub
                 End If
-                If opPerVaga(0).Value = False And opPerVaga(1).Value = False Then
+                If SSTab1.get_TabVisible(1) And opPerVaga(0).Value = False And opPerVaga(1).Value = False Then
                     VBLibrary.VB6Methods.MsgBox6("Informe o período da vaga!", MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 1
                     Exit Sub
@@ -350,7 +350,11 @@ ErrorHandler:
                     .TipoProcSeletivo = cbTipoProcSeletivo.ListIndex
                     .DiasLimite = CShort(Val(txDiasLimite.Text))
                     .TotalVagas = CShort(Val(txTotalVagas.Text))
-                    .NroFilial = IIf(cbFilial.ListIndex >= 0, cbFilial.ItemData(cbFilial.ListIndex), 0)
+                    If cbFilial.ListIndex >= 0 Then
+                        .NroFilial = cbFilial.ItemData(cbFilial.ListIndex)
+                    Else
+                        .NroFilial = 0
+                    End If
                     .CodLotacao = txCodLotacao.Text
                     .CodCargo = txCodCargo.Text
                     .Status = cbSituacao.ListIndex

@@ -56,6 +56,7 @@ Namespace VBLibrary
                 Finally
                     mChanging -= 1
                 End Try
+                ShowSelected()
                 Track()
             End Set
         End Property
@@ -67,6 +68,7 @@ Namespace VBLibrary
             Set(value As Boolean)
                 Dim p As TabPage = mPages(Index)
                 If value = Not mHidden.Contains(p) Then Return
+                Dim cur As TabPage = SelectedTab
                 If value Then
                     mHidden.Remove(p)
                     Dim pos As Integer = 0
@@ -78,6 +80,17 @@ Namespace VBLibrary
                     mHidden.Add(p)
                     TabPages.Remove(p)
                 End If
+                ' as in VB6 the current tab stays current unless it is the one hidden (the TabControl
+                ' keeps the index instead, so another page would be selected)
+                If cur IsNot Nothing AndAlso Not mHidden.Contains(cur) AndAlso SelectedTab IsNot cur Then
+                    mChanging += 1
+                    Try
+                        SelectedTab = cur
+                    Finally
+                        mChanging -= 1
+                    End Try
+                End If
+                ShowSelected()
             End Set
         End Property
 
@@ -110,6 +123,14 @@ Namespace VBLibrary
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             Track()
+        End Sub
+
+        ''' <summary>Shows the selected tab's page and hides the others: after pages are removed or
+        ''' inserted, or the same tab is selected again, the TabControl can leave another page on screen.</summary>
+        Private Sub ShowSelected()
+            For Each pg As TabPage In TabPages
+                DirectCast(pg, Control).Visible = pg Is SelectedTab
+            Next
         End Sub
 
         ''' <summary>Raises Click when the current tab is another than the one last seen.</summary>

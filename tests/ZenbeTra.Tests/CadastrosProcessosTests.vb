@@ -133,6 +133,35 @@ Public Class CadastrosProcessosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ProcessoVinculadoARequisicoesSalvoSemPeriodoNemFilial()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM RES_PROC_SELETIVO WHERE pslCodProcSeletivo = 'T25'")
+        S_ZenbeTra.S_Priv.ProcSelet = "11111"
+        CR77Lib.I_UtilObrigReqPessoal = 1
+        ' As Cadastros / Processos Seletivos opens it when requisitions are mandatory.
+        Dim f As New f77ProcSelCadastroNewRequis
+        Try
+            f.Show()
+            Application.DoEvents()
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crtbInclui)
+            ' Linked: tabs 0 and 1 (branch, period) hidden, Requisições selected and on screen.
+            Assert.Equal(1, CInt(f.chkVincRequisVaga.Value))
+            Assert.True(f.cmdInclui.Visible)
+            f.txCdProcesso.Text = "T25"
+            f.txNomeProcesso.Text = "Processo por requisição"
+            f.txeDataInicio.Text = "21/03/2026"
+            ' Through Modais, which closes a box left open (the period check shows a plain MsgBox).
+            Modais(Sub() Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva))
+            Assert.Equal("", IO.File.ReadAllText(Msgs))
+            Assert.Equal("Processo por requisição|2026-03-21|0|1", Valor(cnx, "SELECT pslDenominacao, DATE_FORMAT(pslDataInicio, '%Y-%m-%d'), pslNroFilial, pslVincRequisVaga FROM RES_PROC_SELETIVO WHERE pslCodProcSeletivo = 'T25'"))
+        Finally
+            CR77Lib.I_UtilObrigReqPessoal = 0
+            f.Dispose()
+            cnx.Execute("DELETE FROM RES_PROC_SELETIVO WHERE pslCodProcSeletivo = 'T25'")
+        End Try
+    End Sub
+
     ''' <summary>Cadastros / Lotes de Informação with a new batch T17 of person type 1 saved and shown.</summary>
     Private Shared Function AbreLote(ByVal cnx As ADODB.Connection) As f77LoteInfoAdmESocial
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
@@ -203,6 +232,27 @@ Public Class CadastrosProcessosTests
         Finally
             f.Dispose()
             cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T17'")
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GratificacaoExcluidaSoNoLoteEDaLinhaEscolhida()
+        Dim cnx = Entra()
+        Dim f = AbreLote(cnx)
+        Try
+            cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T18'")
+            cnx.Execute("INSERT INTO GRATIF_PESSOA_ADM (gpaCodPreCad, gpaCodLote, gpaCodTabela, gpaDataVigencia, gpaCodGratificacao, gpaCodRubrica) VALUES (0, 'T17', 'T01', '2026-01-01', 'G01', 101), (0, 'T17', 'T01', '2026-01-01', 'G02', 102), (0, 'T18', 'T01', '2026-01-01', 'G02', 102)")
+            f.SSTab1.Tab = 5
+            Application.DoEvents()
+            Grade(f.grCot, Linha(f.grCot, 0, "G02"), "OnClick")
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
+            f.cmdExclui.PerformClick()
+            Assert.Equal("T17|G01 / T18|G02", Valor(cnx, "SELECT gpaCodLote, gpaCodGratificacao FROM GRATIF_PESSOA_ADM WHERE gpaCodLote IN ('T17', 'T18') ORDER BY 1, 2"))
+        Finally
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+            f.Dispose()
+            cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote IN ('T17', 'T18')")
             cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
         End Try
     End Sub
