@@ -276,7 +276,7 @@ Partial Friend Class f77LoteInfoAdm
 						.CodGratificacao = P_gpsCodGratif
 						.DataVigencia = P_gpsDtCompetencia
 						
-						.Exclui((0))
+						.Exclui((1))
 						
 						' Any nonzero return rolls back the delete.
 						If .Retorno <> 0 Then

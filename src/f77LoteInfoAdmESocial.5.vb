@@ -355,7 +355,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                     .CodTabela = P_gpsCodTabGtf
                     .CodGratificacao = P_gpsCodGratif
                     .DataVigencia = P_gpsDtCompetencia
-                    .Exclui(0)
+                    .Exclui(1)
                     ' Any nonzero return rolls back with no message.
                     If .Retorno Then
                         GoTo err_Exclui_2

@@ -249,7 +249,7 @@ Partial Class sLoteInfoAdm
             .CodGratificacao = P_gpsCodGratif
             .DataVigencia = P_gpsDtCompetencia
 
-            .Exclui(0)
+            .Exclui(1)
 
             If .Retorno Then GoTo TrataRollback
 
