@@ -399,11 +399,11 @@ L1:     Resume L0
                 If System.Windows.Forms.DialogResult.Yes <> System.Windows.Forms.MessageBox.Show("Deseja realmente remover o arquivo selecionado?", "Aviso", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question) Then
                     GoTo L4
                 End If
-                ' Deletion happens only when lbldoc holds a path to an existing file. Afterwards
-                ' the same person is set again on CRMATR1.
-                If System.IO.File.Exists(lbldoc.Text) Then
-                    System.IO.File.Delete(lbldoc.Text)
-                    CRMATR1.CR_SetPessoa(mCodPessoa)
+                ' The selected document's file (the path lbldoc ends with) is deleted, and the
+                ' person's documents are listed again.
+                If System.IO.File.Exists(sArqDoc) Then
+                    System.IO.File.Delete(sArqDoc)
+                    CRMATR1_Resposta(CRMATR1.CR_SetPessoa(mCodPessoa))
                 End If
                 Me.CRTBAR1.CR_SetBarra("0222200")
             Case "CANCELA"
@@ -507,7 +507,8 @@ L5:
                     ' lbldoc becomes the viewer command, a space, then the full path. When no
                     ' viewer is configured it starts with the space, and cmdAbre_Click relies on
                     ' that.
-                    lbldoc.Caption = lbldoc.Caption & " " & vlId & vlRetorno
+                    sArqDoc = vlId & vlRetorno
+                    lbldoc.Caption = lbldoc.Caption & " " & sArqDoc
 
                     ' A heading row yields " - ..." and a separator row yields " " here, as long
                     ' as the viewer lookup finds nothing for them. Both cases clear the label and

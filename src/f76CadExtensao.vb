@@ -128,8 +128,9 @@ Partial Friend Class f76CadExtensao
 		
 		CR_Exibe = True
 		
-		' The person is passed to the selector before the form is shown.
-		CRMATR1.CR_SetPessoa(mCodPessoa)
+		' The selector shows the person without raising Resposta, so its answer is handed to the
+		' handler here, which lists the person's fields.
+		CRMATR1_Resposta(CRMATR1.CR_SetPessoa(mCodPessoa))
 		
 		Me.Show()
 		

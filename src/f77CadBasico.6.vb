@@ -593,6 +593,7 @@ Partial Friend Class f77CadBasico
             fAdmissao = True
 
             CadAdmis = New f76CadAdmissao
+            CadAdmis1 = CadAdmis
             VB6Methods.Load6(CadAdmis)
 
             With CadAdmis
@@ -624,7 +625,7 @@ Partial Friend Class f77CadBasico
         End If
 
         VB6Methods.Load6(frmCurriculoNovo)
-        frmCurriculoNovo.CRMATR1.CR_SetPessoa(CRMATR1.CR_oCodPessoa)
+        frmCurriculoNovo.CR_SetPessoa(CRMATR1.CR_oCodPessoa)
         frmCurriculoNovo.Show(0)
 
     End Sub
@@ -674,6 +675,7 @@ Partial Friend Class f77CadBasico
         End Select
 
         CadFunc = New f76CadFuncional
+        CadFunc1 = CadFunc
         VB6Methods.Load6(CadFunc)
 
         With CadFunc

@@ -456,53 +456,36 @@ Trata_Erro:
         ' Each sub-window decides through CR_Unload whether it may close. If it refuses, closing
         ' is cancelled and that window is brought to the front.
         If fCadFuncAberto Then
-            f76CadFuncional.CR_Unload(fSaiu)
+            CadFunc.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
                 iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                f76CadFuncional.ZOrder(0)
+                CadFunc.ZOrder(0)
             Else
-                VBLibrary.VB6Methods.Unload6(f76CadFuncional)
+                VBLibrary.VB6Methods.Unload6(CadFunc)
             End If
         End If
 
         If fCadExtAberto Then
-            f76CadExtensao.CR_Unload(fSaiu)
+            CadExt.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
                 iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                f76CadExtensao.ZOrder(0)
+                CadExt.ZOrder(0)
             Else
-                VBLibrary.VB6Methods.Unload6(f76CadExtensao)
+                VBLibrary.VB6Methods.Unload6(CadExt)
             End If
 
         End If
 
-        ' The customer or document-link option decides which document window class was opened, so
-        ' the matching one is closed.
-        If HSIS.CustomID = "CST0002" Or S_ZenbeTra.A_Opcoes.RotVincDocColab = 1 Then
-            If fCadDocAberto Then
-                f77CadDocumentoNewC.CR_Unload(fSaiu)
-                If Not fSaiu Then
-                    Cancel = -1
-                    iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                    f77CadDocumentoNewC.ZOrder(0)
-                Else
-                    VBLibrary.VB6Methods.Unload6(f77CadDocumentoNewC)
-                End If
-
-            End If
-        Else
-            If fCadDocAberto Then
-                f77CadDocumento.CR_Unload(fSaiu)
-                If Not fSaiu Then
-                    Cancel = -1
-                    iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                    f77CadDocumento.ZOrder(0)
-                Else
-                    VBLibrary.VB6Methods.Unload6(f77CadDocumento)
-                End If
-
+        If fCadDocAberto Then
+            CObj(CadDoc).CR_Unload(fSaiu)
+            If Not fSaiu Then
+                Cancel = -1
+                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                CadDoc.ZOrder(0)
+            Else
+                VBLibrary.VB6Methods.Unload6(CadDoc)
             End If
         End If
 
@@ -542,13 +525,13 @@ Trata_Erro:
         End If
 
         If fCadAdmisAberto Then
-            f76CadAdmissao.CR_Unload(fSaiu)
+            CadAdmis.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
                 iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                f76CadAdmissao.ZOrder(0)
+                CadAdmis.ZOrder(0)
             Else
-                VBLibrary.VB6Methods.Unload6(f76CadAdmissao)
+                VBLibrary.VB6Methods.Unload6(CadAdmis)
             End If
         End If
 

@@ -6,7 +6,7 @@ Imports VBLibrary
 ''' <summary>
 ''' Currículo: shows the résumé of the person picked in CRMATR1 (education, courses, experience,
 ''' references and areas of interest, o76CV* classes), one tab each. The caller sets the person with
-''' CRMATR1.CR_SetPessoa before Show; another person can be picked on the screen.
+''' CR_SetPessoa before Show; another person can be picked on the screen.
 ''' </summary>
 Friend Class f77CurriculoNovo
     Inherits VBLibrary.VB6Form
@@ -47,6 +47,12 @@ Friend Class f77CurriculoNovo
 
     Private Sub Form_Activate() Handles Me.Activate
         If CRMATR1.CR_oCodPessoa <> lCodPessoaMostrada Then sMostraTela()
+    End Sub
+
+    ''' <summary>Shows person pCodPessoa in the selector and lists their résumé: the selector raises
+    ''' no Resposta for a person set by code.</summary>
+    Public Sub CR_SetPessoa(ByVal pCodPessoa As Integer)
+        CRMATR1_Resposta(CRMATR1.CR_SetPessoa(pCodPessoa))
     End Sub
 
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta

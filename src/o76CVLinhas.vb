@@ -41,6 +41,15 @@ Friend MustInherit Class o76CVLinhas
         End Set
     End Property
 
+    Public Property NroSeql() As Short
+        Get
+            NroSeql = mNroSeql
+        End Get
+        Set(ByVal pValue As Short)
+            mNroSeql = pValue
+        End Set
+    End Property
+
     Public Property Observacao() As String
         Get
             Observacao = mObservacao

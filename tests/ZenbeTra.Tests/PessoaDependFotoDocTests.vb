@@ -1,5 +1,5 @@
-' Issue 16: the dependents, photos and documents of a person found on Cadastros > Candidatos
-' (f77CadBasico), each screen opened by its button there. Modal screens are worked on by a timer
+' Issues 16 and 27: the dependents, photos, documents and functional data of a person found on
+' Cadastros > Candidatos (f77CadBasico), each screen opened by its button there. Modal screens are worked on by a timer
 ' once they are on screen (any modal left after 15 s is closed, so nothing hangs).
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001, person type 1 = física).
 Imports ZenbeTra
@@ -184,7 +184,35 @@ Public Class PessoaDependFotoDocTests
     End Sub
 
     <Fact>
-    Public Sub DocumentoVinculadoPelaTelaDaOpcaoRotVincDocColab()
+    Public Sub SairComDadosFuncionaisNaoSalvosERecusado()
+        Dim cnx = OpenFromPlaceTests.Entra()
+        Pessoa(cnx, 9865, True)
+        cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa = 9865")
+        Dim log As String = Environment.GetEnvironmentVariable("ZENBETRA_MSG_LOG")
+        Dim f = Cadastro(9865, True)
+        Dim d As f76CadFuncional = Nothing
+        Try
+            f.cmdDadosFuncionais.PerformClick()
+            d = Application.OpenForms.OfType(Of f76CadFuncional)().First(Function(x) x.Visible)
+            d.txSalario.Text = "4800,00"
+            IO.File.WriteAllText(log, "")
+            ' With the salary unsaved, leaving the candidates screen is refused (message 687) and both stay open.
+            Clica(f.CRTBAR1, "Sair")
+            Assert.Contains(CR77Lib.cErr.CR_TextoMsg(687), IO.File.ReadAllText(log))
+            Assert.False(f.IsDisposed OrElse d.IsDisposed)
+            ' Saved, leaving closes the functional data screen with it.
+            Clica(d.CRTBAR1, "Salvar")
+            Clica(f.CRTBAR1, "Sair")
+            Assert.True(f.IsDisposed AndAlso d.IsDisposed)
+        Finally
+            If d IsNot Nothing Then d.Dispose()
+            f.Dispose()
+            Pessoa(cnx, 9865, False)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoVinculadoEExcluidoPelaTelaDaOpcaoRotVincDocColab()
         Dim cnx = OpenFromPlaceTests.Entra()
         Pessoa(cnx, 9864, True)
         Dim orig As String = IO.Path.Combine(IO.Path.GetTempPath(), "rg9864.pdf")
@@ -202,6 +230,18 @@ Public Class PessoaDependFotoDocTests
             tm.Stop()
             Assert.Equal(" - Carteira De Identidade", d.lstDocsColab.List(0))
             Assert.Contains("RG_", d.lstDocsColab.List(1))
+            ' Excluir, answered Yes, deletes the selected document's file and lists the documents again.
+            d.lstDocsColab.ListIndex = 1
+            Dim sim As New Timer With {.Interval = 100}
+            AddHandler sim.Tick, Sub()
+                                     Dim mb = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+                                     If mb IsNot Nothing Then Todos(mb).OfType(Of Button)().First().PerformClick() ' Yes
+                                 End Sub
+            sim.Start()
+            Clica(d.CRTBAR1, "Excluir")
+            sim.Dispose()
+            Assert.Empty(IO.Directory.GetFiles("/tmp/zenbetra/documentos", "RG_*"))
+            Assert.Equal(0, d.lstDocsColab.ListCount)
             d.Close()
         Finally
             S_ZenbeTra.A_Opcoes.RotVincDocColab = 0
