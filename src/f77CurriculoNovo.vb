@@ -28,7 +28,7 @@ Friend Class f77CurriculoNovo
         Me.Text = "Currículo"
         Me.ClientSize = New System.Drawing.Size(560, 380)
         CRMATR1 = New CRSelMat80.CRMATR With {.Location = New System.Drawing.Point(8, 8), .Width = 540}
-        SSTab1 = New System.Windows.Forms.TabControl With {.Location = New System.Drawing.Point(8, 50), .Size = New System.Drawing.Size(544, 290)}
+        SSTab1 = New System.Windows.Forms.TabControl With {.Location = New System.Drawing.Point(8, 86), .Size = New System.Drawing.Size(544, 254)}
         For i As Integer = 0 To 4
             Dim pg As New System.Windows.Forms.TabPage(vTitulos(i))
             lstItens(i) = New VBLibrary.VB6ListBox With {.Dock = DockStyle.Fill}
