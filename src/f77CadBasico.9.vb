@@ -537,13 +537,13 @@ Trata_Erro:
 
 
         If fCadPreferAberto Then
-            f77CadPreferencias.CR_Unload(fSaiu)
+            CadPrefer.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
                 iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
-                f77CadPreferencias.ZOrder(0)
+                CadPrefer.ZOrder(0)
             Else
-                VBLibrary.VB6Methods.Unload6(f77CadPreferencias)
+                VBLibrary.VB6Methods.Unload6(CadPrefer)
             End If
         End If
 
