@@ -6,7 +6,7 @@ Imports VBLibrary
 ''' <summary>
 ''' Currículo: shows the résumé of the person picked in CRMATR1 (education, courses, experience,
 ''' references and areas of interest, o76CV* classes), one tab each. The caller sets the person with
-''' CRMATR1.CR_SetPessoa before Show; another person can be picked on the screen.
+''' CR_SetPessoa before Show; another person can be picked on the screen.
 ''' </summary>
 Friend Class f77CurriculoNovo
     Inherits VBLibrary.VB6Form
@@ -28,7 +28,7 @@ Friend Class f77CurriculoNovo
         Me.Text = "Currículo"
         Me.ClientSize = New System.Drawing.Size(560, 380)
         CRMATR1 = New CRSelMat80.CRMATR With {.Location = New System.Drawing.Point(8, 8), .Width = 540}
-        SSTab1 = New System.Windows.Forms.TabControl With {.Location = New System.Drawing.Point(8, 50), .Size = New System.Drawing.Size(544, 290)}
+        SSTab1 = New System.Windows.Forms.TabControl With {.Location = New System.Drawing.Point(8, 86), .Size = New System.Drawing.Size(544, 254)}
         For i As Integer = 0 To 4
             Dim pg As New System.Windows.Forms.TabPage(vTitulos(i))
             lstItens(i) = New VBLibrary.VB6ListBox With {.Dock = DockStyle.Fill}
@@ -47,6 +47,12 @@ Friend Class f77CurriculoNovo
 
     Private Sub Form_Activate() Handles Me.Activate
         If CRMATR1.CR_oCodPessoa <> lCodPessoaMostrada Then sMostraTela()
+    End Sub
+
+    ''' <summary>Shows person pCodPessoa in the selector and lists their résumé: the selector raises
+    ''' no Resposta for a person set by code.</summary>
+    Public Sub CR_SetPessoa(ByVal pCodPessoa As Integer)
+        CRMATR1_Resposta(CRMATR1.CR_SetPessoa(pCodPessoa))
     End Sub
 
     Private Sub CRMATR1_Resposta(ByVal Status As Boolean) Handles CRMATR1.Resposta
