@@ -325,6 +325,16 @@ Namespace VBLibrary
         Public Shadows Event KeyDown As VB6KeyEventHandler
 
         Public Property ClipMode As MSMask.ClipModeConstants
+
+        ''' <summary>VB6 strings are never Nothing: Nothing is taken as "" (Mono's MaskedTextBox throws on it).</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                MyBase.Text = If(value, "")
+            End Set
+        End Property
         ''' <summary>VB6 Format: the display format (kept for the code that reads it back).</summary>
         Public Property Format As String = ""
 
