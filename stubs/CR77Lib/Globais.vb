@@ -45,9 +45,10 @@ Namespace Global.CR77Lib
         ''' <summary>Restriction kind with no restriction (oModObj.CR_TipoRestricao).</summary>
         Public Const crTRSem_Restricao As Integer = crEnumTipoRestricao.crTRSem_Restricao
 
-        ' Buttons of the screens' toolbar (numbers of CRToolBar80.crEnumTBBotoes: 4 save, 5 cancel).
+        ' Buttons of the screens' toolbar (numbers of CRToolBar80.crEnumTBBotoes: 5 cancel). After a
+        ' good save the screen ends its edit as Cancelar does: the saved record read back, the bar as opened.
         Public Const olTB6_Cancelar As Integer = 5
-        Public Const olTB7_Salvar_Ok As Integer = 4
+        Public Const olTB7_Salvar_Ok As Integer = 5
 
         ' Flags and arguments shared by the screens.
         Public I_AdmRecr As Boolean
