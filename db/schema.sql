@@ -876,9 +876,9 @@ CREATE TABLE PESSOA_PREFERENCIA (
   Sugestoes2 TEXT,
   Sugestoes3 TEXT,
   Sugestoes4 TEXT,
-  TamCalca INT,
   TamCalcado INT,
-  TamCamisa INT
+  TamCamisa INT,
+  TamCalca INT
 );
 CREATE TABLE PRESTADOR_BENEFICIO (
   prsClinica INT,
