@@ -20,7 +20,7 @@ UPDATE SIS_OPCAO_MODULO SET Descricao = 'Vinculação de documentos com o colabo
 -- rows the stand-ins and screens need
 UPDATE SIS_OPCAO_MODULO SET Descricao = 'Dias para o término do processo seletivo' WHERE NroModulo = 4 AND NroOpcao = 13;
 -- rows the stand-ins and screens need
-INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao, lotHabilitado) VALUES ('001', '01', 'Administração', 0), ('001', '02', 'Produção', 0);
+INSERT IGNORE INTO LOTACAO (lotCodEmpresa, lotCodLotacao, lotDenominacao, lotHabilitado, lotTipoLotacao) VALUES ('001', '01', 'Administração', 0, 0), ('001', '02', 'Produção', 0, 0);
 -- rows the stand-ins and screens need
 INSERT IGNORE INTO TIPCONTR (cadCodDetAssunto, cadDenominacao) VALUES ('1', 'Prazo indeterminado'), ('2', 'Prazo determinado');
 -- rows the stand-ins and screens need
