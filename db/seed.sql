@@ -272,6 +272,7 @@ INSERT IGNORE INTO SIS_MENSAGEM (NroMensagem, Texto) VALUES
  (600, 'O tipo de pessoa não corresponde à natureza (física/jurídica) ou ao tipo de cadastro da pessoa.'),
  (686, 'A matrícula já existe para outro tipo de pessoa no mesmo agrupamento de matrícula.'),
  (687, 'Há uma janela aberta a partir deste cadastro com alterações não salvas: conclua-a antes de sair.'),
+ (733, 'Confirma a admissão do candidato de inscrição %1 com a matrícula %2?'),
  (748, 'Este candidato já está reservado em outra aprovação de admissão. Deseja abandonar a exibição?'),
  (968, 'Parâmetro global 1001 (lista de empresas para a consulta da lista negra) não informado.');
 -- Admissão Coletiva: medical exam codes (the opinions are PARECMED above) and a document category with its document

@@ -59,13 +59,20 @@ Namespace Global.CR77Lib
         End Function
 
         ''' <summary>Shows an error and logs it. A message number (no description, or one of the
-        ''' CR_MsgID numbers from 1000 up) shows its text with the description below it; a run-time
-        ''' error shows its number and description.</summary>
+        ''' CR_MsgID numbers from 1000 up) shows its text with the description below it; a message
+        ''' number whose description is its values, each followed by "|" (as "2|15|"), shows its text
+        ''' with the values in the places %1, %2 ...; a run-time error shows its number and description.</summary>
         Public Shared Function CR_ExibeErros(ByVal pNro As Integer, Optional ByVal pDescricao As String = "", Optional ByVal pEstilo As Integer = 16, Optional ByVal pTitulo As String = "", Optional ByVal pTipoLog As Integer = 0) As Short
             Dim s As String
             If pNro > 0 AndAlso (pDescricao = "" OrElse pNro >= 1000) Then
                 s = CR_TextoMsg(pNro)
                 If pDescricao <> "" Then s = s & vbCrLf & pDescricao
+            ElseIf pNro > 0 AndAlso pDescricao.EndsWith("|") Then
+                s = CR_TextoMsg(pNro)
+                Dim valores() As String = pDescricao.Split("|"c)
+                For i As Integer = valores.Length - 2 To 0 Step -1
+                    s = s.Replace("%" & (i + 1), valores(i))
+                Next
             Else
                 s = "Erro " & pNro & ": " & pDescricao
             End If
