@@ -50,7 +50,8 @@ Public Class CadastroCandidatosTests
         rs.Close()
         For Each c In cods
             For Each t In {"MATRICULA_EXTERNA WHERE mteCodPessoa", "PESSOA_PESS WHERE pesCodPessoa", "PESSOA_FISICA WHERE pfiCodPessoa", "PESSOA_FUNC WHERE pfuCodPessoa",
-                           "PESSOA_FIS_FUNC WHERE pffCodPessoa", "PESSOA_CANDIDATO WHERE pcaCodPessoa", "PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa"}
+                           "PESSOA_FIS_FUNC WHERE pffCodPessoa", "PESSOA_CANDIDATO WHERE pcaCodPessoa", "PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa",
+                           "PESSOA_PREFERENCIA WHERE CodPessoa"}
                 cnx.Execute("DELETE FROM " & t & " = " & c)
             Next
         Next
@@ -183,11 +184,47 @@ Public Class CadastroCandidatosTests
             Assert.Equal(0, caixas)
             Assert.Equal("9961/0", Valor(cnx, "SELECT CONCAT(mteNroMatrExterno, '/', mteCandidato) FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 9961 AND mteCodEmpresa = '001'"))
             Assert.Equal("0", Valor(cnx, "SELECT mteCandidato FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 9962 AND mteCodEmpresa = '001'"))
-            Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs).Replace("Erro 733", ""))
+            Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs))
         Finally
             tm.Dispose()
             ' The admission leaves the session flagged as coming from recruitment.
             CR77Lib.I_AdmRecr = False
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PreferenciasGravadasUmaVezELidasDeVolta()
+        Dim cnx = Entra()
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Msgs)
+        Limpa(cnx)
+        Pessoa(cnx, 9971)
+        Dim cliente As String = CR77LibLogin.HSIS.CustomID
+        ' The Preferências button is shown to customer CST0003 only.
+        CR77LibLogin.HSIS.CustomID = "CST0003"
+        Dim f As f77CadBasico = Acha(9971)
+        Try
+            f.cmdPreferencias.PerformClick()
+            Application.DoEvents()
+            Dim p As f77CadPreferencias = Application.OpenForms.OfType(Of f77CadPreferencias)().First(Function(x) x.Visible)
+            p.txHobbies.Text = "Xadrez"
+            p.txTamCalcado.Text = "37"
+            p.txTamCalca.Text = "42"
+            p.txTamCamisa.Text = "3"
+            Clica(p.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("Xadrez/37/42/3", Valor(cnx, "SELECT CONCAT(Hobbies1, '/', TamCalcado, '/', TamCalca, '/', TamCamisa) FROM PESSOA_PREFERENCIA WHERE CodPessoa = 9971"))
+            ' Saved once, the edit is over: nothing is left to save.
+            Assert.False(p.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva))
+            p.Dispose()
+            f.cmdPreferencias.PerformClick()
+            Application.DoEvents()
+            p = Application.OpenForms.OfType(Of f77CadPreferencias)().First(Function(x) x.Visible)
+            Assert.Equal("Xadrez|37|42|3", p.txHobbies.Text & "|" & p.txTamCalcado.Text & "|" & p.txTamCalca.Text & "|" & p.txTamCamisa.Text)
+            p.Dispose()
+            Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs))
+        Finally
+            CR77LibLogin.HSIS.CustomID = cliente
+            f.Dispose()
             Limpa(cnx)
         End Try
     End Sub
