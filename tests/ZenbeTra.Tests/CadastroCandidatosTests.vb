@@ -196,7 +196,6 @@ Public Class CadastroCandidatosTests
     <Fact>
     Public Sub PreferenciasGravadasUmaVezELidasDeVolta()
         Dim cnx = Entra()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", Msgs)
         Limpa(cnx)
         Pessoa(cnx, 9971)
         Dim cliente As String = CR77LibLogin.HSIS.CustomID
