@@ -41,7 +41,7 @@ Friend Class f76EDGrpQuestao
 
     Private Function sCampo(ByVal pTitulo As String, ByVal pTop As Integer, ByVal pLargura As Integer) As VBLibrary.VB6TextBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(236, pTop + 3), .AutoSize = True})
-        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(330, pTop), .Width = pLargura}
+        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(330, pTop), .Width = pLargura * 15}
         Controls.Add(sCampo)
     End Function
 

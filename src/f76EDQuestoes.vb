@@ -36,10 +36,10 @@ Friend Class f76EDQuestoes
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lstQuestoes = New VBLibrary.VB6ListBox With {.Location = New System.Drawing.Point(8, 48), .Size = New System.Drawing.Size(240, 240)}
         txCodigo = sCampo("Código", 48, 80)
-        cbGrupo = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(350, 78), .Width = 250, .DropDownStyle = ComboBoxStyle.DropDownList}
+        cbGrupo = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(350, 78), .Width = 3750, .DropDownStyle = ComboBoxStyle.DropDownList}
         Controls.Add(New VBLibrary.VB6Label With {.Text = "Grupo", .Location = New System.Drawing.Point(256, 81), .AutoSize = True})
         Controls.Add(cbGrupo)
-        cbTipo = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(350, 108), .Width = 250, .DropDownStyle = ComboBoxStyle.DropDownList}
+        cbTipo = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(350, 108), .Width = 3750, .DropDownStyle = ComboBoxStyle.DropDownList}
         Controls.Add(New VBLibrary.VB6Label With {.Text = "Tipo de Questão", .Location = New System.Drawing.Point(256, 111), .AutoSize = True})
         Controls.Add(cbTipo)
         txTexto = sCampo("Texto", 138, 250)
@@ -51,7 +51,7 @@ Friend Class f76EDQuestoes
 
     Private Function sCampo(ByVal pTitulo As String, ByVal pTop As Integer, ByVal pLargura As Integer) As VBLibrary.VB6TextBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(256, pTop + 3), .AutoSize = True})
-        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(350, pTop), .Width = pLargura}
+        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(350, pTop), .Width = pLargura * 15}
         Controls.Add(sCampo)
     End Function
 

@@ -39,14 +39,14 @@ Friend Class f76EDTpQuestao
         txCodigo.Enabled = False
         txDenominacao = sCampo("Denominação", 78, 300)
         txDenominacao.MaxLength = 150
-        cbTipoResposta = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(330, 108), .Width = 120, .DropDownStyle = ComboBoxStyle.DropDownList}
+        cbTipoResposta = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(330, 108), .Width = 1800, .DropDownStyle = ComboBoxStyle.DropDownList}
         cbTipoResposta.AddItem("Colunas")
         cbTipoResposta.AddItem("Textual")
         Controls.Add(New VBLibrary.VB6Label With {.Text = "Tipo de Resposta", .Location = New System.Drawing.Point(236, 111), .AutoSize = True})
         Controls.Add(cbTipoResposta)
         txColunas = sCampo("Títulos das Colunas", 138, 210)
         txColunas.Multiline = True
-        txColunas.Height = 150
+        txColunas.Height = 2250
         Controls.Add(lstTipos)
         Controls.Add(CRTBAR1)
         Me.ObjectIsInitializing = False
@@ -54,7 +54,7 @@ Friend Class f76EDTpQuestao
 
     Private Function sCampo(ByVal pTitulo As String, ByVal pTop As Integer, ByVal pLargura As Integer) As VBLibrary.VB6TextBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(236, pTop + 3), .AutoSize = True})
-        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(330, pTop), .Width = pLargura}
+        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(330, pTop), .Width = pLargura * 15}
         Controls.Add(sCampo)
     End Function
 

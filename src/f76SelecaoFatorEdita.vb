@@ -55,13 +55,13 @@ Friend Class f76SelecaoFatorEdita
 
     Private Function sCampo(ByVal pTitulo As String, ByVal pTop As Integer) As VBLibrary.VB6TextBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(12, pTop + 3), .AutoSize = True})
-        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 100}
+        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 1500}
         Controls.Add(sCampo)
     End Function
 
     Private Function sLista(ByVal pTitulo As String, ByVal pTop As Integer, ByVal ParamArray pItens() As String) As VBLibrary.VB6ComboBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(12, pTop + 3), .AutoSize = True})
-        sLista = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 100, .DropDownStyle = ComboBoxStyle.DropDownList}
+        sLista = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 1500, .DropDownStyle = ComboBoxStyle.DropDownList}
         For Each s As String In pItens
             sLista.AddItem(s)
         Next

@@ -26,7 +26,7 @@ Friend Class f77CargoDescricaoImprime
         Me.ClientSize = New System.Drawing.Size(420, 120)
         CRTBAR1 = New CRToolBar80.CRTBAR With {.Dock = DockStyle.Top}
         lblCargo = New VBLibrary.VB6Label With {.Location = New System.Drawing.Point(12, 50), .AutoSize = True}
-        chkCompetencias = New VBLibrary.VB6CheckBox With {.Text = "Imprime competências do cargo", .Location = New System.Drawing.Point(12, 80), .Width = 260}
+        chkCompetencias = New VBLibrary.VB6CheckBox With {.Text = "Imprime competências do cargo", .Location = New System.Drawing.Point(12, 80), .Width = 3900}
         Controls.AddRange(New Control() {lblCargo, chkCompetencias, CRTBAR1})
         Me.ObjectIsInitializing = False
     End Sub

@@ -38,7 +38,7 @@ Friend MustInherit Class f77GrafPeriodo
         txeDataInicio = sCampo("Data Inicial", 50)
         txeDataFim = sCampo("Data Final", 80)
         Controls.Add(New VBLibrary.VB6Label With {.Text = "Gráfico por", .Location = New System.Drawing.Point(12, 113), .AutoSize = True})
-        cbQuebra = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(120, 110), .Width = 200, .DropDownStyle = ComboBoxStyle.DropDownList}
+        cbQuebra = New VBLibrary.VB6ComboBox With {.Location = New System.Drawing.Point(120, 110), .Width = 3000, .DropDownStyle = ComboBoxStyle.DropDownList}
         cbQuebra.AddItem(mQuebra)
         cbQuebra.AddItem("Lotação")
         cbQuebra.AddItem("Cargo")
@@ -50,7 +50,7 @@ Friend MustInherit Class f77GrafPeriodo
 
     Private Function sCampo(ByVal pTitulo As String, ByVal pTop As Integer) As VBLibrary.VB6TextBox
         Controls.Add(New VBLibrary.VB6Label With {.Text = pTitulo, .Location = New System.Drawing.Point(12, pTop + 3), .AutoSize = True})
-        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 90, .MaxLength = 10}
+        sCampo = New VBLibrary.VB6TextBox With {.Location = New System.Drawing.Point(120, pTop), .Width = 1350, .MaxLength = 10}
         Controls.Add(sCampo)
     End Function
 

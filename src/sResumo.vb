@@ -42,11 +42,10 @@ Partial Friend Class sResumo
         Me.Icon = FMDI.Icon
         Dim S As String = ""
         Dim FNomeArq As String = ""
-        ' Position, size and layout in pixels, the unit the VB6 layer places forms and controls in.
-        Me.Top = 117
-        Me.Left = 16
+        Me.Top = 1750
+        Me.Left = 240
         Me.Width = FMDI.Width * 0.95
-        Me.Height = 333
+        Me.Height = 5000
         Dim X As Integer
         On Error Resume Next
         cbFonte.Clear()
@@ -88,13 +87,13 @@ Partial Friend Class sResumo
 
     Private Sub Form_Resize() Handles MyBase.Resize
         If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Then Exit Sub
-        List1.Width = Me.ScaleWidth - 8
-        List1.Height = Me.ScaleHeight - 67
-        cmdOK.Top = List1.Height + 43
+        List1.Width = Me.ScaleWidth - 120
+        List1.Height = Me.ScaleHeight - 1000
+        cmdOK.Top = List1.Height + 650
         cmdImprime.Top = cmdOK.Top
-        ' The print button sits 76 to the right of the exit button.
-        cmdOK.Left = List1.Width - 149
-        cmdImprime.Left = cmdOK.Left + 76
+        ' The print button sits 1140 to the right of the exit button.
+        cmdOK.Left = List1.Width - 2235
+        cmdImprime.Left = cmdOK.Left + 1140
 
     End Sub
 

@@ -9,6 +9,41 @@ Namespace VBLibrary
     Public Class VB6Label
         Inherits Label
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         Private mBackStyle As VB6BackStyleConstants = VB6BackStyleConstants.vbOpaque
         Private mBack As Color = SystemColors.Control
 
@@ -56,6 +91,41 @@ Namespace VBLibrary
 
     Public Class VB6TextBox
         Inherits TextBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Public Event Change As EventHandler
         Public Shadows Event KeyPress As VB6KeyPressEventHandler
@@ -143,6 +213,41 @@ Namespace VBLibrary
     Public Class VB6CommandButton
         Inherits Button
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         Public Property Caption As String
             Get
                 Return Text
@@ -172,6 +277,41 @@ Namespace VBLibrary
 
     Public Class VB6OptionButton
         Inherits RadioButton
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         ''' <summary>VB6 Click: raised when the option becomes selected, by the user or by code.</summary>
         Public Shadows Event Click As EventHandler
@@ -217,6 +357,41 @@ Namespace VBLibrary
 
     Public Class VB6CheckBox
         Inherits CheckBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         ''' <summary>VB6 Click: raised when Value changes, by the user or by code.</summary>
         Public Shadows Event Click As EventHandler
@@ -271,6 +446,41 @@ Namespace VBLibrary
     Public Class VB6Frame
         Inherits GroupBox
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         Public Property Caption As String
             Get
                 Return Text
@@ -289,6 +499,41 @@ Namespace VBLibrary
     Public Class VB6FrameNoBorder
         Inherits Panel
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         Public Property Caption As String
             Get
                 Return Text
@@ -301,6 +546,41 @@ Namespace VBLibrary
 
     Public Class VB6PictureBox
         Inherits PictureBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Public Property Appearance As VB6AppearanceConstants
         Public Property AutoRedraw As Boolean
@@ -362,14 +642,15 @@ Namespace VBLibrary
         End Property
 
         ''' <summary>VB6 PaintPicture: draws (part of) a picture into the box's image, which it keeps as its Image.
-        ''' Positions and sizes are pixels, like the control sizes the callers pass; -1 or none takes the whole.</summary>
+        ''' Positions and sizes are in the box's ScaleMode; -1 or none takes the whole.</summary>
         Public Sub PaintPicture(ByVal Picture As Image, ByVal X1 As Single, ByVal Y1 As Single, Optional ByVal Width1 As Object = Nothing, Optional ByVal Height1 As Object = Nothing,
                                 Optional ByVal X2 As Object = Nothing, Optional ByVal Y2 As Object = Nothing, Optional ByVal Width2 As Object = Nothing, Optional ByVal Height2 As Object = Nothing,
                                 Optional ByVal Opcode As Object = Nothing)
             If Picture Is Nothing Then Return
-            Dim px As Func(Of Object, Integer, Integer) = Function(v, d) If(v Is Nothing OrElse CSng(v) < 0, d, CInt(CSng(v)))
-            Dim dest As New Rectangle(CInt(X1), CInt(Y1), px(Width1, Picture.Width), px(Height1, Picture.Height))
-            Dim src As New Rectangle(px(X2, 0), px(Y2, 0), px(Width2, Picture.Width), px(Height2, Picture.Height))
+            Dim kx As Single = VB6Scale.Ratio(ScaleMode, ScaleWidth, ClientSize.Width), ky As Single = VB6Scale.Ratio(ScaleMode, ScaleHeight, ClientSize.Height)
+            Dim px As Func(Of Object, Integer, Single, Integer) = Function(v, d, k) If(v Is Nothing OrElse CSng(v) < 0, d, CInt(CSng(v) / k))
+            Dim dest As New Rectangle(px(X1, 0, kx), px(Y1, 0, ky), px(Width1, Picture.Width, kx), px(Height1, Picture.Height, ky))
+            Dim src As New Rectangle(px(X2, 0, kx), px(Y2, 0, ky), px(Width2, Picture.Width, kx), px(Height2, Picture.Height, ky))
             Dim bmp As New Bitmap(Math.Max(1, ClientSize.Width), Math.Max(1, ClientSize.Height))
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(BackColor)
@@ -383,6 +664,41 @@ Namespace VBLibrary
 
     Public Class VB6Image
         Inherits PictureBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Public Property Picture As Image
             Get
@@ -407,6 +723,41 @@ Namespace VBLibrary
     Public Class VB6UserControl
         Inherits UserControl
         Implements ISupportInitialize
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Private mAlign As VBRUN.AlignConstants
 

@@ -160,6 +160,41 @@ Namespace VBLibrary
             If mode = VBRUN.ScaleModeConstants.vbPixels Then Return pixels
             Return VB6Events.PixelsToTwips(pixels)
         End Function
+
+        ''' <summary>Units of a VB6 Left/Top/Width/Height per pixel: twips for a form; for a control, the ScaleMode of
+        ''' the nearest VB6 form or picture box holding it (twips unless it sets another), pixels in a plain Windows
+        ''' Forms form or user control (the stand-ins' own, built in pixels), twips before it is on a container.</summary>
+        Function UnitsPerPixel(ByVal c As Control, ByVal vertical As Boolean) As Single
+            If TypeOf c Is Form Then Return 15
+            Dim p As Control = c.Parent
+            Do While p IsNot Nothing
+                Dim f As VB6Form = TryCast(p, VB6Form)
+                If f IsNot Nothing Then Return Ratio(f.ScaleMode, If(vertical, f.ScaleHeight, f.ScaleWidth), If(vertical, f.ClientSize.Height, f.ClientSize.Width))
+                Dim pb As VB6PictureBox = TryCast(p, VB6PictureBox)
+                If pb IsNot Nothing Then Return Ratio(pb.ScaleMode, If(vertical, pb.ScaleHeight, pb.ScaleWidth), If(vertical, pb.ClientSize.Height, pb.ClientSize.Width))
+                If TypeOf p Is Form OrElse (TypeOf p Is UserControl AndAlso Not TypeOf p Is VB6UserControl) Then Return 1
+                p = p.Parent
+            Loop
+            Return 15
+        End Function
+
+        ''' <summary>Units of the scale mode per pixel (scaled: the ScaleWidth or ScaleHeight, pixels: the inner size).</summary>
+        Function Ratio(ByVal mode As VBRUN.ScaleModeConstants, ByVal scaled As Single, ByVal pixels As Integer) As Single
+            If mode = VBRUN.ScaleModeConstants.vbPixels Then Return 1
+            If mode = VBRUN.ScaleModeConstants.vbUser AndAlso pixels > 0 Then Return scaled / pixels
+            Return 15
+        End Function
+
+        ''' <summary>A pixel position or size of c in the units of its VB6 Left/Top/Width/Height.</summary>
+        Function ToUnits(ByVal c As Control, ByVal px As Integer, ByVal vertical As Boolean) As Single
+            Dim k As Single = UnitsPerPixel(c, vertical)
+            Return If(k = 15, VB6Events.PixelsToTwips(px), px * k)
+        End Function
+
+        Function ToPixels(ByVal c As Control, ByVal value As Single, ByVal vertical As Boolean) As Integer
+            Dim k As Single = UnitsPerPixel(c, vertical)
+            Return If(k = 15, VB6Events.TwipsToPixels(value), CInt(Math.Round(value / k)))
+        End Function
     End Module
 
 End Namespace

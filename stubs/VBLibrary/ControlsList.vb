@@ -9,6 +9,41 @@ Namespace VBLibrary
     Public Class VB6ComboBox
         Inherits ComboBox
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         ''' <summary>VB6 Click: an entry was chosen (by the user or by setting ListIndex).</summary>
         Public Shadows Event Click As EventHandler
         ''' <summary>VB6 Change: the text of the edit part changed.</summary>
@@ -109,6 +144,41 @@ Namespace VBLibrary
     Public Class VB6ListBox
         Inherits ListBox
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         ''' <summary>VB6 Click: the chosen entry changed (by the user or by code).</summary>
         Public Shadows Event Click As EventHandler
         Public Event DblClick As EventHandler
@@ -204,6 +274,41 @@ Namespace VBLibrary
     ''' <summary>VB6 ListBox of checkbox style: Selected(i) is the check mark of entry i.</summary>
     Public Class VB6CheckedListBoxBase
         Inherits CheckedListBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Public Shadows Event Click As EventHandler
         ''' <summary>VB6 ItemCheck: entry Item was checked or unchecked.</summary>
@@ -319,6 +424,41 @@ Namespace VBLibrary
 
     Public Class VB6MaskEdBox
         Inherits MaskedTextBox
+
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
 
         Public Event Change As EventHandler
         Public Shadows Event KeyPress As VB6KeyPressEventHandler

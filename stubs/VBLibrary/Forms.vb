@@ -14,6 +14,41 @@ Namespace VBLibrary
     Public Class VB6Form
         Inherits Form
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         ''' <summary>VB6 Activate: the form became the active one.</summary>
         Public Shadows Event Activate As EventHandler
         ''' <summary>VB6 QueryUnload: Cancel &lt;&gt; 0 keeps the form loaded.</summary>
@@ -309,9 +344,9 @@ Namespace VBLibrary
             End Get
         End Property
 
-        ''' <summary>The form's scale: by default the pixels its controls are placed and sized in, so that
-        ''' ScaleWidth/ScaleHeight and the controls' Left/Top/Width/Height agree.</summary>
-        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbPixels
+        ''' <summary>The form's scale, twips as in VB6: ScaleWidth/ScaleHeight, TextWidth and its controls'
+        ''' Left/Top/Width/Height answer in it.</summary>
+        Public Property ScaleMode As VBRUN.ScaleModeConstants = VBRUN.ScaleModeConstants.vbTwips
 
         Public Property ScaleWidth As Single
             Get
@@ -341,9 +376,9 @@ Namespace VBLibrary
             End Get
         End Property
 
-        ''' <summary>VB6 TextWidth: width of the text in the form's font, in pixels like the control sizes it is used with.</summary>
+        ''' <summary>VB6 TextWidth: width of the text in the form's font, in its ScaleMode.</summary>
         Public Function TextWidth(ByVal Str As String) As Single
-            Return TextRenderer.MeasureText(If(Str, ""), Font).Width
+            Return TextRenderer.MeasureText(If(Str, ""), Font).Width * VB6Scale.Ratio(ScaleMode, ScaleWidth, ClientSize.Width)
         End Function
 
         Protected Overrides Sub Dispose(disposing As Boolean)

@@ -10,6 +10,41 @@ Namespace VBLibrary
     Public Class VB6MSFlexGridBase
         Inherits DataGridView
 
+        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
+        ''' the Windows Forms Location and Size stay pixels.</summary>
+        Public Shadows Property Left As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
+            End Get
+            Set(value As Single)
+                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Top As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
+            End Get
+            Set(value As Single)
+                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+        Public Shadows Property Width As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
+            End Get
+            Set(value As Single)
+                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
+            End Set
+        End Property
+        Public Shadows Property Height As Single
+            Get
+                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
+            End Get
+            Set(value As Single)
+                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
+            End Set
+        End Property
+
         Public Event DblClick As EventHandler
         Public Event SelChange As EventHandler
         Private mRow As Integer = 1
@@ -59,12 +94,6 @@ Namespace VBLibrary
 
         Public Property Appearance As MSFlexGridLib.AppearanceSettings
 
-        ''' <summary>VB6 Height, in twips: the callers size the grid's rows by it (Height / 230).</summary>
-        Public Shadows ReadOnly Property Height As Integer
-            Get
-                Return CInt(VB6Events.PixelsToTwips(MyBase.Height))
-            End Get
-        End Property
         Public Property AllowBigSelection As Boolean = True
         Public Property FocusRect As MSFlexGridLib.FocusRectSettings = MSFlexGridLib.FocusRectSettings.flexFocusLight
         Public Property GridColorFixed As Color = SystemColors.ControlDark
