@@ -136,6 +136,42 @@ Public Class SelecaoRelatoriosTests
     End Sub
 
     <Fact>
+    Public Sub AtributoNumericoComListaMostraACaixaDeValorEOBotaoDaListaDentroDoDialogoNaTela()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        cnx.Execute("DELETE FROM TRN_ATRIBUTO WHERE atrCodAtributo = 9")
+        cnx.Execute("INSERT INTO TRN_ATRIBUTO (atrCodAtributo, atrDenominacao, atrTipoAtributo, atrTamanho, atrDecimais, atrTabelaOrigem, atrChave, atrNomeInterno, atrPickList) VALUES (9, 'Grau numérico', 1, 2, 0, 'PESSOA_FISICA', 'pfiCodPessoa', 'pfiGrauInstrucao', 5)")
+        S_Priv.IdentifCand = "11111"
+        Try
+            Menu().mnuSelOpc(0).PerformClick()
+            Dim s = Aberta(Of f76SelecaoNovo)()
+            s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBInclui)
+            s.txCdIdent.Text = "TS1"
+            s.txeDataIdent.Text = "15/12/2026"
+            s.txDescr.Text = "Grau numérico"
+            s.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+            ScreenOpenTests.NoModal(Of fEdAtributo)(Sub() s.cmdIncluiAtr.PerformClick(),
+                                                   Sub(e)
+                                                       Escolhe("9")
+                                                       e.cmdPlist.PerformClick()
+                                                       Assert.Equal("Número", e.lblTipoAtr.Caption)
+                                                       ' 1455 twips, the 97 pixels of the designer's box for a number.
+                                                       Assert.Equal(97, e.txValor.Size.Width)
+                                                       Assert.True(e.cmdPLstAtr.Visible)
+                                                       Assert.True(e.ClientRectangle.Contains(e.cmdPLstAtr.Bounds), e.cmdPLstAtr.Bounds.ToString())
+                                                       Assert.True(e.cmdPLstAtr.Bounds.Left >= e.txValor.Bounds.Right)
+                                                       Assert.True(Screen.PrimaryScreen.Bounds.Contains(e.Bounds), e.Bounds.ToString())
+                                                   End Sub)
+        Finally
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(y) TypeOf y Is f76SelecaoNovo).ToList()
+                f.Dispose()
+            Next
+            cnx.Execute("DELETE FROM TRN_ATRIBUTO WHERE atrCodAtributo = 9")
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ColaboradoresPorCargoImprimeOCargoEscolhidoPorUltimo()
         Entra()
         Menu().mnuRelOpc(1).PerformClick()
