@@ -9,8 +9,7 @@ Namespace VBLibrary
     Public Class VB6Label
         Inherits Label
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -92,8 +91,7 @@ Namespace VBLibrary
     Public Class VB6TextBox
         Inherits TextBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -213,8 +211,7 @@ Namespace VBLibrary
     Public Class VB6CommandButton
         Inherits Button
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -278,8 +275,7 @@ Namespace VBLibrary
     Public Class VB6OptionButton
         Inherits RadioButton
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -358,8 +354,7 @@ Namespace VBLibrary
     Public Class VB6CheckBox
         Inherits CheckBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -446,8 +441,7 @@ Namespace VBLibrary
     Public Class VB6Frame
         Inherits GroupBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -499,8 +493,7 @@ Namespace VBLibrary
     Public Class VB6FrameNoBorder
         Inherits Panel
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -547,8 +540,7 @@ Namespace VBLibrary
     Public Class VB6PictureBox
         Inherits PictureBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -665,8 +657,7 @@ Namespace VBLibrary
     Public Class VB6Image
         Inherits PictureBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -724,8 +715,7 @@ Namespace VBLibrary
         Inherits UserControl
         Implements ISupportInitialize
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)

@@ -9,8 +9,7 @@ Namespace VBLibrary
     Public Class VB6ComboBox
         Inherits ComboBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -144,8 +143,7 @@ Namespace VBLibrary
     Public Class VB6ListBox
         Inherits ListBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -275,8 +273,7 @@ Namespace VBLibrary
     Public Class VB6CheckedListBoxBase
         Inherits CheckedListBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -425,8 +422,7 @@ Namespace VBLibrary
     Public Class VB6MaskEdBox
         Inherits MaskedTextBox
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)

@@ -131,8 +131,7 @@ Namespace VBLibrary
         Inherits Control
         Implements ISupportInitialize
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -276,8 +275,7 @@ Namespace VBLibrary
         Inherits Control
         Implements ISupportInitialize
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)

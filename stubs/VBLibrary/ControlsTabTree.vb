@@ -11,8 +11,7 @@ Namespace VBLibrary
         Inherits TabControl
         Implements ISupportInitialize
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
@@ -330,8 +329,7 @@ Namespace VBLibrary
     Public Class VB6TreeView
         Inherits TreeView
 
-        ''' <summary>VB6 Left/Top/Width/Height: in the ScaleMode of the container (VB6Scale.UnitsPerPixel);
-        ''' the Windows Forms Location and Size stay pixels.</summary>
+        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
         Public Shadows Property Left As Single
             Get
                 Return VB6Scale.ToUnits(Me, MyBase.Left, False)
