@@ -275,40 +275,6 @@ Namespace VBLibrary
     Public Class VB6OptionButton
         Inherits RadioButton
 
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-
         ''' <summary>VB6 Click: raised when the option becomes selected, by the user or by code.</summary>
         Public Shadows Event Click As EventHandler
         Public Event DblClick As EventHandler
@@ -353,40 +319,6 @@ Namespace VBLibrary
 
     Public Class VB6CheckBox
         Inherits CheckBox
-
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
 
         ''' <summary>VB6 Click: raised when Value changes, by the user or by code.</summary>
         Public Shadows Event Click As EventHandler
@@ -492,40 +424,6 @@ Namespace VBLibrary
     ''' <summary>VB6 Frame with BorderStyle 0: a plain container.</summary>
     Public Class VB6FrameNoBorder
         Inherits Panel
-
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
 
         Public Property Caption As String
             Get
@@ -714,40 +612,6 @@ Namespace VBLibrary
     Public Class VB6UserControl
         Inherits UserControl
         Implements ISupportInitialize
-
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
 
         Private mAlign As VBRUN.AlignConstants
 

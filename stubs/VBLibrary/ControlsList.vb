@@ -422,40 +422,6 @@ Namespace VBLibrary
     Public Class VB6MaskEdBox
         Inherits MaskedTextBox
 
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-
         Public Event Change As EventHandler
         Public Shadows Event KeyPress As VB6KeyPressEventHandler
         Public Shadows Event KeyDown As VB6KeyEventHandler

@@ -11,40 +11,6 @@ Namespace VBLibrary
         Inherits TabControl
         Implements ISupportInitialize
 
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-
         ''' <summary>VB6 Click: the current tab changed; PreviousTab is the tab left.</summary>
         Public Shadows Event Click As VB6TabClickEventHandler
 
@@ -349,40 +315,6 @@ Namespace VBLibrary
 
     Public Class VB6TreeView
         Inherits TreeView
-
-        ''' <summary>VB6 Left/Top/Width/Height, in the container's ScaleMode (VB6Scale); Location and Size stay pixels.</summary>
-        Public Shadows Property Left As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Left, False)
-            End Get
-            Set(value As Single)
-                MyBase.Left = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Top As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Top, True)
-            End Get
-            Set(value As Single)
-                MyBase.Top = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
-        Public Shadows Property Width As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Width, False)
-            End Get
-            Set(value As Single)
-                MyBase.Width = VB6Scale.ToPixels(Me, value, False)
-            End Set
-        End Property
-        Public Shadows Property Height As Single
-            Get
-                Return VB6Scale.ToUnits(Me, MyBase.Height, True)
-            End Get
-            Set(value As Single)
-                MyBase.Height = VB6Scale.ToPixels(Me, value, True)
-            End Set
-        End Property
 
         ''' <summary>VB6 NodeClick: a node was clicked or chosen.</summary>
         Public Event NodeClick As VB6NodeClickEventHandler
