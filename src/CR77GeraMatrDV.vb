@@ -15,7 +15,7 @@ Module CR77GeraMatrDV
 
 		sDigitoVerif = ""
 
-		On Error Resume Next
+		On Error GoTo TrataErro
 
 		CR_fValidaMatriculaDV = False
 
@@ -35,6 +35,7 @@ Module CR77GeraMatrDV
 		Next 
 
 		iSoma = 0
+		pNroMatricula = LTrim(pNroMatricula)
 		Testando = Len6(pNroMatricula)
 		'Multiplica os digitos
 		For i = 2 To Testando
@@ -50,6 +51,10 @@ Module CR77GeraMatrDV
 		sDigitoVerif = CStr(11 - iResto)
 		If CDbl(sDigitoVerif) = 10 Then sDigitoVerif = CStr(0)
 		If sDigitoVerif = Right(pNroMatricula, 1) Then CR_fValidaMatriculaDV = True
+		Exit Function
+
+TrataErro:
+		CR_fValidaMatriculaDV = False
 
 	End Function
 
@@ -142,6 +147,7 @@ Module CR77GeraMatrDV
 				GoTo TerminaGetProx
 			Else
 				Dim retorno As Short = oErr.CR_ExibeErros(686, "", 16, "f77CadBasico (GetProxMatriculaDV)", 1)
+				fRecordSet.Close()
 				GoTo TerminaGetProxNovaMatricula
 			End If
 		Else
@@ -345,7 +351,7 @@ TerminaGetProxNovaMatricula:
 TrataErro:
 		CR_GetSetProxMatriculaDV = -1
 		Dim retorno2 As Short = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "f77CadBasico (GetProxMatriculaDV) - Linha: " & Erl, 0)
-		If fTrans Then
+		If fTrans And CR77LibLogin.HSIS.BDClasse <> 2 Then
 			CR77LibLogin.HSIS.BDConexao.RollbackTrans()
 		End If
 		fTrans = False
@@ -397,6 +403,7 @@ TerminaGetProxNovaMatriculaRollBack:
 			fUltPessoa = fRecordSet.Fields("m").Value
 		End If
 	
+		fRecordSet.Close()
 		fStrSQL = "SELECT * FROM CONTROLE_GLOBAL"
 
 		With oSQL
@@ -668,6 +675,9 @@ TerminaGetProx:
 
 		CR_PesquisaMatriculaDV = fProxMatricula
 TerminaGetProxNovaMatricula:
+		If Not fRecordSet Is Nothing Then
+			fRecordSet.Close()
+		End If
 		fRecordSet = Nothing
 		Exit Function
 
