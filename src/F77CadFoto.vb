@@ -137,7 +137,7 @@ Partial Friend Class F77CadFoto
 			cmdSalvaImg.Enabled = False
 			cmdRemoveFoto.Enabled = False
 			
-			Exit Function
+			GoTo Fim
 		End If
 		vFoto = oRs.Fields("pesFoto").Value
 		
@@ -146,7 +146,7 @@ Partial Friend Class F77CadFoto
 		
 		picIMG.Image = setaImagePictureBox(vFoto)
 		
-		picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VBLibrary.VBRUN.DrawModeConstants.vbNop)
+		picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VBLibrary.VBRUN.DrawModeConstants.vbCopyPen)
 		
 		cmdSalvaImg.Enabled = True
 		cmdRemoveFoto.Enabled = True
@@ -154,6 +154,9 @@ Partial Friend Class F77CadFoto
 		CR_BuscaFoto = 0
 		
 Fim: 
+		If Not oRs Is Nothing Then
+			If oRs.State <> ADODB.ObjectStateEnum.adStateClosed Then oRs.Close()
+		End If
 		Exit Function
 		
 Erro: 
@@ -173,6 +176,7 @@ Erro:
 		
 		oCmd = New ADODB.Command
 		
+		CR_RemoveFoto = -1
 		' Pending window messages are processed before the picture is hidden and cleared.
 		VBLibrary.VB6Methods.DoEvents6()
 		
@@ -188,7 +192,10 @@ Erro:
 		
 		picFtJpg.Visible = True
 		
+		CR_RemoveFoto = 0
+		
 Fim: 
+		Me.picFtJpg.Visible = True
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		
 		Exit Function
@@ -405,9 +412,10 @@ Err_:
 		If mCodPessoa = 0 Then
 			Call CR77Lib.oErr.CR_Msg(289, vbInformation, "Crítica")
 		Else
-			Call CR_RemoveFoto()
-			cmdSalvaImg.Enabled = False
-			cmdRemoveFoto.Enabled = False
+			If CR_RemoveFoto() = 0 Then
+				cmdSalvaImg.Enabled = False
+				cmdRemoveFoto.Enabled = False
+			End If
 		End If
 		
 	End Sub
@@ -508,10 +516,11 @@ Erro:
 		
         picIMG.Picture = VBLibrary.VB6Methods.LoadPicture6(oCmDialog.FileName)
 
-        picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VBLibrary.VBRUN.DrawModeConstants.vbNop)
+        picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VBLibrary.VBRUN.DrawModeConstants.vbCopyPen)
 
         ' The stored bytes come from this re-encoded temporary JPEG of the painted box, not from
         ' the file the user picked.
+        If System.IO.File.Exists(CR77LibLogin.HSIS.DiretorioTemp + "\xx.jpg") Then System.IO.File.Delete(CR77LibLogin.HSIS.DiretorioTemp + "\xx.jpg")
         SaveJPG(Me.picFtJpg.Image, CR77LibLogin.HSIS.DiretorioTemp + "\xx.jpg", 80)
 
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
@@ -525,10 +534,10 @@ Erro:
 
         t = myFile.Length
 
-        ' ReDim takes the upper bound, so the array holds t + 1 bytes, and Read fills indexes 0 to
+        ' ReDim takes the upper bound, so the array holds t bytes, and Read fills indexes 0 to
         ' t - 1.
-        ReDim vetFoto(t)
-        ReDim vetFoto(t)
+        ReDim vetFoto(t - 1)
+        ReDim vetFoto(t - 1)
 
         myFile.Read(vetFoto, 0, t)
 
@@ -656,7 +665,7 @@ Erro:
 		strsql = "Select count(mteNroMatrExterno) as CountMat FROM MATRICULA_EXTERNA where mtecodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 		strsql = strsql & "AND mteCodPessoa = " & mCodPessoa
 		rstMat = CR77LibLogin.HSIS.BDConexao.Execute(strsql, , 0)
-		If rstMat.EOF Then
+		If rstMat.EOF OrElse rstMat.Fields("CountMat").Value = 0 Then
 			VBLibrary.VB6Methods.MsgBox6("Não Há colaboradores cadastrados ! Cadastre e depois importe as fotos", MsgBoxStyle.Critical)
 			Exit Sub
 		End If
@@ -674,8 +683,8 @@ Erro:
 		Dim myFile As System.IO.FileStream
 		myFile = New System.IO.FileStream(Diret, System.IO.FileMode.Open)
 		i = myFile.Length
-		ReDim vetFoto(0 To i)
-		ReDim vetFoto((i))
+		ReDim vetFoto(0 To i - 1)
+		ReDim vetFoto((i - 1))
 		myFile.Read(vetFoto, 0, i)
 		myFile.Close()
 		
