@@ -116,6 +116,8 @@ Friend Class F77CaptaWebcam
 
     Private Declare Function CLSIDFromString Lib "ole32" (ByVal str As Integer, ByRef id As GUID) As Integer
 
+    Private Declare Function DestroyWindow Lib "user32" (ByVal hwnd As Integer) As Integer
+
     Private Sub cmdCaptura_Click() Handles cmdCaptura.Click
         Dim Arquivo As String
         Dim Result As Integer
@@ -129,7 +131,7 @@ Friend Class F77CaptaWebcam
         img1.Stretch = True
         img1.Picture = LoadPicture6(Diret)
 
-        Picture1.Dispose()
+        Picture1.Picture = Nothing
         Pic4.PaintPicture(img1.Picture, 0, 0, img1.Width, img1.Height, 0, 0, -1, -1, VBLibrary.VBRUN.DrawModeConstants.vbNop)
 
         If MsgBox6("Deseja manter esta foto?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Aviso") = MsgBoxResult.Yes Then
@@ -340,6 +342,8 @@ Trata_Erro:
         largura = Picture1.Height
         altura = Picture1.Width
 
+        If hHwndCam <> 0 Then Exit Sub
+
         ' The capture window is a visible child of Picture1, created at 640 x 480 and resized to
         ' the preview box only after the driver connects.
         hHwndCam = capCreateCaptureWindowA(CStr(cbDispositivos.SelectedIndex), WS_CHILD Or WS_VISIBLE, 0, 0, 640, 480, CInt(Picture1.Handle.ToInt32), 0)
@@ -361,7 +365,8 @@ Trata_Erro:
 
             SetWindowPos(hHwndCam, 1, 0, 0, CInt(Picture1.Width), CInt(Picture1.Height), 6)
         Else
-            hHwndCam = FreeFile6(0)
+            If hHwndCam <> 0 Then DestroyWindow(hHwndCam)
+            hHwndCam = 0
         End If
     End Sub
 
@@ -369,7 +374,8 @@ Trata_Erro:
 
         SendMessageCam(hHwndCam, WM_CAP_DRIVER_DISCONNECT, cbDispositivos.SelectedIndex, 0)
 
-        hHwndCam = FreeFile6(0)
+        If hHwndCam <> 0 Then DestroyWindow(hHwndCam)
+        hHwndCam = 0
     End Sub
 
     Function SaveJPG(ByVal pict As System.Drawing.Image, ByVal filename As String, Optional ByVal quality As Byte = 80) As Integer
@@ -381,7 +387,9 @@ Trata_Erro:
         ' error branch returns 1; 0 means the file was written.
         bmp = pict
 
-        bmp.Save(filename, System.Drawing.Imaging.ImageFormat.Jpeg)
+        Dim parametros As New System.Drawing.Imaging.EncoderParameters(1)
+        parametros.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
+        bmp.Save(filename, ObtemCodecJpeg(), parametros)
         SaveJPG = 0
 
         Exit Function
@@ -389,6 +397,13 @@ Trata_Erro:
 retorno1:
 
         SaveJPG = 1
+    End Function
+
+    Private Function ObtemCodecJpeg() As System.Drawing.Imaging.ImageCodecInfo
+        For Each codec As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
+            If codec.FormatID = System.Drawing.Imaging.ImageFormat.Jpeg.Guid Then Return codec
+        Next
+        Return Nothing
     End Function
 
     <System.Diagnostics.DebuggerNonUserCode()> _
