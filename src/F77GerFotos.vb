@@ -447,10 +447,10 @@ sListaCargo_error:
             ' The chosen file is drawn into picFtJpg and written back out as JPEG. The bytes
             ' stored below are that re-encoded x.jpg, not the original file, whatever format was
             ' picked.
-            SaveJPG(picFtJpg.Image, VisualBasic6_Support.App6.Path & "\x.jpg")
+            If SaveJPG(picFtJpg.Image, mTmpPath & "x.jpg") <> 0 Then GoTo ExitFunction
 
             MousePointer = VB6.VBRUN.MousePointerConstants.vbHourglass
-            Dim xa As New IO.FileStream(VisualBasic6_Support.App6.Path & "\x.jpg", IO.FileMode.Open)
+            Dim xa As New IO.FileStream(mTmpPath & "x.jpg", IO.FileMode.Open)
             lQtdeBytes = CInt((xa.Length))
             ' VB arrays are declared by upper bound, so this holds lQtdeBytes + 1 elements. For a
             ' 5000-byte file the indexes run 0..5000, and Read fills 0..4999.
@@ -607,7 +607,7 @@ sListaCargo_error:
         ' The LEFT JOIN keeps people without a photo. For them pesCodPessoa comes back Null, which
         ' is what drives the "Com Foto" mark in the loop below.
         sWhere = sWhere & "LEFT JOIN PESSOA_FOTO1 ON "
-        sWhere = sWhere & "PESSOA_FUNC.pfuCodPessoa = PESSOA_FOTO1.pesCodPessoa NULL"
+        sWhere = sWhere & "PESSOA_FUNC.pfuCodPessoa = PESSOA_FOTO1.pesCodPessoa"
         sWhere = sWhere & ")"
 
         sWhere = sWhere & " WHERE "
@@ -747,7 +747,7 @@ sListaCargo_error:
             Grid1.Visible = True
             My.Forms.f77CadBasico.iNenhumColab = 1
             iResp = CR77Lib.oErr.CR_Msg(289, MsgBoxStyle.Critical, "Crítica")
-            Exit Sub
+            GoTo UnLoadFilter
         End If
 
 		Grid1.TextMatrix(0, 0) = "Com Foto"
@@ -1078,7 +1078,6 @@ ExecSelec_error:
 			If My.Forms.fCaptaWC.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 				picFtJpg.Picture = VB6.VB6Methods.LoadPicture6(CR77LibWebCam.Diret, Nothing, Nothing, Nothing, Nothing)
 				AddFoto()
-				Grid1.CellPicture = picOk.Picture
 			End If
 		End If
 		
@@ -1105,7 +1104,7 @@ ExecSelec_error:
             lLinha = Grid1.Row
             ' CR_RemoveFoto deletes by mCodPessoa, the person last set through CR_iCodPessoa when
             ' the row was selected.
-            CR_RemoveFoto()
+            If CR_RemoveFoto() <> 0 Then GoTo L1
 
             Grid1.Visible = False
             Grid1.Row = lLinha
@@ -1354,18 +1353,21 @@ CRTBAR1_Clicado_Error:
 		rs = CR77LibLogin.HSIS.BDConexao.Execute(sParSQL, , 0)
 		
 		If rs.EOF Then
+			rs.Close()
 			VB6.VB6Methods.MsgBox6("Não Há colaboradores cadastrados ! Cadastre e depois importe as fotos", MsgBoxStyle.Critical, Nothing)
 			Exit Sub
 		End If
 		
 		' With 4 matching rows xTamanho is 25.
 		xTamanho = 100 / rs.Fields("CountMat").Value
+		rs.Close()
 		
 		sParSQL = "Select mteCodpessoa, mteCodEmpresa, mteNroFilial, mteNroMatrExterno " & "FROM MATRICULA_EXTERNA where mtecodEmpresa = '" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
 		sParSQL = sParSQL & "AND mteCodPessoa = " & CInt(Grid1.TextMatrix(Grid1.RowSel, 2))
 
 		rs = CR77LibLogin.HSIS.BDConexao.Execute(sParSQL, , 0)
 		
+		rs.Close()
 		'Teste de diretório
 		' ============================================
 		
@@ -1440,7 +1442,9 @@ CRTBAR1_Clicado_Error:
                     cmdFoto.Execute()
 
                 End If
+                Grid1.CellPicture = picOk.Picture
             End If
+            rs.Close()
 
 		End If
 		
@@ -1469,6 +1473,7 @@ AddFoto_Err:
 			Err.Number = 0
             CR77Lib.oProgresso.CR_Termina()
 			VB6.VB6FileMethods.FileClose6(fFone)
+			If Not rs Is Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
 
 			VisualBasic6_Support.Screen6.MousePointer = VB6.VBRUN.MousePointerConstants.vbDefault
 		End If
@@ -1609,11 +1614,13 @@ AddFoto_Err:
             ' With no photo there is nothing to save or delete, so both buttons are disabled.
             cmdSalvaImg.Enabled = False
             cmdRemoveFoto.Enabled = False
+            rs.Close()
             Exit Function
 
         End If
 
         OBJETO = rs.Fields("pesFoto").Value
+        rs.Close()
 
 
         ' setaImagePictureBox returns Nothing for a Null or one-byte value instead of raising.
@@ -1631,17 +1638,19 @@ L1:
 CR_BuscaFoto_err: 
 		mCodErro = Err.Number
         mMsgErro = Err.Description
+        If Not rs Is Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
 		Resume L1
 
     End Function
 
 	''' <summary>
-	''' The return value is never assigned, so callers get 0. Failures show up only in mCodErro,
+	''' Returns 0 when the photo is deleted and -1 on failure. Details go to mCodErro,
 	''' mMsgErro and mTipoErro.
 	''' </summary>
 	Public Function CR_RemoveFoto() As Short
 		Dim sParSQL As String
 		On Error GoTo CR_RemoveFoto_err
+		CR_RemoveFoto = -1
 
 		Dim cmdFoto As New ADODB.CommandClass
 
@@ -1653,6 +1662,7 @@ CR_BuscaFoto_err:
 		cmdFoto.CommandText = "DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa= " & mCodPessoa
 		cmdFoto.ActiveConnection = goCnx
 		cmdFoto.Execute()
+		CR_RemoveFoto = 0
 		picFtJpg.Visible = True
 
 L0: 
@@ -1717,7 +1727,13 @@ oCR_Inicializa_err:
 
         ' The image is cast to Bitmap, so pict must really be a Bitmap. Otherwise the cast fails
         ' and 1 is returned.
-        CType(pict, System.Drawing.Bitmap).Save(filename, System.Drawing.Imaging.ImageFormat.Jpeg)
+        Dim oCodec As System.Drawing.Imaging.ImageCodecInfo = Nothing
+        For Each oInfo As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
+            If oInfo.FormatID.Equals(System.Drawing.Imaging.ImageFormat.Jpeg.Guid) Then oCodec = oInfo
+        Next
+        Dim oParams As New System.Drawing.Imaging.EncoderParameters(1)
+        oParams.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
+        CType(pict, System.Drawing.Bitmap).Save(filename, oCodec, oParams)
 
         SaveJPG = 0
         Exit Function
