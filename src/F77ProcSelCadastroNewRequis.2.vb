@@ -180,8 +180,8 @@ ErrorHandler:
                 sSql = sSql & sSqlAux
                 PL1.Sql = sSql
 
-                PL1.SqlOrdAlfa = "mteNroFilial,pesTipoPessoa,mteNomeExtenso ASC"
-                PL1.SqlOrdCod = "mteNroFilial,pesTipoPessoa,mteNroMatrExterno ASC"
+                PL1.SqlOrdAlfa = "ORDER BY mteNroFilial,pesTipoPessoa,mteNomeExtenso ASC"
+                PL1.SqlOrdCod = "ORDER BY mteNroFilial,pesTipoPessoa,mteNroMatrExterno ASC"
 
             Case 2
                 PL1.Tipo = crPLTCaracteristica
@@ -716,7 +716,7 @@ ErrorHandler:
             End With
 
             'Necessário validar pelo Número de Vagas Requisitadas da tabela PROC_SELET_VAGA e não pelo campo da tabela PROC_SELETIVO
-            If mNroVagasVinc >= txTotalVagas.Text Then
+            If mNroVagasVinc >= Val(txTotalVagas.Text) Then
                 cmdInclui.Enabled = False
             Else
                 cmdInclui.Enabled = True
