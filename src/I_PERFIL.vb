@@ -271,10 +271,9 @@ Err_:
         Resume
 
 Final_FAT:
-        ' From here on, errors go to L_ErrRes, which does not report them. Control continues at
-        ' fim and the function leaves through Sai with the return value still 1. Rows written
-        ' before the error stay in the table.
-        On Error GoTo L_ErrRes
+        ' From here on, errors go to Err_, which reports them, returns -1 and leaves through Sai.
+        ' Rows written before the error stay in the table.
+        On Error GoTo Err_
         '----> Monta WHERE e FROM com o perfil
         wSqlPesq = "SELECT * FROM TRN_IDENT_FAT "
         wSqlPesq = wSqlPesq & " WHERE "
@@ -393,6 +392,7 @@ Final_FAT:
                 wSqlPesq = wSqlPesq & " AND setCodEmpresa='" & HSIS.CodEmpresa & "'"
                 wSqlPesq = wSqlPesq & " AND setCodPessoa=" & rsTemp.Fields("mteCodPessoa").Value
             End If
+            rsAux.Close()
             HSIS.BDConexao.Execute(wSqlPesq)
             rsTemp.MoveNext()
             VB6Methods.DoEvents6()
@@ -436,7 +436,7 @@ fim:
         '5=Todos exceto excluidos
         '6=Todos exceto excluidos e nao candidatos
         Dim tabSimb() As TD_tabSimb
-        Dim nContMatr As Short, wHaPessoa As Boolean
+        Dim nContMatr As Integer, wHaPessoa As Boolean
         Dim stkRetorno As New Stack(Of Integer)
         Dim nRetorno As Integer
 
@@ -677,9 +677,8 @@ Err_:
         Resume
 
 Final_FAT:
-        ' Errors in the factor phase go to L_ErrRes without being reported, and the function still
-        ' returns 1.
-        On Error GoTo L_ErrRes
+        ' Errors in the factor phase go to Err_, which reports them and returns -1.
+        On Error GoTo Err_
         '----> Monta WHERE e FROM com o perfil
         wSqlAtr = "SELECT * FROM RES_IDENT_FAT "
         wSqlAtr = wSqlAtr & " WHERE "
@@ -763,7 +762,7 @@ Final_FAT:
 
 
         If wSqlFat <> "" Then
-            wSqlAtr = wSqlAtr & wSqlFat
+            wSqlAtr = wSqlAtr & "(" & wSqlFat & ")"
         End If
         rsFat.Close() : rsFat = Nothing
         wSqlAtr = wSqlAtr & " ORDER BY mteCodPessoa ASC"
@@ -987,8 +986,10 @@ fim:
         ' The key column is written without a table prefix, so its name must be unique across the
         ' FROM list.
         For i = 0 To VB6ArrayMethods.UBound6(tabSimb, 1)
-            wSqlTab = wSqlTab & "," & Trim(tabSimb(i).tabela.Value)
-            wSqlWhere = wSqlWhere & " AND mteCodPessoa=" & Trim(tabSimb(i).Chave.Value)
+            If (UCase(Trim(tabSimb(i).tabela.Value)) <> "MATRICULA_EXTERNA") And (UCase(Trim(tabSimb(i).tabela.Value)) <> "PESSOA_PESS") Then
+                wSqlTab = wSqlTab & "," & Trim(tabSimb(i).tabela.Value)
+                wSqlWhere = wSqlWhere & " AND mteCodPessoa=" & Trim(tabSimb(i).Chave.Value)
+            End If
         Next i
         wSqlFinal = wSqlFinal & wSqlTab & wSqlWhere & wSqlAux
         wSqlFinal = wSqlFinal & " ORDER BY pesCodPessoa ASC"
@@ -1073,6 +1074,9 @@ Final_FAT:
             wSqlPesq = wSqlPesq & ",CRL_PESSOA_PERFIL B"
         End If
         wSqlPesq = wSqlPesq & " WHERE mteCodPessoa=A.CodPessoa "
+        If wPesRep <> 0 Then
+            wSqlPesq = wSqlPesq & " AND B.CodPessoa=A.CodPessoa "
+        End If
         If pEscopo = 0 Then
             wSqlPesq = wSqlPesq & " AND mteCodEmpresa='" & HSIS.CodEmpresa & "'"
         End If
@@ -1158,7 +1162,7 @@ fim:
         '6=Todos exceto excluidos e nao candidatos
         '=================================================================================
         Dim tabSimb() As TD_tabSimb
-        Dim wCont2 As Short, wHaPessoa As Boolean
+        Dim wCont2 As Integer, wHaPessoa As Boolean
         Dim stkRetorno As New Stack(Of Integer)
         Dim nRetorno As Integer
         On Error GoTo Err_
@@ -1374,6 +1378,9 @@ Final_FAT:
             wSqlPesq = wSqlPesq & ",CRL_PESSOA_PERFIL B"
         End If
         wSqlPesq = wSqlPesq & " WHERE mteCodPessoa=A.CodPessoa "
+        If wPesRep <> 0 Then
+            wSqlPesq = wSqlPesq & " AND B.CodPessoa=A.CodPessoa "
+        End If
         If pEscopo = 0 Then
             wSqlPesq = wSqlPesq & " AND mteCodEmpresa='" & HSIS.CodEmpresa & "'"
         End If
