@@ -219,6 +219,8 @@ Partial Class MDIZenbeTra
         iRetorno = oFAD.CR_fGetOpcaoModulo(9, 2, piSQLVerOpcoesSenha)
         If Val(piSQLVerOpcoesSenha) < 0 Or Val(piSQLVerOpcoesSenha) > 99 Then
             A_Opcoes.SalvaUltNSenha = 0
+        Else
+            A_Opcoes.SalvaUltNSenha = CShort(Val(piSQLVerOpcoesSenha))
         End If
 
         iRetorno = oFAD.CR_fGetOpcaoModulo(4, 6, piSQLVerOpcoesSenha)
@@ -638,9 +640,8 @@ Trata_Erro:     'Erro 01 - Trata Erros (Uso deste módulo no tratamento dos erro
         lii.cbSize = Len6(lii)
         GetLastInputInfo(lii)
         ' Idle seconds since the last keyboard or mouse input, rounded, e.g. 125400 ms gives 125.
-        ' Above 32767 s, about 9 hours, the value no longer fits in a Short and CShort raises an
-        ' overflow error.
-        lTempoInativo = CShort(FormatNumber((GetTickCount - lii.dwTime) / 1000, 0))
+        ' Above 32767 s, about 9 hours, the value is held at 32767 so that it fits in a Short.
+        lTempoInativo = CShort(FormatNumber(Math.Min(32767, (GetTickCount - lii.dwTime) / 1000), 0))
 
         'se o bloqueio do modulo não está ativo
         If Not I_ModBloqInatRestAcesso Then
@@ -726,6 +727,11 @@ Trata_Erro:     'Erro 01 - Trata Erros (Uso deste módulo no tratamento dos erro
                 FMDI.mnuArqOpc(2).Enabled = True
                 FMDI.mnuArqOpc(4).Enabled = True
                 FMDI.mnuArqOpc(6).Enabled = True
+                If fModuloBloqueado Then
+                    FMDI.mnuArqOpc(3).Caption = "&Bloqueia Módulo..."
+                    FMDI.mnuArqOpc(3).Tag = "D"
+                    fModuloBloqueado = False
+                End If
                 stBar.Panels.Item(3).Text = "ATIVO"
                 ' Every disabled form is re-enabled, not only those disabled by the lock.
                 For Each itm In VisualBasic6_Support.Forms6
