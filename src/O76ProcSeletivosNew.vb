@@ -445,7 +445,7 @@ Class o76ProcSeletivosNew
         mvarDset = Nothing
 
         If Trim(mpslCodEmpresa) = "" Then
-            mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
+            mvarSql = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
         Else
             mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
             mvarSql = mvarSql & " WHERE pslCodEmpresa='" & fTextoSql(mpslCodEmpresa) & "'"
@@ -535,6 +535,7 @@ L0:
         ' A missing record with pModo other than 1 is reported as error 45, and nothing is
         ' written.
         If mvarDset.EOF() Then
+            mvarDset.Close()
             If pModo = 1 Then
                 mvarModoSalve = 1
             Else
@@ -544,6 +545,7 @@ L0:
             End If
 
         Else
+            mvarDset.Close()
             If pModo = 1 Then
                 Dim tmp3 As Short = CR77Lib.oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
                 mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
