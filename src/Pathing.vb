@@ -20,7 +20,7 @@ Module Pathing
                 ' unchanged.
                 If error1 = 0 Then
                     Dim dir As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(originalPath)
-                    Dim pathRoot As String = System.IO.Path.GetPathRoot(originalPath)
+                    Dim pathRoot As String = System.IO.Path.GetPathRoot(originalPath).TrimEnd(System.IO.Path.DirectorySeparatorChar, System.IO.Path.AltDirectorySeparatorChar)
                     Dim pathwithoutRoot As String = System.IO.Path.GetFullPath(originalPath).Substring(pathRoot.Length)
                     Return sb.ToString().Trim() + pathwithoutRoot
                 End If
