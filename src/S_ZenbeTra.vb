@@ -875,7 +875,6 @@ Module S_ZenbeTra
 						
 						'         6-FEV-2001
 						If sCustomID = CR77LibLogin.HSIS.CustomID Then
-							CR77LibView.FMDI.mnuAdmMassa.Visible = False
 							If Not CR77Lib.CR_f76ChecaUsrPriv(S_Rec(j).Privilegio, CRSegMgr80.crEnumPrivilegios.crFuncionalidades, 1) Then
 								CR77LibView.FMDI.mnuAdmMassa.Enabled = False
 								sStatus = 1
@@ -916,9 +915,9 @@ Module S_ZenbeTra
 								' The sStatusAdm set here is what AMPRECAD, AMDEPEND, AMEXMMED and
 								' AMINISAFRA test. When sStatus is 1 this branch is skipped, and
 								' they see the value set under ADMMASSA.
-								sStatusAdm = 0
-							Else
 								sStatusAdm = 1
+							Else
+								sStatusAdm = 0
 							End If
 							
 						End If
