@@ -159,6 +159,7 @@ Friend Class f76AgendaFases
         End With
 
       Case "CANCELA"
+        Dim lsCodFase As String = txCdFase.Text
         Call sLimpaTela()
         CRTBAR1.CR_SetBarra("10222")
         frEdicao.Enabled = False
@@ -166,6 +167,7 @@ Friend Class f76AgendaFases
         If lfModoEdicao = 1 Then
           Call sCarregaFases()
         Else
+          txCdFase.Text = lsCodFase
           Call sMostraTela()
         End If
         lfModoEdicao = 0
