@@ -44,9 +44,17 @@ Partial Friend Class f76AgendaSelecao
                     CR77Email.CR_s77EnviaEmail(f76CadFuncional, S_ZenbeTra.P_cnpCodPessoa, 0, 2, True, "", "")
 
                 End If
-                ' The node is reselected by index, not by key, using the value saved in
-                ' TWCand_NodeClick.
-                TWCand.SelectedItem = TWCand.Nodes.Item(IndCand)
+                ' The node is reselected by key, using the participant saved in
+                ' TWCand_NodeClick. If the reload no longer lists it, no participant stays current.
+                Err.Clear()
+                TWCand.SelectedItem = TWCand.Nodes.Item("P" & S_ZenbeTra.P_cnpCodPessoa)
+                If Err.Number <> 0 Then
+                    TWCand.SelectedItem = TWCand.Nodes.Item("Root")
+                    TWCand_NodeClick(TWCand.SelectedItem)
+                    S_ZenbeTra.P_cnpCodPessoa = 0
+                    ' The process's documents need no participant, as right after the process pick.
+                    cmdImpDocs.Enabled = True
+                End If
                 TWCand.SetFocus()
             End If
         End With
@@ -56,6 +64,7 @@ Partial Friend Class f76AgendaSelecao
     End Sub
 
     Private Sub cmdEmail_Click() Handles cmdEmail.Click
+        If cbSituacao.ListIndex < 0 Or S_ZenbeTra.P_cnpCodPessoa = 0 Then Exit Sub
         If cbSituacao.ItemData(cbSituacao.ListIndex) = 2 Then
             CR77Email.CR_s77EnviaEmail(f76CadFuncional, S_ZenbeTra.P_cnpCodPessoa, 0, 2, False, "", "")
         End If
@@ -576,11 +585,11 @@ Err_Carrega:
                 Case 0
                     txCdProcesso.Text = CStr(PL1.Retorno1)
                     lblProcesso.Caption = CStr(PL1.Retorno2)
+                    lsCodEmpresa = CStr(PL1.Retorno4)
                     ' This must run after txCdProcesso is set, because it reads that text. It must
                     ' also run before SetaOperacoesProcesso, which turns off the buttons enabled
                     ' below again when the process is not open.
                     lblSitProcesso.Text = "Situação do processo seletivo: " & Me.BuscaSituacaoProcessoSel
-                    lsCodEmpresa = CStr(PL1.Retorno4)
                     cmdIncCandPart.Enabled = True
                     cmdIncluiCand.Enabled = True
                     cmdIncluiColab.Enabled = True
@@ -599,7 +608,7 @@ Err_Carrega:
     ''' This also stores the raw code in mSituacaoProcessoSel; codes outside 0 to 3 show "-".
     ''' </summary>
     Private Function BuscaSituacaoProcessoSel() As String
-        Dim mSituacao As Short = oModObj.CR_f77GetSituacaoProcSeletivo(HSIS.CodEmpresa, txCdProcesso.Text)
+        Dim mSituacao As Short = oModObj.CR_f77GetSituacaoProcSeletivo(lsCodEmpresa, txCdProcesso.Text)
         Dim Retorno As String = ""
         Select Case mSituacao
             Case 0
@@ -659,8 +668,7 @@ Err_Carrega:
             lblNome.Caption = ""
             Exit Sub
         End If
-        ' This is kept so cmdAltSituacao_Click can reselect the same node after reloading, which
-        ' assumes the reload keeps the same node order.
+        ' This keeps the index of the clicked participant node.
         IndCand = Node.Index
 
         S_ZenbeTra.P_cnpCodPessoa = CInt(Node.Tag)
