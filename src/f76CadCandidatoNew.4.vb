@@ -652,6 +652,7 @@ Partial Friend Class f76CadCandidatoNew
 		Else
 			txePrimDia.Enabled = True
 			CRDater1(10).Visible = True
+			cmdPlist(10).Enabled = True
 			iInclTrein = 1
 		End If
 	End Sub
