@@ -361,9 +361,10 @@ Partial Class f76CadCandidatoNew
 
 
                         ' Phase keys join the process key, the process code again and the phase
-                        ' code. For example, process 12 with phase 3 gives "P12123". Every key in
-                        ' Nodes must be unique, or Add fails and control goes to Trata_erro.
-                        s = sChave & oCandProc.CodProcesso & .CodFase
+                        ' code, separated by "-". For example, process 12 with phase 3 gives
+                        ' "P12-12-3". Every key in Nodes must be unique, or Add fails and control
+                        ' goes to Trata_erro.
+                        s = sChave & "-" & oCandProc.CodProcesso & "-" & .CodFase
 
                         Dim ndTV2 As VBLibrary.VB6Node
 
