@@ -198,6 +198,8 @@ Trata_Err:
 
                 chkDepRPPS.Value = VBRUN.CheckBoxConstants.vbUnchecked
                 chkdepRPPSPermanente.Value = VBRUN.CheckBoxConstants.vbUnchecked
+                chkIdFalecimento.Value = VBRUN.CheckBoxConstants.vbUnchecked
+                txeDtFalecimento.Text = ""
                 txLimDepRPPS.Text = ""
                 mskDataExcAssMedDirf.Text = ""
                 chkPlanoSaudePrivado.Value = VBRUN.CheckBoxConstants.vbUnchecked
@@ -224,9 +226,10 @@ Trata_Err:
                     .NroDepend = txNroSeqlDP.Text
                     .TotalSet = False
                     .MontaSet()
-                    ' A true Retorno means the load failed. The fields are not filled, and only
-                    ' the pointer is reset on the way out.
+                    ' A true Retorno means the load failed. The fields are not filled; the
+                    ' loading flag is cleared and the pointer is reset on the way out.
                     If .Retorno Then
+                        lfModoEdicao = 0
                         GoTo Trata_Erro
                     End If
 
@@ -369,6 +372,7 @@ Trata_Err:
         End Select
 ' Reached both by falling through after a load and by the GoTo on a failed load.
 Trata_Erro:
+        lfLoading = False
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 Trata_Err1:
