@@ -294,11 +294,12 @@ Exit_Function:
                             " - {TIPO_DEPEND.tdpSFLimiteIdade}," & CStr(lnMesCompet) & "," & CStr(lnUltDiaMesCompet) & "))"
             End If
 
-            ' The family-allowance report gets slots 2 to 4 emptied.
+            ' The family-allowance report gets slots 2 to 5 emptied.
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("radesf", False, 0)
             Report1.SetFormula("", 2)
             Report1.SetFormula("", 3)
             Report1.SetFormula("", 4)
+            Report1.SetFormula("", 5)
         End If
 
         ' Set only after the age filter, so that filter is part of the selection.
