@@ -284,7 +284,11 @@ TrataErro:
             End If
             fAlimentaCamposProcSel = True
         Catch ex As Exception
-
+            oErr.CR_TrataErros(Err.Number, ex.Message, 0, "Busca Processo Seletivo")
+        Finally
+            If rstProcSel IsNot Nothing AndAlso rstProcSel.State = ObjectStateEnum.adStateOpen Then
+                rstProcSel.Close()
+            End If
         End Try
 ExitFunction:
         Exit Function
