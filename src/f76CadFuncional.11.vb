@@ -78,10 +78,9 @@ Partial Class f76CadFuncional
                                 If HSIS.CustomID <> "CST0042" Then
                                     If Not (I_AdmRecr And (I_AprovAdmissao = 1)) Then
                                         lblSind.Caption = oModObj.CR_fGetNomeSind(VB6SpecialMethods.ByVal6(txCampo(nCampo).Text))
-                                        ' A union code with no name only leaves the label blank
-                                        ' here and does not fail. Emptiness of field 10 is checked
-                                        ' further down.
-                                        If lblSind.Caption = "" Then Exit Select
+                                        ' A union code with no name fails validation. Emptiness
+                                        ' of field 10 is checked further down.
+                                        If lblSind.Caption = "" Then Return False
                                     End If
                                 End If
                             End If
