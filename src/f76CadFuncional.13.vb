@@ -326,7 +326,7 @@ Partial Class f76CadFuncional
                     End If
                 End If
                 If HSIS.CustomID = "CST0003" Then
-                    If oModObj.CR_f76GetBenefGeralVincCargo(P_EmpBenef, P_EmpCargo, sCodCargo, mCodPessoa) = False Then
+                    If oModObj.CR_f76GetBenefGeralVincCargo(P_EmpBenef, P_EmpCargo, PL1.Retorno1, mCodPessoa) = False Then
                         Call oErr.CR_Msg(571, 16, "Crítica")
                         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                         Exit Sub
