@@ -198,7 +198,7 @@ TrataErro:
         ' missing date.
         If Not IsDate(P_colDtAltHor) Then
             fSalvaHistCodHorario = 0
-            Exit Function
+            GoTo TrataSaida
         End If
 
         ' A pTpSalva of 1 keeps only the entry for the current change date, as in the GFIP
@@ -213,6 +213,8 @@ TrataErro:
         sSQL = "SELECT * FROM RGL_HISTORICO_HORARIO WHERE CodPessoa = " & mCodPessoa
         sSQL = sSQL & " AND DataAlteracao = " & oLib.CR_FormatData(P_colDtAltHor, CR77LibLogin.HSIS.BDClasse)
 
+        RsTmp.Close()
+        RsTmp = Nothing
         RsTmp = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
 
         If RsTmp.EOF Then
@@ -338,6 +340,8 @@ TrataErro:
         sSQL = "SELECT * FROM RGL_HISTORICO_SINDICATO WHERE CodPessoa = " & mCodPessoa
         sSQL = sSQL & " AND DataAlteracao = " & oLib.CR_FormatData(P_colDtAltSind, CR77LibLogin.HSIS.BDClasse)
 
+        RsTmp.Close()
+        RsTmp = Nothing
         RsTmp = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
 
         If RsTmp.EOF Then
