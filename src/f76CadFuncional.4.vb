@@ -130,7 +130,7 @@ Partial Friend Class f76CadFuncional
 					oFAD.CR_fGetParamGEF(0, "", 0, 52, wCodBcoFGTS)
 					If Trim(wCodBcoFGTS) <> "" Then
 						lblBancoFGTS.Caption = oModObj.CR_fGetNomeBanco(wCodBcoFGTS)
-						lblBancoFGTS.Caption = lblBancoFGTS.Caption & " - " & oModObj.CR_fGetNomeAgencia(wCodBcoFGTS)
+						If lblBancoFGTS.Caption <> "" Then lblBancoFGTS.Caption = lblBancoFGTS.Caption & " - " & oModObj.CR_fGetNomeAgencia(wCodBcoFGTS)
 						If lblBancoFGTS.Caption <> "" Then
 							txCampo.Item(30).Text = wCodBcoFGTS
 							txeCampo.Item(6).Mask = CtaFGTSmask
@@ -383,6 +383,8 @@ hError:
 						P_colcodCnpjCei = CStr(wRs.Fields("hltReserva").Value)
 					End If
 				End If
+				wRs.Close()
+				wRs = Nothing
 			End If
 			'----
 			wSQL = "DELETE FROM HIST_LOTACAO WHERE hltCodPessoa = " & mCodPessoa
