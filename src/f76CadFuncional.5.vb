@@ -506,7 +506,7 @@ L1:
 #End Region
 #Region "Manipulação na BARRA DE FERRAMENTAS"
     '20/01/2004
-    Private Sub cbESIndAdmissao_DblClick() Handles cbESIndAdmissao.DblClick
+    Private Sub cbESIndAdmissao_Click() Handles cbESIndAdmissao.Click
         ' A user change re-enables Consistir and Finalizar. Values set while loading do not enable
         ' them.
         If Not lfLoading Then
