@@ -160,6 +160,7 @@ Partial Friend Class f76CadFuncional
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "fBuscaSubordsRecursiva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return ""
         Finally
             ' The early Return happens before rs is assigned, and Execute can fail before it is
             ' assigned, so rs may still be Nothing here.
@@ -224,11 +225,13 @@ Partial Friend Class f76CadFuncional
         sSQL = "SELECT pffPerAquisitivoLP FROM PESSOA_FIS_FUNC"
         sSQL = sSQL & " WHERE pffCodPessoa = " & pCodPessoa
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
-        If rs.EOF OrElse IsDBNull(rs.Fields("pffPerAquisitivoLP").Value) = True Then Exit Function
+        If rs.EOF OrElse IsDBNull(rs.Fields("pffPerAquisitivoLP").Value) = True Then GoTo Fim_Renamed
 
         fBuscaPerAqsLicPremio = rs.Fields("pffPerAquisitivoLP").Value
 
 Fim_Renamed:
+        If rs IsNot Nothing Then rs.Close()
+        rs = Nothing
         Exit Function
 
 Erro_Renamed:
@@ -250,11 +253,13 @@ Erro_Renamed:
         sSQL = "SELECT pfuCodPessoaSupervAux FROM PESSOA_FUNC"
         sSQL = sSQL & " WHERE pfuCodPessoa = " & pCodPessoa
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
-        If rs.EOF OrElse IsDBNull(rs.Fields("pfuCodPessoaSupervAux").Value) = True Then Exit Function
+        If rs.EOF OrElse IsDBNull(rs.Fields("pfuCodPessoaSupervAux").Value) = True Then GoTo Fim_Renamed
 
         fBuscaCampoAuxiliarPELVOTIX = rs.Fields("pfuCodPessoaSupervAux").Value
 
 Fim_Renamed:
+        If rs IsNot Nothing Then rs.Close()
+        rs = Nothing
         Exit Function
 
 Erro_Renamed:
@@ -276,12 +281,14 @@ Erro_Renamed:
         ' The field is selected as pffESMatrESocial and read back with different casing. ADO looks
         ' up field names without regard to case.
         If rs.EOF OrElse IsDBNull(rs.Fields("PFFESMatrESocial").Value) = True Then
-            Exit Function
+            GoTo Fim_Renamed
         End If
 
         fMatrESocialBusca = rs.Fields("PFFESMatrESocial").Value
 
 Fim_Renamed:
+        If rs IsNot Nothing Then rs.Close()
+        rs = Nothing
         Exit Function
 
 Erro_Renamed:
@@ -301,12 +308,14 @@ Erro_Renamed:
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
 
         If rs.EOF OrElse IsDBNull(rs.Fields("PFFESmatrEsocialTx").Value) = True Then
-            Exit Function
+            GoTo Fim_Renamed
         End If
 
         fMatrESocialBuscaTx = "" & rs.Fields("PFFESmatrEsocialTx").Value
 
 Fim_Renamed:
+        If rs IsNot Nothing Then rs.Close()
+        rs = Nothing
         Exit Function
 
 Erro_Renamed:
