@@ -479,6 +479,7 @@ ErrorHandler:
 		
 10250:
 L_Saida: 
+10252:  If cnxAdo IsNot Nothing AndAlso cnxAdo.State <> ADODB.ObjectStateEnum.adStateClosed Then cnxAdo.Close()
 10255:  cnxAdo = Nothing
 10260:  cmdADO = Nothing
 10265:  rsAux = Nothing
