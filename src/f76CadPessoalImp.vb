@@ -172,35 +172,35 @@ Erro_CRTBAR1_Clicado:
         ' touched; all eight formats must load.
         If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
             oErr.CR_Msg(30, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(5, "global", CeiMask, CEIFormat) > 0 Then
             oErr.CR_Msg(31, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then
             oErr.CR_Msg(32, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(7, "global", InscrEstmask, InscrEstFormat) > 0 Then
             oErr.CR_Msg(33, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(8, "global", InscrMunmask, InscrMunFormat) > 0 Then
             oErr.CR_Msg(34, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat) > 0 Then
             oErr.CR_Msg(34, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat) > 0 Then
             oErr.CR_Msg(34, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
         If oModObj.CR_fGetMascEdicao(19, "global", RegIdentCivilmask, RegIdentCivilFormat) > 0 Then
             oErr.CR_Msg(754, 16, "Crítica")
-            Exit Sub
+            GoTo Final_sImprime
         End If
 
         ' Turns an edit format into a print mask. It reads at most 30 characters and stops at the
