@@ -345,6 +345,9 @@ TrataErro:
                 'descricao ainda nao existe
                 'informa o modo INCLUSAO
                 liModoEdicao = 1
+                sGrupoFatores = ""
+                Me.TxPontosEsp.Text = ""
+                Me.TxPontosEssen.Text = ""
                 'so disponibiliza a aba "descricao"
                 Me.SSTab1.set_TabEnabled(1, False) 'desabilita as abas de requisitos
                 Me.SSTab1.set_TabEnabled(2, False) 'desabilita as abas de requisitos
@@ -580,7 +583,7 @@ TrataErro:
         If Me.SSTab1.Tab = 0 Then 'Aba de descricao
             iOperacao = 0
             If Not mModoConsulta Then
-                Me.CRTBAR1.CR_SetBarra("102221") 'Barra de botoes
+                Me.CRTBAR1.CR_SetBarra("000221") 'Barra de botoes
             End If
         Else ' aba de especificacao
             iOperacao = 1
@@ -983,6 +986,8 @@ TrataErro:
             .MontaSet()
             If .Retorno <> 0 Then
                 Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+                Me.TxPontosEssen.Text = CStr(iPontos)
+                Me.TxPontosEsp.Text = CStr(iPontos)
             Else
                 '
                 With Me.oReqCargo
@@ -1104,8 +1109,8 @@ TrataErro:
                     Loop
                     '
                 End With
-                ' The totals are written only when the job has requirements. Otherwise both boxes
-                ' keep their earlier values.
+                ' The totals are written here when the job has requirements. Otherwise both boxes
+                ' are set to zero above.
                 Me.TxPontosEssen.Text = CStr(iPontos)
                 Me.TxPontosEsp.Text = CStr(iPontos)
             End If
@@ -1450,6 +1455,8 @@ TrataErro:
 
 TrataErro:
         '
+        On Error Resume Next
+        If bdSet IsNot Nothing AndAlso bdSet.State = ADODB.ObjectStateEnum.adStateOpen Then bdSet.Close()
         bdSet = Nothing
         '
         Exit Function
