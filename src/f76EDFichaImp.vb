@@ -99,10 +99,10 @@ Friend Class f76EDFichaImp
 			sFormula = sFormula & " AND {SELECAO_RESCISAO.rscIdSelecao} = '" & txIdProc.Text & "'"
 		End If
 		Report1.SelectionFormula = sFormula
-		Report1.SetFormula("NomEmpr= '" & HSIS.NomeEmpresa & "'", 0)
+		Report1.SetFormula("NomEmpr= '" & Replace(HSIS.NomeEmpresa, "'", "''") & "'", 0)
 		' The check box value, 0 or 1, is passed to the report as a number.
 		Report1.SetFormula("QuebraLotacao= " & CStr(chkQbrLot.Value), 1)
-		Report1.SetFormula("CodFicha= '" & txCodFicha.Text & "'", 1)
+		Report1.SetFormula("CodFicha= '" & Replace(txCodFicha.Text, "'", "''") & "'", 2)
 		Report1.ReportFileName = CR_f76MontaNomeExterno("rsfich", False, 0)
 		
 		If Not Report1.Action(1) Then
@@ -161,12 +161,14 @@ TrapErro:
 				If Not VBLibrary.VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
 					oErr.CR_Msg(22, 64, "Crítica")
 					txeDataInicio.SetFocus()
+					Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 					Exit Sub
 				End If
 		
 				If Not VBLibrary.VB6Methods.IsDate6(txeDataFinal.FormattedText) Then
 					oErr.CR_Msg(22, 64, "Crítica")
 					txeDataFinal.SetFocus()
+					Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 					Exit Sub
 				End If
 		
