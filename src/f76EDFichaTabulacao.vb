@@ -104,11 +104,11 @@ L1:
 		Report1.LogOnServer(CR_oRegConexao.FonteDados, CR_oRegConexao.UserID, CR_oRegConexao.UserPWD)
 		
 		Report1.SelectionFormula = "{RES_ENTRDESL_TABIMP.etiNroEstacao} = " & CR77LibLogin.HSIS.NroEstacao
-		Report1.SetFormula("NomEmpr= '" & CR77LibLogin.HSIS.NomeEmpresa & "'", 0)
+		Report1.SetFormula("NomEmpr= '" & Replace(CR77LibLogin.HSIS.NomeEmpresa, "'", "''") & "'", 0)
 		' The dates go into the report formulas as typed.
 		Report1.SetFormula("PeriodoInic= '" & dPeriodoInic & "'", 1)
 		Report1.SetFormula("PeriodoFim= '" & dPeriodoFim & "'", 2)
-		Report1.SetFormula("FichaEntrevista= '" & txCodFicha.Text & "'", 3)
+		Report1.SetFormula("FichaEntrevista= '" & Replace(txCodFicha.Text, "'", "''") & "'", 3)
 		
 		Report1.ReportFileName = CR_f76MontaNomeExterno("rstbed", False, 0)
 		
@@ -602,6 +602,15 @@ L1:
 						
 						For iQst = 1 To iQtd
 							
+							If iQst = iNroQst Then
+								If iFicha > Recursos Then
+									vCols(iNroQst).FrqResp = (iFicha - Recursos)
+									vCols(iNroQst).Percent = CDbl((vCols(iNroQst).FrqResp * 100)) / CDbl(iFicha)
+								End If
+								Recursos = 0
+							Else
+								Recursos = Recursos + vCols(iQst).FrqResp
+							End If
 							GravaImgImpressao(vCols, NroQstImp, iQst, NroQstResp, QstAnt, iTabImp, dFilProc, dLotProc, iFicha)
 							If ExibeTab = 1 Then
 								With TVQuestoes.Nodes.Add("F" & CStr(NroQstResp), 4, "F" & CStr(NroQstResp) & Trim(vCols(iQst).Titulo.Value) & CStr(iTabImp + iQst), CStr(vCols(iQst).FrqResp) & " - " & Space(6 - VB6Methods.Len6(VB6Methods.Format6(vCols(iQst).Percent, "##0.00", 0, 0))) & VB6Methods.Format6(vCols(iQst).Percent, "##0.00", 0, 0) & " - " & vCols(iQst).Titulo.Value, 0, 0)
@@ -660,7 +669,7 @@ L0:
 	Private Sub GravaImgImpressao(ByRef vCols() As TD_TabRespostas, ByRef iNroQstAnt As Short, ByRef i As Short, ByRef NroQst As Short, ByRef QstAnt As Short, ByRef Ptr As Short, ByRef iFilProc As Short, ByRef iLotProc As String, ByRef NroResp As Short)
 		
 		Dim o As o76EDTabulaImp
-		Dim NroOrdem As Short
+		Static NroOrdem As Short
 		
 		o = oTabImp
 		
