@@ -260,7 +260,7 @@ TrataErro:
                         sSql = sSql & " AND mteNroFilial=" & S_rscNroFilial
                     End If
                     sSql = sSql & " AND mteCodPessoa=rscCodPessoa"
-                    sSql = sSql & " AND rscCompetRescisao=" & CInt(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet))
+                    sSql = sSql & " AND rscCompetRescisao=" & CInt(Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet)))
                     .Sql = sSql
                     ' Ordenação por Código
                     .SqlOrdCod = "ORDER BY rscIdSelecao ASC"
@@ -285,7 +285,7 @@ TrataErro:
                     sSql = sSql & " and mteNroFilial = " & S_rscNroFilial & " and mteCodAgrupMatr = '" & Replace(S_rscCodAgrup, "'", "''") & "'"
                     sSql = sSql & " and mteCandidato =0"
                     sSql = sSql & " AND mteCodPessoa=rscCodPessoa"
-                    sSql = sSql & " AND rscCompetRescisao=" & CInt(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet))
+                    sSql = sSql & " AND rscCompetRescisao=" & CInt(Val(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataCompet)))
                     .Sql = sSql
                     .SqlOrdCod = "ORDER BY mteNroMatrExterno ASC"
                     .SqlOrdAlfa = "ORDER BY mteNomeExtenso ASC"
