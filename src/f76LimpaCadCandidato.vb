@@ -12,15 +12,23 @@ Partial Friend Class f76LimpaCadCandidato
         End If
         ' Any answer other than Yes leaves the records untouched.
         If oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then Exit Sub
-        On Error Resume Next
+        On Error GoTo TrataErro
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With oCandidatos
             ' The masked text keeps its slash literals, because TextMaskFormat includes literals.
             .DtRegistro = Me.txeDataLimpeza.Text
             .RemoveCandidato(HSIS.CodEmpresa)
-            oAudit.CR_Registra("Remoção de Candidatos c/ data < que: " & Format6(Me.txeDataLimpeza.Text, "dd/mm/yyyy", 0, 0))
+            ' RemoveCandidato reports its own failures and sets Retorno to 2; only a removal that
+            ' ran to the end is audited.
+            If .Retorno = 0 Then
+                oAudit.CR_Registra("Remoção de Candidatos c/ data < que: " & Format6(Me.txeDataLimpeza.Text, "dd/mm/yyyy", 0, 0))
+            End If
         End With
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Exit Sub
+TrataErro:
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
     End Sub
 
     Private Sub cmdOK_Click()
