@@ -109,6 +109,14 @@ Partial Friend Class f76ProcSelCadastroNew
                             .VagasDispCPreAdm = 0
                             .Requisitos = ""
                             .Salva(1)
+                            If .Retorno <> 0 Then
+                                If .Retorno > 2 Then
+                                    Call oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                                End If
+                                iModoEdicao = 0
+                                CRTBAR1.CR_ClicaBotao(crTBCancela)
+                                Exit Sub
+                            End If
                         End With
                     End If
 
