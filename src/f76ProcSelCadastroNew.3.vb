@@ -400,6 +400,7 @@ Partial Friend Class f76ProcSelCadastroNew
 
 L1:
 
+        lfLoading = False
         CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Montagem da Lista", 0)
         Exit Sub
         Resume
