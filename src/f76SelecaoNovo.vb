@@ -281,6 +281,10 @@ ErrHandler:
 	Private Sub cmdExcluiFat_Click() Handles cmdExcluiFat.Click
 		Dim lMsgBox As Short
 
+		If Not CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPrivExclui, 0) Then
+			Exit Sub
+		End If
+
 		cmdExcluiFat.Enabled = False
 		If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") <> MsgBoxResult.Yes Then 'Confirma Exclusão??
 			Exit Sub
