@@ -65,7 +65,8 @@ Partial Friend Class f76CadCandidatoNew
 
                 ' While lfLoading is True, every click handler on this form returns at once.
                 ' Filling the controls below therefore does not enable Save or Refresh or mark the
-                ' situation as changed. It is set back to False only at the end of this branch.
+                ' situation as changed. It is set back to False at the end of this branch, or
+                ' before leaving it when no account mask is found.
                 lfLoading = True
 
                 stBar.Panels(1).Text = "Edição"
@@ -256,14 +257,15 @@ Partial Friend Class f76CadCandidatoNew
 
                         ' A True return from CR_fGetMascEdicao is treated as failure. When the
                         ' bank has no mask of its own, the "global" mask is tried. If that also
-                        ' fails, message 28 is shown and control jumps to ErrorHandler, so every
-                        ' field below, the training list and the reset of lfLoading are skipped.
+                        ' fails, message 28 is shown, lfLoading is reset and control jumps to
+                        ' ErrorHandler, so every field below and the training list are skipped.
                         If oModObj.CR_fGetMascEdicao(3, .CodBancoPgto, CtaCorrmask, sFormat) Then
 
                             If oModObj.CR_fGetMascEdicao(3, "global", CtaCorrmask, sFormat) Then
 
                                 oErr.CR_Msg(28, 64, "Crítica")
 
+                                lfLoading = False
                                 GoTo ErrorHandler
 
                             End If
@@ -734,9 +736,9 @@ GenericError:
     ''' </summary>
     Private Sub cmdExcluiTrein_Click() Handles cmdExcluiTrein.Click
 
-        ' Any failure in the deletion or the audit call is passed over silently, and the training
-        ' list is still reloaded below.
-        On Error Resume Next
+        ' Any failure in the deletion or the audit call is shown to the user and ends the
+        ' deletion.
+        On Error GoTo ErroExclusao
 
         If txCdProcesso.Text = "" Then
             Exit Sub
@@ -781,6 +783,10 @@ GenericError:
         ' list is then reloaded so the removed entry disappears.
         cmdCancelaTrein_Click()
         Call sCarregaTreinamentos()
+        Exit Sub
+
+ErroExclusao:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exclusão de Treinamento", 0)
 
     End Sub
 
