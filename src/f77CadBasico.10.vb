@@ -229,7 +229,7 @@ Partial Friend Class f77CadBasico
 					lblEsp.Caption = ""
 				Case 18
 					lblNacMae.Caption = ""
-				Case 19
+				Case 67
 					lblPaisRFB.Caption = ""
 				Case 20
 				Case 21
