@@ -268,7 +268,7 @@ ErrorHand:
             ' reads the current value from txCampo(87).
             .Escaninho = sMobilityEscaninho
             .NomeSocial = oCadPes.CR_pfiNomeSocial
-            .CodSindicato = oCadPes.CR_pfiNomeSocial
+            .CodSindCategProf = oCadPes.CR_pfiCodSindCategProf
 
         End With
 
