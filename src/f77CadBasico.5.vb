@@ -108,6 +108,7 @@ Partial Friend Class f77CadBasico
 
         'elimina os objetos utilizados neste procedimento
 L0:
+        If lConn IsNot Nothing AndAlso lConn.State = ADODB.ObjectStateEnum.adStateOpen Then lConn.Close()
 10255:  lConn = Nothing
 10260:  lCnsCmd = Nothing
 10265:  lCnsRs = Nothing
