@@ -294,7 +294,9 @@ Partial Friend Class f77CadBasico
 
     Private Sub CadDep_Unload(ByRef Cancel As Short) Handles CadDep.Unload
         fCadDependAberto = False
-        CRMATR1.CR_iBloqueado = False
+        If fCadExtAberto = False And fCadDocAberto = False Then
+            CRMATR1.CR_iBloqueado = False
+        End If
     End Sub
     Private Sub CadFoto_Load() Handles CadFoto.Load
         fCadFoto = True
