@@ -425,6 +425,7 @@ Partial Friend Class f77CadBasico
             ' toolbar exit button.
             If lMatricula < 0 Then
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSair)
+                Exit Sub
             Else
                 fMatriculaGerada = True
 
@@ -468,6 +469,7 @@ Partial Friend Class f77CadBasico
             If sListaNegra = "" Then
                 Ind = CR77Lib.oErr.CR_Msg(968, 16, "Crítica")
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSair)
+                Exit Sub
             Else
                 ' Turns the parameter into a quoted SQL list, for example A,B becomes 'A','B'.
                 sListaNegra = "'" & Replace(sListaNegra, ",", "','") & "'"
@@ -476,6 +478,7 @@ Partial Friend Class f77CadBasico
                 MsgBox6("Conferir, Admissão Cancelada.", MsgBoxStyle.Information, "Crítica")
                 cmdGera.Enabled = False
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSair)
+                Exit Sub
             End If
         End If
         If Not HSIS.IndCandidato And Not CR77Lib.I_AdmRecr Then
