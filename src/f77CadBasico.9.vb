@@ -11,7 +11,7 @@ Partial Friend Class f77CadBasico
     Private Function fValidaDadosFuncionaisObr() As Boolean
 
         Dim sSQL As String = ""
-        Dim rs As ADODB.Recordset
+        Dim rs As ADODB.Recordset = Nothing
         Dim fRet As Boolean = False
 
         Try
@@ -64,6 +64,11 @@ Partial Friend Class f77CadBasico
         Catch ex As Exception
 
             oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fValidaDadosFuncionaisObr")
+
+        Finally
+
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+            rs = Nothing
 
         End Try
 
@@ -599,6 +604,8 @@ Trata_Erro:
         Dim sParce As String = ""
         Dim iRC As Short
 
+        Try
+
         If Index = 0 Then
 
             ' Cleared so that numbers from an earlier click are not reused when the lookup fails.
@@ -737,10 +744,14 @@ Trata_Erro:
 
         End Select
 
+        Finally
+
         ' The supervisor lookup object is created on every click, so it is disposed here on every
-        ' path that reaches the end.
+        ' path, including the early exits.
         oSuperv.Dispose()
         oSuperv = Nothing
+
+        End Try
 
     End Sub
 
@@ -749,8 +760,8 @@ Trata_Erro:
         'Altera status dos botões
         If lfLoading = False Then
 
-            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnSave, CRToolBar80.crEnumTBBotaoStatus.crStatusDisabled)
-            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnCancel, CRToolBar80.crEnumTBBotaoStatus.crStatusDisabled)
+            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnSave, CRToolBar80.crEnumTBBotaoStatus.crHabilitado)
+            CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crBtnCancel, CRToolBar80.crEnumTBBotaoStatus.crHabilitado)
 
             ' Option 4 makes field 19 inapplicable and option 16 does the same for field 40. The
             ' field is emptied and disabled so no leftover value remains.
