@@ -112,6 +112,7 @@ TrataErro:
         '
         With TWDocumento
             .Nodes.Clear()
+            CRTBAR1.CR_SetBotao(4, 2) ' Inativo
             .Style = VBLibrary.MSComctlLib.TreeStyleConstants.tvwTreelinesPlusMinusPictureText
             .Indentation = 2
             .LabelEdit = VBLibrary.MSComctlLib.LabelEditConstants.tvwManual
@@ -562,7 +563,8 @@ TrataErro:
                 '
                 If Not lGeraDoc Then
                     ' The message shows the stem without an extension, because none of the
-                    ' extensions matched. Button 4 is left in its current state.
+                    ' extensions matched. Button 4 is made inactive.
+                    CRTBAR1.CR_SetBotao(4, 2) ' Inativo
                     VB6Methods.MsgBox6("Arquivo não localizado: " & sNomeExterno & sIdPess, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Crítica")
                     Exit Sub
                 End If
