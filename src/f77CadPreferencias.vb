@@ -181,8 +181,7 @@ Link_Err:
 
         With oPreferencia
 
-            ' A CodPessoa of zero means no saved record exists, and the text boxes keep whatever
-            ' they already show.
+            ' A CodPessoa of zero means no saved record exists, and the text boxes are cleared.
             If .CodPessoa <> 0 Then
 
                 txHobbies.Text = .Hobbies
@@ -193,6 +192,10 @@ Link_Err:
                 txTamCalcado.Text = .TamCalcado
                 txTamCalca.Text = .TamCalca
                 txTamCamisa.Text = .TamCamisa
+
+            Else
+
+                sLimpaTela()
 
             End If
 
