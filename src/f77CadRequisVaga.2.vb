@@ -313,15 +313,18 @@ Partial Friend Class f77CadRequisVaga
                 PL1.SqlOrdAlfa = "ORDER BY pslDenominacao ASC"
 
             Case 6 'Tipo de Contrato
+                PL1.Tipo = 1
                 PL1.Sql = "TIPCONTR"
                 PL1.Titulo = "Tipos de Contrato"
 
             Case 7 'Motivos de Contrato
+                PL1.Tipo = 1
                 PL1.Sql = "MOTCONTR"
                 PL1.Titulo = "Motivos de Contrato"
 
 
             Case 8 'Códigos de Recebimento
+                PL1.Tipo = 1
                 PL1.Sql = "CODRECEB"
                 PL1.Titulo = "Códigos de Recebimento"
 
