@@ -296,14 +296,14 @@ Err_Carga:
 			.DataFim = ""
 			.CarregaRequiVinc(HSIS.CodEmpresa, sCodProcSeletivo)
 			For Each oRequis In oCadRequis.RequisVagas
-				iTotal = iTotal + 1
 				With oCadVaga
 					.CodEmpresa = HSIS.CodEmpresa
 					.TotalSet = False
 					.NroVaga = oRequis.NroVaga
 					.MontaSet()
-					If .Retorno <> 0 Then GoTo sai_Carga
+					If .Retorno <> 0 Then GoTo Prox_Requis
 				End With
+				iTotal = iTotal + 1
 				With grGrid
 					If iTotal > .Rows - 1 Then
 						.Rows = iTotal + 1
@@ -326,12 +326,12 @@ Err_Carga:
 					' Tipo Requisicao
 					.Col = 2
 					.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
-					If oRequis.TipoRequisicao = crTipoRequisicao.crAumentoQuadro Then
-						' Substituicao
-						.Text = "Substituição"
-					ElseIf oRequis.TipoRequisicao = 2 Then
+					If oRequis.TipoRequisicao = crTipoRequisicao.crAumentoQuadro OrElse oRequis.TipoRequisicao = 2 Then
 						' Aumento de Quadro
 						.Text = "Aumento Quadro"
+					ElseIf oRequis.TipoRequisicao = 0 Then
+						' Substituicao
+						.Text = "Substituição"
 					Else
 						.Text = ""
 					End If
@@ -341,7 +341,7 @@ Err_Carga:
 					.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 					If oRequis.TipoSubstituicao = crTipoSubstituicao.crMovimentoInterno Then
 						' Movimento Interno
-						.Text = "Desligamento"
+						.Text = "Mov. Interna"
 					ElseIf oRequis.TipoRequisicao = 2 Then
 						.Text = "Mov. Interna"
 					Else
@@ -367,7 +367,7 @@ Err_Carga:
 					.Col = 7
 					.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
 					If oRequis.OrigemRequisicao = crOrigemRequisicao.crGestorViaPortal Then
-						.Text = "RH"
+						.Text = "Gestor"
 					ElseIf oRequis.TipoRequisicao = 2 Then
 						.Text = "Gestor"
 					Else
@@ -460,6 +460,7 @@ Err_Carga:
 					.Text = oRequis.NroRequisicao
 
 				End With
+Prox_Requis:
 				DoEvents6() 'yield para outros processos
 
 			Next
