@@ -549,6 +549,8 @@ Trata_Erro:
 
         End While
 
+        Ret.Close()
+
         If cbGrupos.ListIndex > 0 Then
             cbGrupos.ListIndex = 0
         End If
@@ -558,6 +560,7 @@ Trata_Erro:
 Trata_Erro:
         Dim iResp As Short
 
+        If Not Ret Is Nothing AndAlso Ret.State = ADODB.ObjectStateEnum.adStateOpen Then Ret.Close()
         iResp = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carrega Grupos", 0)
         Exit Sub
 
@@ -626,6 +629,10 @@ Trata_Erro:
         ' receives text like "0,5" rather than ",5".
         If pValor.Trim = "" Then pValor = "0"
         If pValor.Trim.Substring(0, 1) = "." Or pValor.Trim.Substring(0, 1) = "," Then pValor = "0" & pValor
+        If Not IsNumeric(pValor) Then
+            bEnquadraNivel = False
+            Exit Sub
+        End If
 
         ' Index 0 is never tested: it is the fallback when no level matches. Each item's value is
         ' the text after its first "-", trimmed and read with CDbl. An exact match wins and stops
