@@ -348,7 +348,7 @@ LbTrataErro:
         ' error.
         fLoading = True
 
-        If txCodRequisicao.Text = "" Then Exit Sub
+        If txCodRequisicao.Text = "" Then GoTo LbFimSub
 
         With oCadRequis
             .BDClasse = CR77LibLogin.HSIS.BDClasse
