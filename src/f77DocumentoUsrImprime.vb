@@ -19,6 +19,7 @@ Partial Friend Class f77DocumentoUsrImprime
     Private idPessoaFisFunc As Short
     Private idPessoaCandidato As Short
     Private idTransferencia As Short
+    Private bFiltroErro As Boolean
 
 	Private SqlPrinc As String = ""
 
@@ -172,6 +173,10 @@ Trata_Erro:
                 End If
             End If
         Loop While I <> VBLibrary.VB6Methods.Len6(SF)
+        ' The formula's dates, Date(y,m,d), and its ranges, In ... To ..., become SQL literals and
+        ' BETWEEN ... AND ..., since SqlPrinc is run against the database as it stands.
+        SExterno = System.Text.RegularExpressions.Regex.Replace(SExterno, "Date\((\d+),(\d+),(\d+)\)", AddressOf fDataSql)
+        SExterno = System.Text.RegularExpressions.Regex.Replace(SExterno, " In ('[^']*') To ", " BETWEEN $1 AND ")
 
         SqlPrinc = ""
         If idMatriculaExterna = 1 Then
@@ -245,6 +250,10 @@ Trata_Erro:
         Resume Trata_Fim
     End Sub
 
+    Private Function fDataSql(ByVal oMatch As System.Text.RegularExpressions.Match) As String
+        Return CR77Lib.oLib.CR_FormatData(DateSerial(CInt(oMatch.Groups(1).Value), CInt(oMatch.Groups(2).Value), CInt(oMatch.Groups(3).Value)), CR77LibLogin.HSIS.BDClasse)
+    End Function
+
     Private Function fValorNumericoFiltro(ByVal sTexto As String) As String
         Dim dValor As Decimal
         If Decimal.TryParse(Trim(sTexto), System.Globalization.NumberStyles.AllowLeadingSign Or System.Globalization.NumberStyles.AllowDecimalPoint, System.Globalization.CultureInfo.InvariantCulture, dValor) Then
@@ -261,6 +270,14 @@ Trata_Erro:
 		
 		On Error GoTo Trata_Erro
 		
+        bFiltroErro = False
+        idMatriculaExterna = 0
+        idPessoaFisica = 0
+        idPessoaFunc = 0
+        idPessoaFisFunc = 0
+        idPessoaCandidato = 0
+        idTransferencia = 0
+
 		'Verifica se o filtro é para emissão de documentos para candidatos ou clientes,mas alguns filtros são válidos para ambos (empresa e filial). Por isso essa seleção começa com '*********'
         If My.Forms.fEmissDocum.opCand(0).Value = True Then
             TipoCandidato = 1
@@ -405,6 +422,10 @@ Trata_Erro:
             fDataTrans = My.Forms.fEmissDocum.MskDtTransfInic.FormattedText
             fDataFim = My.Forms.fEmissDocum.MskDtTransfFim.FormattedText
 
+            If IsDate(fDataTrans) Then
+                SF = SF & " and {HIST_LOTACAO.hltDataEntrada} >= "
+                SF = SF & " Date(" & Year(fDataTrans) & "," & Month(fDataTrans) & "," & DateAndTime.Day(fDataTrans) & ")"
+            End If
             SF = SF & " and {HIST_LOTACAO.hltDataEntrada} <= "
             SF = SF & " Date(" & Year(fDataFim) & "," & Month(fDataFim) & "," & DateAndTime.Day(fDataFim) & ")"
 			idTransferencia = 1
@@ -459,6 +480,7 @@ Trata_Fim:
 		
 Trata_Erro: 
         Call oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "MontaSqlExterno")
+        bFiltroErro = True
         Resume Trata_Fim
 	End Sub
 
@@ -513,6 +535,7 @@ Trata_Erro:
         End If
 
         sApuraFiltroSelecao()
+        If bFiltroErro Then Exit Sub
         If Trim(SF) = "" Then
             VBLibrary.VB6Methods.MsgBox6("Em função de não ter sido usado nenhum dos filtros de seleção disponíveis," & " não pode ser utilizada a opção de envio direto para a impressora", MsgBoxStyle.Critical, "Crítica")
             Exit Sub
@@ -556,6 +579,7 @@ Trata_Erro:
 
         If rDetUsu.EOF Then
             oErr.CR_Msg(289, 16, "Crítica")
+            rDetUsu.Close()
             Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
         End If
@@ -570,6 +594,7 @@ Trata_Erro:
         Do
             If My.Forms.fEmissDocum.opAbrang(4).Value = True And chkOrdemOriginal.Value = 1 Then
                 If iPosLista > 0 And iPosLista <= VBLibrary.VB6ArrayMethods.UBound6(AL, 1) Then
+                    rDetUsu.Close()
                     rDetUsu = CR77LibLogin.HSIS.BDConexao.Execute(SqlPrinc)
                 End If
                 For I = iPosLista To CShort(VBLibrary.VB6ArrayMethods.UBound6(AL, 1))
@@ -590,6 +615,7 @@ Trata_Erro:
                             J = J + 1
                             J1 = 0
                             '**********************************************''
+ReexecRel:
                             Call CR77LibRelats.CR_s77SetRPreviewDim(Report1, "Emissão de Documentos")
 
                             semdCodRelat = vtRelDocUsu(K + 1)
@@ -642,8 +668,11 @@ Trata_Erro:
                                         oErr.CR_Msg(216, 16, "Impressão")
                                     Case 20510
                                         If J1 = 0 Then
-                                            vStackRetorno.Push(1)
-                                            GoTo ExecAposErro
+                                            For FimamFormula = 0 To 14
+                                                Report1.SetFormula("", FimamFormula)
+                                            Next
+                                            J1 = 1
+                                            GoTo ReexecRel
                                         Else
                                             oErr.CR_Msg(217, 64, "Impressão")
                                         End If
@@ -662,6 +691,7 @@ Trata_Erro:
                 oErr.CR_Msg(394, 16, "Crítica")
             End If
         Loop While My.Forms.fEmissDocum.opAbrang(4).Value = True And chkOrdemOriginal.Value = 1
+        rDetUsu.Close()
 
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
@@ -669,6 +699,7 @@ Trata_Erro:
 L_CRErro:
         Call oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Impressão")
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
+        If Not rDetUsu Is Nothing AndAlso rDetUsu.State = ADODB.ObjectStateEnum.adStateOpen Then rDetUsu.Close()
         Exit Sub
 
 ExecAposErro:
@@ -703,6 +734,7 @@ ExecAposErro:
 		'Apura todos os filtros digitados na tela que não começam com * para concatenar a string SF, que já segue parcialmente formada do frm 77DocUsuOpcSel (opções de seleção).
         'Essa subrotina também dispara a seleção, por isso continua executando mesmo já existindo valor na string SF, vindo das opções de seleção.
         sApuraFiltroSelecao()
+        If bFiltroErro Then Exit Sub
 		
         Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
