@@ -1,6 +1,7 @@
 Friend Class f77EdCadCmpoUsuario
     Dim lfLoading As Short
     Dim lfLoadMask As Short
+    Dim lfSalvou As Boolean
 
     Dim oEstCUs As New o76EstrutExtCadastro
     Dim oCmpUsuAdm As New oCmpUsuAdm
@@ -10,6 +11,7 @@ Friend Class f77EdCadCmpoUsuario
     Private Sub sSalva()
         Dim iRet As Short
 
+        lfSalvou = False
         On Error GoTo Trata_Erro
 
         If S_ZenbeTra.P_colTipoCampo = 1 Then
@@ -85,6 +87,7 @@ Friend Class f77EdCadCmpoUsuario
 
         ' setar modo para alteração
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.CRTB_SALVAR, CRToolBar80.crEnumTBBotaoStatus.CRTB_BOTAOLIGADO)
+        lfSalvou = True
 
 exits:
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
@@ -122,7 +125,9 @@ Trata_Erro:
                 VBLibrary.VB6Methods.Unload6(Me)
             Case "SALVA"
                 sSalva()
-                VBLibrary.VB6Methods.Unload6(Me)
+                If lfSalvou Then
+                    VBLibrary.VB6Methods.Unload6(Me)
+                End If
             Case "CANCELA"
                 VBLibrary.VB6Methods.Unload6(Me)
             Case Else
