@@ -175,6 +175,9 @@ VAL_Err:
                 Me.txCodTab.Text = CStr(Me.PL1.Retorno1)
                 ' This date is what the value picker filters on.
                 Me.txDtVig.Text = CStr(Me.PL1.Retorno3)
+                Me.txCodGratif.Text = ""
+                Me.txDenom.Text = ""
+                Me.txValor.Text = ""
             Case 1 
                 Me.txCodGratif.Text = CStr(Me.PL1.Retorno1)
                 Me.txDenom.Text = CStr(Me.PL1.Retorno2)
