@@ -299,6 +299,8 @@ trata_erro:
   Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
     On Error Resume Next
 
+    lfLoading = 0
+
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
@@ -364,6 +366,9 @@ trata_erro:
   End Sub
 
   Private Sub sMostraGrid()
+
+    If lfLoading <> 0 Then Exit Sub
+    lfLoading = 1
 
     On Error GoTo trata_erro
 
@@ -531,6 +536,7 @@ trata_erro:
 
             ' This lets the form repaint while long histories load.
             VBLibrary.VB6Methods.DoEvents6()
+            If lfLoading = 0 Then Exit Sub
           Loop
         End With
       End If
@@ -544,9 +550,11 @@ trata_erro:
 
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
+    lfLoading = 0
     Exit Sub
 
 trata_erro:
+    lfLoading = 0
     CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição da Tela", 0)
 
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
