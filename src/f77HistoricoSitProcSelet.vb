@@ -203,7 +203,7 @@ TrataErro:
         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crEnumTBRefresh)
         Exit Sub
       End If
-      sCodProcSeletivo = .Text
+      sCodProcSeletivo = mCodProcSeletivo
       dDataSit = .Text
       .Col = 0
       ' Extends the selection across every column so the whole row shows as selected.
