@@ -104,6 +104,7 @@ Friend Class f77HistoricoSitProcSeletEdita
 						Me.lblDataSituacao.Caption = CR77Lib.oModObj.CR_f76GetDiaSemana(CR77Lib.P_EmpHorar, Me.txeDataSituacao.FormattedText, 0)
 						Me.cbSituacao.ListIndex = .Situacao
 					Else 
+						lfLoading = False
 						Exit Select
 					End If
 				End With
@@ -217,6 +218,7 @@ Erro_sMostra:
 						If .Retorno = 0 Then
 							CR77Lib.oAudit.CR_Registra("Hist. SituaçãoProc.Seletivo/Manutenção/Matr.: " & mMatricula & "/" & mCodProcSeletivo & "/" & mDataSituacao)
 							
+							lfModoEdicao = 0
 							Call sMostraTela(3)
 							Me.CRTBAR1.CR_SetBarra("00022")
 						End If
