@@ -46,9 +46,9 @@ Partial Friend Class f77LoteInfoAdm
             Sql = Sql & "LOTE_INFO_ADM "
 
             Sql = Sql & "LEFT OUTER JOIN FILIAL ON (LOTE_INFO_ADM.liaNroFilial = FILIAL.filNroFilial) AND (LOTE_INFO_ADM.liaCodEmpresa = FILIAL.filCodEmpresa)) "
-            ' EMPRESA is reached through FILIAL here, so empRazaoSocial stays null whenever no
-            ' branch row matches. The other two branches join it on liaCodEmpresa directly.
-            Sql = Sql & "LEFT OUTER JOIN EMPRESA ON FILIAL.filCodEmpresa = EMPRESA.empCodEmpresa)"
+            ' EMPRESA is joined on liaCodEmpresa directly, as in the other two branches, so
+            ' empRazaoSocial does not depend on a branch row matching.
+            Sql = Sql & "LEFT OUTER JOIN EMPRESA ON LOTE_INFO_ADM.liaCodEmpresa = EMPRESA.empCodEmpresa)"
             Sql = Sql & "LEFT OUTER JOIN TIPO_PESSOA ON LOTE_INFO_ADM.liaTipoPessoa = TIPO_PESSOA.tppCodTipoPessoa)"
 
             ' The company test sits inside ON so that an admission whose job belongs to another
@@ -68,7 +68,7 @@ Partial Friend Class f77LoteInfoAdm
             Sql = Sql & "LEFT OUTER JOIN BANCO_AGENCIA ON LOTE_INFO_ADM.liaCodBancoPgto = BANCO_AGENCIA.bcoCodBancoAgencia)"
             ' Same pattern as CES_CARGO. Filtering on P_EmpLotac inside ON keeps the admission row
             ' and leaves lotDenominacao null when the company does not match.
-            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodLotacao is NULL OR LOTACAO.lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "'))) "
+            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodEmpresa is NULL OR LOTACAO.lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "'))) "
             Sql = Sql & "LEFT OUTER JOIN TIPOSAL  ON LOTE_INFO_ADM.liaTipoSalario = TIPOSAL.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN MAOOBRA  ON LOTE_INFO_ADM.liaCodMaoObra = MAOOBRA.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN CODRECEB ON LOTE_INFO_ADM.liaCodRecebimento = CODRECEB.cadCodDetAssunto)"
@@ -124,7 +124,7 @@ Partial Friend Class f77LoteInfoAdm
             Sql = Sql & " AND liaTipoPessoa = tppCodTipoPessoa(+)"
             ' The company test is bracketed together with the job predicate so it stays tied to
             ' CES_CARGO within the AND chain.
-            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (CES_CARGO.CodEmpresa Is Null OR CES_CARGO.CodEmpresa='" & Replace(P_EmpCargo, "'", "''") & "'))"
+            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (NVL(CES_CARGO.CodEmpresa(+),'" & Replace(P_EmpCargo, "'", "''") & "')='" & Replace(P_EmpCargo, "'", "''") & "'))"
             Sql = Sql & " AND liaCAGEDTpAdmissao = TPADCAGE.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaEstadoCivil = ESTCIVIL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaNacionalidade = NACIONAL.cadCodDetAssunto(+)"
@@ -136,7 +136,7 @@ Partial Friend Class f77LoteInfoAdm
             Sql = Sql & " AND liaRAISTpVinculo = VINCRAIS.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaRacaCor = RACACOR.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodBancoPgto = bcoCodBancoAgencia(+)"
-            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (lotCodLotacao is NULL OR lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "')) "
+            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (NVL(lotCodEmpresa(+),'" & Replace(P_EmpLotac, "'", "''") & "')='" & Replace(P_EmpLotac, "'", "''") & "')) "
             Sql = Sql & " AND liaTipoSalario = TIPOSAL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodMaoObra = MAOOBRA.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodRecebimento = CODRECEB.cadCodDetAssunto(+)"
