@@ -164,7 +164,6 @@ Partial Friend Class f77LoteInfoAdm
 					End If
 					PL1.SqlOrdAlfa = "ORDER BY C.Denominacao ASC, CC.CodGrupo ASC"
 				End If
-				PL1.SqlOrdAlfa = "ORDER BY Denominacao ASC"
 			Case 15
 				PL1.Sql = "HSTSALAR"
 				PL1.Titulo = "Históricos Salariais"
@@ -221,7 +220,7 @@ Partial Friend Class f77LoteInfoAdm
 				PL1.Campo1 = "bnfCodBeneficio"
 				PL1.Campo2 = "bnfDenominacao"
 				PL1.Sql = "BENEFICIO WHERE bnfCodEmpresa='" & Replace(CR77Lib.P_EmpBenef, "'", "''") & "'"
-				PL1.SqlOrdCod = "bnfCodbeneficio ASC"
+				PL1.SqlOrdCod = "ORDER BY bnfCodbeneficio ASC"
 			Case 31
 				PL1.Tipo = 0
 				PL1.Titulo = "Planos de Benefícios"
@@ -232,7 +231,7 @@ Partial Friend Class f77LoteInfoAdm
 				' first.
 				wrk_cmdPlist = wrk_cmdPlist & " AND bnpCodBeneficio='" & Replace(txCodBenef.Text, "'", "''") & "'"
 				PL1.Sql = wrk_cmdPlist
-				PL1.SqlOrdCod = "bnpCodPlano ASC"
+				PL1.SqlOrdCod = "ORDER BY bnpCodPlano ASC"
 			Case 32
 				' The beneficiary type in txCampo(29) must be set before benefits are assigned. If
 				' it is blank, the form moves to tab 3 and puts focus on that field.
@@ -332,6 +331,7 @@ Partial Friend Class f77LoteInfoAdm
 								cmdSalva.Enabled = False
 								cmdCancela.Enabled = False
 								Call sMostraGridBenef()
+								MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 								Exit Sub
 							End If
 						End If
@@ -385,7 +385,7 @@ Partial Friend Class f77LoteInfoAdm
 				' Removing a holder asks for confirmation with No as the default, then removes by
 				' benefit and lot only. If that returns non-zero, control falls to PegaRetorno and
 				' a single removal is tried without asking again.
-				If CR77LibLogin.HSIS.CodEmpresa = "CST0001" Then
+				If CR77LibLogin.HSIS.CustomID = "CST0001" Then
 					If txBeneficiario.Text = "1" Then
 						eventArgs = VBLibrary.VB6Methods.MsgBox6("A exclusão do titular implicará na exclusão dos demais beneficiários para este benefício" & Chr(10) & Chr(10) & "Confirma?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2, Nothing)
 						If eventArgs = MsgBoxResult.No Then
