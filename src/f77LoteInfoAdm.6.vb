@@ -112,7 +112,7 @@ Partial Friend Class f77LoteInfoAdm
         grCua.SelectionMode = VBLibrary.MSFlexGridLib.SelectionModeSettings.flexSelectionByRow
         grCua.FixedCols = 0
         grCua.Cols = 3
-        grCua.Rows = CInt(grCot.Height / 230)
+        grCua.Rows = CInt(grCua.Height / 230)
         grCua.FixedAlignment(0) = VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
         grCua.FixedAlignment(1) = VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
         grCua.FixedAlignment(2) = VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
