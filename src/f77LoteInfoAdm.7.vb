@@ -427,7 +427,7 @@ Partial Friend Class f77LoteInfoAdm
                         SSTab1.TabEnabled(6) = True
                         SSTab1.TabEnabled(7) = True
                         frEmprGer.Enabled = True
-                        If Not (S_ZenbeTra.P_colPesFisJur = 2) Then
+                        If S_ZenbeTra.P_colPesFisJur = 2 Then
                             SSTab1.TabEnabled(3) = True
                         Else
                             frTabSalarial.Enabled = True
