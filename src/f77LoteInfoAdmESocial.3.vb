@@ -46,10 +46,9 @@ Partial Friend Class f77LoteInfoAdmESocial
             Sql = Sql & "FROM ((((((((((((((((((((("
             Sql = Sql & "LOTE_INFO_ADM "
             Sql = Sql & "LEFT OUTER JOIN FILIAL ON (LOTE_INFO_ADM.liaNroFilial = FILIAL.filNroFilial) AND (LOTE_INFO_ADM.liaCodEmpresa = FILIAL.filCodEmpresa)) "
-            ' The company is reached through the branch row, so a record with no matching branch
-            ' gets no company name. The other two branches join the company on liaCodEmpresa
-            ' directly.
-            Sql = Sql & "LEFT OUTER JOIN EMPRESA ON FILIAL.filCodEmpresa = EMPRESA.empCodEmpresa)"
+            ' The company is joined on liaCodEmpresa directly, so a record with no matching branch
+            ' still gets its company name. The other two branches join the company the same way.
+            Sql = Sql & "LEFT OUTER JOIN EMPRESA ON LOTE_INFO_ADM.liaCodEmpresa = EMPRESA.empCodEmpresa)"
             Sql = Sql & "LEFT OUTER JOIN TIPO_PESSOA ON LOTE_INFO_ADM.liaTipoPessoa = TIPO_PESSOA.tppCodTipoPessoa)"
             ' The company filter sits inside ON, so a record with no matching job row is still
             ' returned with null job columns. Doubling single quotes keeps the value inside its
@@ -68,7 +67,7 @@ Partial Friend Class f77LoteInfoAdmESocial
             Sql = Sql & "LEFT OUTER JOIN BANCO_AGENCIA ON LOTE_INFO_ADM.liaCodBancoPgto = BANCO_AGENCIA.bcoCodBancoAgencia)"
             ' The company filter is part of ON, as with the job join, so it cannot drop admission
             ' records.
-            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodLotacao is NULL OR LOTACAO.lotCodEmpresa='" & Replace(CR77Lib.P_EmpLotac, "'", "''") & "'))) "
+            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodEmpresa is NULL OR LOTACAO.lotCodEmpresa='" & Replace(CR77Lib.P_EmpLotac, "'", "''") & "'))) "
             Sql = Sql & "LEFT OUTER JOIN TIPOSAL  ON LOTE_INFO_ADM.liaTipoSalario = TIPOSAL.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN MAOOBRA  ON LOTE_INFO_ADM.liaCodMaoObra = MAOOBRA.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN CODRECEB ON LOTE_INFO_ADM.liaCodRecebimento = CODRECEB.cadCodDetAssunto)"
@@ -128,9 +127,9 @@ Partial Friend Class f77LoteInfoAdmESocial
             Sql = Sql & " AND liaCodEmpresa = filCodEmpresa(+) "
             Sql = Sql & " AND liaCodEmpresa = empCodEmpresa(+) "
             Sql = Sql & " AND liaTipoPessoa = tppCodTipoPessoa(+)"
-            ' The company test has no (+), so it is applied after the join. An unmatched record
-            ' comes back with CodEmpresa null, and the Is Null test keeps it.
-            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (CES_CARGO.CodEmpresa Is Null OR CES_CARGO.CodEmpresa='" & Replace(CR77Lib.P_EmpCargo, "'", "''") & "'))"
+            ' The company test carries (+), so it limits the outer match as the ON clause does
+            ' above: a record whose job belongs to another company is kept with null job columns.
+            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (NVL(CES_CARGO.CodEmpresa(+),'" & Replace(CR77Lib.P_EmpCargo, "'", "''") & "')='" & Replace(CR77Lib.P_EmpCargo, "'", "''") & "'))"
             Sql = Sql & " AND liaCAGEDTpAdmissao = TPADCAGE.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaEstadoCivil = ESTCIVIL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaNacionalidade = NACIONAL.cadCodDetAssunto(+)"
@@ -142,9 +141,9 @@ Partial Friend Class f77LoteInfoAdmESocial
             Sql = Sql & " AND liaRAISTpVinculo = VINCRAIS.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaRacaCor = RACACOR.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodBancoPgto = bcoCodBancoAgencia(+)"
-            ' Unmatched records have lotCodLotacao null, so the is NULL test stops the company
-            ' filter from removing them.
-            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (lotCodLotacao is NULL OR lotCodEmpresa='" & Replace(CR77Lib.P_EmpLotac, "'", "''") & "')) "
+            ' Same for the lotação: a record whose lotação belongs to another company is kept with
+            ' null lotação columns.
+            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (NVL(lotCodEmpresa(+),'" & Replace(CR77Lib.P_EmpLotac, "'", "''") & "')='" & Replace(CR77Lib.P_EmpLotac, "'", "''") & "')) "
             Sql = Sql & " AND liaTipoSalario = TIPOSAL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodMaoObra = MAOOBRA.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodRecebimento = CODRECEB.cadCodDetAssunto(+)"
