@@ -116,7 +116,7 @@ Partial Friend Class f77LoteInfoAdmESocial
             ' (+) marks the optional side. Without it, a record whose code has no match in the
             ' lookup table would drop out of the list.
             Sql = Sql & " AND liaTipoPessoa = tppCodTipoPessoa(+)"
-            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (CES_CARGO.CodEmpresa Is Null OR CES_CARGO.CodEmpresa='" & Replace(P_EmpCargo, "'", "''") & "'))"
+            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND NVL(CES_CARGO.CodEmpresa(+),'" & Replace(P_EmpCargo, "'", "''") & "')='" & Replace(P_EmpCargo, "'", "''") & "')"
             Sql = Sql & " AND liaCAGEDTpAdmissao = TPADCAGE.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaEstadoCivil = ESTCIVIL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaNacionalidade = NACIONAL.cadCodDetAssunto(+)"
@@ -128,7 +128,7 @@ Partial Friend Class f77LoteInfoAdmESocial
             Sql = Sql & " AND liaRAISTpVinculo = VINCRAIS.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaRacaCor = RACACOR.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodBancoPgto = bcoCodBancoAgencia(+)"
-            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (lotCodLotacao is NULL OR lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "')) "
+            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND lotCodEmpresa(+)='" & Replace(P_EmpLotac, "'", "''") & "') "
             Sql = Sql & " AND liaTipoSalario = TIPOSAL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodMaoObra = MAOOBRA.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodRecebimento = CODRECEB.cadCodDetAssunto(+)"
