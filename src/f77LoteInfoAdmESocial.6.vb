@@ -187,7 +187,6 @@ Partial Friend Class f77LoteInfoAdmESocial
                     End If
                     PL1.SqlOrdAlfa = "ORDER BY C.Denominacao ASC, CC.CodGrupo ASC"
                 End If
-                PL1.SqlOrdAlfa = "ORDER BY Denominacao ASC"
 
             Case 15 'Cód. Histórico. Salariais
                 PL1.Sql = "HSTSALAR"
@@ -262,7 +261,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                     .Campo1 = "bnfCodBeneficio"
                     .Campo2 = "bnfDenominacao"
                     .Sql = "BENEFICIO WHERE bnfCodEmpresa='" & Replace(P_EmpBenef, "'", "''") & "'"
-                    .SqlOrdCod = "bnfCodbeneficio ASC"
+                    .SqlOrdCod = "ORDER BY bnfCodbeneficio ASC"
                 End With
 
             Case 31 'Planos de Benefícios
@@ -278,7 +277,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                     sSql = sSql & " AND bnpCodBeneficio='" & Replace(txCodBenef.Text, "'", "''") & "'"
 
                     .Sql = sSql
-                    .SqlOrdCod = "bnpCodPlano ASC"
+                    .SqlOrdCod = "ORDER BY bnpCodPlano ASC"
                 End With
 
             Case 32 'Benefícios
@@ -422,6 +421,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                         cmdSalva.Enabled = False
                         cmdCancela.Enabled = False
                         sMostraGridBenef()
+                        MousePointer = MousePointerConstants.vbDefault
                         Exit Sub
                     End If
                 End If
@@ -475,7 +475,7 @@ Partial Friend Class f77LoteInfoAdmESocial
             Exit Sub
         End If
 
-        If HSIS.CodEmpresa = "CST0001" Then
+        If HSIS.CustomID = "CST0001" Then
             If txBeneficiario.Text = "1" Then
                 Resp = MsgBox6("A exclusão do titular implicará na exclusão dos demais beneficiários para este benefício" & Chr(10) & Chr(10) & "Confirma?", _
                 MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
