@@ -244,7 +244,7 @@ Partial Friend Class f77LoteInfoAdmESocial
 		grCua.SelectionMode = MSFlexGridLib.SelectionModeSettings.flexSelectionByRow
 		grCua.FixedCols = 0
 		grCua.Cols = 3
-		grCua.Rows = grCot.Height / 230
+		grCua.Rows = grCua.Height / 230
 		grCua.FixedAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
 		grCua.FixedAlignment(1) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
 		grCua.FixedAlignment(2) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
