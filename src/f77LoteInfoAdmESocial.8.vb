@@ -432,7 +432,7 @@ SemCr1:
                             SSTab1.TabEnabled(6) = True
                             SSTab1.TabEnabled(7) = True
                             frEmprGer.Enabled = True
-                            If P_colPesFisJur <> 2 Then
+                            If P_colPesFisJur = 2 Then
                                 SSTab1.TabEnabled(3) = True
                             Else
                                 frTabSalarial.Enabled = True
