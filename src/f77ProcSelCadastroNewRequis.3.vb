@@ -325,6 +325,7 @@ Partial Class f77ProcSelCadastroNewRequis
 Montagem_Tree_NodeClick:
         ' Any error during loading ends up here and leaves the rest of the form as it was when the
         ' error occurred.
+        lfLoading = False
         CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Montagem da Lista", 0)
         Exit Sub
         Resume
