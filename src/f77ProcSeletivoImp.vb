@@ -505,10 +505,10 @@ L1:
             End If
         End If
 
-        ' When either date of the opening range is filled, the initial date may not be later than
+        ' When both dates of the opening range are filled, the initial date may not be later than
         ' the final date (message 238).
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(0)) <> "" _
-        Or CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(0)) <> "" Then
+        And CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(0)) <> "" Then
             If VB6VariantMethods.DateDiff6("d", mskDataIni(0).FormattedText, mskDataFim(0).FormattedText) < 0 Then
                 lErro = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
                 mskDataIni(0).SetFocus()
@@ -533,7 +533,7 @@ L1:
         End If
 
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(1)) <> "" _
-        Or CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(1)) <> "" Then
+        And CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(1)) <> "" Then
             If VB6VariantMethods.DateDiff6("d", mskDataIni(1).FormattedText, mskDataFim(1).FormattedText) < 0 Then
                 lErro = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
                 mskDataIni(1).SetFocus()
@@ -764,8 +764,8 @@ L1:
         End If
 
         'monta o filtro da data de abertura
-        If VB6Methods.IsDate6(mskDataIni(0).FormattedText) Then
-            ' The opening range is added only when the initial date parses. Both ends go in as
+        If VB6Methods.IsDate6(mskDataIni(0).FormattedText) And VB6Methods.IsDate6(mskDataFim(0).FormattedText) Then
+            ' The opening range is added only when both dates parse. Both ends go in as
             ' Date(year, month, day).
             Filtro = Filtro & " and {RES_PROC_SELETIVO.pslDataInicio} In " _
             & "Date(" & Year(mskDataIni(0).FormattedText) _
@@ -779,8 +779,8 @@ L1:
             & ")"
         End If
         'monta o filtro da data de fechamento
-        If VB6Methods.IsDate6(mskDataFim(1).FormattedText) Then
-            ' The closing range is added only when the final date parses.
+        If VB6Methods.IsDate6(mskDataIni(1).FormattedText) And VB6Methods.IsDate6(mskDataFim(1).FormattedText) Then
+            ' The closing range is added only when both dates parse.
             Filtro = Filtro & " and {RES_PROC_SELETIVO.pslDataEncerramento} In " _
             & "Date(" & Year(mskDataIni(1).FormattedText) _
             & "," & Month(mskDataIni(1).FormattedText) _
