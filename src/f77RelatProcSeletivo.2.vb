@@ -56,8 +56,8 @@ Partial Class f77RelatProcSeletivo
         End If
 
         ' Checar se intervalo de datas possui criterio válido
-        If GetTextBoxValue(mskDataIni(0)) <> "" Or GetTextBoxValue(mskDataFim(0)) <> "" Then
-            ' This rejects a range whose end falls before its start. It runs when either field is
+        If GetTextBoxValue(mskDataIni(0)) <> "" And GetTextBoxValue(mskDataFim(0)) <> "" Then
+            ' This rejects a range whose end falls before its start. It runs when both fields are
             ' filled.
             If DateDiff6("d", mskDataIni(0).FormattedText, mskDataFim(0).FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
                 iResult = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
@@ -83,7 +83,7 @@ Partial Class f77RelatProcSeletivo
         End If
 
         ' Checar se intervalo de datas possui criterio válido
-        If GetTextBoxValue(mskDataIni(1)) <> "" Or GetTextBoxValue(mskDataFim(1)) <> "" Then
+        If GetTextBoxValue(mskDataIni(1)) <> "" And GetTextBoxValue(mskDataFim(1)) <> "" Then
             If DateDiff6("d", mskDataIni(1).FormattedText, mskDataFim(1).FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
                 iResult = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
                 mskDataIni(1).SetFocus()
@@ -129,6 +129,7 @@ Partial Class f77RelatProcSeletivo
                     For iCont = 0 To lstDados(1).ListCount - 1
                         sFiliais = sFiliais & Val(VB.Left(Trim(Mid(lstDados(1).List(iCont), InStr(1, lstDados(1).List(iCont), "-") + 1, Len6(lstDados(1).List(iCont)))), 4)) & ","
                     Next
+                    If sFiliais <> "" Then sFiliais = VB.Left(sFiliais, Len6(sFiliais) - 1)
                 End If
             End If
         End If
@@ -262,9 +263,9 @@ Partial Class f77RelatProcSeletivo
         Call Report1.LogOnServer(CR77Lib.CR_oRegConexao.FonteDados, CR77Lib.CR_oRegConexao.UserID, CR77Lib.CR_oRegConexao.UserPWD)
 
         ' 13/03/2011 - Chamado: 1707
-        If chkOpcaoRel(1).Value = 1 Then
+        If chkOpcaoRel(1).Value = 1 Or optRel(5).Value = True Then
 
-            ' Only the text-export option asks for a file name. CancelError makes a Cancel in the
+            ' Only the text-export option and the candidate list ask for a file name. CancelError makes a Cancel in the
             ' dialog raise error 32755, which Trata_Erro sends to TrataFim, so nothing is printed
             ' or exported after a cancel. Action 2 opens the Save dialog.
             With CR77LibConfig.oCmdDialog
@@ -337,17 +338,16 @@ Partial Class f77RelatProcSeletivo
         End If
 
         ' Intervalos de Datas
-        If IsDate6(mskDataIni(0).FormattedText) Then
+        If IsDate6(mskDataIni(0).FormattedText) And IsDate6(mskDataFim(0).FormattedText) Then
             ' The date is passed to the report as Date(year, month, day) numbers, so the formula
             ' text does not depend on the date format. For example, 5 March 2011 becomes
-            ' Date(2011,3,5). The range is added only when the start field holds a valid date.
+            ' Date(2011,3,5). The range is added only when both fields hold a valid date.
             sSelFrm = sSelFrm & " and {RES_PROC_SELETIVO.pslDataInicio} In Date(" & Year(CDate(mskDataIni(0).FormattedText)) & "," & Month(CDate(mskDataIni(0).FormattedText)) & "," & Microsoft.VisualBasic.DateAndTime.Day(CDate(mskDataIni(0).FormattedText)) & ")"
             sSelFrm = sSelFrm & " To Date(" & Year(CDate(mskDataFim(0).FormattedText)) & "," & Month(CDate(mskDataFim(0).FormattedText)) & "," & Microsoft.VisualBasic.DateAndTime.Day(CDate(mskDataFim(0).FormattedText)) & ")"
         End If
 
-        If IsDate6(mskDataFim(1).FormattedText) Then
-            ' This range is added only when the end field holds a valid date, and the start field
-            ' is read for the lower bound.
+        If IsDate6(mskDataIni(1).FormattedText) And IsDate6(mskDataFim(1).FormattedText) Then
+            ' This range is added only when both fields hold a valid date.
             sSelFrm = sSelFrm & " and {RES_PROC_SELETIVO.pslDataEncerramento} In Date(" & Year(CDate(mskDataIni(1).FormattedText)) & "," & Month(CDate(mskDataIni(1).FormattedText)) & "," & Microsoft.VisualBasic.DateAndTime.Day(CDate(mskDataIni(1).FormattedText)) & ")"
             sSelFrm = sSelFrm & " To Date(" & Year(CDate(mskDataFim(1).FormattedText)) & "," & Month(CDate(mskDataFim(1).FormattedText)) & "," & Microsoft.VisualBasic.DateAndTime.Day(CDate(mskDataFim(1).FormattedText)) & ")"
         End If
@@ -395,6 +395,7 @@ Partial Class f77RelatProcSeletivo
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rsrecr", False, 0) 'esta depois do SelFrm pra nao bugar na especif do arq p/ exportacao
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -424,6 +425,7 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -462,6 +464,7 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -492,6 +495,7 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -522,6 +526,7 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
@@ -550,6 +555,7 @@ Partial Class f77RelatProcSeletivo
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rsplan", False, 0)
             If Not Report1.Exporta(False) Then
                 iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                GoTo TrataFim
             End If
 
             '---------- Rotina para Limpar dados do texto  ------------
@@ -584,6 +590,8 @@ Partial Class f77RelatProcSeletivo
 ' This is the common exit path. It closes the recordset if one is open, restores the cursor and
 ' refreshes the form.
 TrataFim:
+        If iArqDestino <> 0 Then FileClose6(iArqDestino)
+        If iArqOrigem <> 0 Then FileClose6(iArqOrigem)
         If Not RdoAux Is Nothing Then
             RdoAux.Close()
         End If
