@@ -98,8 +98,18 @@ L1:
     Private Sub CAPTURAR(sender As Object, eventArgs As NewFrameEventArgs)
         ' AForge raises NewFrame on its own thread and the frame is only valid during the event,
         ' so the field and the picture box each keep their own copy.
-        BMP = eventArgs.Frame.Clone()
-        pbcaptureimage.Image = eventArgs.Frame.Clone()
+        Dim frame As Bitmap = DirectCast(eventArgs.Frame.Clone(), Bitmap)
+        Dim shown As Bitmap = DirectCast(eventArgs.Frame.Clone(), Bitmap)
+        Me.BeginInvoke(New MethodInvoker(Sub() ShowFrame(frame, shown)))
+    End Sub
+
+    Private Sub ShowFrame(ByVal frame As Bitmap, ByVal shown As Bitmap)
+        Dim oldBmp As Bitmap = BMP
+        Dim oldImg As Image = pbcaptureimage.Image
+        BMP = frame
+        pbcaptureimage.Image = shown
+        If oldBmp IsNot Nothing Then oldBmp.Dispose()
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
 
@@ -190,16 +200,19 @@ L1:
         Dim bm_dest As New Bitmap(dest.Width, dest.Height, PixelFormat.Format24bppRgb)
 
         ' Cropping happens first; the whole crop is then scaled into the destination rectangle.
-        srcImg = Extract(srcImg, SrcX, SrcY, SrcWid, SrcHei)
+        Dim cropped As Bitmap = Extract(srcImg, SrcX, SrcY, SrcWid, SrcHei)
 
         ' Make the Graphics object.
         Dim gr_dest As Graphics = Graphics.FromImage(bm_dest)
 
-        gr_dest.DrawImage(srcImg, X, Y, Width, Height)
+        gr_dest.DrawImage(cropped, X, Y, Width, Height)
 
         gr_dest.Dispose()
+        cropped.Dispose()
         ' Display the result.
+        Dim oldDest As Image = dest.Image
         dest.Image = bm_dest
+        If oldDest IsNot Nothing AndAlso oldDest IsNot srcImg Then oldDest.Dispose()
     End Sub
 
     ''' <summary>
@@ -257,7 +270,7 @@ L1:
                 End If
 
             Catch ex As Exception
-
+                MsgBox6(ex.Message, 16, "Aviso")
             End Try
         Else
             Dim VideoCaptureDeviceForm = New VideoCaptureDeviceForm()
@@ -278,7 +291,14 @@ L1:
 
         On Error GoTo L0
 
-        pict.Save(filename, ImageFormat.Jpeg)
+        Dim codec As ImageCodecInfo = Nothing
+        For Each c As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
+            If c.FormatID = ImageFormat.Jpeg.Guid Then codec = c
+        Next
+        Dim eps As New EncoderParameters(1)
+        eps.Param(0) = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
+        pict.Save(filename, codec, eps)
+        eps.Dispose()
 
         Return 0
 
