@@ -128,9 +128,9 @@ Trata_Erro:
             Empresa = HSIS.CodEmpresa
         End If
 
-        ' TipoImpres is fixed at 0 here, and the same value feeds the mteCandidato filter and the
+        ' TipoImpres follows the candidate flag, and the same value feeds the mteCandidato filter and the
         ' report title choice below.
-        TipoImpres = 0
+        TipoImpres = mCandidato
 
 
         'Conecta o relatório ao Banco de Dados
