@@ -51,6 +51,8 @@ Partial Friend Class fDocUsImp
 		sComando = "SELECT * FROM RELDOC_DETAL WHERE rldCodIdent='" & Replace(semdCodIdent, "'", "''") & "'"
 		
 		sComando = sComando & "ORDER BY rldCodDetal ASC"
+		rsTempCod.Close()
+		rsTempCod = Nothing
 		rsTempCod = HSIS.BDConexao.Execute(sComando, , 0)
 		
 		iCount = 0
@@ -286,6 +288,7 @@ ErrorHandler:
                     If My.Forms.fEmissDocum.ckSitAtual.Value = 1 Then
                         SelectionExtr = SelectionExtr & " and {PESSOA_CANDIDATO.pcaEmpregado} = 0"
                     End If
+                    If Microsoft.VisualBasic.Left(SelectionExtr, 5) = " and " Then SelectionExtr = Mid(SelectionExtr, 6)
                     Report1.SelectionFormula = SelectionExtr
 
                     ' The 15 formulas, slots 0 to 14, are set only on the first pass. The second
