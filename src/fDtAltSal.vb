@@ -85,8 +85,6 @@ Partial Class fDtAltSal
             P_HistSal_ObservacaoDocumento = ""
         End If
 
-        fDtAltHor = Nothing
-
     End Sub
 
     Private Sub PL1_Change(Indice As Short, Status As Boolean) Handles PL1.Change
