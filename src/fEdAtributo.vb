@@ -465,7 +465,8 @@ Erro:
     Select Case Indice
 
       Case 0
-        If Plst = 20 Then ' Picklist de tipos de conhecimento específico
+        Dim nTipo As Short, nTam As Short, nDec As Short, nLeg As String = "", nPlst As Short
+        If oModObj.CR_f76GetAtributo(CShort(CStr(PL1.Retorno1)), nTipo, nTam, nDec, nLeg, nPlst) AndAlso nPlst = 20 Then ' Picklist de tipos de conhecimento específico
           'Proteção - validando se o SP de atualização 643 e 644 foi executado e se o coluna SitValidade existe
           If oModObj.CR_f77ExisteColunaTabela("CRL_FORMACAO_ESCOLAR", "SitValidade") = False Then
             VB6Methods.MsgBox6("Execute o serviço de atualização 643!", vbCritical, "Crítica")
@@ -478,6 +479,7 @@ Erro:
         ' Type label, width and picklist button change only when the lookup returns True.
         If oModObj.CR_f76GetAtributo(CShort(txCdAtrib.Text), Tipo, tam, Dec, Leg, Plst) Then
 
+          P_praTipoAtrib = Tipo
           lblLegenda.Caption = Leg
 
           Select Case Tipo
