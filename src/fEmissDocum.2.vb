@@ -366,8 +366,9 @@ Busca:
 				PL1.SqlOrdAlfa = "ORDER BY Denominacao ASC"
 				'Tipo de Beneficiário ****************************************************************************************
 			Case 15
-				' Tipo is not set for this case, or for cases 18 and 19, so it keeps the value
-				' left by the previous call.
+				' Tipo is set for this case, and for cases 18 and 19, so it does not depend on
+				' the previous call.
+				PL1.Tipo = CRPLst80.crEnumTipoPickList.PLDinamica
 				PL1.Sql = "TIPBENEF"
 				PL1.Titulo = "Tipos de Beneficiário"
 				'Banco/Agência de Pagamento ****************************************************************************************
@@ -390,10 +391,12 @@ Busca:
 				PL1.SqlOrdAlfa = "ORDER BY Descricao ASC"
 				'Tipos de Salário ****************************************************************************************
 			Case 18
+				PL1.Tipo = CRPLst80.crEnumTipoPickList.PLDinamica
 				PL1.Sql = "TIPOSAL"
 				PL1.Titulo = "Tipos de Salário"
 				'Códigos de Recebimento ****************************************************************************************
 			Case 19
+				PL1.Tipo = CRPLst80.crEnumTipoPickList.PLDinamica
 				PL1.Sql = "CODRECEB"
 				PL1.Titulo = "Códigos de Recebimento"
 			Case Else
