@@ -92,6 +92,8 @@ Partial Friend Class fEmissDocum
 
         Call CR77Lib.oErr.CR_Msg(289, 16, "Crítica")
 
+        Call sFechaRs(rsNames)
+
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
         Exit Sub
@@ -182,9 +184,13 @@ Partial Friend Class fEmissDocum
 
 Proximo:
 
+        Call sFechaRs(rsAux)
+
         rsNames.MoveNext()
 
     Loop
+
+    Call sFechaRs(rsNames)
 
     MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
@@ -196,12 +202,22 @@ TrataErro:
     ' error.
     MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
+    Call sFechaRs(rsAux)
+    Call sFechaRs(rsNames)
+
     Call VBLibrary.VB6Methods.MsgBox6(Err.Number & " - " & Err.Description, MsgBoxStyle.Critical, "AVISO")
 
     Exit Sub
 
 End Sub
   '------------------------------------------------------------------------------------------------------
+  Private Sub sFechaRs(ByRef rs As ADODB.Recordset)
+    If Not rs Is Nothing Then
+      If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+      rs = Nothing
+    End If
+  End Sub
+
   Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
     '------------------------------------------------------------------------------------------------------
   End Sub
