@@ -388,7 +388,7 @@ TrataErro:
             iInStr = CShort(InStr(Node.Text, "-"))
             S_ZenbeTra.P_psqMatrExterna = CInt(Strings.Left(Node.Text, iInStr - 1))
             S_ZenbeTra.P_psqNomePessoa = Mid(Node.Text, iInStr + 1)
-            txObserv.Text = oPesqCand.BuscaObserv(CR77LibLogin.HSIS.CodEmpresa, txCdPesquisa.Text, S_ZenbeTra.P_psqCodPessoa)
+            txObserv.Text = oPesqCand.BuscaObserv(lsCdEmp, txCdPesquisa.Text, S_ZenbeTra.P_psqCodPessoa)
 
             lblMatric.Caption = S_ZenbeTra.P_psqMatrExterna
             lblNome.Caption = S_ZenbeTra.P_psqNomePessoa
@@ -407,6 +407,8 @@ TrataErro:
 
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crTBExclui, CRToolBar80.crEnumTBBotaoStatus.crTBStatusDesabilitado)
         CRTBAR1.CR_SetBotao(CRToolBar80.crEnumTBBotoes.crTBEdita, CRToolBar80.crEnumTBBotaoStatus.crTBStatusDesabilitado)
+
+        cmdCurriculo.Enabled = False
 
         With TWCand
             .Nodes.Clear()
