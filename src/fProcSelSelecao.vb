@@ -41,9 +41,10 @@ Partial Friend Class fProcSelSelecao
       End If
       .MontaSet()
       
-      ' A nonzero Retorno leaves without clearing, so the earlier list and the Registra button
-      ' stay as they were.
+      ' A nonzero Retorno clears the earlier list and disables the Registra button before leaving.
       If .Retorno Then
+        List1.Clear()
+        cmdRegistra.Enabled = False
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
       End If
