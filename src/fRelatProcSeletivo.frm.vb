@@ -133,13 +133,14 @@ Partial Friend Class f77RelatProcSeletivo
             Case 0 'EMPRESA
 
                 With Me.SSTab1
-                    ' The branch, lotação, cargo, process and candidate lists depend on the
+                    ' The branch, lotação, cargo, process, candidate and course lists depend on the
                     ' selected companies, so they are rebuilt on every click in the company list.
                     If .get_TabVisible(1) Then Call sCarregaDados(1) 'CARREGA FILIAIS
                     If .get_TabVisible(2) Then Call sCarregaDados(2) 'CARREGAR LOTAÇÕES
                     If .get_TabVisible(5) Then Call sCarregaDados(5) 'CARGOS
                     If .get_TabVisible(6) Then Call sCarregaDados(6) 'Processos Seletivos
                     If .get_TabVisible(8) Then Call sCarregaDados(8) 'Candidatos
+                    If CR77Lib.P_EmpCurso <> "000" AndAlso lstDados(0).SelCount > 0 Then Call sCarregaDados(10) 'Cursos
                 End With
 
         End Select
