@@ -95,6 +95,7 @@ erro:
             .PermiteSelecao = True
         End With
         If Not CRLibMatric.CR_fStartMATRIC(CRMATR1) Then
+            lfCancela = -1
             VBLibrary.VB6Methods.Unload6(Me)
         End If
     End Sub
