@@ -254,6 +254,7 @@ Friend Class o76DependSalFam
 
         ' Cleared first so that if the query fails, LeProximo finds no set and returns 1 instead
         ' of stepping an old one.
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
 
         vSQL = "SELECT * FROM DEPENDENTE_SAL_FAMILIA "
@@ -291,13 +292,18 @@ L0:
 
 		Dim vSQL As [String]
 		Dim mvarlInsert As Short
+		Dim vRs As ADODB.Recordset
+		Dim vEof As Boolean
 
 		vSQL = "SELECT * FROM DEPENDENTE_SAL_FAMILIA"
 		vSQL = vSQL & " WHERE dsfCodPessoa = " & mdsfCodPessoa
 		vSQL = vSQL & " AND dsfNroDepend = " & mdsfNroDepend
 
 		' Checks whether the key already exists, which decides between INSERT and UPDATE.
-		If mvarCn.Execute(vSQL, , 0).EOF Then
+		vRs = mvarCn.Execute(vSQL, , 0)
+		vEof = vRs.EOF
+		vRs.Close()
+		If vEof Then
 			If pModo = 1 Or pModo = -1 Then
 				mvarlInsert = 1
 			Else
@@ -572,6 +578,10 @@ L0:
 			Exit Sub
 		End If
 		mvarDset.MoveNext()
+		If Err.Number <> 0 Then
+			mvarRetorno = 2
+			Exit Sub
+		End If
 		If mvarDset.EOF Then
 			' At the end of the set, the properties keep the values of the last row read.
 			mvarRetorno = 1
@@ -592,8 +602,9 @@ L0:
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
 
-        ' Only the recordset reference is dropped. The connection comes in through BD, is never
+        ' Only the recordset is closed and dropped. The connection comes in through BD, is never
         ' opened or closed here, and stays open.
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
         mvarDset = Nothing
 
     End Sub
