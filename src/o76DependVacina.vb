@@ -145,6 +145,7 @@ Friend Class o76DependVacina
 		' The previous recordset is dropped before a new one is opened. The properties keep the
 		' last row read until sMoveDados runs again.
 		If Not (mvarDset Is Nothing) Then
+			If mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
 			mvarDset = Nothing
 		End If
 
@@ -212,13 +213,13 @@ TrataErro:
 			Else
 				nRetorno = oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 1)
 				mvarRetorno = 2
-				Exit Sub
+				GoTo Finish
 			End If
 		Else
 			If pModo = 1 Or pModo = -1 Then
 				nRetorno = oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
 				mvarRetorno = 2
-				Exit Sub
+				GoTo Finish
 			Else
 				nModo = 0
 			End If
@@ -275,6 +276,7 @@ TrataErro:
 		mvarRetorno = 0
 
 Finish:
+		If Not (oDset Is Nothing) AndAlso oDset.State = ADODB.ObjectStateEnum.adStateOpen Then oDset.Close()
 		Exit Sub
 
 TrataErro:
@@ -419,6 +421,7 @@ TrataErro:
 	Private Sub Class_Terminate_VB6()
 		' * Class_Terminate
 		On Error Resume Next
+		If Not (mvarDset Is Nothing) AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then mvarDset.Close()
 		mvarDset = Nothing
 	End Sub
 	Public Sub New()
@@ -431,7 +434,7 @@ TrataErro:
         GC.SuppressFinalize(Me)
     End Sub
     ''' <summary>
-    ''' Only the recordset reference is released. The connection belongs to the caller and is never
+    ''' The recordset is closed and released. The connection belongs to the caller and is never
     ''' closed here.
     ''' </summary>
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
