@@ -478,8 +478,10 @@ trataerro:
 
         sSql = "DELETE FROM RES_ENTRDESL_INDIV"
         sSql = sSql & " WHERE einCodEmpresa ='" & pEmp & "'"
-        sSql = sSql & " AND einCodFicha='" & mefdCodFicha & "'"
+        sSql = sSql & " AND einCodFicha='" & Replace(mefdCodFicha, "'", "''") & "'"
         sSql = sSql & " AND einCodQuestao=" & mefdCodQuestao
+
+        mvarCn.Execute(sSql, , -1)
 
         mvarRetorno = 0
         Exit Sub
