@@ -231,6 +231,7 @@ BuscaChave_error:
 		End If
 		' passa sempre por qui para gravar
 		mvarCn.Execute(SQL)
+		mvarChaveExiste = True
 		mvarRetorno = 0
 Salva_fim: 
 		Exit Sub
