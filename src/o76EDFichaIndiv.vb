@@ -113,11 +113,11 @@ Class o76EDFichaIndiv : Implements IDisposable
             strSQL = strSQL & "  ORDER BY mteNroFilial, pfuCodLotacao asc"
         End If
 
-        Dim rs As ADODB.Recordset = mvarCn.Execute(strSQL, , 0)
-        ' The lists are cleared before reading so a second call does not append to the first
-        ' result. An empty result leaves both empty.
+        ' The lists are cleared before the query so a second or failed call does not keep or
+        ' append to the first result. An empty result leaves both empty.
         mvarListaFil = ""
         mvarListaFilLot = ""
+        Dim rs As ADODB.Recordset = mvarCn.Execute(strSQL, , 0)
 
         While Not rs.EOF
             'Busca filiais
@@ -132,11 +132,21 @@ Class o76EDFichaIndiv : Implements IDisposable
 
         End While
 
+        mvarRetorno = 0
+        BuscaFilialLotacao = 0
+
+saida:
+        If Not rs Is Nothing Then
+            rs.Close()
+        End If
+        rs = Nothing
         Exit Function
 
 TrataErro:
         oErr.CR_TrataErros(Err.Number, Err.Description, vbNullString, "Método: BuscaFilialLotacao")
         mvarRetorno = 2
+        BuscaFilialLotacao = 2
+        Resume saida
     End Function
 
     Public Property CodEmpresa() As String
