@@ -404,7 +404,7 @@ TrataErro:
         End If
 
         ' A negative stored count is read as 0.
-        If mvarDset.Fields("etqNroColunas").Value < 0 Then
+        If IsDBNull(mvarDset.Fields("etqNroColunas").Value) OrElse mvarDset.Fields("etqNroColunas").Value < 0 Then
             metqNroColunas = 0
         Else
             ' Prefixing "0" turns a value of 4 into "04", which converts back to 4.
