@@ -178,6 +178,7 @@ Friend Class o76FasesSelecao
         ' The previous recordset is closed before it is replaced, so repeated calls leave only one
         ' open.
         If Not mvarDset Is Nothing Then mvarDset.Close()
+        mvarDset = Nothing
         mvarSql = "SELECT * FROM RES_FASES_SELECAO, FASESSEL"
         mvarSql = mvarSql & " WHERE fasCodPessoa=" & CStr(mfasCodPessoa)
         ' Single quotes are doubled to keep the value inside the literal. For example, ab'c
@@ -233,12 +234,12 @@ ErrorHandler:
                 sOp = 1 'Inclusao
             Else
                 mvarRetorno = 45 'CR_ERR_RegNotFound
-                Exit Sub
+                GoTo Salva_Fim
             End If
         Else
             If pModo = 1 Then
                 mvarRetorno = 15 'CR_ERR_RegDup 
-                Exit Sub
+                GoTo Salva_Fim
             Else
                 sOp = 0 'Alteracao
             End If
