@@ -221,6 +221,9 @@ Friend Class o76HistGratifcacao
 		End If
 		
 		' The previous recordset is dropped first, so LeProximo never continues an older result.
+		If Not mDset Is Nothing Then
+			If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+		End If
 		mDset = Nothing
 		mDset = New ADODB.Recordset
 		
@@ -250,6 +253,7 @@ MontaSet_Erro:
 		On Error GoTo BuscaChave_Erro
 		
 		Dim mSQL As String
+		Dim lRs As ADODB.Recordset
 		
 		If mvarCn Is Nothing Then
 			Call oErr.CR_ExibeErros(1002, "", 16, "Método: BuscaChave", 1)
@@ -271,13 +275,15 @@ MontaSet_Erro:
 		mSQL = mSQL & " AND CodTabela ='" & Replace(mCodTabela, "'", "''") & "'"
 		mSQL = mSQL & " AND CodGratificacao ='" & Replace(mCodGratificacao, "'", "''") & "'"
 		
-		If mvarCn.Execute(mSQL, , 0).EOF Then
+		lRs = mvarCn.Execute(mSQL, , 0)
+		If lRs.EOF Then
 			mvarChaveExiste = False
 			BuscaChave = False
 		Else
 			mvarChaveExiste = True
 			BuscaChave = True
 		End If
+		lRs.Close()
 		
 		mvarBuscaChave = True
 		
@@ -583,14 +589,18 @@ LimpaHist_Erro:
 	
 	Public Sub LeProximo()
 		
-		' Errors here, including from MoveNext, are ignored, and Retorno keeps its last value.
+		' Errors here are ignored, except that a failed MoveNext is reported and sets Retorno to 2.
 		On Error Resume Next
 		
 		If mDset Is Nothing Then
 			mvarRetorno = 1
 		Else
+			Err.Clear()
 			mDset.MoveNext()
-			If mDset.EOF Then
+			If Err.Number <> 0 Then
+				Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: LeProximo", 0)
+				mvarRetorno = 2
+			ElseIf mDset.EOF Then
 				mvarRetorno = 1
 			Else
 				sMoveDados()
@@ -608,6 +618,9 @@ LimpaHist_Erro:
 	''' </summary>
 	Private Sub Class_Terminate_VB6()
 		On Error Resume Next
+		If Not mDset Is Nothing Then
+			If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+		End If
 		mDset = Nothing
 	End Sub
 	
