@@ -116,6 +116,8 @@ TrataErro:
         ' calls visits the parameters by sequence number.
         sSQL = sSQL & " ORDER BY parInsNroSequencial"
 
+        If Not mvarDset Is Nothing AndAlso mvarDset.State <> ObjectStateEnum.adStateClosed Then mvarDset.Close()
+
         mvarDset = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
 
         ' An empty table gives Retorno 1 and leaves the previous property values unchanged.
@@ -133,7 +135,7 @@ TrataErro:
             ' error.
             mvarNomeParam = "" & mvarDset.Fields("parInsNomeParametro").Value
 
-            mvarParConteudo = Trim(mvarDset.Fields("parInsConteudoParam").Value)
+            mvarParConteudo = Trim("" & mvarDset.Fields("parInsConteudoParam").Value)
 
             mvarRetorno = 0
 
@@ -188,6 +190,8 @@ TrataErro:
     End Sub
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+
+        mvarDset.Close()
 
         mvarDset = Nothing
 
