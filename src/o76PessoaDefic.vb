@@ -97,6 +97,9 @@ Friend Class o76PessoaDefic
             Exit Sub
         End If
 
+        If Not mDset Is Nothing Then
+            If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+        End If
         mDset = Nothing
 
         mDset = New ADODB.Recordset
@@ -265,6 +268,8 @@ L1:
             sSQL = sSQL & "$[" & mpdfTipoAparelhoDefic & "])"
         Else
             sSQL = "UPDATE PESSOA_DEFICIENTE SET "
+            sSQL = sSQL & "pdfCodPessoa = %" & CStr(mpdfCodPessoa) & ","
+            sSQL = sSQL & "pdfTipoAparelhoDefic =$[" & mpdfTipoAparelhoDefic & "]"
             sSQL = sSQL & " WHERE "
             sSQL = sSQL & " pdfCodPessoa = %" & CStr(mpdfCodPessoa)
             sSQL = sSQL & " AND pdfTipoAparelhoDefic =$[" & mpdfTipoAparelhoDefic & "]"
@@ -276,6 +281,7 @@ L1:
             mCnx.Execute(oSql.CR_SQLGerado, , -1)
         Else
             Call CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, 16, "Método: Salva", 0)
+            mRetorno = 2
             Exit Sub
         End If
 
@@ -411,6 +417,9 @@ TrataErro:
         On Error Resume Next
 
         ' The connection reference is dropped too, so BDConexao returns Nothing after Dispose.
+        If Not mDset Is Nothing Then
+            If mDset.State = ADODB.ObjectStateEnum.adStateOpen Then mDset.Close()
+        End If
         mDset = Nothing
         mCnx = Nothing
 
