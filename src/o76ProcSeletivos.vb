@@ -323,7 +323,7 @@ Friend Class o76ProcSeletivos
       mvarDset = Nothing
 
       If Trim(mpslCodEmpresa) = "" Then
-        mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO"
+        mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
       Else
         mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO"
         mensagemSQL = mensagemSQL & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
