@@ -156,8 +156,9 @@ Friend Class o76RESSelecaoFator
             Exit Sub
         End If
 
-        ' The old reference is dropped first. If Execute then fails, LeProximo finds Nothing and
+        ' The old recordset is closed and dropped first. If Execute then fails, LeProximo finds Nothing and
         ' returns 1 instead of reading stale rows.
+        Call sFechaDset()
         mvarDset = Nothing
 
         sSQL = "SELECT I.*, F.DenominacaoFator"
@@ -204,6 +205,8 @@ Trata_Erro:
         '--------------------------------------------------------------------------------
         Dim sSQL As String
         Dim vModoOper As Short
+        Dim rsExiste As ADODB.Recordset
+        Dim bVazio As Boolean
 
         '-> Verificar o modo de operação
         On Error GoTo Trata_Erro
@@ -218,7 +221,10 @@ Trata_Erro:
 
         ' Same mode check as the key lookup above: pModo 1 inserts only a missing key and 2
         ' updates only an existing one. A mismatch returns 2 without writing.
-        If mvarCn.Execute(sSQL).EOF Then          'modo = inclusão
+        rsExiste = mvarCn.Execute(sSQL)
+        bVazio = rsExiste.EOF
+        rsExiste.Close()
+        If bVazio Then          'modo = inclusão
             If pModo = 1 Then       ' pModo 1=Inclusão,2=Alteração
                 vModoOper = 1       ' vMOdoOper 1=Inclusão,2=Alteração
             Else
@@ -297,7 +303,11 @@ Trata_Erro:
     Private Sub sMoveDados()
         On Error GoTo Trata_Erro
 
-        mfatDenominacao = CStr(mvarDset.Fields("DenominacaoFator").Value)
+        If IsDBNull(mvarDset.Fields("DenominacaoFator").Value) Then
+            mfatDenominacao = ""
+        Else
+            mfatDenominacao = CStr(mvarDset.Fields("DenominacaoFator").Value)
+        End If
         ' NULL key and text columns become "", and NULL numeric columns become 0.
         If IsDBNull(mvarDset.Fields("ifsCodEmpresa").Value) Then
             mifsCodEmpresa = ""
@@ -423,7 +433,13 @@ Trata_Erro:
     End Sub
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        Call sFechaDset()
         mvarDset = Nothing
+    End Sub
+    Private Sub sFechaDset()
+        If Not mvarDset Is Nothing Then
+            If (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
+        End If
     End Sub
     Protected Overrides Sub Finalize()
         Class_Terminate_VB6()
