@@ -108,7 +108,7 @@ Friend Class o76ResSelecao
         On Error GoTo Trata_Erro
 
         ' The previous recordset is closed before the field is reused for the new query.
-        If Not mvarDset Is Nothing Then mvarDset.Close()
+        If Not mvarDset Is Nothing Then mvarDset.Close() : mvarDset = Nothing
 
         sSQL = "SELECT * FROM RES_IDENTIFICACAO"
         sSQL = sSQL & " WHERE idsCodEmpresa='" & fSQLTexto(midsCodEmpresa) & "'"
@@ -191,6 +191,8 @@ Trata_Erro:
         '
         Dim sSQL As String
         Dim vModoOper As Short
+        Dim rsVerif As ADODB.Recordset
+        Dim bVazio As Boolean
 
         On Error GoTo Trata_Erro
 
@@ -202,7 +204,10 @@ Trata_Erro:
 
         ' An existing row decides the mode. pModo 1 on a new key inserts and 2 on an existing key
         ' updates. A mismatch shows error 45 or 15 and returns 2 without writing.
-        If mvarCn.Execute(sSQL).EOF Then          'modo = inclusão
+        rsVerif = mvarCn.Execute(sSQL)
+        bVazio = rsVerif.EOF
+        rsVerif.Close()
+        If bVazio Then          'modo = inclusão
             If pModo = 1 Then       ' pModo 1=Inclusão,2=Alteração
                 vModoOper = 1       ' vMOdoOper 1=Inclusão,2=Alteração
             Else
