@@ -109,6 +109,9 @@ Friend Class o76VersaoPrograma
 			Exit Sub
 		End If
 		
+		If Not mvarDset Is Nothing AndAlso mvarDset.State = ADODB.ObjectStateEnum.adStateOpen Then
+			mvarDset.Close()
+		End If
 		mvarDset = Nothing
 		mvarDset = New ADODB.Recordset
 		
