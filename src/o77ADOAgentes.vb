@@ -290,6 +290,8 @@ Friend Class o77ADOAgentes
 		Else
 			vOperacao = "'U'"
 		End If
+		vRs.Close()
+		vRs = Nothing
 
         ' INT_IN_SEQUENCIA is left out of the column list.
         xSQL = "Insert into " & S_ZenbeTra.sOwner & "ADO_INT_AGENTES(INT_ST_OPERACAO,INT_DT_OPERACAO,INT_DT_PROCESSAMENTO,AGN_ST_CPF,AGN_ST_NOME,"
