@@ -124,6 +124,8 @@ Friend Class o77ADOFuncao
 		Else
 			sINT_ST_OPERACAO = "'U'"
 		End If
+		rst.Close()
+		rst = Nothing
 		
 		sSQL = "Insert into " & S_ZenbeTra.sOwner & "ADO_INT_FUNCAO(INT_ST_OPERACAO,INT_DT_OPERACAO,INT_DT_PROCESSAMENTO,FNC_ST_ALTERNATIVO,FNC_ST_DESCRICAO) values("
 		sSQL = sSQL & sINT_ST_OPERACAO & ","
