@@ -241,6 +241,7 @@ Friend Class o77BrasilRiskHistorico
             ' Prefixing "0" turns a Null count into 0. For example, a count of 12 becomes "012",
             ' which converts to 12.
             CalcNroRegs = CInt("0" & rst.Fields("TotReg").Value)
+            rst.Close()
         Else
             CR77Lib.oErr.CR_ExibeErros(1019, oSQL.CR_MsgErro & vbNewLine & oSQL.CR_SQLGerado, 16, "Método: CalcNroRegs", 0) 'COM_MensErroTraducao'#1019
         End If
@@ -424,13 +425,14 @@ TrataErro:
 			Exit Sub
 		End If
 		
+		If Not mRst Is Nothing AndAlso mRst.State = ADODB.ObjectStateEnum.adStateOpen Then mRst.Close()
 		mRst = Nothing
 		mRst = New ADODB.Recordset 
 		' Inner joins drop history rows that have no MATRICULA_EXTERNA, PESSOA_FUNC or
 		' BRASIL_RISK_TIPO_RETORNO match. A person with several matches on those tables repeats
 		' the row. Each join is wrapped in parentheses, the nesting Jet/Access SQL needs for
 		' several joins.
-		sSQL = "SELECT BRASIL_RISK_HISTORICO.*, BRASIL_RISK_TIPO_RETORNO.*, mteNroMatrExterno, mteNomeExtenso, pfuDtInicioContrato"
+		sSQL = "SELECT BRASIL_RISK_HISTORICO.*, BRASIL_RISK_TIPO_RETORNO.DenTipoRetorno, BRASIL_RISK_TIPO_RETORNO.Apto, mteNroMatrExterno, mteNomeExtenso, pfuDtInicioContrato"
 		sSQL = sSQL & " FROM "
         sSQL = sSQL & "("
         sSQL = sSQL & "("
@@ -527,6 +529,7 @@ TrataErro:
 	
 	Private Sub Class_Terminate_VB6()
 		On Error Resume Next
+		If Not mRst Is Nothing AndAlso mRst.State = ADODB.ObjectStateEnum.adStateOpen Then mRst.Close()
 		mRst = Nothing
 		mCnx = Nothing
 	End Sub
