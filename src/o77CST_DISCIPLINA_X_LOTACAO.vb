@@ -258,6 +258,7 @@ TrataErro:
         End If
 
         ' Crie o recordset
+        If Not mRst Is Nothing AndAlso mRst.State <> 0 Then mRst.Close()
         mRst = Nothing
         ' The earlier recordset is replaced, so LeProximo after this call walks the new set from
         ' its first row.
@@ -359,8 +360,9 @@ TrataErro:
         ' before the class is destroyed.
         On Error Resume Next
 
-        ' Only the references are dropped; the connection is not closed because it belongs to the
-        ' caller.
+        ' The recordset is closed and the references are dropped; the connection is not closed
+        ' because it belongs to the caller.
+        If Not mRst Is Nothing AndAlso mRst.State <> 0 Then mRst.Close()
         mRst = Nothing
         mCnx = Nothing
 
