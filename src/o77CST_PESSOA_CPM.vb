@@ -397,6 +397,9 @@ Public Sub MontaSet()
     End If
 
     'INICIO LOCAL *******************************************************************
+    If Not mRst Is Nothing Then
+        If (mRst.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mRst.Close()
+    End If
     mRst = Nothing
     mRst = New ADODB.Recordset
 
@@ -524,12 +527,13 @@ Private Sub Class_Initialize_VB6()
 End Sub
 
 ''' <summary>
-''' Only the references are dropped. The connection is not closed and stays with the code that
-''' passed it to BDConexao.
+''' The recordset is closed and the references are dropped. The connection is not closed and
+''' stays with the code that passed it to BDConexao.
 ''' </summary>
 Private Sub Class_Terminate_VB6()
 	
 			On Error Resume Next
+			mRst.Close()
 			mRst = Nothing
 			mCnx = Nothing
 	        
