@@ -287,6 +287,7 @@ Friend Class o77CadPreferencias
 		End If
 		
 		'Fecha e libera o conjunto de registros
+		iAux.Close()
 		iAux = Nothing
 	End Function
 	
