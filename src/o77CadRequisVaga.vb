@@ -217,6 +217,10 @@ L0:
 ' caller sees an empty or partial collection instead of an exception.
 L1:
 		MessageBox.Show(Err.Number & " - " & Err.Description, "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		If Not mDset Is Nothing Then
+			If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+		End If
+		mDset = Nothing
 		Resume L0
 		Resume
 	End Sub
@@ -660,6 +664,8 @@ L1:
 				End With
 			End If
 		End If
+		dSet.Close()
+		dSet = Nothing
 	End Function
 
 	''' <summary>
@@ -696,6 +702,7 @@ L1:
 			BuscaChave = True
 		End If
 
+		dSet.Close()
 		dSet = Nothing
 	End Function
 
@@ -734,6 +741,7 @@ L1:
 			' The vacancy number is read before the DELETE because it is no longer available once
 			' the row is gone.
 			w_copia = 0 & dSet.Fields("NroVaga").Value
+			dSet.Close()
 			dSet = Nothing
 
 			w_sql = "UPDATE CES_QL_VAGA SET Ocupada=%0"
@@ -762,6 +770,9 @@ L1:
 				End If
 			End With
 
+		Else
+			dSet.Close()
+			dSet = Nothing
 		End If
 
 	End Sub
@@ -806,6 +817,7 @@ L1:
 			End If
 		End If
 
+		dSet.Close()
 		dSet = Nothing
 	End Function
 
@@ -848,6 +860,7 @@ L1:
 			TBanco.Retorno4 = "" & dSet.Fields("bcoNomeAgencia").Value
 		End If
 
+		dSet.Close()
 		dSet = Nothing
 		Return TBanco
 	End Function
