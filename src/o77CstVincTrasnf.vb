@@ -181,6 +181,7 @@ Friend Class o77CstVincTrasnf
         End If
 
         ' Crie o recordset
+        If Not mDset Is Nothing AndAlso (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -299,6 +300,7 @@ TrataErro:
 
 SaidaComErro:
         ' The local recordset is released on both the normal and the error path.
+        If Not rst Is Nothing AndAlso (rst.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rst.Close()
         rst = Nothing
         Exit Function
 TrataErro:
@@ -379,11 +381,24 @@ TrataReentrada:
             sSQL = sSQL & "%" & Me.NroFilialDestino & ","
             sSQL = sSQL & "$[" & Me.CodLotacaoDestino & "],"
             sSQL = sSQL & "%" & Me.TransfHabilitada & ")"
+        Else
+            ' Monte a instrução SQL para
+            ' a alteracao
+            sSQL = "UPDATE CST_VINCTRANSF SET"
+            sSQL = sSQL & " TransfHabilitada = %" & Me.TransfHabilitada
+            sSQL = sSQL & " WHERE "
+            sSQL = sSQL & " CodEmpresaOrigem =$[" & Me.CodEmpresaOrigem & "]"
+            sSQL = sSQL & " AND NroFilialOrigem = %" & Me.NroFilialOrigem & ""
+            sSQL = sSQL & " AND CodLotacaoOrigem =$[" & Me.CodLotacaoOrigem & "]"
+            sSQL = sSQL & " AND CodEmpresaDestino =$[" & Me.CodEmpresaDestino & "]"
+            sSQL = sSQL & " AND NroFilialDestino = %" & Me.NroFilialDestino & ""
+            sSQL = sSQL & " AND CodLotacaoDestino =$[" & Me.CodLotacaoDestino & "]"
         End If
 
         With CR77Lib.oSQL
             If Not .CR_Traduz(sSQL, False) Then
                 Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbCrLf & .CR_SQLGerado, 16, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
 
@@ -552,8 +567,10 @@ TrataErro:
     Private Sub Class_Terminate_VB6()
         'libera execucao
         On Error Resume Next
+        If Not mDset Is Nothing AndAlso (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
         mDset = Nothing
-        ' Only references are dropped; the connection belongs to the caller and is not closed.
+        ' Only the connection reference is dropped; the connection belongs to the caller and is
+        ' not closed.
         mCnx = Nothing
     End Sub
 
