@@ -170,6 +170,9 @@ Friend Class o77HistChefias
 		If mTipoBanco = -1 Then
 			Err.Raise(1020, ctObj & "Carrega", , ctErr)
 		End If
+		If Not mDset Is Nothing Then
+			If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+		End If
 		
 		mDset = Nothing
 		
@@ -335,6 +338,7 @@ Erro_MoveDados:
                 BuscaChave = Not rsBuscaChave.EOF
 
                 ' Libera objeto 
+                rsBuscaChave.Close()
                 rsBuscaChave = Nothing
             Else
                 Err.Raise(1019, ctObj & "BuscaChave", .CR_MsgErro & vbNewLine & .CR_SQLGerado, ctErr)
@@ -378,7 +382,7 @@ Erro_MoveDados:
 	
 	'-------------------------------------------------------------------------
 	Public Sub LeProximo()
-		On Error Resume Next
+		On Error GoTo Erro_LeProximo
 		
 		If mDset Is Nothing Then
 			mRetorno = 1
@@ -390,6 +394,10 @@ Erro_MoveDados:
 				sMoveDados()
 			End If
 		End If
+		Exit Sub
+		
+Erro_LeProximo: 
+		mRetorno = 2
 		
 	End Sub
 	
@@ -404,11 +412,15 @@ Erro_MoveDados:
 		
 		mDataAlteracao = ""
 		mCodEmpresaSuperv = ""
+		mSubordinados = New Collection
 		Class_Initialize_VB6()
 	End Sub
 	
 	Private Sub Class_Terminate_VB6()
 		On Error Resume Next
+		If Not mDset Is Nothing Then
+			If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+		End If
 		
 		mDset = Nothing
 		mCnx = Nothing
