@@ -232,9 +232,11 @@ Erro_Exclui:
 
         If Not iRst.EOF Then
             ' Lotacao x sindicato x mao de obra já existentes
+            iRst.Close()
             mRetorno = 15
             Exit Sub
         End If
+        iRst.Close()
         '    '----------------------------------------------------------------------------------------
         iSQL = "INSERT INTO CST_LOTACAO_SINDICATO_MO "
         iSQL = iSQL & "("
@@ -327,6 +329,9 @@ Erro_Inclui:
         End If
 
         ' Libera recordset se já passado
+        If Not mRst Is Nothing Then
+            If (mRst.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mRst.Close()
+        End If
         mRst = Nothing
 
         ' Cria novo recordset
@@ -507,6 +512,9 @@ Erro_MoveDados:
     End Sub
 
     Protected Overridable Overloads Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Not mRst Is Nothing Then
+            If (mRst.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mRst.Close()
+        End If
         Class_Terminate_VB6()
     End Sub
 End Class
