@@ -293,6 +293,7 @@ Friend Class o77PesCandHstSel
 			Exit Sub
 		End If
 		
+		If Not mDset Is Nothing AndAlso mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
 		mDset = Nothing
 		mDset = New ADODB.Recordset
 		sSql = "SELECT * FROM PESSOA_CANDIDATO_HIST_SEL"
@@ -379,6 +380,7 @@ Trata_erro:
 		mBuscaChave = True
 		
 Done: 
+		If Not mDset1 Is Nothing AndAlso mDset1.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset1.Close()
 		mDset1 = Nothing
 		Exit Function
 		
@@ -518,6 +520,7 @@ Grava:
 			mCnx.Execute(oSql.CR_SQLGerado, , -1)
 		Else
 			Dim tmp4 As Short = CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 0)
+			mRetorno = 2
 			Exit Sub
 		End If
 		oSql = Nothing
@@ -752,6 +755,7 @@ Trata_erro:
 		
 		On Error Resume Next
 		
+		If Not mDset Is Nothing AndAlso mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
 		mDset = Nothing
 		mCnx = Nothing
 		
