@@ -108,6 +108,9 @@ Friend Class o77PesCandHstSit
             Exit Sub
         End If
 
+        If Not mDset Is Nothing Then
+            If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+        End If
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -164,6 +167,9 @@ ErrHandler:
             Exit Sub
         End If
 
+        If Not mDset Is Nothing Then
+            If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+        End If
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -241,6 +247,9 @@ ErrHandler:
         mBuscaChave = True
 
 SaiFunc:
+        If Not vRs Is Nothing Then
+            If vRs.State <> ADODB.ObjectStateEnum.adStateClosed Then vRs.Close()
+        End If
         vRs = Nothing
 
         Exit Function
@@ -315,6 +324,7 @@ MontaSQL:
                 mCnx.Execute(.CR_SQLGerado)
             Else
                 oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, vbCritical, "Método: Salva", 0)
+                mRetorno = 2
                 Exit Sub
             End If
         End With
@@ -410,7 +420,7 @@ ErrHandler:
     End Sub
 
     Public Sub LeProximo()
-        On Error Resume Next
+        On Error GoTo ErrHandler
 
         If mDset Is Nothing Then
             mRetorno = 1
@@ -425,6 +435,12 @@ ErrHandler:
         Else
             sMoveDados()
         End If
+
+        Exit Sub
+
+ErrHandler:
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Método: LeProximo", 0)
+        mRetorno = 2
     End Sub
 
     Private Sub Class_Initialize_VB6()
@@ -432,6 +448,9 @@ ErrHandler:
 
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
+        If Not mDset Is Nothing Then
+            If mDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mDset.Close()
+        End If
         mDset = Nothing
         mCnx = Nothing
     End Sub
