@@ -288,6 +288,7 @@ Friend Class o77PesCandTrein
         End If
 
 
+        Call sFechaDset()
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -353,6 +354,7 @@ Aviso:
         End If
 
 
+        Call sFechaDset()
         mDset = Nothing
         mDset = New ADODB.Recordset
 
@@ -447,6 +449,8 @@ Aviso:
         mBuscaChave = True
 
 Sair:
+        On Error Resume Next
+        If Not rs Is Nothing Then rs.Close()
         rs = Nothing
 
         Exit Function
@@ -576,6 +580,7 @@ Monta:
                 Call mCnx.Execute(.CR_SQLGerado)
             Else
                 Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: Salva"), 0)
+                mRetorno = 2
                 Exit Sub
             End If
         End With
@@ -777,6 +782,11 @@ Aviso:
 
         ' Verifica se existe o registro
         Call mDset.MoveNext()
+        If Err.Number <> 0 Then
+            Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: LeProximo"), 0)
+            mRetorno = 2
+            Exit Sub
+        End If
 
         ' Trata o retorno
         If mDset.EOF Then
@@ -820,9 +830,15 @@ Aviso:
 		Class_Initialize_VB6()
 	End Sub
 
+	Private Sub sFechaDset()
+		If mDset Is Nothing Then Exit Sub
+		If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
+	End Sub
+
 	Private Sub Class_Terminate_VB6()
 		'~ Finalizacao da classe
 		On Error Resume Next
+		Call sFechaDset()
 		mDset = Nothing
 		mCnx = Nothing
 	End Sub
