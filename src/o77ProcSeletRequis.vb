@@ -181,6 +181,7 @@ TrataErro:
       mBuscaChave = True
 
 FimBuscaChave:
+      If lDset IsNot Nothing AndAlso lDset.State <> 0 Then lDset.Close()
       lDset = Nothing
       Exit Function
 
@@ -243,6 +244,7 @@ MontaComando:
             mCnx.Execute(.CR_SQLGerado, , -1)
          Else
             Call oErr.CR_ExibeErros(CR_MsgID.CRErr_ErroSQLTraduz, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+            mRetorno = 2
             Exit Sub
          End If
       End With
@@ -259,6 +261,7 @@ MontaComando:
             mCnx.Execute(.CR_SQLGerado, , -1)
          Else
             Call oErr.CR_ExibeErros(CR_MsgID.CRErr_ErroSQLTraduz, .CR_MsgErro & vbNewLine & .CR_SQLGerado, 16, "Método: Salva", 0)
+            mRetorno = 2
             Exit Sub
          End If
       End With
