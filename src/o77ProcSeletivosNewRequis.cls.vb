@@ -531,6 +531,8 @@ Friend Class o77ProcSeletivosNewRequis
                 If Trim(mpslCodEmpresa) <> "" Then
                     mvarSql = mvarSql & " WHERE pslCodEmpresa=?"
                     mvarParams.Add(mpslCodEmpresa)
+                Else
+                    mvarSql = mvarSql & " WHERE 1=1"
                 End If
 
                 If Not mvarTotalSet Then
@@ -589,7 +591,7 @@ Friend Class o77ProcSeletivosNewRequis
                 End If
             Case Else
                 If Trim(mpslCodEmpresa) = "" Then
-                    mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
+                    mvarSql = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
                 Else
                     mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
                     mvarSql = mvarSql & " WHERE pslCodEmpresa=?"
@@ -710,6 +712,8 @@ L0:
                 If Trim(mpslCodEmpresa) <> "" Then
                     mvarSql = mvarSql & " WHERE pslCodEmpresa=?"
                     mvarParams.Add(mpslCodEmpresa)
+                Else
+                    mvarSql = mvarSql & " WHERE 1=1"
                 End If
 
                 If Not mvarTotalSet Then
@@ -756,7 +760,7 @@ L0:
             Case Else
 
                 If Trim(mpslCodEmpresa) = "" Then
-                    mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
+                    mvarSql = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
                 Else
                     mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
                     mvarSql = mvarSql & " WHERE pslCodEmpresa=?"
@@ -808,7 +812,7 @@ L0:
         Else
             sMoveDados()
         End If
-        Return True
+        Return (mvarRetorno = 0)
 
 L0:
 
@@ -841,10 +845,12 @@ L0:
         
         ' ----- Monta o dset
         mvarDset = fExecutaSql(mvarSql, mvarParams)
+        Dim mvarSemRegistro As Boolean = mvarDset.EOF
+        mvarDset.Close()
         ' pModo 1 means insert and needs the key to be absent. Any other value means update and
         ' needs the key to be present. In the wrong case an error is shown and Retorno is set to 2
         ' without writing anything.
-        If mvarDset.EOF Then
+        If mvarSemRegistro Then
             If pModo = 1 Then
                 ' ----- Incluir e não existe
                 mvarExiste = 1
