@@ -139,12 +139,12 @@ Trata_Erro:
                 lNovo = 1
             Else
                 mvarRetorno = 45
-                Exit Sub
+                GoTo Final
             End If
         Else
             If pModo = 1 Then
                 mvarRetorno = 15
-                Exit Sub
+                GoTo Final
             Else
                 lNovo = 0
             End If
