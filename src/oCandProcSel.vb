@@ -179,6 +179,7 @@ Error_Handler:
 		
 		If Not mvarDset Is Nothing Then
 			mvarDset.Close()
+			mvarDset = Nothing
 		End If
 		
 		sSQL = "SELECT * FROM MATRICULA_EXTERNA, RES_PROC_CANDIDATO"
@@ -344,11 +345,11 @@ Error_Handler:
 				nAux = 1
 			Else
 				mvarRetorno = 45
-				Exit Sub
+				GoTo Error_Handler_Exit
 			End If
 		Else
 			mvarRetorno = 15
-			Exit Sub
+			GoTo Error_Handler_Exit
 		End If
 		
 		'define sSQL
