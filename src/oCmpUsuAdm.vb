@@ -41,7 +41,7 @@ Friend Class oCmpUsuAdm
 
         If mvarCn Is Nothing Then
             VB6Methods.MsgBox6("oCmpUsuAdm:Banco de Dados não informado!", MsgBoxStyle.Critical, "Método: MontaSetCmpUsuAdm")
-            mvarRetorno = 2
+            mvarRetornoVcu = 2
             Exit Sub
         End If
 
@@ -49,6 +49,7 @@ Friend Class oCmpUsuAdm
 
         If Not mvarDsetVcu Is Nothing Then
             mvarDsetVcu.Close()
+            mvarDsetVcu = Nothing
         End If
 
         lSQL = "SELECT * FROM CAMPO_USUARIO_ADM WHERE"
@@ -130,7 +131,7 @@ TrataErro:
 TrataErro:
 
         oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: MoveDados")
-        mvarRetorno = 2
+        mvarRetornoVcu = 2
 
 
     End Sub
@@ -358,6 +359,7 @@ TrataErro:
 
         If Not mvarDset Is Nothing Then
             mvarDset.Close()
+            mvarDset = Nothing
         End If
 
         lSQL = "SELECT * FROM ESTRUT_CAMPO_USUARIO order by ecuUsuNroSeql ASC"
@@ -402,12 +404,12 @@ TrataErro:
                 lInsere = 1
             Else
                 mvarRetorno = 45
-                Exit Sub
+                GoTo Finaliza
             End If
         Else
             If pModo = 1 Then ' Inclusao
                 mvarRetorno = 15
-                Exit Sub
+                GoTo Finaliza
             Else
                 lInsere = 0
             End If
