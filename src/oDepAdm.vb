@@ -312,15 +312,16 @@ TrataErro:
       mvarRetorno = 2
       Exit Sub
     End If
-    ' The recordset field is dropped here and replaced by the new query result.
+    ' The recordset field is closed and dropped here and replaced by the new query result.
     On Error GoTo TrataErro
+    If mvarDset IsNot Nothing AndAlso (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
     mvarDset = Nothing
     If mvarTipoBanco = 0 Then
       'Estrutura SQL 89
-      xSql = "SELECT * FROM  DEPENDENTE_ADM,TIPO_DEPEND,TIPBENEF,"
-      xSql = xSql & " DEPENDENTE_ADM INNER JOIN TIPO_DEPEND ON"
-      xSql = xSql & "  DEPENDENTE_ADM.dpaTipoDepend=TIPO_DEPEND.tdpTipoDepend,"
-      xSql = xSql & " DEPENDENTE_ADM LEFT JOIN TIPBENEF ON"
+      xSql = "SELECT * FROM  (DEPENDENTE_ADM"
+      xSql = xSql & " INNER JOIN TIPO_DEPEND ON"
+      xSql = xSql & "  DEPENDENTE_ADM.dpaTipoDepend=TIPO_DEPEND.tdpTipoDepend)"
+      xSql = xSql & " LEFT JOIN TIPBENEF ON"
       xSql = xSql & "  DEPENDENTE_ADM.dpaTipoBeneficiario=TIPBENEF.cadCoddetAssunto"
       xSql = xSql & " WHERE dpaCodPrecad = " & mdpaCodPreCad
     ElseIf mvarTipoBanco = 1 Then
