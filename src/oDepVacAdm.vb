@@ -277,6 +277,7 @@ TrataErro:
         End If
 
         Call mvarCn.Execute(vcCommand, , -1)
+        mvarChaveExiste = True
 
         mvarRetorno = 0
 
