@@ -33,7 +33,7 @@ Friend Class oExMedAdm
 		' an Integer and goes in unquoted.
 		strSQL = strSQL & " AND epaCodExameMedico='" & Replace(mepaCodExameMedico, "'", "''") & "'"
 		rsObserv = mvarCn.Execute(strSQL, , 0)
-		If Not rsObserv.EOF Then GetObserv = rsObserv.Fields("epaObservacao").Value
+		If Not rsObserv.EOF AndAlso Not IsDBNull(rsObserv.Fields("epaObservacao").Value) Then GetObserv = rsObserv.Fields("epaObservacao").Value
 		
 fim_funcao:
 		If Not rsObserv Is Nothing Then rsObserv.Close()
@@ -57,6 +57,7 @@ TrataErro:
 			CodPreCad = mepaCodPreCad
 		End Get
 		Set(ByVal Value As Integer)
+			If Value <> mepaCodPreCad Then mvarBuscaChave = False
 			mepaCodPreCad = Value
 		End Set
 	End Property
@@ -66,6 +67,7 @@ TrataErro:
 			CodExameMedico = mepaCodExameMedico
 		End Get
 		Set(ByVal Value As String)
+			If Value <> mepaCodExameMedico Then mvarBuscaChave = False
 			mepaCodExameMedico = Value
 		End Set
 	End Property
@@ -75,6 +77,7 @@ TrataErro:
 			DataExame = mepaDataExame
 		End Get
 		Set(ByVal Value As String)
+			If Value <> mepaDataExame Then mvarBuscaChave = False
 			mepaDataExame = Value
 		End Set
 	End Property
@@ -224,8 +227,8 @@ TrataErro:
 	''' </summary>
 	Public Sub Salva(ByVal pModo As Short)
 		Dim strSQL As String = ""
-		' mvarBuscaChave is set only by a successful BuscaChave and is not cleared here, so the
-		' key found earlier is still used if the properties change before Salva.
+		' mvarBuscaChave is set only by a successful BuscaChave and is cleared when a key
+		' property changes, so BuscaChave must run again for a new key.
 		If mvarBuscaChave = False Then
 			VBLibrary.VB6Methods.MsgBox6("oExaMedPess:Método BuscaChave não executado!", MsgBoxStyle.Critical, "Método: Salva")
 			mvarRetorno = 2
@@ -285,6 +288,7 @@ TrataErro:
 		' Realiza o Insert/Update da EXAME_MEDICO_PESSOA_ADM
 		
 		mvarCn.Execute(strSQL)
+		If iExecut = 1 Then mvarChaveExiste = True
 		mvarRetorno = 0
 		
 fim_funcao:
