@@ -143,6 +143,7 @@ Friend Class oHist_Substituicao
         oSQL = Nothing
         '10115
         CalcNroRegs = registros.Fields("c").Value
+        registros.Close()
         '10120
 L0:
         registros = Nothing
@@ -176,6 +177,7 @@ L1:
         oSQL = CR77Lib.oSQL
         If oSQL.CR_Traduz(sSQL, False) = False Then
             CR77Lib.oErr.CR_ExibeErros(1019, oSQL.CR_MsgErro & vbNewLine & oSQL.CR_SQLGerado, MsgBoxStyle.Critical, "Método: Edita", 0)
+            mRetorno = 2
             '10055
             GoTo L0
             '10060
@@ -273,6 +275,7 @@ L1:
         oSQL = CR77Lib.oSQL
         If oSQL.CR_Traduz(sSQL, False) = False Then
             CR77Lib.oErr.CR_ExibeErros(1019, oSQL.CR_MsgErro & vbNewLine & oSQL.CR_SQLGerado, MsgBoxStyle.Critical, "Método: Inclui", 0)
+            mRetorno = 2
             '10125
             GoTo L0
             '10130
@@ -354,6 +357,9 @@ L1:
             '10025
         End If
         '10030
+        If Not mDset Is Nothing Then
+            If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
+        End If
         mDset = Nothing
         '10035
         mDset = New ADODB.Recordset
@@ -475,11 +481,13 @@ L1:
         '10115
         If registros.EOF Then
             '10120
+            registros.Close()
             GoTo L0
             '10125
         Else
             '10130
             VerificaReferenciaCircular = True
+            registros.Close()
         End If
 L0:
 
@@ -531,6 +539,7 @@ L1:
         Else
             VerificaSubstituido = 0
         End If
+        registros.Close()
 L0:
         '10130
         Exit Function
