@@ -150,6 +150,10 @@ Saida:
 		
 		With oSQL
 			If .CR_Traduz(sSQL, False) Then
+				If Not mvarDset Is Nothing Then
+					mvarDset.Close()
+					mvarDset = Nothing
+				End If
 				mvarDset = HSIS.BDConexao.Execute(.CR_SQLGerado, , 0)
 				
 			Else 
