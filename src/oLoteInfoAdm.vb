@@ -1382,10 +1382,10 @@ TrataErro:
             mliaDiasVlTransp = mvarDset.Fields("liaDiasVlTransp").Value
         End If
         iLinha = 50
-        ' A NULL supervisor loads as 0, not -1, so saving the loaded object again writes 0 into
+        ' A NULL supervisor loads as -1, so saving the loaded object again writes NULL into
         ' the column.
         If IsDBNull(mvarDset.Fields("liaCodPessoaSuperv").Value) Then
-            mliaCodPessoaSuperv = 0
+            mliaCodPessoaSuperv = -1
         Else
             mliaCodPessoaSuperv = mvarDset.Fields("liaCodPessoaSuperv").Value
         End If
