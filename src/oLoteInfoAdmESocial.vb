@@ -1003,7 +1003,7 @@ TrataErro:
             lstr = lstr & "'" & fAspas(mliaCodCargo) & "',"
             lstr = lstr & mliaIdEnqTab & ","
             lstr = lstr & "'" & fAspas(mliaCodTabSalarial) & "',"
-            If IsDBNull(mliaDtVigTabSal) Then
+            If Trim(mliaDtVigTabSal) = "" Then
                 lstr = lstr & "NULL,"
             Else
                 lstr = lstr & CR_FormatDataEdit(mliaDtVigTabSal, mvarTipoBanco, vbNullString) & ","
@@ -1023,7 +1023,7 @@ TrataErro:
             lstr = lstr & "'" & fAspas(mliaCodMaoObra) & "',"
             lstr = lstr & "'" & fAspas(mliaCodBancoPgto) & "',"
 
-            ' On insert only a blank start date becomes NULL. Trim turns a Nothing string into an
+            ' On insert a blank date becomes NULL. Trim turns a Nothing string into an
             ' empty one, so a start date that was never set or loaded also gives NULL. Any other
             ' text goes to CR_FormatDataEdit as it stands.
             If Trim(mliaDtInicioContrato) = "" Then
@@ -1031,7 +1031,7 @@ TrataErro:
             Else
                 lstr = lstr & CR_FormatDataEdit(mliaDtInicioContrato, mvarTipoBanco, vbNullString) & ","
             End If
-            If IsDBNull(mliaDtTerminoContrato) Then
+            If Trim(mliaDtTerminoContrato) = "" Then
                 lstr = lstr & "NULL,"
             Else
                 lstr = lstr & CR_FormatDataEdit(mliaDtTerminoContrato, mvarTipoBanco, vbNullString) & ","
@@ -1083,7 +1083,7 @@ TrataErro:
             Else
                 lstr = lstr & lCodPessoaSuperv & ","
                 lstr = lstr & "'" & fAspas(mliaTipoBeneficiario) & "',"
-                If IsDBNull(mliaDtTermProrrogContr) Then
+                If Trim(mliaDtTermProrrogContr) = "" Then
                     lstr = lstr & "NULL,"
                 Else
                     lstr = lstr & CR_FormatDataEdit(mliaDtTermProrrogContr, mvarTipoBanco, vbNullString) & ","
@@ -1650,11 +1650,10 @@ TrataErro:
         End If
 
         lPasso = 50
-        ' A NULL supervisor comes back as 0, not -1. Saving a loaded record without touching
-        ' CodPessoaSuperv therefore writes 0 where the row held NULL; only -1 is written back as
-        ' NULL.
+        ' A NULL supervisor comes back as -1, so saving a loaded record without touching
+        ' CodPessoaSuperv writes NULL back.
         If IsDBNull(mvarDset.Fields("liaCodPessoaSuperv").Value) Then
-            mliaCodPessoaSuperv = 0
+            mliaCodPessoaSuperv = -1
         Else
             mliaCodPessoaSuperv = mvarDset.Fields("liaCodPessoaSuperv").Value
         End If
