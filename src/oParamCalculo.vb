@@ -221,7 +221,10 @@ Friend Class oParamCalculo
 			On Error GoTo L0
 10035:
 			' Closing the previous set lets MontaSet be called again on the same object.
-			If Not mvarDset Is Nothing Then mvarDset.Close()
+			If Not mvarDset Is Nothing Then
+				mvarDset.Close()
+				mvarDset = Nothing
+			End If
 10040:
 			vSQL = "SELECT * "
 10045:
