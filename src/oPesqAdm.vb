@@ -11,7 +11,7 @@ Friend Class oPesqAdm
     Implements IDisposable
     
     ''' <summary>
-    ''' BuscaChave sets this flag and Salva reads it. Salva refuses to run until a BuscaChave call
+    ''' BuscaChave sets this flag; Salva reads it and sets it after an insert. Salva refuses to run until a BuscaChave call
     ''' has finished without error.
     ''' </summary>
     Private mvarChaveExiste As Boolean = False
@@ -325,7 +325,7 @@ Trata_Erro:
 
         '------------------------------------------'
         On Error GoTo Trata_Erro
-        ' The decision uses the flag left by the last BuscaChave, not a fresh query. Changing
+        ' The decision uses the flag left by the last BuscaChave or insert, not a fresh query. Changing
         ' TpPesq or Campo after BuscaChave is therefore not rechecked.
         If Not mvarChaveExiste Then  'Se a chave n existe, so podera inserir
             If pModo = 1 Then
@@ -378,6 +378,7 @@ Trata_Erro:
 
         '--------------------------------------------'
         mvarCn.Execute(mSQL)
+        mvarChaveExiste = True
         mvarRetorno = 0
 
 PROC_END:
@@ -406,7 +407,7 @@ Trata_Erro:
         On Error GoTo Trata_Erro
         mSQL = ""
         '------------------------------------------------------'
-        mvarDset = mvarCn.Execute(mSQL)
+        mSet = mvarCn.Execute(mSQL)
         '------------------------------------------------------'
         If mSet.EOF Then ' Zero
             CalcNroRegs = 0
