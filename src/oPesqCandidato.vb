@@ -177,6 +177,7 @@ Trata_Erro:
         ' inicializa o dataset
         If Not (mvarDset Is Nothing) Then
             mvarDset.Close()
+            mvarDset = Nothing
         End If
         '-Troca "Parametro(s)" do CabecSQL por valor(es)
         mSQL = "SELECT * FROM PESQ_CAND "
@@ -241,12 +242,12 @@ Trata_Erro:
                 mInsert = 1
             Else
                 mvarRetorno = 45
-                Exit Sub
+                GoTo PROC_END
             End If
         Else 'Se existe chave primária do registro no banco
             If pModo = 1 Then
                 mvarRetorno = 15
-                Exit Sub
+                GoTo PROC_END
             Else
                 mInsert = 0
             End If
