@@ -282,6 +282,7 @@ Friend Class oPesqColDupl
 		
 		mvarDsetC = mvarCn.Execute(mObjSql, , 0)
 		If mvarDsetC.EOF Then
+			mpffDtRescisao = ""
 			mvarRetorno = 1
 			Exit Sub
 		End If
@@ -657,6 +658,11 @@ MoveDadosErr1:
 			mvarDset.Close()
 		End If
 		mvarDset = Nothing
+		
+		If Not mvarDsetC Is Nothing Then
+			mvarDsetC.Close()
+		End If
+		mvarDsetC = Nothing
 		
 	End Sub
 	
