@@ -1313,6 +1313,7 @@ L1:
             wSQL = wSQL & "pcaCracha,"
             wSQL = wSQL & "pcaAutorizDirigir,"
             wSQL = wSQL & "pcaDataLibCracha,"
+            wSQL = wSQL & "pcaDataEntrFuncArea,"
             wSQL = wSQL & "pcaDataProtocoloIF,"
             wSQL = wSQL & "pcaDataAssinContr,"
             ' The ObservacaoSolic1 to 10 properties are stored in the columns
@@ -1477,6 +1478,11 @@ L1:
                 wSQL = wSQL & "NULL,"
             Else
                 wSQL = wSQL & CR_FormatDataEdit(mpcaDataLibCracha, mvarTipoBanco, "") & ","
+            End If
+            If Not IsDate6(mpcaDataEntrFuncArea) Then
+                wSQL = wSQL & "NULL,"
+            Else
+                wSQL = wSQL & CR_FormatDataEdit(mpcaDataEntrFuncArea, mvarTipoBanco, "") & ","
             End If
 
             If Not IsDate6(mpcaDataProtocoloIF) Then
