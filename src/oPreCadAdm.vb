@@ -186,6 +186,9 @@ Friend Class oPreCadAdm
             Exit Sub
         Else
             On Error GoTo Trata_Erro
+            If Not mvarDset Is Nothing Then
+                If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+            End If
             mvarDset = Nothing
             mvarDset = New ADODB.Recordset
 
@@ -273,6 +276,9 @@ Trata_Erro:
             mvarRetorno = 2
             Exit Sub
         Else
+            If Not mvarDset Is Nothing Then
+                If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+            End If
             mvarDset = Nothing
             mvarDset = New ADODB.Recordset
 
@@ -325,7 +331,7 @@ Trata_Erro:
                 If mvarTipoBanco = 0 Then
                     vSQL = vSQL & " AND prcNomeExtenso like '" & Replace(UCase(pArg), "'", "''") & "*'"
                 Else
-                    vSQL = vSQL & " AND UPPER(prcNomeExtenso)  like '*" & Replace(UCase(pArg), "'", "''") & "*'"
+                    vSQL = vSQL & " AND UPPER(prcNomeExtenso)  like '%" & Replace(UCase(pArg), "'", "''") & "%'"
                 End If
             End If
             If mvarOrdemSet = 1 Then
@@ -1945,8 +1951,8 @@ Trata_Erro2:
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcNomeExtenso) & "',"
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcNomeReduzido) & "',"
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcEndRua) & "',"
-                vSQL = vSQL & "'" & mprcEndNumero & "',"
-                vSQL = vSQL & "'" & mprcEndComplem & "',"
+                vSQL = vSQL & "'" & Replace(mprcEndNumero, "'", "''") & "',"
+                vSQL = vSQL & "'" & Replace(mprcEndComplem, "'", "''") & "',"
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcEndBairro) & "',"
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcEndCidade) & "',"
                 vSQL = vSQL & "'" & mprcEndEstado & "',"
@@ -2108,7 +2114,7 @@ Trata_Erro2:
                 vSQL = vSQL & mprcNivelSalarial & ","
                 vSQL = vSQL & "'" & mprcCodClasse & "',"
                 vSQL = vSQL & CR77Lib.oLib.CR_DesformatVlr(mprcValorSalario) & ","
-                vSQL = vSQL & "'" & mprcMotivoHistSalario & "',"
+                vSQL = vSQL & "'" & Replace(mprcMotivoHistSalario, "'", "''") & "',"
                 vSQL = vSQL & "'" & mprcCodHorario & "',"
                 vSQL = vSQL & mprcNroRegistro & ","
                 vSQL = vSQL & "'" & mprcNroChapeira & "',"
@@ -2178,7 +2184,7 @@ Trata_Erro2:
                 vSQL = vSQL & mprcCodGRPS & ","
                 vSQL = vSQL & "'" & mprcCategTrab & "',"
                 vSQL = vSQL & "'" & mprcClasseContrib & "',"
-                vSQL = vSQL & "'" & mprcOcorrencia & "',"
+                vSQL = vSQL & "'" & Replace(mprcOcorrencia, "'", "''") & "',"
                 vSQL = vSQL & "'" & CR77Lib.oLib.CR_fCheckTexto(mprcObservacao) & "',"
                 If IsDBNull(mprcCodPessoaSuperv) Then
                     vCodSupervisor = "NULL"
@@ -2199,8 +2205,8 @@ Trata_Erro2:
                 vSQL = vSQL & "prcNomeExtenso ='" & CR77Lib.oLib.CR_fCheckTexto(mprcNomeExtenso) & "',"
                 vSQL = vSQL & "prcNomeReduzido ='" & CR77Lib.oLib.CR_fCheckTexto(mprcNomeReduzido) & "',"
                 vSQL = vSQL & "prcEndRua ='" & CR77Lib.oLib.CR_fCheckTexto(mprcEndRua) & "',"
-                vSQL = vSQL & "prcEndNumero ='" & mprcEndNumero & "',"
-                vSQL = vSQL & "prcEndComplem ='" & mprcEndComplem & "',"
+                vSQL = vSQL & "prcEndNumero ='" & Replace(mprcEndNumero, "'", "''") & "',"
+                vSQL = vSQL & "prcEndComplem ='" & Replace(mprcEndComplem, "'", "''") & "',"
                 vSQL = vSQL & "prcEndBairro ='" & CR77Lib.oLib.CR_fCheckTexto(mprcEndBairro) & "',"
                 vSQL = vSQL & "prcEndCidade ='" & CR77Lib.oLib.CR_fCheckTexto(mprcEndCidade) & "',"
                 vSQL = vSQL & "prcEndEstado ='" & mprcEndEstado & "',"
@@ -2357,7 +2363,7 @@ Trata_Erro2:
                 vSQL = vSQL & "prcNivelSalarial = " & mprcNivelSalarial & ","
                 vSQL = vSQL & "prcCodClasse = '" & mprcCodClasse & "',"
                 vSQL = vSQL & "prcValorSalario = " & CR77Lib.oLib.CR_DesformatVlr(mprcValorSalario) & ","
-                vSQL = vSQL & "prcMotivoHistSalario ='" & mprcMotivoHistSalario & "',"
+                vSQL = vSQL & "prcMotivoHistSalario ='" & Replace(mprcMotivoHistSalario, "'", "''") & "',"
                 vSQL = vSQL & "prcCodHorario = '" & mprcCodHorario & "',"
                 vSQL = vSQL & "prcNroRegistro = " & mprcNroRegistro & ","
                 vSQL = vSQL & "prcNroChapeira ='" & mprcNroChapeira & "',"
@@ -2395,6 +2401,7 @@ Trata_Erro2:
 
             If pTipo = 0 Or pTipo = 4 Then
                 'Historico 2
+                vSQL = vSQL & "prcCodPessoaAnt = " & mprcCodPessoaAnt & ","
                 vSQL = vSQL & "prcCodBancoPgto ='" & mprcCodBancoPgto & "',"
                 vSQL = vSQL & "prcNroDigCCorrente ='" & mprcNroDigCCorrente & "',"
                 vSQL = vSQL & "prcTipoSalario ='" & mprcTipoSalario & "',"
@@ -2421,7 +2428,7 @@ Trata_Erro2:
                 vSQL = vSQL & "prcCodGRPS = " & mprcCodGRPS & ","
                 vSQL = vSQL & "prcCategTrab ='" & mprcCategTrab & "',"
                 vSQL = vSQL & "prcClasseContrib ='" & mprcClasseContrib & "',"
-                vSQL = vSQL & "prcOcorrencia ='" & mprcOcorrencia & "',"
+                vSQL = vSQL & "prcOcorrencia ='" & Replace(mprcOcorrencia, "'", "''") & "',"
                 vSQL = vSQL & "prcObservacao ='" & CR77Lib.oLib.CR_fCheckTexto(mprcObservacao) & "',"
                 If IsDBNull(mprcCodPessoaSuperv) Then
                     vCodSupervisor = "NULL"
@@ -3123,7 +3130,7 @@ Trata_Erro:
             mprcObservacao = mvarDset.Fields("prcObservacao").Value
         End If
         If IsDBNull(mvarDset.Fields("prcCodPessoaSuperv").Value) Then
-            mprcCodPessoaSuperv = 0
+            mprcCodPessoaSuperv = -1
         Else
             mprcCodPessoaSuperv = mvarDset.Fields("prcCodPessoaSuperv").Value
         End If
