@@ -161,6 +161,7 @@ Friend Class oResIdentAtrib
 		
 		' Closes any earlier result so that calling MontaSet again starts a new pass.
 		If Not mvarDset Is Nothing Then mvarDset.Close()
+		mvarDset = Nothing
 		mvarSQL = "SELECT *"
 		mvarSQL = mvarSQL & " FROM RES_IDENT_ATR,TRN_ATRIBUTO"
 		' Single quotes are doubled so a value such as O'Neil stays inside the SQL literal.
@@ -212,7 +213,7 @@ TrataErro:
 		If mvarRsInc.EOF Then
 			If pModo <> 1 Then
 				mvarRetorno = 45
-				Exit Sub
+				GoTo BDFim
 			Else
 				BSqlInc = 1
 			End If
@@ -221,7 +222,7 @@ TrataErro:
 				BSqlInc = 0
 			Else
 				mvarRetorno = 15
-				Exit Sub
+				GoTo BDFim
 			End If
 		End If
 				
