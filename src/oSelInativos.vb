@@ -90,6 +90,9 @@ Friend Class oSelInativos
 		End If
 		
 		On Error GoTo Err_Renamed
+		If Not mvarDset Is Nothing Then
+			If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
+		End If
 		mvarDset = mvarCn.Execute(pSql)
 		
 		Call sMoveDadosSelColet(pTipo)
