@@ -31,8 +31,8 @@ Partial Friend Class sCadBasico
 
                 'desabilita o campo
                 sLimpaMasc()
-                ' Clears txCampo 1 to 58 only. Index 0 and 59 to 66 keep their text here.
-                For lngIndex = 1 To 58
+                ' Clears txCampo 1 to 66. Index 0 keeps the name Form_Load set from P_colNomePessoa.
+                For lngIndex = 1 To 66
                     txCampo.Item(lngIndex).Text = ""
                 Next lngIndex
 
@@ -126,6 +126,7 @@ Partial Friend Class sCadBasico
             ' ERRO AO ABRIR TP. PESSOA
             lngIndex = oErr.CR_Msg(45, vbCritical, "Tipo de Pessoa")
             Me.MousePointer = vbDefault
+            lfLoading = False
             Exit Sub
         End If
 
@@ -201,9 +202,9 @@ Partial Friend Class sCadBasico
         Me.txCampo.Item(5).Text = "" & Me.COL_ds.Fields("prcNacionalidade").Value
         Me.txCampo.Item(6).Text = "" & Me.COL_ds.Fields("prcGrauInstrucao").Value
 
-        Me.lblEstCiv.Caption = Me.COL_ds.Fields("ECV").Value
-        Me.lblNacion.Caption = Me.COL_ds.Fields("NAC").Value
-        Me.lblGrauInstr.Caption = Me.COL_ds.Fields("GRI").Value
+        Me.lblEstCiv.Caption = "" & Me.COL_ds.Fields("ECV").Value
+        Me.lblNacion.Caption = "" & Me.COL_ds.Fields("NAC").Value
+        Me.lblGrauInstr.Caption = "" & Me.COL_ds.Fields("GRI").Value
 
         ' Only "0" selects option 1. Any other value selects option 0.
         If Me.COL_ds.Fields("prcSexo").Value = "0" Then
@@ -357,6 +358,7 @@ Partial Friend Class sCadBasico
 
 TrataExit:
         Me.MousePointer = vbDefault
+        lfLoading = False
         Exit Sub
 
 TrataErro:
