@@ -59,8 +59,8 @@ Partial Friend Class sCadBasico
 					End If
 				End If
 
-				' Once the password is accepted, the text box holds the encrypted value from here
-				' on, even if a later check exits.
+				' The password is only checked here. It is encrypted into the text box after every
+				' later check has passed.
 				If AlterouSenha Then
 					If Trim(txUsrID.Text) <> "" Then
 						If Trim(txUsrPwd.Text) = "" Then
@@ -72,8 +72,6 @@ Partial Friend Class sCadBasico
 								lfRtn = oErr.CR_Msg(520, 16, "Salva")
 								sSetFocusIdent(1)
 								Exit Sub
-							Else
-								txUsrPwd.Text = oLogin.CR_EncriptaSenha(txUsrPwd.Text)
 							End If
 						End If
 					Else
@@ -526,6 +524,12 @@ Partial Friend Class sCadBasico
 					End If
 
 				End If
+				If AlterouSenha Then
+					txUsrPwd.Text = oLogin.CR_EncriptaSenha(txUsrPwd.Text)
+					' The text change above sets the flag again; it is cleared so that a later save does
+					' not encrypt the encrypted value once more.
+					AlterouSenha = False
+				End If
 				' Transactions are opened only when BDClasse is not 2. When it is 2, each write
 				' stands on its own and ResumeTrans has nothing to undo.
 				If CR77LibLogin.HSIS.BDClasse <> 2 Then CR77LibLogin.HSIS.BDConexao.BeginTrans()
@@ -578,6 +582,10 @@ Trata_Erro:
 		' A handler result of 5 resumes at the statement after the failing one. That path skips
 		' both the rollback and the cursor reset.
 		If lfRtn = 5 Then Resume Next
+		If lTpSaida Then
+			If CR77LibLogin.HSIS.BDClasse <> 2 Then CR77LibLogin.HSIS.BDConexao.RollbackTrans()
+		End If
+		lTpSaida = 0
 		MousePointer = VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
 
