@@ -77,7 +77,7 @@ Partial Class sCadFunc
         ' The company test sits in the ON clause rather than WHERE, so an employee with no
         ' matching role still comes back with null role columns. A null CodEmpresa matches any
         ' company. Quotes in P_EmpCargo are doubled to keep the literal intact.
-        Sql = Sql & "LEFT OUTER JOIN `CARGO` CARGO ON (PESSOA_FIS_FUNC.`pffCodCargo` = CES_CARGO.`CodCargo` AND (CES_CARGO.`CodEmpresa` Is Null OR CES_CARGO.`CodEmpresa`='" & Replace(P_EmpCargo, "'", "''") & "')))"
+        Sql = Sql & "LEFT OUTER JOIN `CARGO` CES_CARGO ON (PESSOA_FIS_FUNC.`pffCodCargo` = CES_CARGO.`CodCargo` AND (CES_CARGO.`CodEmpresa` Is Null OR CES_CARGO.`CodEmpresa`='" & Replace(P_EmpCargo, "'", "''") & "')))"
         Sql = Sql & "LEFT OUTER JOIN `CAUSARES` CAUSARES ON PESSOA_FIS_FUNC.`pffCausaResc` = CAUSARES.`cadCodDetAssunto`)"
         Sql = Sql & "LEFT OUTER JOIN `CARGOSIN` CARGOSIN ON PESSOA_FIS_FUNC.`pffCodCargoSindic` = CARGOSIN.`cadCodDetAssunto`)"
         Sql = Sql & "LEFT OUTER JOIN `FGCAURES` FGCAURES ON PESSOA_FIS_FUNC.`pffFGTSCausaResc` = FGCAURES.`cadCodDetAssunto`)"
