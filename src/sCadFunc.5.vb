@@ -496,6 +496,9 @@ L999:
 		' crCodigo is the default. Cases that set crTabela also supply their own columns, filter
 		' and ORDER BY clauses.
 		PL1.Tipo = CRPLst80.crEnumTipoPickList.crCodigo
+		PL1.Campo3 = ""
+		PL1.Campo4 = ""
+		PL1.TituloCol3 = ""
 		
 		PL1.Indice = Index
 		
