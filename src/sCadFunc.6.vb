@@ -318,7 +318,7 @@ L1:
 
         'Verifica se determinados campos estão preenchidos
 
-        If IsDBNull(PFU_ds.Fields("prcCodLotacao").Value) = False Then
+        If Not PFU_ds.EOF AndAlso IsDBNull(PFU_ds.Fields("prcCodLotacao").Value) = False Then
             If Trim(CStr(PFU_ds.Fields("prcCodLotacao").Value)) <> "" Then
                 lfLotacVz = False
             Else
@@ -328,7 +328,7 @@ L1:
             lfLotacVz = True
         End If
 
-        If IsDBNull(PFU_ds.Fields("prcTipoSalario").Value) = False Then
+        If Not PFU_ds.EOF AndAlso IsDBNull(PFU_ds.Fields("prcTipoSalario").Value) = False Then
             If Trim(CStr(PFU_ds.Fields("prcTipoSalario").Value)) <> "" Then
                 lfTpSalVz = False
             Else
@@ -338,7 +338,7 @@ L1:
             lfTpSalVz = True
         End If
 
-        If IsDBNull(PFU_ds.Fields("prcCodRecebimento").Value) = False Then
+        If Not PFU_ds.EOF AndAlso IsDBNull(PFU_ds.Fields("prcCodRecebimento").Value) = False Then
             If Trim(CStr(PFU_ds.Fields("prcCodRecebimento").Value)) <> "" Then
                 lfCodRecVz = False
             Else
@@ -357,7 +357,7 @@ L1:
         S_ZenbeTra.sCodLote = ""
 
         ' A null or blank batch code leaves sCodLote empty, which skips the batch copy.
-        If IsDBNull(PFU_ds.Fields("prcCodLote").Value) = False Then
+        If Not PFU_ds.EOF AndAlso IsDBNull(PFU_ds.Fields("prcCodLote").Value) = False Then
             If Trim(CStr(PFU_ds.Fields("prcCodLote").Value)) <> "" Then
                 S_ZenbeTra.sCodLote = PFU_ds.Fields("prcCodLote").Value
             End If
@@ -604,7 +604,7 @@ L1:
         grCua.SelectionMode = VBLibrary.MSFlexGridLib.SelectionModeSettings.flexSelectionByRow
         grCua.FixedCols = 0
         grCua.Cols = 3
-        grCua.Rows = CInt(grCot.Height / 230)
+        grCua.Rows = CInt(grCua.Height / 230)
 
         grCua.set_FixedAlignment(0, VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom)
         grCua.set_FixedAlignment(1, VBLibrary.MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom)
