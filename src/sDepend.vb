@@ -74,6 +74,7 @@ Friend Class sDepend
 					.Text = CStr(Me.oDepAdm.NroDepend)
 					If Me.oDepAdm.DataNascDep = "" Then
 						liIdadeLimite = 0
+						ldDtNasc = ""
 					Else
 						ldDtNasc = Me.oDepAdm.DataNascDep
 					End If
@@ -808,10 +809,9 @@ TrataErro:
 	Private Sub Form_QueryUnload(ByRef Cancel As Short, ByRef UnloadMode As Short) Handles MyBase.QueryUnload
 		
 		If lfModoEdicao Or lfAlterou Then
-			' The unload is cancelled only when the user answers Yes to message 202.
-			If CR77Lib.oErr.CR_Msg(202, 64, "Encerramento") = System.Windows.Forms.DialogResult.Yes Then
-				Cancel = True
-			End If
+			' Message 202 is shown and the unload is cancelled while edits are pending.
+			CR77Lib.oErr.CR_Msg(202, 64, "Encerramento")
+			Cancel = True
 		End If
 		
 	End Sub
