@@ -91,9 +91,9 @@ Partial Friend Class sExmPess
         ' The buttons were reset before this question, so answering No still leaves Exclui
         ' disabled and Inclui enabled.
         If oErr.CR_Msg(12, 292, "Exclusão") = MsgBoxResult.Yes Then
-            ' From here errors are skipped without a message, and the pointer is still restored at
+            ' From here errors are reported with a message, and the pointer is still restored at
             ' the end.
-            On Error Resume Next
+            On Error GoTo TrataErro
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
             With grCot
                 ' The delete key is the pre-registration code plus the exam code and date of the
@@ -115,6 +115,11 @@ Partial Friend Class sExmPess
             End With
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
         End If
+        Exit Sub
+
+TrataErro:
+        oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exclusão")
+        Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub
 
     Private Sub cmdImprime_Click() Handles cmdImprime.Click
