@@ -162,6 +162,9 @@ Friend Class sGratPess
 
     Private Sub txCodTab_Change() Handles txCodTab.Change
 
+        txCodGratif.Text = ""
+        txDenom.Text = ""
+        txValor.Text = ""
         If txCodTab.Text = "" Then
             cmdPList(1).Enabled = False
         End If
