@@ -47,7 +47,7 @@ Partial Friend Class sIniSafra
             cmdPlist(2).SetFocus()
             Exit Sub
         End If
-        If txMatricInicio.Text > txMatricFinal.Text Then
+        If Val(txMatricInicio.Text) > Val(txMatricFinal.Text) Then
             MsgBox6("Pré-Cadastro Inicial deve ser menor ou igual que Pré-Cadastro Final", VB.MsgBoxStyle.Information, "Critica")
             cmdPlist(2).SetFocus()
             Exit Sub
@@ -99,7 +99,7 @@ Partial Friend Class sIniSafra
                 Exit Sub
             End If
         End If
-        If txeDataNova.Text = "" And Not IsDate6(txeDataNova.FormattedText) Then
+        If txeDataNova.Text = "" Or Not IsDate6(txeDataNova.FormattedText) Then
             Ret = oErr.CR_Msg(22, vbInformation, "Crítica")
             txeDataNova.SetFocus()
             Exit Sub
