@@ -41,7 +41,7 @@ Partial Friend Class sLoteInfoAdm
             Sql = Sql & "LOTE_INFO_ADM "
             Sql = Sql & "INNER JOIN FILIAL ON (LOTE_INFO_ADM.liaNroFilial = FILIAL.filNroFilial) AND (LOTE_INFO_ADM.liaCodEmpresa = FILIAL.filCodEmpresa)) "
             Sql = Sql & "INNER JOIN EMPRESA ON FILIAL.filCodEmpresa = EMPRESA.empCodEmpresa)"
-            Sql = Sql & "INNER JOIN TIPO_PESSOA ON LOTE_INFO_ADM.liaTipoPessoa = TIPO_PESSOA.tppCodTipoPessoa)"
+            Sql = Sql & "LEFT OUTER JOIN TIPO_PESSOA ON LOTE_INFO_ADM.liaTipoPessoa = TIPO_PESSOA.tppCodTipoPessoa)"
             ' Doubling single quotes keeps a quote inside the value from ending the SQL literal.
             ' The same Replace is applied to every value placed into the text.
             Sql = Sql & "LEFT OUTER JOIN CES_CARGO ON (LOTE_INFO_ADM.liaCodCargo = CES_CARGO.CodCargo AND (CES_CARGO.CodEmpresa Is Null OR CES_CARGO.CodEmpresa='" & Replace(P_EmpCargo, "'", "''") & "')))"
@@ -56,7 +56,7 @@ Partial Friend Class sLoteInfoAdm
             Sql = Sql & "LEFT OUTER JOIN VINCRAIS ON LOTE_INFO_ADM.liaRAISTpVinculo = VINCRAIS.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN RACACOR ON LOTE_INFO_ADM.liaRacaCor = RACACOR.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN BANCO_AGENCIA ON LOTE_INFO_ADM.liaCodBancoPgto = BANCO_AGENCIA.bcoCodBancoAgencia)"
-            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodLotacao is NULL OR LOTACAO.lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "'))) "
+            Sql = Sql & "LEFT OUTER JOIN LOTACAO  ON (LOTE_INFO_ADM.liaCodLotacao=LOTACAO.lotCodLotacao AND (LOTACAO.lotCodEmpresa is NULL OR LOTACAO.lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "'))) "
             Sql = Sql & "LEFT OUTER JOIN TIPOSAL  ON LOTE_INFO_ADM.liaTipoSalario = TIPOSAL.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN MAOOBRA  ON LOTE_INFO_ADM.liaCodMaoObra = MAOOBRA.cadCodDetAssunto)"
             Sql = Sql & "LEFT OUTER JOIN CODRECEB ON LOTE_INFO_ADM.liaCodRecebimento = CODRECEB.cadCodDetAssunto)"
@@ -106,9 +106,9 @@ Partial Friend Class sLoteInfoAdm
             Sql = Sql & " AND liaCodEmpresa = filCodEmpresa "
             Sql = Sql & " AND filCodEmpresa = empCodEmpresa "
             Sql = Sql & " AND liaTipoPessoa = tppCodTipoPessoa(+)"
-            ' Here the company test sits in WHERE rather than in a join clause. The Is Null branch
-            ' is what keeps batches that have no matching job title.
-            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (CES_CARGO.CodEmpresa Is Null OR CES_CARGO.CodEmpresa='" & Replace(P_EmpCargo, "'", "''") & "'))"
+            ' The company test carries (+), so it limits the outer match as the ON clause does in
+            ' the first branch: a batch whose job belongs to another company is kept.
+            Sql = Sql & " AND (liaCodCargo = CES_CARGO.CodCargo(+) AND (NVL(CES_CARGO.CodEmpresa(+),'" & Replace(P_EmpCargo, "'", "''") & "')='" & Replace(P_EmpCargo, "'", "''") & "'))"
             Sql = Sql & " AND liaCAGEDTpAdmissao = TPADCAGE.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaEstadoCivil = ESTCIVIL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaNacionalidade = NACIONAL.cadCodDetAssunto(+)"
@@ -120,7 +120,7 @@ Partial Friend Class sLoteInfoAdm
             Sql = Sql & " AND liaRAISTpVinculo = VINCRAIS.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaRacaCor = RACACOR.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodBancoPgto = bcoCodBancoAgencia(+)"
-            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (lotCodLotacao is NULL OR lotCodEmpresa='" & Replace(P_EmpLotac, "'", "''") & "')) "
+            Sql = Sql & " AND (liaCodLotacao=lotCodLotacao(+) AND (NVL(lotCodEmpresa(+),'" & Replace(P_EmpLotac, "'", "''") & "')='" & Replace(P_EmpLotac, "'", "''") & "')) "
             Sql = Sql & " AND liaTipoSalario = TIPOSAL.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodMaoObra = MAOOBRA.cadCodDetAssunto(+)"
             Sql = Sql & " AND liaCodRecebimento = CODRECEB.cadCodDetAssunto(+)"
