@@ -15,9 +15,9 @@ Partial Friend Class sLoteInfoAdm
 
         Dim rst As Short
 
-        ' This compares HSIS.CodEmpresa. Form_Load decides field visibility from HSIS.CustomID,
-        ' which is a different property.
-        If HSIS.CodEmpresa = "CST0001" Then
+        ' This compares HSIS.CustomID, the same property Form_Load uses to decide field
+        ' visibility.
+        If HSIS.CustomID = "CST0001" Then
                 ' Type "1" is the holder. Per the message, deleting it removes every beneficiary
                 ' of this benefit, so it gets its own confirmation and bulk deletion.
                 If txBeneficiario.Text = "1" Then
@@ -300,7 +300,7 @@ NormalExit:
         lsUsrPrivInd = P_colUsrPrivInd
 
         grCua.Cols = 3
-        grCua.Rows = grCot.Height / 230
+        grCua.Rows = grCua.Height / 230
 
         grCua.set_FixedAlignment(0, AlignmentSettings.flexAlignLeftBottom)
         grCua.set_FixedAlignment(1, AlignmentSettings.flexAlignLeftBottom)
