@@ -372,7 +372,7 @@ change:
                 Me.SSTab1.TabEnabled(6) = True
                 Me.SSTab1.TabEnabled(7) = True
                 frEmprGer.Enabled = True
-                If Not P_colPesFisJur = 2 Then
+                If P_colPesFisJur = 2 Then
                     Me.SSTab1.TabEnabled(3) = True
                 Else
                     frTabSalarial.Enabled = True
