@@ -685,7 +685,7 @@ excluiIND:
 
         'Deleta todos os BenefOpcionais se existirem
         With oBnfOpAdm
-            .CodPreCad = P_CodPreCad
+            .CodPreCad = txMatric.Text
             .Exclui(VB6SpecialMethods.ByVal6(.CodPreCad))
         End With
 
@@ -839,6 +839,7 @@ Erro_cmdProc:
         If Err.Number = 35601 Then
             If oErr.CR_Msg(457, 36, "Identificação") = vbYes Then
                 optBusca(1).Value = True
+                llMatrF = Val(txMatric.Text) - 1
                 txMatrInicial.Text = txMatric.Text
                 cmdBusca_Click()
                 cmdProcura_Click()
@@ -923,6 +924,8 @@ Erro_cmdProc:
                 txMatric.Text = CStr(il1)
 
                 cmdSalva.SetFocus()
+
+                iOperIncl = 1
 
                 Exit Sub
 
@@ -1241,11 +1244,11 @@ Erro_Load:
 
             Cancel = True
 
+        Else
+            'Finalizar instancias
+            Unload6(sCadBasico)
+            Unload6(sCadFunc)
         End If
-
-        'Finalizar instancias
-        Unload6(sCadBasico)
-        Unload6(sCadFunc)
 
         Err.Number = 0
 
@@ -1378,10 +1381,10 @@ Erro_Load:
                 txLote.Text = PL1.Retorno1
                 sCodLote = PL1.Retorno1
             Case 1
-                txEmp.Text = PL1.Retorno1
                 ' A branch chosen for the previous company no longer applies. Clearing txFil
                 ' starts no search, while the company change itself does through txEmp_Change.
                 txFil.Text = ""
+                txEmp.Text = PL1.Retorno1
             Case 2
                 txFil.Text = PL1.Retorno1
             Case 3
