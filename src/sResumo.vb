@@ -19,8 +19,8 @@ Partial Friend Class sResumo
     End Sub
 
     Private Sub cmdImprime_Click() Handles cmdImprime.Click
-        ' Any printer error is skipped silently, so a failed print gives the user no message.
-        On Error Resume Next
+        ' A printer error stops the printing and its message is shown to the user.
+        On Error GoTo ErroImpressao
         Dim xLin As Short
         FontChangeName6(Printer6.Font, cbFonte.Text)
         Printer6.FontSize = 8
@@ -31,6 +31,9 @@ Partial Friend Class sResumo
             Printer6.PrintLine(List1.List(List1.ListIndex))
         Next
         Printer6.EndDoc()
+        Exit Sub
+ErroImpressao:
+        MsgBox6(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
     Private Sub cmdOK_Click() Handles cmdOK.Click
@@ -75,8 +78,9 @@ Partial Friend Class sResumo
             FNomeArq = "ADMMASSA" & Format6(HSIS.NroEstacao, "0#") & ".LOG"
         End If
         Dim FNum As Short = CShort(FreeFile6())
+        Err.Clear()
         FileOpen6(FNum, HSIS.DiretorioTemp & FNomeArq, OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1)
-        Do While Not EOF6(FNum)
+        Do While Err.Number = 0 AndAlso Not EOF6(FNum)
             S = FileLineInput6(FNum)
             List1.AddItem(S, -1)
         Loop
