@@ -159,11 +159,14 @@ Sair:
 
 Trata_Erro:
 
-        ' The error is only shown to the user. The caller gets no failure flag and works with
-        ' whatever fields were set before the error.
+        ' The error is shown to the user and then raised again, so the caller's own error
+        ' handling stops it from saving with incomplete fields.
+        Dim lErrNro As Integer = Err.Number
+        Dim sErrDesc As String = Err.Description
         Select Case oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Busca Dados do Cargo", 0)
         End Select
-        Resume Sair
+        MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
+        Err.Raise(lErrNro, , sErrDesc)
     End Sub
 
     '*****************************************************************************
