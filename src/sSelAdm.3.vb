@@ -40,8 +40,8 @@ Partial Friend Class sSelAdm
 			End If
 		End If
 		
-' The error handler resumes here when it returns 4, so the INSERT text is rebuilt and executed
-' again.
+' The error handler resumes here when it returns 4, so the INSERT or UPDATE text is rebuilt and
+' executed again.
 ProcInclui: 
 		If pModo = 1 Then
 			SQL = "INSERT INTO PESSOA_FISICA"
@@ -212,6 +212,77 @@ ProcInclui:
 			SQL = SQL & CStr(Fumante) & ",'"
 			'' Inclusão do fumante
 			SQL = SQL & oLib.CR_fCheckTexto(TipoDeficiencia) & "')"
+		Else
+			SQL = "UPDATE PESSOA_FISICA SET "
+			SQL = SQL & "pfiDataNascim=" & oLib.CR_FormatDataEdit(oPreCadAdm.DataNascim, CR77LibLogin.HSIS.BDClasse, "") & ","
+			SQL = SQL & "pfiLocalNascim='" & oLib.CR_fCheckTexto(oPreCadAdm.LocalNascim) & "',"
+			SQL = SQL & "pfiEstadoNascim='" & oLib.CR_fCheckTexto(oPreCadAdm.EstadoNascim) & "',"
+			SQL = SQL & "pfiEstadoCivil='" & oLib.CR_fCheckTexto(oPreCadAdm.EstadoCivil) & "',"
+			SQL = SQL & "pfiNacionalidade='" & oLib.CR_fCheckTexto(oPreCadAdm.Nacionalidade) & "',"
+			SQL = SQL & "pfiGrauInstrucao='" & oLib.CR_fCheckTexto(oPreCadAdm.GrauInstrucao) & "',"
+			SQL = SQL & "pfiSexo='" & If(CBool(oPreCadAdm.Sexo), "1", "0") & "',"
+			SQL = SQL & "pfiProfissao='" & oLib.CR_fCheckTexto(oPreCadAdm.Profissao) & "',"
+			SQL = SQL & "pfiNroRegProfis='" & oLib.CR_fCheckTexto(oPreCadAdm.NroRegProfis) & "',"
+			SQL = SQL & "pfiProfisNomeConselho='" & oLib.CR_fCheckTexto(oPreCadAdm.ProfisNomeConselho) & "',"
+			SQL = SQL & "pfiProfisSiglaConselho='" & oLib.CR_fCheckTexto(oPreCadAdm.ProfisSiglaConselho) & "',"
+			SQL = SQL & "pfiProfisRegiaoConselho='" & oLib.CR_fCheckTexto(oPreCadAdm.ProfisRegiaoConselho) & "',"
+			SQL = SQL & "pfiNomeMae='" & oLib.CR_fCheckTexto(oPreCadAdm.NomeMae) & "',"
+			SQL = SQL & "pfiProfissaoMae='" & oLib.CR_fCheckTexto(oPreCadAdm.ProfissaoMae) & "',"
+			SQL = SQL & "pfiNacionalMae='" & oLib.CR_fCheckTexto(oPreCadAdm.NacionalMae) & "',"
+			SQL = SQL & "pfiNomePai='" & oLib.CR_fCheckTexto(oPreCadAdm.NomePai) & "',"
+			SQL = SQL & "pfiProfissaoPai='" & oLib.CR_fCheckTexto(oPreCadAdm.ProfissaoPai) & "',"
+			SQL = SQL & "pfiNacionalPai='" & oLib.CR_fCheckTexto(oPreCadAdm.NacionalPai) & "',"
+			SQL = SQL & "pfiDINumero='" & oLib.CR_fCheckTexto(oPreCadAdm.DINumero) & "',"
+			SQL = SQL & "pfiDIDtEmissao=" & If(Trim(oPreCadAdm.DIDtEmissao) = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.DIDtEmissao, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiDIOrgaoEmissor='" & oLib.CR_fCheckTexto(oPreCadAdm.DIOrgaoEmissor) & "',"
+			SQL = SQL & "pfiDIEstado='" & oLib.CR_fCheckTexto(oPreCadAdm.DIEstado) & "',"
+			SQL = SQL & "pfiPISNumeroDigito='" & oLib.CR_fCheckTexto(oPreCadAdm.PISNumeroDigito) & "',"
+			SQL = SQL & "pfiPISDtCadastram=" & If(Trim(oPreCadAdm.PISDtCadastram) = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.PISDtCadastram, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiPISCodBanco='" & oLib.CR_fCheckTexto(oPreCadAdm.PISCodBanco) & "',"
+			SQL = SQL & "pfiPISDescrBanco='" & oLib.CR_fCheckTexto(oPreCadAdm.PISDescrBanco) & "',"
+			SQL = SQL & "pfiCPFNumeroDigito='" & oLib.CR_fCheckTexto(oPreCadAdm.CPFNumeroDigito) & "',"
+			SQL = SQL & "pfiCTPSNumero='" & oLib.CR_fCheckTexto(oPreCadAdm.CTPSNumero) & "',"
+			SQL = SQL & "pfiCTPSSerie='" & oLib.CR_fCheckTexto(oPreCadAdm.CTPSSerie) & "',"
+			SQL = SQL & "pfiCTPSDtEmissao=" & If(oPreCadAdm.CTPSDtEmissao = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.CTPSDtEmissao, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiCTPSEstado='" & oLib.CR_fCheckTexto(oPreCadAdm.CTPSEstado) & "',"
+			SQL = SQL & "pfiTENumero='" & oLib.CR_fCheckTexto(oPreCadAdm.TENumero) & "',"
+			SQL = SQL & "pfiTEZona='" & oLib.CR_fCheckTexto(oPreCadAdm.TEZona) & "',"
+			SQL = SQL & "pfiTESecao='" & oLib.CR_fCheckTexto(oPreCadAdm.TESecao) & "',"
+			SQL = SQL & "pfiTEDtEmissao=" & If(oPreCadAdm.TEDtEmissao = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.TEDtEmissao, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiTEEstado='" & oLib.CR_fCheckTexto(oPreCadAdm.TEEstado) & "',"
+			SQL = SQL & "pfiCMNumero='" & oLib.CR_fCheckTexto(oPreCadAdm.CMNumero) & "',"
+			SQL = SQL & "pfiCMEspecie='" & oLib.CR_fCheckTexto(oPreCadAdm.CMEspecie) & "',"
+			SQL = SQL & "pfiCMCategoria='" & oLib.CR_fCheckTexto(oPreCadAdm.CMCategoria) & "',"
+			SQL = SQL & "pfiCMTpDispensa='" & oLib.CR_fCheckTexto(oPreCadAdm.CMTpDispensa) & "',"
+			SQL = SQL & "pfiCMDtEmissao=" & If(oPreCadAdm.CMDtEmissao = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.CMDtEmissao, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiCMEstado='" & oLib.CR_fCheckTexto(oPreCadAdm.CMEstado) & "',"
+			SQL = SQL & "pfiCNHNumero='" & oLib.CR_fCheckTexto(oPreCadAdm.CNHNumero) & "',"
+			SQL = SQL & "pfiCNHCategoria='" & oLib.CR_fCheckTexto(oPreCadAdm.CNHCategoria) & "',"
+			SQL = SQL & "pfiCNHDtVencimento=" & If(oPreCadAdm.CNHDtVencimento = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.CNHDtVencimento, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiEstrangCartNro='" & oLib.CR_fCheckTexto(oPreCadAdm.EstrangCartNro) & "',"
+			SQL = SQL & "pfiEstrangRENro='" & oLib.CR_fCheckTexto(oPreCadAdm.EstrangRENro) & "',"
+			SQL = SQL & "pfiDecreto='" & oLib.CR_fCheckTexto(oPreCadAdm.Decreto) & "',"
+			SQL = SQL & "pfiNaturalizado=" & CStr(oPreCadAdm.Naturalizado) & ","
+			SQL = SQL & "pfiCasadoBras=" & CStr(oPreCadAdm.CasadoBras) & ","
+			SQL = SQL & "pfiTpVisto=" & CStr(If(oPreCadAdm.TpVisto <> 0, 1, 2)) & ","
+			SQL = SQL & "pfiDtChegada=" & If(oPreCadAdm.DtChegada = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.DtChegada, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiVenctoVisto=" & If(oPreCadAdm.VenctoVisto = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.VenctoVisto, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiVenctoCTPS=" & If(oPreCadAdm.VenctoCTPS = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.VenctoCTPS, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiVenctoDI=" & If(oPreCadAdm.VenctoDI = "", "NULL", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.VenctoDI, CR77LibLogin.HSIS.BDClasse, ""))) & ","
+			SQL = SQL & "pfiFisAltura=" & If(Trim(oPreCadAdm.FisAltura) = "", "NULL", CStr(oLib.CR_DesformatVlr(oPreCadAdm.FisAltura))) & ","
+			SQL = SQL & "pfiFisPeso=" & If(Trim(oPreCadAdm.FisPeso) = "", "NULL", CStr(oLib.CR_DesformatVlr(oPreCadAdm.FisPeso))) & ","
+			SQL = SQL & "pfiFisCorCabelo='" & oLib.CR_fCheckTexto(oPreCadAdm.FisCorCabelo) & "',"
+			SQL = SQL & "pfiFisCorOlhos='" & oLib.CR_fCheckTexto(oPreCadAdm.FisCorOlhos) & "',"
+			SQL = SQL & "pfiManequim=" & If(Trim(oPreCadAdm.Manequim) = "", "NULL", CStr(oPreCadAdm.Manequim)) & ","
+			SQL = SQL & "pfiNumeroCalcado=" & If(Trim(oPreCadAdm.NumeroCalcado) = "", "NULL", CStr(oLib.CR_DesformatVlr(oPreCadAdm.NumeroCalcado))) & ","
+			SQL = SQL & "pfiTpFtrSangue='" & oLib.CR_fCheckTexto(oPreCadAdm.TpFtrSangue) & "',"
+			SQL = SQL & "pfiDoador=" & CStr(If(oPreCadAdm.Doador <> 0, 0, 1)) & ","
+			SQL = SQL & "pfiDataUltimaDoacao=" & If(oPreCadAdm.Doador = 1 AndAlso oPreCadAdm.DataUltimaDoacao <> "", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.DataUltimaDoacao, CR77LibLogin.HSIS.BDClasse, "")), "NULL") & ","
+			SQL = SQL & "pfiDeficFisico=" & CStr(oPreCadAdm.DeficFisico) & ","
+			SQL = SQL & "pfiNroCamisa=" & CStr(NroCamisa) & ","
+			SQL = SQL & "pfiFumante=" & CStr(Fumante) & ","
+			SQL = SQL & "pfiTipoDeficiencia='" & oLib.CR_fCheckTexto(TipoDeficiencia) & "'"
+			SQL = SQL & " WHERE pfiCodPessoa=" & CStr(S_ZenbeTra.P_colCodPessoa)
 		End If
 		
 		CR77LibLogin.HSIS.BDConexao.Execute(SQL, , -1)
