@@ -143,8 +143,8 @@ Partial Friend Class sSelAdm
                         Case 7
                             '       ,Contendo
                             If .Campo = 13 Then
-                                lCmd = lCmd & lCampo & " like '*" & Replace(.Opcao1, "'", "''") & "*'"
-                                lCmd = lCmd & lCampo & " like '%" & Replace(.Opcao1, "'", "''") & "%'"
+                                lCmd = lCmd & " AND (prcNomeExtenso like '*" & Replace(.Opcao1, "'", "''") & "*'"
+                                lCmd = lCmd & " OR prcNomeExtenso like '%" & Replace(.Opcao1, "'", "''") & "%')"
                             End If
                     End Select
                     Select Case .Condicao2
@@ -261,6 +261,14 @@ Partial Friend Class sSelAdm
 
 ErrEE:
         CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Executa Seleção Coletiva")
+        List1.Visible = True
+        cmdOK.Enabled = True
+        cmdPrograma.Enabled = True
+        cmdDesmarcaTodos.Enabled = True
+        cmdSelTodos.Enabled = True
+        cmdInclui.Enabled = True
+        cmdExclui.Enabled = True
+        CR77Lib.CR_sResetProgresso()
     End Sub
 
     Private Sub cmdInclui_Click() Handles cmdInclui.Click
