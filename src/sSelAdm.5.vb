@@ -150,7 +150,7 @@ Partial Friend Class sSelAdm
                     Chr(10) & "Empresa: " & dset.Fields("mteCodEmpresa").Value & Chr(10) & "Tipo Contrato: " &
                     dset.Fields("pfuTipoContrato").Value), MsgBoxStyle.OkOnly, Nothing)
 
-                Exit Sub
+                GoTo Executa_Fim
 
             End If
 
@@ -199,7 +199,7 @@ Partial Friend Class sSelAdm
                 If oTpPess.Retorno <> 0 Then
                     CR77Lib.oErr.CR_Msg(45, 16, "Tipo de Pessoa")
                     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
-                    Exit Sub
+                    GoTo Executa_Fim
                 End If
                 S_ZenbeTra.P_colPesFisJur = oTpPess.TipoFisJur
 
