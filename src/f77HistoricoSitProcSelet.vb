@@ -189,6 +189,7 @@ TrataErro:
 
   Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
     On Error Resume Next
+    lfLoading = 0
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
@@ -239,6 +240,8 @@ TrataErro:
   End Sub
 
   Private Sub sMostraGrid()
+    If lfLoading <> 0 Then Exit Sub
+    lfLoading = 1
     On Error GoTo TrataErro
     With Me.grCot
       ' Setting Rows to 1 first drops all data rows but keeps header row 0. The grid is then
@@ -270,6 +273,7 @@ TrataErro:
             .LeProximo()
             ' Keeps the window responsive while a long history is read.
             VBLibrary.VB6Methods.DoEvents6()
+            If lfLoading = 0 Then Exit Sub
           Loop
         End With
       End If
@@ -277,6 +281,7 @@ TrataErro:
     End With
 
 TrataSaida:
+    lfLoading = 0
     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     Exit Sub
 
