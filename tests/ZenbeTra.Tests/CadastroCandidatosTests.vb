@@ -194,6 +194,26 @@ Public Class CadastroCandidatosTests
     End Sub
 
     <Fact>
+    Public Sub SexoTrocadoNoCadastroHabilitaSalvarEEGravado()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9941)
+        cnx.Execute("UPDATE PESSOA_FISICA SET pfiSexo = '1' WHERE pfiCodPessoa = 9941")
+        Dim f As f77CadBasico = Acha(9941)
+        Try
+            Assert.False(f.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva))
+            f.opOpc(1).PerformClick()
+            Application.DoEvents()
+            Assert.True(f.CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSalva))
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("0", Valor(cnx, "SELECT pfiSexo FROM PESSOA_FISICA WHERE pfiCodPessoa = 9941"))
+        Finally
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PreferenciasGravadasUmaVezELidasDeVolta()
         Dim cnx = Entra()
         Limpa(cnx)

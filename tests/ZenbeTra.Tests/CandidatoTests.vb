@@ -72,4 +72,82 @@ Public Class CandidatoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DataDeEntradaNaAreaGravadaNaInclusaoDoCandidato()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        cnx.Execute("DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9933")
+        Dim f As New f76CadCandidatoNew
+        Try
+            VBLibrary.VB6Methods.Load6(f)
+            f.CR_CadastroNormal = True
+            f.CR_PessoaFisica = True
+            f.CR_CodPessoa = 9933
+            f.CR_NomePessoa = "Candidato de Teste"
+            f.CR_Matricula = 9933
+            Assert.True(f.CR_Exibe())
+            Assert.Equal("Inclusão", f.stBar.Panels(1).Text)
+            f.txeDataEntrFuncArea.Text = "15/04/2025"
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Application.DoEvents()
+            Assert.Equal("2025-04-15", Convert.ToString(Valor(cnx, "SELECT DATE_FORMAT(pcaDataEntrFuncArea, '%Y-%m-%d') FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9933")))
+        Finally
+            If Not f.IsDisposed Then f.Dispose()
+            cnx.Execute("DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9933")
+            cnx.Execute("DELETE FROM SIS_TRILHA_AUDITORIA WHERE Descricao LIKE 'Candidato/%/Pessoa: 9933/%'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SituacaoDoProcessoIncluidaAlteradaEExcluidaPeloHistorico()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Const Conta As String = "SELECT COUNT(*) FROM PESSOA_CANDIDATO_HIST_SIT WHERE pchCodPessoa = 9932 AND pchCodProcSeletivo = 'PS32'"
+        cnx.Execute("DELETE FROM PESSOA_CANDIDATO_HIST_SIT WHERE pchCodPessoa = 9932")
+        ' As f76CadCandidatoNew's button opens it for the candidate's current process.
+        Dim f As New f77HistoricoSitProcSelet
+        f.CR_CodPessoa = 9932
+        f.CR_Matricula = 9932
+        f.CR_NomePessoa = "Candidato de Teste"
+        f.CR_CodProcSeletivo = "PS32"
+        f.CR_NomeProcSeletivo = "Processo de Teste"
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' A new situation saved, then changed and saved again in the same window.
+            ScreenOpenTests.NoModal(Of f77HistoricoSitProcSeletEdita)(
+                Sub()
+                    f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crtbInclui)
+                    Application.DoEvents()
+                End Sub,
+                Sub(e)
+                    e.txeDataSituacao.Text = "12/03/2025"
+                    e.cbSituacao.ListIndex = 1
+                    e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+                    Assert.Equal(1, CInt(Valor(cnx, Conta & " AND pchSituacao = 1")))
+                    e.cbSituacao.ListIndex = 2
+                    e.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+                    Assert.Equal(1, CInt(Valor(cnx, Conta & " AND pchSituacao = 2")))
+                End Sub)
+            Assert.Equal(1, CInt(Valor(cnx, Conta)))
+            ' The row clicked in the list is the one deleted.
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            f.grCot.Row = 1
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.grCot, {EventArgs.Empty})
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "Yes")
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBExcluir)
+            Application.DoEvents()
+            Assert.Equal(0, CInt(Valor(cnx, Conta)))
+        Finally
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+            If Not f.IsDisposed Then f.Dispose()
+            cnx.Execute("DELETE FROM PESSOA_CANDIDATO_HIST_SIT WHERE pchCodPessoa = 9932")
+            cnx.Execute("DELETE FROM SIS_TRILHA_AUDITORIA WHERE Descricao LIKE 'Hist. Situa%/Matr.: 9932/%'")
+        End Try
+    End Sub
+
 End Class
