@@ -147,8 +147,6 @@ Friend Class F77CaptaWebcam
                     F77GerFotos.picFtJpg.Picture = LoadPicture6(Diret)
                     F77GerFotos.AddFoto()
 
-                    F77GerFotos.Grid1.CellPicture = F77GerFotos.picOk.Picture
-
                     Unload6(Me)
                 Else
                     F77CadFoto.picFtJpg.Picture = LoadPicture6(Diret)
