@@ -443,7 +443,7 @@ sListaCargo_error:
 
             VB6.VB6Methods.DoEvents6()
             picIMG.Picture = VB6.VB6Methods.LoadPicture6(oCmDialog.FileName, Nothing, Nothing, Nothing, Nothing)
-            picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VB6.VBRUN.DrawModeConstants.vbNop)
+            picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VB6.VBRUN.DrawModeConstants.vbCopyPen)
             ' The chosen file is drawn into picFtJpg and written back out as JPEG. The bytes
             ' stored below are that re-encoded x.jpg, not the original file, whatever format was
             ' picked.
@@ -452,11 +452,11 @@ sListaCargo_error:
             MousePointer = VB6.VBRUN.MousePointerConstants.vbHourglass
             Dim xa As New IO.FileStream(mTmpPath & "x.jpg", IO.FileMode.Open)
             lQtdeBytes = CInt((xa.Length))
-            ' VB arrays are declared by upper bound, so this holds lQtdeBytes + 1 elements. For a
-            ' 5000-byte file the indexes run 0..5000, and Read fills 0..4999.
-            ReDim byFoto_A(lQtdeBytes)
+            ' VB arrays are declared by upper bound, so this holds lQtdeBytes elements. For a
+            ' 5000-byte file the indexes run 0..4999, all filled by Read.
+            ReDim byFoto_A(lQtdeBytes - 1)
 
-            ReDim byFoto_A(lQtdeBytes)
+            ReDim byFoto_A(lQtdeBytes - 1)
 
             xa.Read(byFoto_A, 0, lQtdeBytes)
             xa.Close()
@@ -1380,8 +1380,8 @@ CRTBAR1_Clicado_Error:
         Dim m As New IO.FileStream(CR77LibWebCam.Diret, IO.FileMode.Open)
         lQtdeBytes = CInt((m.Length))
 
-        ReDim BinDadosFoto_A(lQtdeBytes)
-        ReDim BinDadosFoto_A(lQtdeBytes)
+        ReDim BinDadosFoto_A(lQtdeBytes - 1)
+        ReDim BinDadosFoto_A(lQtdeBytes - 1)
 
         m.Read(BinDadosFoto_A, 0, lQtdeBytes)
         m.Close()
@@ -1626,7 +1626,7 @@ AddFoto_Err:
         ' setaImagePictureBox returns Nothing for a Null or one-byte value instead of raising.
         picIMG.Image = Me.setaImagePictureBox(OBJETO)
 
-        picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VB6.VBRUN.DrawModeConstants.vbNop)
+        picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VB6.VBRUN.DrawModeConstants.vbCopyPen)
 
         cmdSalvaImg.Enabled = True
         cmdRemoveFoto.Enabled = True
@@ -1666,6 +1666,7 @@ CR_BuscaFoto_err:
 		picFtJpg.Visible = True
 
 L0: 
+		picFtJpg.Visible = True
 		Me.MousePointer = VB6.VBRUN.MousePointerConstants.vbDefault
 
         Exit Function
