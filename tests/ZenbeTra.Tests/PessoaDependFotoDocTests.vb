@@ -163,6 +163,35 @@ Public Class PessoaDependFotoDocTests
     End Sub
 
     <Fact>
+    Public Sub FotoAdicionadaGravaExatamenteOsBytesDoJpeg()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9864, True)
+        cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864")
+        Dim jpg As String = IO.Path.Combine(IO.Path.GetTempPath(), "foto9864.jpg")
+        Using b As New Drawing.Bitmap(60, 80)
+            b.Save(jpg, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f = Cadastro(9864)
+        Try
+            ScreenOpenTests.NoModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
+                Sub(c)
+                    Dim tm = RespondeArquivo(jpg)
+                    c.cmdAdiciona.PerformClick()
+                    tm.Stop()
+                    ' The stored photo is the re-encoded temporary JPEG, byte for byte.
+                    Dim gravada = CType(cnx.Execute("SELECT pesFoto FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864").Fields(0).Value, Byte())
+                    Assert.Equal(IO.File.ReadAllBytes(CR77LibLogin.HSIS.DiretorioTemp & "\xx.jpg"), gravada)
+                    Clica(c.CRTBAR1, "Sair")
+                End Sub)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864")
+            Pessoa(cnx, 9864, False)
+            IO.File.Delete(jpg)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DocumentosDaPessoaListadosEmArvore()
         Dim cnx = Entra()
         Pessoa(cnx, 9863, True)
