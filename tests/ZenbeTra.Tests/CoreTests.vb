@@ -44,6 +44,33 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub AdmissaoColetivaDoClienteSegueOsDireitosDeCadaItem()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:RECRUT /pwd:recrut123", 4))
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cliente As String = CR77LibLogin.HSIS.CustomID
+        cnx.Execute("INSERT INTO SIS_PERFIL_RECURSO (CodPerfil, NroModulo, CodRecurso, Privilegio, CustomID) VALUES ('RECRUT', 4, 'ADMMASSA', '11111', 'CST0001'), ('RECRUT', 4, 'AMPRECAD', '00000', '')")
+        Dim mdi As New MDIZenbeTra
+        Try
+            CR77LibLogin.HSIS.CustomID = "CST0001"
+            CR77LibView.FMDI = mdi
+            ' As the company pick leaves it for customer CST0001: Admissão Coletiva shown.
+            mdi.mnuAdmMassa.Visible = True
+
+            Assert.True(S_ZenbeTra.S_fVerificaAcesso())
+
+            ' The profile grants the menu to its customer and Manutenção, but denies Pré-Cadastro.
+            Assert.True(mdi.mnuAdmMassa.Visible)
+            Assert.True(mdi.mnuAdmMassa.Enabled)
+            Assert.False(mdi.mnuManutencao(0).Enabled)
+            Assert.True(mdi.mnuManutencao(1).Enabled)
+        Finally
+            CR77LibLogin.HSIS.CustomID = cliente
+            cnx.Execute("DELETE FROM SIS_PERFIL_RECURSO WHERE CodPerfil = 'RECRUT' AND CodRecurso IN ('ADMMASSA', 'AMPRECAD')")
+            mdi.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OpcaoDoModuloLidaDaTabela()
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         Dim cnx = CR77LibLogin.HSIS.BDConexao
