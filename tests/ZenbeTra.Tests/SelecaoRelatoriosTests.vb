@@ -136,6 +136,26 @@ Public Class SelecaoRelatoriosTests
     End Sub
 
     <Fact>
+    Public Sub FatoresLigadosPorOuRespeitamADataDeRegistro()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('001', 0, '', 1, 9952, 9952, 'Recente', 1, '1'), ('001', 0, '', 1, 9953, 9953, 'Antigo', 1, '1')")
+        cnx.Execute("INSERT INTO PESSOA_CANDIDATO (pcaCodPessoa, pcaDtRegistro) VALUES (9952, '2026-06-01'), (9953, '2020-01-01')")
+        cnx.Execute("INSERT INTO CRL_PESSOA_PERFIL (CodPessoa, CodGrupoFator, CodFator, OrdemGrau) VALUES (9952, 'TG', 'F1', 1), (9953, 'TG', 'F2', 1)")
+        ' Factor F1 OR factor F2, for candidates registered from 01/01/2026 on.
+        cnx.Execute("INSERT INTO RES_IDENT_FAT (ifsCodEmpresa, ifsCodIdent, ifsCodGrupoFator, ifsCodfator, ifsCodGrau, ifsAbreParentese, ifsFechaParentese, ifsLigacao) VALUES ('001', 'TS1', 'TG', 'F1', 1, 0, 0, 2), ('001', 'TS1', 'TG', 'F2', 1, 0, 0, 0)")
+        Try
+            Assert.Equal(1, CInt(I_PERFIL.RES_fExecSelecao(0, "TS1", 2, 1, "01/01/2026")))
+            Assert.Equal("9952", Valor(cnx, "SELECT GROUP_CONCAT(rrpCodPessoa) FROM RES_RESULT_PESQ WHERE rrpCodPessoa BETWEEN 9951 AND 9953"))
+        Finally
+            cnx.Execute("DELETE FROM RES_IDENT_FAT WHERE ifsCodIdent = 'TS1'")
+            cnx.Execute("DELETE FROM CRL_PESSOA_PERFIL WHERE CodPessoa BETWEEN 9952 AND 9953")
+            cnx.Execute("DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa BETWEEN 9952 AND 9953")
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AtributoNumericoComListaMostraACaixaDeValorEOBotaoDaListaDentroDoDialogoNaTela()
         Dim cnx = Entra()
         Limpa(cnx)
