@@ -267,8 +267,8 @@ Erro:
                 'Não enviar colaboradores desligados
 
                 PL1.Sql = Sql1
-                PL1.SqlOrdAlfa = "mteNroFilial,pesTipoPessoa,mteNomeExtenso ASC"
-                PL1.SqlOrdCod = "mteNroFilial,pesTipoPessoa,mteNroMatrExterno ASC"
+                PL1.SqlOrdAlfa = "ORDER BY mteNroFilial,pesTipoPessoa,mteNomeExtenso ASC"
+                PL1.SqlOrdCod = "ORDER BY mteNroFilial,pesTipoPessoa,mteNroMatrExterno ASC"
 
 
             Case 2 'Tipo de Salário
