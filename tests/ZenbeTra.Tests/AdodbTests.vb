@@ -65,16 +65,18 @@ Public Class AdodbTests
 
     <Fact>
     Public Sub ComandoInvalidoChegaAoTratamentoDeErroDaClasse()
-        ' Without a company MontaSet builds "... RES_PROC_SELETIVO AND pslCodProcSeletivo=..."; the
-        ' server's syntax error must reach the class's On Error handler, which reports it through
-        ' CR77Lib's message layer and answers 2.
+        ' Set up as for Oracle, the numeric code order is "ORDER BY TO_NUMBER(pslCodProcSeletivo)",
+        ' which MariaDB does not know; the server's error must reach the class's On Error handler,
+        ' which reports it through CR77Lib's message layer and answers 2.
         Dim o = Processo("T902")
-        o.CodEmpresa = ""
+        o.BDClasse = 1
+        o.ProcSeletivoNumerico = 1
+        o.TotalSet = True
         o.MontaSet()
         Assert.Equal(2, CInt(o.Retorno))
         Dim relato = IO.File.ReadAllText(mLog)
         Assert.Contains("-2147217900", relato)
-        Assert.Contains("SQL syntax", relato)
+        Assert.Contains("TO_NUMBER", relato)
     End Sub
 
 End Class
