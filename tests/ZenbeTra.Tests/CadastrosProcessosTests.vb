@@ -162,6 +162,86 @@ Public Class CadastrosProcessosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RequisitanteEscolhidoNaListaDasDuasTelasDeProcessos()
+        Dim cnx = Entra()
+        Dim limpa As Action = Sub()
+                                  For Each t In {"PESSOA_PESS|pesCodPessoa", "MATRICULA_EXTERNA|mteCodPessoa", "PESSOA_FUNC|pfuCodPessoa"}
+                                      cnx.Execute("DELETE FROM " & t.Split("|"c)(0) & " WHERE " & t.Split("|"c)(1) & " = 991801")
+                                  Next
+                              End Sub
+        limpa()
+        ' An employee who may request vacancies.
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesMatrExterna, pesCandidato) VALUES (991801, 'Requisitante de Teste', '1', 1, 991801, 0)")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('001', 0, '', 0, 991801, 991801, 'Requisitante de Teste', 1, '1')")
+        cnx.Execute("INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuRequisVaga) VALUES (991801, 1)")
+        S_ZenbeTra.S_Priv.ProcSelet = "11111"
+        Dim escolhe = Passo("fPickList", Sub(pl)
+                                             Dim l = DirectCast(pl, CRPLst80.fPickList)
+                                             l.Lista.SelectedItems.Clear()
+                                             l.Lista.Items.Cast(Of ListViewItem)().First(Function(x) x.SubItems(2).Text = "991801").Selected = True
+                                             l.cmdOK.PerformClick()
+                                         End Sub)
+        Dim f As New f76ProcSelCadastroNew
+        Dim r As New f77ProcSelCadastroNewRequis
+        Try
+            ' Requisitions not mandatory: a new process.
+            f.Show()
+            Application.DoEvents()
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crtbInclui)
+            f.SSTab1.Tab = 0
+            Modais(Sub() f.cmdPlst_001.PerformClick(), escolhe)
+            Assert.Equal("991801|Requisitante de Teste", f.txMatrRequisitante.Text & "|" & f.lblNomeRequisitante.Caption)
+            ' Mandatory: the seed's process 1, not linked to requisitions, shows its requester tab.
+            CR77Lib.I_UtilObrigReqPessoal = 1
+            r.Show()
+            Application.DoEvents()
+            Dim no = DirectCast(r.TWProcSel, TreeView).Nodes.Cast(Of TreeNode)().SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).First(Function(n) n.Text.StartsWith("(1)-")).Nodes(0)
+            GetType(TreeView).GetMethod("OnNodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(r.TWProcSel, {New TreeNodeMouseClickEventArgs(no, MouseButtons.Left, 1, 0, 0)})
+            Application.DoEvents()
+            Assert.Equal(0, CInt(r.SSTab1.Tab))
+            Modais(Sub() r.cmdPlst_001.PerformClick(), escolhe)
+            Assert.Equal("991801|Requisitante de Teste", r.txMatrRequisitante.Text & "|" & r.lblNomeRequisitante.Caption)
+        Finally
+            CR77Lib.I_UtilObrigReqPessoal = 0
+            f.Dispose()
+            r.Dispose()
+            limpa()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImpressaoDosProcessosComSoUmaDataDeCadaPeriodo()
+        Entra()
+        S_ZenbeTra.S_Priv.ProcSelet = "11111"
+        CR77Lib.I_UtilObrigReqPessoal = 0
+        Dim f As New f76ProcSelCadastroNew
+        Try
+            f.Show()
+            Application.DoEvents()
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+            Dim p = Application.OpenForms.OfType(Of f77ProcSeletivoImp)().Single()
+            Try
+                p.lstDados(6).Selected(Enumerable.Range(0, p.lstDados(6).ListCount).First(Function(i) p.lstDados(6).List(i).Contains("Seleção de analistas"))) = True
+                ' Only the start of the opening period and only the end of the closing period.
+                p.mskDataIni(0).Text = "01/01/2026"
+                p.mskDataFim(1).Text = "31/12/2026"
+                CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho = ""
+                Clica(p.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+                For Each v In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name = "CRRelPreview").ToList()
+                    v.Close()
+                Next
+                Assert.Contains("rsprsl", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                Assert.Contains("PSLCODPROCSELETIVO} IN ['1']", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs))
+            Finally
+                p.Dispose()
+            End Try
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>Cadastros / Lotes de Informação with a new batch T17 of person type 1 saved and shown.</summary>
     Private Shared Function AbreLote(ByVal cnx As ADODB.Connection) As f77LoteInfoAdmESocial
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
@@ -328,6 +408,37 @@ Public Class CadastrosProcessosTests
             f.Dispose()
             cnx.Execute("DELETE FROM RES_PROC_SELETIVO_REQUIS WHERE psrCodProcSeletivo = 'T17'")
             cnx.Execute("DELETE FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = '001' AND NroVaga = 9917")
+            cnx.Execute("DELETE FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga = 9917")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RequisicoesDoProcessoListadasComTipoEOrigemMesmoComUmaVagaAusente()
+        Dim cnx = Entra()
+        Dim limpa As Action = Sub() cnx.Execute("DELETE FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = '001' AND NroRequisicao IN (9971, 9972, 9973)")
+        limpa()
+        cnx.Execute("DELETE FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga IN (9917, 9918)")
+        cnx.Execute("INSERT INTO CES_QL_VAGA (CodEmpresa, NroVaga, NroFilial, CodLotacao, CodCargo, TipoPessoa, DataCriacao, Desabilitada, Situacao, Ocupada) VALUES ('001', 9917, 1, '01', '3', '1', '2026-02-01', 0, 1, 0)")
+        ' Process T17: 9971 names a vacancy that is gone, 9972 a headcount increase asked by a
+        ' manager on the portal, 9973 the replacement of an internal move.
+        cnx.Execute("INSERT INTO CES_QL_REQUISICAO_PESSOAL (CodEmpresa, NroRequisicao, NroVaga, DataInclusao, TipoRequisicao, TipoSubstituicao, OrigemRequisicao, Situacao, CodEmpProcSeletivo, CodProcSeletivo) VALUES " &
+                    "('001', 9971, 9918, '2026-03-01', 1, 0, 0, 2, '001', 'T17'), ('001', 9972, 9917, '2026-03-02', 1, 0, 1, 2, '001', 'T17'), ('001', 9973, 9917, '2026-03-03', 0, 1, 0, 2, '001', 'T17')")
+        S_ZenbeTra.S_Priv.RequiPes = "11111"
+        ' As Admissão opens it to pick a requisition of the process.
+        Dim f As New f77CadRequisVaga
+        Try
+            VBLibrary.VB6Methods.Load6(f)
+            f.ExibeReqProcesso(True, "T17")
+            Application.DoEvents()
+            Dim r = Linha(f.grGrid, 0, "9972")
+            Assert.True(r > 0, "requisition 9972 listed")
+            Assert.Equal("Aumento Quadro|Gestor", f.grGrid.TextMatrix(r, 2) & "|" & f.grGrid.TextMatrix(r, 7))
+            r = Linha(f.grGrid, 0, "9973")
+            Assert.True(r > 0, "requisition 9973 listed")
+            Assert.Equal("Substituição|Mov. Interna", f.grGrid.TextMatrix(r, 2) & "|" & f.grGrid.TextMatrix(r, 3))
+        Finally
+            f.Dispose()
+            limpa()
             cnx.Execute("DELETE FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga = 9917")
         End Try
     End Sub

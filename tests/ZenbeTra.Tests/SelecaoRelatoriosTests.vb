@@ -234,4 +234,28 @@ Public Class SelecaoRelatoriosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ProcessosSeletivosImprimeComSoUmaDataDeCadaPeriodo()
+        Entra()
+        ' As Relatórios / Processos Seletivos opens it.
+        Dim f As New f77RelatProcSeletivo
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' A click on company 001 (ticked at opening) lists its processes; process 1 ticked.
+            f.lstDados(0).SelectedIndex = -1
+            f.lstDados(0).SelectedIndex = 0
+            Application.DoEvents()
+            f.lstDados(6).Selected(0) = True
+            ' Only the start of the opening period and only the end of the closing period.
+            f.mskDataIni(0).Text = "01/01/2026"
+            f.mskDataFim(1).Text = "31/12/2026"
+            Dim r = Imprime(f.CRTBAR1)
+            Assert.Contains("rsrecr", r)
+            Assert.Contains("PSLCODPROCSELETIVO} IN ['1']", r)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
