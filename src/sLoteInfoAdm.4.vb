@@ -685,8 +685,6 @@ TrataRollBack:
 
                 End If
 
-                PL1.SqlOrdAlfa = "ORDER BY Denominacao ASC"
-
             Case 15 'históricos salariais
 
                 PL1.Sql = "HSTSALAR"
@@ -778,7 +776,7 @@ TrataRollBack:
                     .Campo1 = "bnfCodBeneficio"
                     .Campo2 = "bnfDenominacao"
                     .Sql = "BENEFICIO WHERE bnfCodEmpresa='" & Replace(P_EmpBenef, "'", "''") & "'"
-                    .SqlOrdCod = "bnfCodbeneficio ASC"
+                    .SqlOrdCod = "ORDER BY bnfCodbeneficio ASC"
 
                 End With
 
@@ -797,7 +795,7 @@ TrataRollBack:
                     Temp = Temp + " AND bnpCodBeneficio='" & Replace(txCodBenef.Text, "'", "''") & "'"
 
                     .Sql = Temp
-                    .SqlOrdCod = "bnpCodPlano ASC"
+                    .SqlOrdCod = "ORDER BY bnpCodPlano ASC"
 
                 End With
 
