@@ -294,6 +294,62 @@ Public Class CadastrosProcessosTests
     End Sub
 
     <Fact>
+    Public Sub CampoDeUsuarioRecusadoFicaNoEditorComODigitado()
+        Dim cnx = Entra()
+        Dim f = AbreLote(cnx)
+        Try
+            f.SSTab1.Tab = 8
+            Application.DoEvents()
+            Modais(Sub() Grade(f.grCua, Linha(f.grCua, 0, "10"), "OnDoubleClick"),
+                   Passo("f77EdCadCmpoUsuario", Sub(e)
+                                                     DirectCast(e, f77EdCadCmpoUsuario).txInteiro.Text = "abc"
+                                                     DirectCast(e, f77EdCadCmpoUsuario).CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+                                                 End Sub),
+                   Passo("f77EdCadCmpoUsuario", Sub(e)
+                                                     ' Letters are refused and the editor stays open with them, to be corrected.
+                                                     Dim ed = DirectCast(e, f77EdCadCmpoUsuario)
+                                                     Assert.Equal("abc", ed.txInteiro.Text)
+                                                     ed.txInteiro.Text = "42"
+                                                     ed.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSalva)
+                                                 End Sub))
+            Assert.Equal("42", Valor(cnx, "SELECT cuaValorInt FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17' AND cuaUsuNroSeql = 10"))
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17'")
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BeneficioDoLoteAtribuidoPelasListasDoBeneficioEDoPlano()
+        Dim cnx = Entra()
+        Dim f = AbreLote(cnx)
+        Try
+            cnx.Execute("DELETE FROM BNF_OPCAO_PESSOA_ADM WHERE bpaCodLote = 'T17'")
+            cnx.Execute("INSERT INTO BNF_PLANO_VALOR (pvlCodEmpresa, pvlCodBeneficio, pvlCodPlano, pvlTipoBeneficiario, pvlNroFaixa, pvlValor) VALUES ('001', '001', '1', '1', 1, 120)")
+            ' The batch's beneficiary type (tab 3), then Atribuir on the benefits tab.
+            f.txCampo(29).Text = "1"
+            f.SSTab1.Tab = 9
+            Application.DoEvents()
+            f.cmdAtribui.PerformClick()
+            Application.DoEvents()
+            Modais(Sub()
+                       f.cmdPlist(32).PerformClick()
+                       f.cmdPlist(30).PerformClick()
+                       f.cmdPlist(31).PerformClick()
+                   End Sub, Escolhe("1"), Escolhe("001"), Escolhe("1"))
+            f.cmdSalva.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("001|1|1", Valor(cnx, "SELECT bpaCodBeneficio, bpaCodPlano, bpaTipoBeneficiario FROM BNF_OPCAO_PESSOA_ADM WHERE bpaCodLote = 'T17'"))
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM BNF_OPCAO_PESSOA_ADM WHERE bpaCodLote = 'T17'")
+            cnx.Execute("DELETE FROM BNF_PLANO_VALOR WHERE pvlCodEmpresa = '001' AND pvlCodBeneficio = '001'")
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GratificacaoDoLoteEscolhidaNasListasDaTabelaDoValorEDaRubrica()
         Dim cnx = Entra()
         Dim f = AbreLote(cnx)

@@ -94,4 +94,56 @@ Public Class LoteInfoTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LoteSemTipoDePessoaMostradoNaAdmissaoColetiva()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T30'")
+        ' As the eSocial batch screen saves a batch of company 001, branch 1, person type left blank.
+        cnx.Execute("INSERT INTO LOTE_INFO_ADM (liaCodLote, liaDenomLote, liaCodEmpresa, liaNroFilial, liaTipoPessoa) VALUES ('T30', 'Lote sem tipo', '001', 1, '')")
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        Dim f As New sLoteInfoAdm
+        Try
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal("T30", f.txCampo(0).Text)
+            Assert.Equal("Lote sem tipo", f.txCampo(1).Text)
+            Assert.True(f.cmdoper(2).Visible)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T30'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TipoDePessoaComumDepoisDeUmDeCadastroDoisReabreOSalario()
+        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
+        CR77LibLogin.HSIS.CodEmpresa = "001"
+        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
+        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        cnx.Execute("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
+        cnx.Execute("INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppCodEspAgrupMatr, tppPesFisJur, tppPesFisCadastro) VALUES ('T9', 'Autônomo', '', 1, 2)")
+        S_ZenbeTra.S_OrigemLoteInfAdm = 1
+        S_ZenbeTra.S_Priv.LoteInf = "11111"
+        Dim f As New f77LoteInfoAdmESocial
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crtbInclui)
+            Application.DoEvents()
+            ' A person type of cadastro 2 closes the salary fields; an ordinary one opens them again.
+            f.txCampo(5).Text = "T9"
+            Assert.False(f.frTabSalarial.Enabled)
+            f.txCampo(5).Text = "1"
+            Assert.True(f.frTabSalarial.Enabled)
+            Assert.True(f.frHistSal.Enabled)
+            Assert.True(f.txCampo(33).Enabled)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
+        End Try
+    End Sub
+
 End Class
