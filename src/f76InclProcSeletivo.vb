@@ -99,6 +99,7 @@ Trata_Erro:
     End With
     lbRet = CR_fStartMATRIC(CRMATR1)
     If lbRet = False Then
+      lfCancela = True
       VBLibrary.VB6Methods.Unload6(Me)
       Exit Sub
     End If
