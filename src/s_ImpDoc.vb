@@ -301,6 +301,7 @@ TrataErro:
         strSelect = "SELECT * FROM RELDOC_DETAL WHERE rldCodIdent='" & Replace(semdCodIdent, "'", "''") & "'"
         strSelect = strSelect & "ORDER BY rldCodDetal ASC"
 
+        rsAss.Close()
         rsAss = HSIS.BDConexao.Execute(strSelect, , 0)
 
         mContador = 0
