@@ -258,4 +258,62 @@ Public Class SelecaoRelatoriosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FaseDaAgendaEditadaECanceladaVoltaAoQueEstaGravado()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM RES_FASES_SELECAO WHERE fasCodPessoa = 9971")
+        cnx.Execute("INSERT INTO RES_FASES_SELECAO (fasCodPessoa, fasCodProcSeletivo, fasCodFase, fasDataInicio, fasStatus) VALUES (9971, '1', '2', '2024-05-10', '1')")
+        ' What f76AgendaSelecao's Fases button hands the screen.
+        S_ZenbeTra.P_cnpCodPessoa = 9971
+        S_ZenbeTra.P_pslCodProcesso = "1"
+        S_ZenbeTra.P_pslUsrPriv = "11111"
+        S_ZenbeTra.P_pslSituacao = 0
+        Dim f As New f76AgendaFases
+        Try
+            f.Show()
+            Application.DoEvents()
+            Dim tv As TreeView = f.TWFases
+            Dim n = tv.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(x) x.Text.StartsWith("2 - "))
+            GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tv, {New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0)})
+            f.txeDataInicio.Text = "11/05/2024"
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Assert.Equal("2", f.txCdFase.Text)
+            Assert.Equal("Entrevista", f.lblFase.Caption)
+            Assert.Equal("10/05/2024", f.txeDataInicio.FormattedText)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM RES_FASES_SELECAO WHERE fasCodPessoa = 9971")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmissaoDeDocumentosPorMovimentacaoUsaOPeriodoTodoOuNaoImprime()
+        Entra()
+        Dim e As fEmissDocum = Global.ZenbeTra.My.MyProject.Forms.fEmissDocum
+        Try
+            e.Show()
+            Application.DoEvents()
+            e.opCand(0).Value = True
+            e.opAbrang(0).Value = True
+            e.cmdOper(5).PerformClick()
+            Dim p = Aberta(Of f77DocumentoUsrImprime)()
+            Escolhe("DOC1")
+            p.cmdPlist(0).PerformClick()
+            p.lstRelDocUsu.Selected(0) = True
+            e.CbTipoMov.ListIndex = 1
+            e.MskDtTransfInic.Text = "01/01/2024"
+            e.MskDtTransfFim.Text = "31/12/2024"
+            Dim job As String = Imprime(p.CRTBAR1)
+            Assert.Contains("{HIST_LOTACAO.hltDataEntrada} >=  Date(2024,1,1)", job)
+            Assert.Contains("{HIST_LOTACAO.hltDataEntrada} <=  Date(2024,12,31)", job)
+            ' Without the end of the period the filter cannot be built: nothing goes to print.
+            e.MskDtTransfFim.Text = ""
+            Assert.Equal("", Imprime(p.CRTBAR1))
+        Finally
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(y) TypeOf y Is f77DocumentoUsrImprime OrElse TypeOf y Is fEmissDocum).ToList()
+                f.Dispose()
+            Next
+        End Try
+    End Sub
+
 End Class
