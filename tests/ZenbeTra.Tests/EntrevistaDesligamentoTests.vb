@@ -142,6 +142,29 @@ Public Class EntrevistaDesligamentoTests
     End Sub
 
     <Fact>
+    Public Sub TabulacaoNumeraAsColunasEContaOsSemRespostaDaUltimaQuestao()
+        Dim mdi = Entra()
+        Try
+            ' A second question closes form TD; only Ana answered it (Ruim), so Bruno's form counts as N/R.
+            Dim cnx = CR77LibLogin.HSIS.BDConexao
+            cnx.Execute("INSERT INTO RES_ENTRDESL_QUESTAO (eqsCodQuestao, eqsCodGrupo, eqsTipoQuestao, eqsTexto, eqsTexto1) VALUES ('9942', 'TG', 9941, 'Como avalia o salário?', '')")
+            cnx.Execute("INSERT INTO RES_ENTRDESL_FICHADET (efdCodFicha, efdCodQuestao, efdOrdemQuestao) VALUES ('TD', 9942, 2)")
+            cnx.Execute("INSERT INTO RES_ENTRDESL_INDIV (einCodEmpresa, einCodpessoa, einCodFicha, einNroFicha, einCodQuestao, einColunaResposta, einTextoResposta1) VALUES ('001', 9941, 'TD', 0, 9941, 1, ''), ('001', 9942, 'TD', 0, 9941, 2, ''), ('001', 9941, 'TD', 0, 9942, 1, '')")
+            Dim t = Abre(Of f76EDFichaTabulacao)(mdi, 9)
+            t.txCodFicha.Text = "TD"
+            t.txeDtInicio.Text = "01/11/2031"
+            t.txeDtFim.Text = "30/11/2031"
+            t.lstTpPes.Selected(t.lstTpPes.FindString("1-")) = True
+            t.cmdTabula.PerformClick()
+            Assert.Equal(1, Conta("SELECT COUNT(*) FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9942' AND etiTituloColuna = 'N/R' AND etiFreqResposta = 1 AND etiPercentual = 50"))
+            ' Each column row keeps its place: Ruim, Bom, N/R.
+            Assert.Equal(123, Conta("SELECT GROUP_CONCAT(etiNroOrdem ORDER BY etiNroOrdem SEPARATOR '') FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9941'"))
+        Finally
+            Sai(mdi)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CadastrosDoMenuAbremDentroDaJanelaPrincipal()
         Dim mdi = Entra()
         Try
