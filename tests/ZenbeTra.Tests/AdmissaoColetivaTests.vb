@@ -53,6 +53,43 @@ Public Class AdmissaoColetivaTests
     End Sub
 
     <Fact>
+    Public Sub InicioDeSafraAceitaFaixaNumericaERecusaDataIncompleta()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad IN (9798, 10001)")
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa, prcDtInicioContrato) VALUES (9798, '001', 1, '', 'Teste Safra A', '1', '2026-01-05'), (10001, '001', 1, '', 'Teste Safra B', '1', '2026-01-05')")
+        ' The boxes the screen shows (range refused, update done) are answered with OK.
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                                   m.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim s As New sIniSafra
+        Try
+            s.Show()
+            Application.DoEvents()
+            ' Codes 9798 to 10001: a valid range though "9798" sorts after "10001" as text.
+            s.txMatricInicio.Text = "9798"
+            s.txMatricFinal.Text = "10001"
+            s.txeDataNova.Mask = "##/##/####"
+            s.txeDataNova.Text = "16/03/2026"
+            s.cmdExecuta.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("2", Valor(cnx, "SELECT COUNT(*) FROM PRE_CADASTRO_ADM WHERE prcCodPreCad IN (9798, 10001) AND prcDtInicioContrato = '2026-03-16'"))
+            ' A half-typed new date is refused: the dates stay.
+            s.txeDataNova.Text = "17/03"
+            s.cmdExecuta.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("2", Valor(cnx, "SELECT COUNT(*) FROM PRE_CADASTRO_ADM WHERE prcCodPreCad IN (9798, 10001) AND prcDtInicioContrato = '2026-03-16'"))
+        Finally
+            t.Stop()
+            s.Dispose()
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad IN (9798, 10001)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LoteComSexoNaoInformadoGravaNoveEOMostraDesmarcado()
         Dim cnx = Entra()
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T29'")
