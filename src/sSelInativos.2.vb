@@ -491,8 +491,8 @@ Partial Class sSelInativos
                     ' adds nothing.
                     Case 7
                         If .Campo = 13 Then
-                            sWhere2 = sWhere2 & sCampo & " like '*" & Replace(.Opcao1, "'", "''") & "*'"
-                            sWhere2 = sWhere2 & sCampo & " like '%" & Replace(.Opcao1, "'", "''") & "%'"
+                            sWhere2 = sWhere2 & " AND (mteNomeExtenso like '*" & Replace(.Opcao1, "'", "''") & "*'"
+                            sWhere2 = sWhere2 & " OR mteNomeExtenso like '%" & Replace(.Opcao1, "'", "''") & "%')"
                         End If
                 End Select
 
