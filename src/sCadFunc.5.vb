@@ -452,12 +452,17 @@ L200:
 				'## Status de filha não alterado
 				S_Filhacad(1).Status = 0
 				
-				' The record is read again after the save and shown in mode 3.
+				' The record is read again after the save and shown in mode 3, or in mode 2 when the
+				' query finds no row, as on load.
 				sMontaSql()
 				
 				PFU_ds = HSIS.BDConexao.Execute(Sql, , 0)
 				
-				sMostraTela(3)
+				If PFU_ds.EOF Then
+					sMostraTela(2)
+				Else
+					sMostraTela(3)
+				End If
 				
 				Me.MousePointer = 0
 		End Select
