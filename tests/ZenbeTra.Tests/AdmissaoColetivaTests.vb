@@ -1,6 +1,8 @@
 ' Admissão Coletiva (jobs 28-32) behind the licence: the summary that ends a collective admission,
 ' the batch's sex left "not informed", the functional data typed on sCadFunc, the vaccines print
-' of the pre-registered person shown and the certificate print (ASO) of a pre-registered person's exam.
+' of the pre-registered person shown and the certificate print (ASO) of a pre-registered person's exam;
+' the basic data shown without a marital status, a password saved after a refused save, the functional
+' data opened before the basic data, and the dependents screen kept open while an edit is pending.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -174,6 +176,152 @@ Public Class AdmissaoColetivaTests
             Next
             p.Dispose()
             cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Funcional'")
+        End Try
+    End Sub
+
+    ''' <summary>sPessAcesso as the menu opens it (its activation lists the pre-registrations), with pCod
+    ''' looked up, then the basic data screen of that pre-registration.</summary>
+    Private Shared Function CadastroBasico(ByVal p As sPessAcesso, ByVal pCod As Integer) As sCadBasico
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        p.Show()
+        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p, {EventArgs.Empty})
+        Application.DoEvents()
+        p.txMatric.Text = CStr(pCod)
+        p.cmdProcura.PerformClick()
+        S_ZenbeTra.P_Incluir = False
+        p.cmdCadastros(0).PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of sCadBasico)().Single()
+    End Function
+
+    Private Shared Sub Fecha(ByVal p As sPessAcesso)
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "No")
+        For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is sCadFunc OrElse TypeOf x Is sCadBasico).ToList()
+            f.Close()
+        Next
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+        p.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CadastroBasicoSemEstadoCivilMostraORestoEAceitaEdicao()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9741")
+        ' No marital status, nationality or schooling.
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa, prcSexo, prcDataNascim, prcDoador, prcNaturalizado, prcCasadoBras, prcTpVisto, prcProfissao, prcNomeMae) VALUES (9741, '001', 1, '', 'Teste Basico', '1', '1', '1990-05-12', 0, 0, 0, 0, 'Analista', 'Maria Teste')")
+        Dim p As sPessAcesso = Global.ZenbeTra.My.MyProject.Forms.sPessAcesso
+        Try
+            Dim b = CadastroBasico(p, 9741)
+            Assert.Equal("Analista", b.txCampo(7).Text)
+            Assert.Equal("Maria Teste", b.txCampo(16).Text)
+            ' Typing is a change: Salva is offered.
+            b.txUsrPwd.Text = "segredo1"
+            Assert.True(b.cmdOper(1).Enabled)
+        Finally
+            Fecha(p)
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9741")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SenhaSalvaDepoisDeUmaRecusaGuardaASenhaDigitada()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9742")
+        ' Complete basic data, but no batch yet.
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcNomeReduzido, prcTipoPessoa, prcSexo, prcDataNascim, prcLocalNascim, prcEstadoCivil, prcNacionalidade, prcGrauInstrucao, prcPISNumeroDigito, prcCPFNumeroDigito, prcDoador, prcNaturalizado, prcCasadoBras, prcTpVisto) VALUES (9742, '001', 1, '', 'Teste Senha', 'Senha', '1', '1', '1990-05-12', 'Campinas', '1', '10', '7', '12030474870', '52998224725', 0, 0, 0, 0)")
+        Dim p As sPessAcesso = Global.ZenbeTra.My.MyProject.Forms.sPessAcesso
+        Try
+            Dim b = CadastroBasico(p, 9742)
+            b.txUsrID.Text = "TSENHA"
+            b.txUsrPwd.Text = "segredo1"
+            b.cmdOper(1).PerformClick()
+            Application.DoEvents()
+            Assert.Equal("", Valor(cnx, "SELECT IFNULL(prcUserPwd, '') FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9742"))
+            ' The batch is given and Salva pressed again.
+            b.txCampo(65).Text = "LC1"
+            b.cmdOper(1).PerformClick()
+            Application.DoEvents()
+            Assert.Equal("LC1", Valor(cnx, "SELECT prcCodLote FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9742"))
+            Assert.Equal(CR77Lib.oLogin.CR_EncriptaSenha("segredo1"), Valor(cnx, "SELECT prcUserPwd FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9742"))
+        Finally
+            Fecha(p)
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9742")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CadastroFuncionalSemDadosBasicosMontaAsGradesESalvaSemErro()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Sem Basico'")
+        S_ZenbeTra.P_colUsrPrivInd = "11111"
+        Dim p As sPessAcesso = Global.ZenbeTra.My.MyProject.Forms.sPessAcesso
+        Dim log = IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_coletiva_msgs.txt")
+        Try
+            ' A new pre-registration, by name only: its functional data are opened before its basic data.
+            p.Show()
+            p.cmdInclui.PerformClick()
+            p.txNome.Text = "Teste Sem Basico"
+            p.cmdSalva.PerformClick()
+            Application.DoEvents()
+            Dim cod As String = Valor(cnx, "SELECT prcCodPreCad FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Sem Basico'")
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", "No")
+            Application.OpenForms.OfType(Of sCadBasico)().Single().Close()
+            Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
+            Dim antes As String = If(IO.File.Exists(log), IO.File.ReadAllText(log), "")
+            p.cmdCadastros(1).PerformClick()
+            Application.DoEvents()
+            Dim c As sCadFunc = Application.OpenForms.OfType(Of sCadFunc)().Single()
+            Assert.Equal("Gratif.", c.grCot.TextMatrix(0, 0))
+            Assert.Equal("Nome do Campo", c.grCua.TextMatrix(0, 1))
+            c.txCampo(0).Text = "01"
+            For Each i In {1, 2, 3, 4, 6, 10, 11, 16, 22, 30}
+                c.txCampo(i).Text = "1"
+            Next
+            c.txCampo(5).Text = "2100"
+            c.txCampo(21).Text = "2100"
+            c.txCampo(7).Text = "001"
+            For Each i In {0, 3, 5}
+                c.txeCampo(i).Mask = "##/##/####"
+                c.txeCampo(i).Text = "02/03/2026"
+            Next
+            c.cmdOper(1).PerformClick()
+            Application.DoEvents()
+            Assert.Equal(2100, CDbl(Valor(cnx, "SELECT prcValorSalario FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = " & cod)))
+            Assert.Equal(antes, If(IO.File.Exists(log), IO.File.ReadAllText(log), ""))
+        Finally
+            Fecha(p)
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcNomeExtenso = 'Teste Sem Basico'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DependentesComEdicaoPendenteNaoFecham()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9744")
+        cnx.Execute("DELETE FROM DEPENDENTE_ADM WHERE dpaCodPreCad = 9744")
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa) VALUES (9744, '001', 1, '', 'Teste Pendente', '1')")
+        cnx.Execute("INSERT INTO DEPENDENTE_ADM (dpaBenefAssMedica, dpaBenefPenJudic, dpaBeneficiario, dpaCPFNumeroDigito, dpaCodPreCad, dpaDataNascDep, dpaEstadoCivil, dpaEstudante, dpaIdPrevind, dpaNomeDepend, dpaNomeMae, dpaNroDepend, dpaSexoDepend, dpaTipoBeneficiario, dpaTipoDepend) VALUES (0, 0, 0, '', 9744, '2015-10-10', '', 0, 0, 'Filho Pendente', '', 1, '0', '1', '01')")
+        Dim d As New sDepend
+        Try
+            d.Show()
+            Application.DoEvents()
+            d.txNroMatric.Text = "9744"
+            d.cmdMostra.PerformClick()
+            d.grDep.Row = 1
+            d.grDep.Col = 0
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.grDep, {EventArgs.Empty})
+            d.SSTab1.Tab = 1
+            Application.DoEvents()
+            ' A family-allowance field typed and not saved: closing is refused.
+            d.txCartorio.Text = "Cartório Central"
+            d.Close()
+            Application.DoEvents()
+            Assert.False(d.IsDisposed)
+            Assert.True(d.Visible)
+        Finally
+            d.Dispose()
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9744")
+            cnx.Execute("DELETE FROM DEPENDENTE_ADM WHERE dpaCodPreCad = 9744")
         End Try
     End Sub
 
