@@ -99,6 +99,47 @@ Public Class PessoaDependFotoDocTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DependenteSeguinteNaoHerdaOFalecimentoEOSalarioFamiliaNaoHerdaAMascaraDoRIC()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9864, True)
+        cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa = 9864")
+        Dim f = Cadastro(9864, True)
+        Try
+            ScreenOpenTests.NoModal(Of f76CadDependEdita)(Sub() f.cmdDependentes.PerformClick(),
+                Sub(d)
+                    d.txNomeDP.Text = "Ana Teste"
+                    Digita(d.txTipoDepend, "01")
+                    d.chkIdFalecimento.Value = 1
+                    d.txeDtFalecimento.Text = "10/03/2020"
+                    Clica(d.CRTBAR1, "Salvar")
+                    ' The next dependent starts with the death box and date cleared.
+                    d.cmdIncluiProximo.PerformClick()
+                    Assert.Equal(0, CInt(d.chkIdFalecimento.Value))
+                    d.txNomeDP.Text = "Eva Teste"
+                    Digita(d.txTipoDepend, "02")
+                    Clica(d.CRTBAR1, "Salvar")
+                    ' The family-allowance report printed after the general one gets no RIC mask.
+                    ScreenOpenTests.NoModal(Of f76CadDependImp)(Sub() Clica(d.CRTBAR1, "Imprimir"),
+                        Sub(p)
+                            Clica(p.CRTBAR1, "Imprimir")
+                            Assert.Contains("maskImpRIC", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                            p.optAfast(1).Value = True
+                            Clica(p.CRTBAR1, "Imprimir")
+                            Assert.Contains("radesf", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                            Assert.DoesNotContain("maskImpRIC", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+                            Clica(p.CRTBAR1, "Sair")
+                        End Sub)
+                    Clica(d.CRTBAR1, "Sair")
+                End Sub)
+            Dim rs = cnx.Execute("SELECT GROUP_CONCAT(CONCAT(depNroDepend, COALESCE(depIdFalecimento, 0)) ORDER BY depNroDepend) FROM DEPENDENTE WHERE depCodPessoa = 9864")
+            Assert.Equal("11,20", CStr(rs.Fields(0).Value))
+        Finally
+            f.Dispose()
+            Pessoa(cnx, 9864, False)
+        End Try
+    End Sub
+
     ''' <summary>Answers the next file dialog with pArquivo (Mono's dialog form: file name box, then its
     ''' accept button), then closes the message boxes shown, until the returned timer is stopped.</summary>
     Private Shared Function RespondeArquivo(ByVal pArquivo As String) As Timer
