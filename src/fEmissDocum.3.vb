@@ -172,6 +172,11 @@ Partial Friend Class fEmissDocum
         End If
 
         idMatriculaExterna = 1
+        idPessoaFisica = 0
+        idPessoaFunc = 0
+        idPessoaFisFunc = 0
+        idPessoaCandidato = 0
+        idTransferencia = 0
         ' nCand is written into the formula as a bare number: 1 when Candidato = Sim, 0 otherwise.
         SF = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & CR77LibLogin.HSIS.CodEmpresa & "' and {MATRICULA_EXTERNA.mteCandidato} = " & nCand
 
