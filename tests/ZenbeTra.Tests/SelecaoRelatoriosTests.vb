@@ -136,6 +136,26 @@ Public Class SelecaoRelatoriosTests
     End Sub
 
     <Fact>
+    Public Sub FatoresLigadosPorOuRespeitamADataDeRegistro()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('001', 0, '', 1, 9952, 9952, 'Recente', 1, '1'), ('001', 0, '', 1, 9953, 9953, 'Antigo', 1, '1')")
+        cnx.Execute("INSERT INTO PESSOA_CANDIDATO (pcaCodPessoa, pcaDtRegistro) VALUES (9952, '2026-06-01'), (9953, '2020-01-01')")
+        cnx.Execute("INSERT INTO CRL_PESSOA_PERFIL (CodPessoa, CodGrupoFator, CodFator, OrdemGrau) VALUES (9952, 'TG', 'F1', 1), (9953, 'TG', 'F2', 1)")
+        ' Factor F1 OR factor F2, for candidates registered from 01/01/2026 on.
+        cnx.Execute("INSERT INTO RES_IDENT_FAT (ifsCodEmpresa, ifsCodIdent, ifsCodGrupoFator, ifsCodfator, ifsCodGrau, ifsAbreParentese, ifsFechaParentese, ifsLigacao) VALUES ('001', 'TS1', 'TG', 'F1', 1, 0, 0, 2), ('001', 'TS1', 'TG', 'F2', 1, 0, 0, 0)")
+        Try
+            Assert.Equal(1, CInt(I_PERFIL.RES_fExecSelecao(0, "TS1", 2, 1, "01/01/2026")))
+            Assert.Equal("9952", Valor(cnx, "SELECT GROUP_CONCAT(rrpCodPessoa) FROM RES_RESULT_PESQ WHERE rrpCodPessoa BETWEEN 9951 AND 9953"))
+        Finally
+            cnx.Execute("DELETE FROM RES_IDENT_FAT WHERE ifsCodIdent = 'TS1'")
+            cnx.Execute("DELETE FROM CRL_PESSOA_PERFIL WHERE CodPessoa BETWEEN 9952 AND 9953")
+            cnx.Execute("DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa BETWEEN 9952 AND 9953")
+            Limpa(cnx)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub AtributoNumericoComListaMostraACaixaDeValorEOBotaoDaListaDentroDoDialogoNaTela()
         Dim cnx = Entra()
         Limpa(cnx)
@@ -211,6 +231,88 @@ Public Class SelecaoRelatoriosTests
         Finally
             f.Dispose()
             cnx.Execute("UPDATE PARAMETRO_INSTALACAO SET parInsConteudoParam = '0' WHERE parInsNomeParametro = 'CodCargoNumerico'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ProcessosSeletivosImprimeComSoUmaDataDeCadaPeriodo()
+        Entra()
+        ' As Relatórios / Processos Seletivos opens it.
+        Dim f As New f77RelatProcSeletivo
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' A click on company 001 (ticked at opening) lists its processes; process 1 ticked.
+            f.lstDados(0).SelectedIndex = -1
+            f.lstDados(0).SelectedIndex = 0
+            Application.DoEvents()
+            f.lstDados(6).Selected(0) = True
+            ' Only the start of the opening period and only the end of the closing period.
+            f.mskDataIni(0).Text = "01/01/2026"
+            f.mskDataFim(1).Text = "31/12/2026"
+            Dim r = Imprime(f.CRTBAR1)
+            Assert.Contains("rsrecr", r)
+            Assert.Contains("PSLCODPROCSELETIVO} IN ['1']", r)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FaseDaAgendaEditadaECanceladaVoltaAoQueEstaGravado()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM RES_FASES_SELECAO WHERE fasCodPessoa = 9971")
+        cnx.Execute("INSERT INTO RES_FASES_SELECAO (fasCodPessoa, fasCodProcSeletivo, fasCodFase, fasDataInicio, fasStatus) VALUES (9971, '1', '2', '2024-05-10', '1')")
+        ' What f76AgendaSelecao's Fases button hands the screen.
+        S_ZenbeTra.P_cnpCodPessoa = 9971
+        S_ZenbeTra.P_pslCodProcesso = "1"
+        S_ZenbeTra.P_pslUsrPriv = "11111"
+        S_ZenbeTra.P_pslSituacao = 0
+        Dim f As New f76AgendaFases
+        Try
+            f.Show()
+            Application.DoEvents()
+            Dim tv As TreeView = f.TWFases
+            Dim n = tv.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(x) x.Text.StartsWith("2 - "))
+            GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tv, {New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0)})
+            f.txeDataInicio.Text = "11/05/2024"
+            f.CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
+            Assert.Equal("2", f.txCdFase.Text)
+            Assert.Equal("Entrevista", f.lblFase.Caption)
+            Assert.Equal("10/05/2024", f.txeDataInicio.FormattedText)
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM RES_FASES_SELECAO WHERE fasCodPessoa = 9971")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EmissaoDeDocumentosPorMovimentacaoUsaOPeriodoTodoOuNaoImprime()
+        Entra()
+        Dim e As fEmissDocum = Global.ZenbeTra.My.MyProject.Forms.fEmissDocum
+        Try
+            e.Show()
+            Application.DoEvents()
+            e.opCand(0).Value = True
+            e.opAbrang(0).Value = True
+            e.cmdOper(5).PerformClick()
+            Dim p = Aberta(Of f77DocumentoUsrImprime)()
+            Escolhe("DOC1")
+            p.cmdPlist(0).PerformClick()
+            p.lstRelDocUsu.Selected(0) = True
+            e.CbTipoMov.ListIndex = 1
+            e.MskDtTransfInic.Text = "01/01/2024"
+            e.MskDtTransfFim.Text = "31/12/2024"
+            Dim job As String = Imprime(p.CRTBAR1)
+            Assert.Contains("{HIST_LOTACAO.hltDataEntrada} >=  Date(2024,1,1)", job)
+            Assert.Contains("{HIST_LOTACAO.hltDataEntrada} <=  Date(2024,12,31)", job)
+            ' Without the end of the period the filter cannot be built: nothing goes to print.
+            e.MskDtTransfFim.Text = ""
+            Assert.Equal("", Imprime(p.CRTBAR1))
+        Finally
+            For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(y) TypeOf y Is f77DocumentoUsrImprime OrElse TypeOf y Is fEmissDocum).ToList()
+                f.Dispose()
+            Next
         End Try
     End Sub
 
