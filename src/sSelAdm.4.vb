@@ -249,6 +249,7 @@ Partial Friend Class sSelAdm
         End With
 
 
+FimSelecao:
         cmdOK.Enabled = True
         cmdPrograma.Enabled = True
         cmdDesmarcaTodos.Enabled = True
@@ -262,13 +263,7 @@ Partial Friend Class sSelAdm
 ErrEE:
         CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Executa Seleção Coletiva")
         List1.Visible = True
-        cmdOK.Enabled = True
-        cmdPrograma.Enabled = True
-        cmdDesmarcaTodos.Enabled = True
-        cmdSelTodos.Enabled = True
-        cmdInclui.Enabled = True
-        cmdExclui.Enabled = True
-        CR77Lib.CR_sResetProgresso()
+        Resume FimSelecao
     End Sub
 
     Private Sub cmdInclui_Click() Handles cmdInclui.Click
