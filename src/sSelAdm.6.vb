@@ -103,6 +103,9 @@ Partial Friend Class sSelAdm
 
                 'Inclui MATRICULA_EXTERNA para aproveitar rotina da CR_Consis80
                 If CRObsoletas.CR_fIncluiMatricExt(S_ZenbeTra.A_MT) <> 0 Then
+                    If HSIS.BDClasse <> 2 Then
+                        HSIS.BDConexao.RollbackTrans()
+                    End If
                     VBLibrary.VB6Methods.MsgBox6("Erro ao incluir MATRICULA_EXTERNA para o Pré-Cadastro: " & lNroMatric & " - Tente novamente!", MsgBoxStyle.Critical, Nothing)
                     cmdExecSelec_Click()
                     SalvaProgr = 1
