@@ -301,7 +301,6 @@ Erro_Inicializacao:
         On Error Resume Next
 
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
-        sSelInativos = Nothing
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 
         I_ProcGeracaoAtivo -= 1
