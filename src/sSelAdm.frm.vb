@@ -64,6 +64,7 @@ Partial Class sSelAdm
         ' No identity match. The client-specific checks then run, and the hire is accepted only if
         ' each one that applies passes.
         If rr.EOF = True Then
+            rr.Close()
             sStr = ""
             If CR77LibLogin.HSIS.CustomID = "CST0002" Then
                 sStr = ""
@@ -125,6 +126,7 @@ Partial Class sSelAdm
             Do While rr.EOF = False
                 If sNomeColab = rr.Fields("mteNomeExtenso").Value Then
                     sMens = rr.Fields("mteNroMatrExterno").Value & " - " & rr.Fields("mteNomeExtenso").Value & " ->Colaborador já Admitido"
+                    rr.Close()
                     FlagErro = True
                     VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens)
                     lfCriticaAdmissao = 0
@@ -134,6 +136,7 @@ Partial Class sSelAdm
                 lNro = rr.Fields("mteNroMatrExterno").Value
                 rr.MoveNext()
             Loop
+            rr.Close()
             sMens = lNroMatric & "-" & sNomeColab & " <-> " & lNro & "-" & sNome & " ->Colaboradores com mesmo CPF/PIS/RG/CTPS!"
             FlagErro = True
             VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens)
@@ -142,6 +145,7 @@ Partial Class sSelAdm
         End If
         Exit Function
 Trata_Erro:
+        If Not rr Is Nothing AndAlso rr.State = ADODB.ObjectStateEnum.adStateOpen Then rr.Close()
         lfCriticaAdmissao = 0
     End Function
     ''' <summary>
@@ -261,6 +265,7 @@ Trata_Erro:
                     txOpcao1.SetFocus()
                     cbCond1.Enabled = True
                     cmdPList.Item(0).Enabled = False
+                    cbCond2.Enabled = True
                 Case 7, 8, 14
                     cbCond1.Enabled = True
                     txOpcao1.Mask = ""
