@@ -121,6 +121,10 @@ Partial Friend Class sSelAdm
                         lSql = lSql & " AND mteNroMatrExterno<2102534"
                 End Select
             End If
+            If Not rSet Is Nothing Then
+                rSet.Close()
+                rSet = Nothing
+            End If
             rSet = HSIS.BDConexao.Execute(lSql, , 0)
             If rSet.EOF Then
                 fBuscaProxMatricula = 1
