@@ -363,6 +363,7 @@ AtivaLista:
 		' Buttons stay disabled while DoEvents6 runs in the loop, so the user cannot start a
 		' second run or change the criteria mid-generation.
 		cmdOK.Enabled = False
+		cmdPrograma.Enabled = False
 		cmdExecSelec.Enabled = False
 		cmdInclui.Enabled = False
 		cmdExclui.Enabled = False
@@ -380,12 +381,13 @@ AtivaLista:
 		If LblCodLote.Caption = "" Then
 			MsgBox6("Selecione o Código do Lote de Informações!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
 			cmdPList(2).SetFocus()
-			Exit Sub
+			GoTo TrataSaida
 		End If
 		oLoteInfo.CodLote = LblCodLote.Caption
 		oLoteInfo.MontaSet()
 		If oLoteInfo.Retorno > 0 Then
 			MsgBox6("Erro - Registro de Lote não encontrado - sSelInativos")
+			GoTo TrataSaida
 		End If
 		MousePointer = VB6.VBRUN.MousePointerConstants.vbHourglass
 		
@@ -440,6 +442,7 @@ ProximaLista:
 		End If
 TrataSaida: 
 		cmdOK.Enabled = True
+		cmdPrograma.Enabled = True
 		cmdExecSelec.Enabled = True
 		cmdInclui.Enabled = True
 		cmdExclui.Enabled = True
