@@ -31,9 +31,9 @@ Partial Friend Class sSelInativos
             '<<<<<< Fim
             '-----------------------------------------------------------------------------------------------------
             If lfBuscaDados(DT.lCodPess) = 0 Then
-                ' Only a message is shown. The routine carries on and reads dset below as
-                ' lfBuscaDados left it.
+                ' A message is shown and the routine stops, so dset is not read below.
                 VBLibrary.VB6Methods.MsgBox6("Erro - Registro não encontrado no Cadastro- sSelInativos", MsgBoxStyle.OkOnly, Nothing)
+                Exit Sub
             End If
             ' A new key is taken on every run. Every child record written below is keyed on this
             ' CodPreCad.
