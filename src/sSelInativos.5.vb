@@ -122,7 +122,7 @@ Partial Friend Class sSelInativos
         oGratPess.TipoBanco = HSIS.BDClasse
         Call SetaConexao(oBnfOpAdm.BD)
         oBnfOpAdm.TipoBanco = HSIS.BDClasse
-        Call SetaConexao(oDepend.BD)
+        Call SetaConexao(oTipoDepend.BD)
         oTipoDepend.TipoBanco = HSIS.BDClasse
 
         ' The order of these items is the Campo code, 0 for Empresa up to 14 for Matricula.
