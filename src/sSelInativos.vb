@@ -221,12 +221,12 @@ Mostra_Erro:
          SSQL = SSQL & "   AND  mteCandidato=0"
          ' Appending "" turns a null field into an empty string before Replace. Doubling single
          ' quotes keeps a value with an apostrophe inside the SQL literal.
-         SSQL = SSQL & "   AND (pfiCPFNumeroDigito='" & Replace(rsPreCad.Fields("pfiCPFNumeroDigito").Value & "", "'", "''") & "'"
-         SSQL = SSQL & "    OR  pfiPISNumeroDigito='" & Replace(rsPreCad.Fields("pfiPISNumeroDigito").Value & "", "'", "''") & "'"
-         SSQL = SSQL & "    OR  pfiDINumero='" & Replace(rsPreCad.Fields("pfiDINumero").Value & "", "'", "''") & "'"
+         SSQL = SSQL & "   AND ((pfiCPFNumeroDigito='" & Replace(rsPreCad.Fields("pfiCPFNumeroDigito").Value & "", "'", "''") & "' AND pfiCPFNumeroDigito<>'')"
+         SSQL = SSQL & "    OR  (pfiPISNumeroDigito='" & Replace(rsPreCad.Fields("pfiPISNumeroDigito").Value & "", "'", "''") & "' AND pfiPISNumeroDigito<>'')"
+         SSQL = SSQL & "    OR  (pfiDINumero='" & Replace(rsPreCad.Fields("pfiDINumero").Value & "", "'", "''") & "' AND pfiDINumero<>'')"
          ' The work booklet number matches only together with its series, while CPF, PIS and ID
          ' card each match on their own.
-         SSQL = SSQL & "    OR  (pfiCTPSNumero='" & Replace(rsPreCad.Fields("pfiCTPSNumero").Value & "", "'", "''") & "'"
+         SSQL = SSQL & "    OR  ((pfiCTPSNumero='" & Replace(rsPreCad.Fields("pfiCTPSNumero").Value & "", "'", "''") & "' AND pfiCTPSNumero<>'')"
          SSQL = SSQL & "   AND   pfiCTPSSerie='" & Replace(rsPreCad.Fields("pfiCTPSSerie").Value & "", "'", "''") & "')))"
          rsMatrExt = HSIS.BDConexao.Execute(SSQL, , 0)
          If Not rsMatrExt.EOF Then
@@ -250,6 +250,7 @@ Mostra_Erro:
             SSQL = SSQL & "    OR prcDINumero='" & Replace(rsPreCad.Fields("pfiDINumero").Value & "", "'", "''") & "'"
             SSQL = SSQL & "    OR (prcCTPSNumero='" & Replace(rsPreCad.Fields("pfiCTPSNumero").Value & "", "'", "''") & "'"
             SSQL = SSQL & "   AND  prcCTPSSerie='" & Replace(rsPreCad.Fields("pfiCTPSSerie").Value & "", "'", "''") & "')"
+            sFechaRs(rsMatrExt)
             rsMatrExt = HSIS.BDConexao.Execute(SSQL, , 0)
             ' A pre-registration counts as a duplicate only when its name matches this person's
             ' name. A document match under a different name goes on to the blacklist step and can
@@ -270,7 +271,7 @@ Mostra_Erro:
                      sMens = "Parâmetro Global 1001 não informado, Admissão Cancelada."
                      FlagErro = True
                      VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens) 'Imprime erro no arquivo de LOG
-                     Exit Function
+                     GoTo L2
                   Else
                      ' The comma-separated parameter becomes a quoted SQL list, so "111,222" turns
                      ' into "'111','222'" before the blacklist lookup.
@@ -279,20 +280,40 @@ Mostra_Erro:
                         sMens = "Conferir, Admissão Cancelada. Nome :" & rsPreCad.Fields("mteNomeExtenso").Value & " CPF: " & rsPreCad.Fields("pfiCPFNumeroDigito").Value & " PIS: " & rsPreCad.Fields("pfiPISNumeroDigito").Value
                         FlagErro = True
                         VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens) 'Imprime erro no arquivo de LOG
-                        Exit Function
+                        GoTo L2
                      End If
                   End If
                End If
                ' This is the only path that returns -1. Every rejection, a missing person, an
-               ' empty parameter 1001 and any error fall through to 0, because Exit Function
-               ' leaves the Short at its default.
+               ' empty parameter 1001 and any error fall through to 0 at the end of the
+               ' function.
+               sFechaRs(rsPreCad)
+               sFechaRs(rsMatrExt)
                Return -1
             End If
          End If
+      Else
+         sMens = "CodPessoa Inexistente: " & CodPessoa
+         FlagErro = True
+         VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens) 'Imprime erro no arquivo de LOG
       End If
+      GoTo L2
 L1:
+      sMens = "Erro na Crítica do Pré-Cadastro. CodPessoa: " & CodPessoa & " - " & Err.Description
+      FlagErro = True
+      VBLibrary.VB6FileMethods.FilePrintLine6(ArqMsg, sMens) 'Imprime erro no arquivo de LOG
+L2:
+      sFechaRs(rsPreCad)
+      sFechaRs(rsMatrExt)
       Return 0
    End Function
+
+    Private Sub sFechaRs(ByRef rs As ADODB.Recordset)
+        If Not rs Is Nothing Then
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+            rs = Nothing
+        End If
+    End Sub
 
     Private Sub cbCampo_Click() Handles cbCampo.Click
         iCampo = cbCampo.ListIndex
