@@ -191,6 +191,7 @@ Partial Friend Class s_ImpASO
         ' The count query starts with "Select count(*) AS C", which is exactly 20 characters, so
         ' Mid from 21 keeps " FROM ..." with every filter and reruns it as a row query. If that
         ' prefix changes length, this cut breaks.
+        rs.Close()
         sSqlPrinc = "Select * " & Mid(sSqlPrinc, 21)
         rs = HSIS.BDConexao.Execute(sSqlPrinc)
         While Not rs.EOF()
@@ -296,9 +297,9 @@ Partial Friend Class s_ImpASO
         Call Report1.SetFormula("MaskImpIdentidade= '" & sIdentidade & "'", 1) 'Máscara de identidade.
         ' Blank doctor, CRM/MTB and identification are sent as a single space, never as an empty
         ' string.
-        Call Report1.SetFormula("MEDICO= '" & IIf(txMedico.Text = "", " ", txMedico.Text) & "'", 2)
-        Call Report1.SetFormula("CRMMTB= '" & IIf(txCRMMTB.Text = "", " ", txCRMMTB.Text) & "'", 3)
-        Call Report1.SetFormula("IDENTIFICACAO= '" & IIf(txIdentif.Text = "", " ", txIdentif.Text) & "'", 4) 'Identificação da Empresa
+        Call Report1.SetFormula("MEDICO= '" & IIf(txMedico.Text = "", " ", Replace(txMedico.Text, "'", "''")) & "'", 2)
+        Call Report1.SetFormula("CRMMTB= '" & IIf(txCRMMTB.Text = "", " ", Replace(txCRMMTB.Text, "'", "''")) & "'", 3)
+        Call Report1.SetFormula("IDENTIFICACAO= '" & IIf(txIdentif.Text = "", " ", Replace(txIdentif.Text, "'", "''")) & "'", 4) 'Identificação da Empresa
 
         Report1.ReportFileName = CR_f76MontaNomeExterno("ropaso") '2 - copiado do ropass1
         ' On failure the report manager's own code and message are shown.
@@ -308,12 +309,17 @@ Partial Friend Class s_ImpASO
 
 TermInacia:
 Termina_Programa:
+        If Not rs Is Nothing Then
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        End If
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
-' After logging, control goes to TermInacia, which only resets the pointer.
+' After logging, the progress display is reset and control goes to TermInacia, which closes the
+' recordset and resets the pointer.
 Trata_Erro:
         Call oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Emissão Ficha Avaliação")
+        Call CR_sResetProgresso()
         Resume TermInacia
         Exit Sub
 
