@@ -309,6 +309,7 @@ Partial Friend Class sEdDependente
                 chkBenefAssMedica.Value = VBRUN.CheckBoxConstants.vbUnchecked
                 lblTpDep.Caption = ""
                 lblTpBenef.Caption = ""
+                lblEstCiv.Caption = ""
 
                 txNroSeqlDP.Enabled = True
                 txNroSeqlDP.SetFocus()
@@ -340,6 +341,8 @@ Partial Friend Class sEdDependente
                         lblTpDep.Caption = .TipoDepExt
                         txeDataNascDep.Mask = ""
                         txeDataNascDep.Text = .DataNascDep
+                        txeCPFNumeroDigito.Mask = ""
+                        txeCPFNumeroDigito.Format = CPFFormat
                         txeCPFNumeroDigito.Text = .CPFNumeroDigito
                         ' SexoDepend must be 0 or 1, since it indexes the two option buttons. 0 is
                         ' Masculino and 1 is Feminino.
