@@ -102,6 +102,10 @@ Partial Class sSelInativos
                     cbCond1.Enabled = True
                     cmdPList(0).Enabled = False
 
+                    txOpcao2.Mask = "##/##/####"
+                    txOpcao2.Enabled = True
+                    cbCond2.Enabled = True
+                    cmdPList(1).Enabled = False
                 Case 7, 8, 14
                     cbCond1.Enabled = True
                     txOpcao1.Mask = ""
@@ -497,10 +501,10 @@ Partial Class sSelInativos
                 End Select
 
                 ' The second condition is the upper bound of a range and is joined to the first by
-                ' AND, as in > 10 AND <= 20. Here fields 1, 3 and 14 are written as numbers.
+                ' AND, as in > 10 AND <= 20. Here fields 1 and 14 are written as numbers.
                 Select Case .Condicao2
                     Case 2
-                        If .Campo = 1 Or .Campo = 3 Or .Campo = 14 Then
+                        If .Campo = 1 Or .Campo = 14 Then
                             sWhere2 = sWhere2 & sCampo & " < " & sNumeroSQL(.Opcao2)
                         ElseIf .Campo = 5 Or .Campo = 6 Then
                             sWhere2 = sWhere2 & sCampo & " < " & CR77Lib.oLib.CR_FormatData(.Opcao2, CR77LibLogin.HSIS.BDClasse)
@@ -508,7 +512,7 @@ Partial Class sSelInativos
                             sWhere2 = sWhere2 & sCampo & " < '" & Replace(.Opcao2, "'", "''") & "'"
                         End If
                     Case 4
-                        If .Campo = 1 Or .Campo = 3 Or .Campo = 14 Then
+                        If .Campo = 1 Or .Campo = 14 Then
                             sWhere2 = sWhere2 & sCampo & " <= " & sNumeroSQL(.Opcao2)
                         ElseIf .Campo = 5 Or .Campo = 6 Then
                             sWhere2 = sWhere2 & sCampo & " <= " & CR77Lib.oLib.CR_FormatData(.Opcao2, CR77LibLogin.HSIS.BDClasse)
