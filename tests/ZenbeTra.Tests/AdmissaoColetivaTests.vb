@@ -2,7 +2,9 @@
 ' the batch's sex left "not informed", the functional data typed on sCadFunc, the vaccines print
 ' of the pre-registered person shown and the certificate print (ASO) of a pre-registered person's exam;
 ' the basic data shown without a marital status, a password saved after a refused save, the functional
-' data opened before the basic data, and the dependents screen kept open while an edit is pending.
+' data opened before the basic data, the dependents screen kept open while an edit is pending,
+' Seleção de Inativos pre-registering a person whose blank identity card an active employee shares, and
+' Seleção de Inativos left open when Admissão Coletiva closes.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -400,6 +402,75 @@ Public Class AdmissaoColetivaTests
             cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T26'")
             cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9726")
             cnx.Execute("DELETE FROM EXAME_MEDICO_PESSOA_ADM WHERE epaCodPreCad = 9726")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SelecaoDeInativosPreCadastraQuemTemIdentidadeEmBrancoComoUmAtivo()
+        Dim cnx = Entra()
+        Dim limpa = Sub()
+                        For Each tb In {"MATRICULA_EXTERNA WHERE mteCodPessoa", "PESSOA_PESS WHERE pesCodPessoa", "PESSOA_FISICA WHERE pfiCodPessoa", "PESSOA_FUNC WHERE pfuCodPessoa", "PESSOA_FIS_FUNC WHERE pffCodPessoa", "PRE_CADASTRO_ADM WHERE prcCodPessoaAnt"}
+                            cnx.Execute("DELETE FROM " & tb & " IN (9731, 9732)")
+                        Next
+                        cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T31'")
+                        cnx.Execute("DELETE FROM PESQ_ADM WHERE psaTpPesq = 0")
+                    End Sub
+        limpa()
+        ' A former employee (situation 3) and an active one, both with the identity card left blank.
+        cnx.Execute("INSERT INTO PESSOA_PESS (pesCodPessoa, pesNomeExtenso, pesTipoPessoa, pesNroFilial, pesCandidato) VALUES (9731, 'Teste Inativo', '1', 1, 0), (9732, 'Teste Ativo', '1', 1, 0)")
+        cnx.Execute("INSERT INTO PESSOA_FISICA (pfiCodPessoa, pfiSexo, pfiCPFNumeroDigito, pfiPISNumeroDigito, pfiDINumero) VALUES (9731, '0', '39053344705', '17033259504', ''), (9732, '1', '86288366757', '12345678919', '')")
+        cnx.Execute("INSERT INTO PESSOA_FUNC (pfuCodPessoa, pfuCodLotacao) VALUES (9731, '01'), (9732, '01')")
+        cnx.Execute("INSERT INTO PESSOA_FIS_FUNC (pffCodPessoa, pffCodCargo) VALUES (9731, '1'), (9732, '1')")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('001', 0, '', 0, 9731, 9731, 'Teste Inativo', 1, '3'), ('001', 0, '', 0, 9732, 9732, 'Teste Ativo', 1, '1')")
+        cnx.Execute("INSERT INTO LOTE_INFO_ADM (liaCodLote, liaDenomLote, liaCodEmpresa, liaNroFilial, liaTipoPessoa, liaSexo) VALUES ('T31', 'Lote Inativos', '001', 1, '1', '9')")
+        ' Registration number equal to 9731.
+        cnx.Execute("INSERT INTO PESQ_ADM (psaCampo, psaCondicao1, psaCondicao2, psaOpcao1, psaOpcao2, psaTpPesq) VALUES (14, 1, -1, '9731', '', 0)")
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                                   m.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim f As New sSelInativos
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.cmdExecSelec.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(1, f.List1.ListCount)
+            f.cmdSelTodos.PerformClick()
+            ' Run before a batch is chosen: refused, and the screen stays usable.
+            f.cmdPrograma.PerformClick()
+            Assert.True(f.cmdSelTodos.Enabled AndAlso f.cmdExecSelec.Enabled AndAlso f.cmdOK.Enabled)
+            f.LblCodLote.Caption = "T31"
+            f.cmdPrograma.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("Teste Inativo T31", Valor(cnx, "SELECT CONCAT(prcNomeExtenso, ' ', prcCodLote) FROM PRE_CADASTRO_ADM WHERE prcCodPessoaAnt = 9731"))
+        Finally
+            t.Stop()
+            f.Dispose()
+            limpa()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FecharAAdmissaoColetivaDeixaASelecaoDeInativosAberta()
+        Entra()
+        ' Both are opened from the Admissão Coletiva menu through their default instances.
+        Dim inativos As sSelInativos = Global.ZenbeTra.My.MyProject.Forms.sSelInativos
+        Dim adm As sSelAdm = Global.ZenbeTra.My.MyProject.Forms.sSelAdm
+        Try
+            inativos.Show()
+            adm.Show()
+            Application.DoEvents()
+            adm.Close()
+            Application.DoEvents()
+            Assert.False(inativos.IsDisposed)
+            Assert.True(inativos.Visible)
+        Finally
+            adm.Dispose()
+            inativos.Dispose()
         End Try
     End Sub
 
