@@ -245,10 +245,10 @@ Mostra_Erro:
          Else
             SSQL = "SELECT prcCodPreCad, prcNomeExtenso"
             SSQL = SSQL & " FROM PRE_CADASTRO_ADM"
-            SSQL = SSQL & " WHERE prcCPFNumeroDigito='" & Replace(rsPreCad.Fields("pfiCPFNumeroDigito").Value & "", "'", "''") & "'"
-            SSQL = SSQL & "    OR prcPISNumeroDigito='" & Replace(rsPreCad.Fields("pfiPISNumeroDigito").Value & "", "'", "''") & "'"
-            SSQL = SSQL & "    OR prcDINumero='" & Replace(rsPreCad.Fields("pfiDINumero").Value & "", "'", "''") & "'"
-            SSQL = SSQL & "    OR (prcCTPSNumero='" & Replace(rsPreCad.Fields("pfiCTPSNumero").Value & "", "'", "''") & "'"
+            SSQL = SSQL & " WHERE (prcCPFNumeroDigito='" & Replace(rsPreCad.Fields("pfiCPFNumeroDigito").Value & "", "'", "''") & "' AND prcCPFNumeroDigito<>'')"
+            SSQL = SSQL & "    OR (prcPISNumeroDigito='" & Replace(rsPreCad.Fields("pfiPISNumeroDigito").Value & "", "'", "''") & "' AND prcPISNumeroDigito<>'')"
+            SSQL = SSQL & "    OR (prcDINumero='" & Replace(rsPreCad.Fields("pfiDINumero").Value & "", "'", "''") & "' AND prcDINumero<>'')"
+            SSQL = SSQL & "    OR ((prcCTPSNumero='" & Replace(rsPreCad.Fields("pfiCTPSNumero").Value & "", "'", "''") & "' AND prcCTPSNumero<>'')"
             SSQL = SSQL & "   AND  prcCTPSSerie='" & Replace(rsPreCad.Fields("pfiCTPSSerie").Value & "", "'", "''") & "')"
             sFechaRs(rsMatrExt)
             rsMatrExt = HSIS.BDConexao.Execute(SSQL, , 0)
