@@ -357,16 +357,12 @@ Erro:
     ''' </summary>
     Public Function SaveJPG(ByVal pict As Image, ByVal filename As String, Optional ByVal quality As Byte = 80) As Integer
         On Error GoTo Err_
-        Dim oCodec As System.Drawing.Imaging.ImageCodecInfo = Nothing
-        For Each oInfo As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
-            If oInfo.FormatID.Equals(System.Drawing.Imaging.ImageFormat.Jpeg.Guid) Then oCodec = oInfo
-        Next
         Dim oParams As New System.Drawing.Imaging.EncoderParameters(1)
         oParams.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
         ' Written through a file stream: the image's own Save hands the path to the native library,
         ' which takes a backslash path ("<temp>\xx.jpg") literally.
         Using st As New System.IO.FileStream(filename, System.IO.FileMode.Create)
-            pict.Save(st, oCodec, oParams)
+            pict.Save(st, ObtemCodecJpeg(), oParams)
         End Using
         SaveJPG = 0
         Exit Function

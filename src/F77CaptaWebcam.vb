@@ -397,13 +397,6 @@ retorno1:
         SaveJPG = 1
     End Function
 
-    Private Function ObtemCodecJpeg() As System.Drawing.Imaging.ImageCodecInfo
-        For Each codec As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
-            If codec.FormatID = System.Drawing.Imaging.ImageFormat.Jpeg.Guid Then Return codec
-        Next
-        Return Nothing
-    End Function
-
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         MyBase.New()

@@ -1728,13 +1728,9 @@ oCR_Inicializa_err:
 
         ' The image is cast to Bitmap, so pict must really be a Bitmap. Otherwise the cast fails
         ' and 1 is returned.
-        Dim oCodec As System.Drawing.Imaging.ImageCodecInfo = Nothing
-        For Each oInfo As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
-            If oInfo.FormatID.Equals(System.Drawing.Imaging.ImageFormat.Jpeg.Guid) Then oCodec = oInfo
-        Next
         Dim oParams As New System.Drawing.Imaging.EncoderParameters(1)
         oParams.Param(0) = New System.Drawing.Imaging.EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
-        CType(pict, System.Drawing.Bitmap).Save(filename, oCodec, oParams)
+        CType(pict, System.Drawing.Bitmap).Save(filename, ObtemCodecJpeg(), oParams)
 
         SaveJPG = 0
         Exit Function

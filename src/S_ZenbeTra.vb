@@ -1105,4 +1105,12 @@ TrataErro:
 		
 	End Function
 	
+	''' <summary>The JPEG encoder, which the photo screens' SaveJPG hand a quality parameter to.</summary>
+	Friend Function ObtemCodecJpeg() As System.Drawing.Imaging.ImageCodecInfo
+		For Each codec As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()
+			If codec.FormatID = System.Drawing.Imaging.ImageFormat.Jpeg.Guid Then Return codec
+		Next
+		Return Nothing
+	End Function
+	
 End Module

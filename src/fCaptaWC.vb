@@ -291,13 +291,9 @@ L1:
 
         On Error GoTo L0
 
-        Dim codec As ImageCodecInfo = Nothing
-        For Each c As ImageCodecInfo In ImageCodecInfo.GetImageEncoders()
-            If c.FormatID = ImageFormat.Jpeg.Guid Then codec = c
-        Next
         Dim eps As New EncoderParameters(1)
         eps.Param(0) = New EncoderParameter(System.Drawing.Imaging.Encoder.Quality, CLng(quality))
-        pict.Save(filename, codec, eps)
+        pict.Save(filename, ObtemCodecJpeg(), eps)
         eps.Dispose()
 
         Return 0
