@@ -462,26 +462,8 @@ L1:
 									If A_CCrl.T_Tab(iTabImp - 1).TipoResposta = 0 Then
 										iQtd = VB6ArrayMethods.UBound6(vCols, 1)
 										For iQst = 1 To iQtd
-											If iQst = iNroQst Then
-												
-												' The N/R slot is the last index, so every answer
-												' column has been added to Recursos before this
-												' point. For example, with 20 forms and answered
-												' columns summing to 17, N/R becomes 3, which is
-												' 15%. If the columns already reach iFicha, N/R
-												' keeps only what the ColResp = 0 rows added.
-												If iFicha > Recursos Then
-													vCols(iNroQst).FrqResp = (iFicha - Recursos)
-													vCols(iNroQst).Percent = CDbl((vCols(iNroQst).FrqResp * 100)) / CDbl(iFicha)
-												End If
-												
-												Recursos = 0
-											Else
-												
-												Recursos = Recursos + vCols(iQst).FrqResp
-												
-												'Insere As Respostas no BD
-											End If
+											ApuraNR(vCols, iQst, iNroQst, iFicha, Recursos)
+											'Insere As Respostas no BD
 											GravaImgImpressao(vCols, NroQstImp, iQst, NroQstResp, QstAnt, iTabImp, dFilProc, dLotProc, iFicha)
 											If ExibeTab = 1 Then
 												' Tree node keys must be unique, so the key adds the
@@ -602,15 +584,7 @@ L1:
 						
 						For iQst = 1 To iQtd
 							
-							If iQst = iNroQst Then
-								If iFicha > Recursos Then
-									vCols(iNroQst).FrqResp = (iFicha - Recursos)
-									vCols(iNroQst).Percent = CDbl((vCols(iNroQst).FrqResp * 100)) / CDbl(iFicha)
-								End If
-								Recursos = 0
-							Else
-								Recursos = Recursos + vCols(iQst).FrqResp
-							End If
+							ApuraNR(vCols, iQst, iNroQst, iFicha, Recursos)
 							GravaImgImpressao(vCols, NroQstImp, iQst, NroQstResp, QstAnt, iTabImp, dFilProc, dLotProc, iFicha)
 							If ExibeTab = 1 Then
 								With TVQuestoes.Nodes.Add("F" & CStr(NroQstResp), 4, "F" & CStr(NroQstResp) & Trim(vCols(iQst).Titulo.Value) & CStr(iTabImp + iQst), CStr(vCols(iQst).FrqResp) & " - " & Space(6 - VB6Methods.Len6(VB6Methods.Format6(vCols(iQst).Percent, "##0.00", 0, 0))) & VB6Methods.Format6(vCols(iQst).Percent, "##0.00", 0, 0) & " - " & vCols(iQst).Titulo.Value, 0, 0)
@@ -664,6 +638,25 @@ L0:
 		oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Tabulação")
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		
+	End Sub
+	
+	''' <summary>
+	''' Adds answer column iQst to Recursos; at the N/R slot iNroQst, the last index, every answer
+	''' column has been added, so N/R takes the forms left over. For example, with 20 forms and
+	''' answered columns summing to 17, N/R becomes 3, which is 15%. If the columns already reach
+	''' iFicha, N/R keeps only what the ColResp = 0 rows added. Recursos starts again at 0 for the
+	''' next question.
+	''' </summary>
+	Private Sub ApuraNR(ByRef vCols() As TD_TabRespostas, ByVal iQst As Short, ByVal iNroQst As Short, ByVal iFicha As Short, ByRef Recursos As Integer)
+		If iQst = iNroQst Then
+			If iFicha > Recursos Then
+				vCols(iNroQst).FrqResp = (iFicha - Recursos)
+				vCols(iNroQst).Percent = CDbl((vCols(iNroQst).FrqResp * 100)) / CDbl(iFicha)
+			End If
+			Recursos = 0
+		Else
+			Recursos = Recursos + vCols(iQst).FrqResp
+		End If
 	End Sub
 	
 	Private Sub GravaImgImpressao(ByRef vCols() As TD_TabRespostas, ByRef iNroQstAnt As Short, ByRef i As Short, ByRef NroQst As Short, ByRef QstAnt As Short, ByRef Ptr As Short, ByRef iFilProc As Short, ByRef iLotProc As String, ByRef NroResp As Short)
