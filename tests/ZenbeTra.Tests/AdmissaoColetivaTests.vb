@@ -29,6 +29,34 @@ Public Class AdmissaoColetivaTests
         rs.Close()
     End Function
 
+    ''' <summary>A started timer that closes every modal window, as a user answers each box with OK.</summary>
+    Private Shared Function FechaModais() As Timer
+        FechaModais = New Timer With {.Interval = 100}
+        AddHandler FechaModais.Tick, Sub()
+                                         For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                                             m.Close()
+                                         Next
+                                     End Sub
+        FechaModais.Start()
+    End Function
+
+    ''' <summary>Fills the required functional data of pre-registration cod on sCadFunc, saves, and checks the salary stored.</summary>
+    Private Shared Sub SalvaFuncional(ByVal cnx As ADODB.Connection, ByVal c As sCadFunc, ByVal cod As String)
+        For Each i In {1, 2, 3, 4, 6, 10, 11, 16, 22, 30}
+            c.txCampo(i).Text = "1"
+        Next
+        c.txCampo(5).Text = "2100"
+        c.txCampo(21).Text = "2100"
+        c.txCampo(7).Text = "001"
+        For Each i In {0, 3, 5}
+            c.txeCampo(i).Mask = "##/##/####"
+            c.txeCampo(i).Text = "02/03/2026"
+        Next
+        c.cmdOper(1).PerformClick()
+        Application.DoEvents()
+        Assert.Equal(2100, CDbl(Valor(cnx, "SELECT prcValorSalario FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = " & cod)))
+    End Sub
+
     <Fact>
     Public Sub ResumoDaAdmissaoColetivaAbreComALista()
         Entra()
@@ -62,13 +90,7 @@ Public Class AdmissaoColetivaTests
         cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad IN (9798, 10001)")
         cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa, prcDtInicioContrato) VALUES (9798, '001', 1, '', 'Teste Safra A', '1', '2026-01-05'), (10001, '001', 1, '', 'Teste Safra B', '1', '2026-01-05')")
         ' The boxes the screen shows (range refused, update done) are answered with OK.
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
-                                   m.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t = FechaModais()
         Dim s As New sIniSafra
         Try
             s.Show()
@@ -156,19 +178,7 @@ Public Class AdmissaoColetivaTests
             c.txCampo(0).Text = "01"
             ' Typing is a change: Salva is offered.
             Assert.True(c.cmdOper(1).Enabled)
-            For Each i In {1, 2, 3, 4, 6, 10, 11, 16, 22, 30}
-                c.txCampo(i).Text = "1"
-            Next
-            c.txCampo(5).Text = "2100"
-            c.txCampo(21).Text = "2100"
-            c.txCampo(7).Text = "001"
-            For Each i In {0, 3, 5}
-                c.txeCampo(i).Mask = "##/##/####"
-                c.txeCampo(i).Text = "02/03/2026"
-            Next
-            c.cmdOper(1).PerformClick()
-            Application.DoEvents()
-            Assert.Equal(2100, CDbl(Valor(cnx, "SELECT prcValorSalario FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = " & cod)))
+            SalvaFuncional(cnx, c, cod)
             c.cmdOper(0).PerformClick()
             Application.DoEvents()
             Assert.True(c.IsDisposed OrElse Not c.Visible)
@@ -276,19 +286,7 @@ Public Class AdmissaoColetivaTests
             Assert.Equal("Gratif.", c.grCot.TextMatrix(0, 0))
             Assert.Equal("Nome do Campo", c.grCua.TextMatrix(0, 1))
             c.txCampo(0).Text = "01"
-            For Each i In {1, 2, 3, 4, 6, 10, 11, 16, 22, 30}
-                c.txCampo(i).Text = "1"
-            Next
-            c.txCampo(5).Text = "2100"
-            c.txCampo(21).Text = "2100"
-            c.txCampo(7).Text = "001"
-            For Each i In {0, 3, 5}
-                c.txeCampo(i).Mask = "##/##/####"
-                c.txeCampo(i).Text = "02/03/2026"
-            Next
-            c.cmdOper(1).PerformClick()
-            Application.DoEvents()
-            Assert.Equal(2100, CDbl(Valor(cnx, "SELECT prcValorSalario FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = " & cod)))
+            SalvaFuncional(cnx, c, cod)
             Assert.Equal(antes, If(IO.File.Exists(log), IO.File.ReadAllText(log), ""))
         Finally
             Fecha(p)
@@ -425,13 +423,7 @@ Public Class AdmissaoColetivaTests
         cnx.Execute("INSERT INTO LOTE_INFO_ADM (liaCodLote, liaDenomLote, liaCodEmpresa, liaNroFilial, liaTipoPessoa, liaSexo) VALUES ('T31', 'Lote Inativos', '001', 1, '1', '9')")
         ' Registration number equal to 9731.
         cnx.Execute("INSERT INTO PESQ_ADM (psaCampo, psaCondicao1, psaCondicao2, psaOpcao1, psaOpcao2, psaTpPesq) VALUES (14, 1, -1, '9731', '', 0)")
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each m In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
-                                   m.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t = FechaModais()
         Dim f As New sSelInativos
         Try
             f.Show()

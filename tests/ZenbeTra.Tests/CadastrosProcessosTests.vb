@@ -242,11 +242,16 @@ Public Class CadastrosProcessosTests
         End Try
     End Sub
 
-    ''' <summary>Cadastros / Lotes de Informação with a new batch T17 of person type 1 saved and shown.</summary>
-    Private Shared Function AbreLote(ByVal cnx As ADODB.Connection) As f77LoteInfoAdmESocial
+    ''' <summary>Removes batch T17 with its user fields and bonuses.</summary>
+    Private Shared Sub LimpaLote(ByVal cnx As ADODB.Connection)
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
         cnx.Execute("DELETE FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17'")
         cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T17'")
+    End Sub
+
+    ''' <summary>Cadastros / Lotes de Informação with a new batch T17 of person type 1 saved and shown.</summary>
+    Private Shared Function AbreLote(ByVal cnx As ADODB.Connection) As f77LoteInfoAdmESocial
+        LimpaLote(cnx)
         S_ZenbeTra.S_OrigemLoteInfAdm = 1
         S_ZenbeTra.S_Priv.LoteInf = "11111"
         Dim f As New f77LoteInfoAdmESocial
@@ -288,8 +293,7 @@ Public Class CadastrosProcessosTests
             Assert.DoesNotContain("Erro", IO.File.ReadAllText(Msgs))
         Finally
             f.Dispose()
-            cnx.Execute("DELETE FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17'")
-            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+            LimpaLote(cnx)
         End Try
     End Sub
 
@@ -315,8 +319,7 @@ Public Class CadastrosProcessosTests
             Assert.Equal("42", Valor(cnx, "SELECT cuaValorInt FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17' AND cuaUsuNroSeql = 10"))
         Finally
             f.Dispose()
-            cnx.Execute("DELETE FROM CAMPO_USUARIO_ADM WHERE cuaCodLote = 'T17'")
-            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+            LimpaLote(cnx)
         End Try
     End Sub
 
@@ -345,7 +348,7 @@ Public Class CadastrosProcessosTests
             f.Dispose()
             cnx.Execute("DELETE FROM BNF_OPCAO_PESSOA_ADM WHERE bpaCodLote = 'T17'")
             cnx.Execute("DELETE FROM BNF_PLANO_VALOR WHERE pvlCodEmpresa = '001' AND pvlCodBeneficio = '001'")
-            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+            LimpaLote(cnx)
         End Try
     End Sub
 
@@ -367,8 +370,7 @@ Public Class CadastrosProcessosTests
             Assert.Equal("T01|2026-01-01 00:00:00|G01|101", Valor(cnx, "SELECT gpaCodTabela, DATE_FORMAT(gpaDataVigencia, '%Y-%m-%d %H:%i:%s'), gpaCodGratificacao, gpaCodRubrica FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T17'"))
         Finally
             f.Dispose()
-            cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T17'")
-            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+            LimpaLote(cnx)
         End Try
     End Sub
 
@@ -388,8 +390,8 @@ Public Class CadastrosProcessosTests
         Finally
             Environment.SetEnvironmentVariable("ZENBETRA_MSG_ANSWER", Nothing)
             f.Dispose()
-            cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote IN ('T17', 'T18')")
-            cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
+            cnx.Execute("DELETE FROM GRATIF_PESSOA_ADM WHERE gpaCodLote = 'T18'")
+            LimpaLote(cnx)
         End Try
     End Sub
 

@@ -15,12 +15,17 @@ Public Class CandidatoTests
         rs.Close()
     End Function
 
-    <Fact>
-    Public Sub CandidatoGravadoPelaBarraEProcessoPassaAoHistorico()
+    ''' <summary>Signs in as ADMIN with company 001 and the main window; returns the connection.</summary>
+    Private Shared Function Entra() As ADODB.Connection
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    <Fact>
+    Public Sub CandidatoGravadoPelaBarraEProcessoPassaAoHistorico()
+        Dim cnx = Entra()
         Const Limpa As String = "DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9931; DELETE FROM PESSOA_CANDIDATO_HIST_SEL WHERE pcpCodPessoa = 9931;" &
             "DELETE FROM SIS_TRILHA_AUDITORIA WHERE Descricao LIKE 'Candidato/%/Pessoa: 9931/%'"
         For Each s In Limpa.Split(";"c) : cnx.Execute(s) : Next
@@ -74,10 +79,7 @@ Public Class CandidatoTests
 
     <Fact>
     Public Sub DataDeEntradaNaAreaGravadaNaInclusaoDoCandidato()
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cnx = Entra()
         cnx.Execute("DELETE FROM PESSOA_CANDIDATO WHERE pcaCodPessoa = 9933")
         Dim f As New f76CadCandidatoNew
         Try
@@ -102,10 +104,7 @@ Public Class CandidatoTests
 
     <Fact>
     Public Sub SituacaoDoProcessoIncluidaAlteradaEExcluidaPeloHistorico()
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cnx = Entra()
         Const Conta As String = "SELECT COUNT(*) FROM PESSOA_CANDIDATO_HIST_SIT WHERE pchCodPessoa = 9932 AND pchCodProcSeletivo = 'PS32'"
         cnx.Execute("DELETE FROM PESSOA_CANDIDATO_HIST_SIT WHERE pchCodPessoa = 9932")
         ' As f76CadCandidatoNew's button opens it for the candidate's current process.

@@ -65,6 +65,16 @@ Public Class EntrevistaDesligamentoTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>Tabulação of form TD for November 2031, person type 1, from its menu item.</summary>
+    Private Shared Sub Tabula(ByVal mdi As MDIZenbeTra)
+        Dim t = Abre(Of f76EDFichaTabulacao)(mdi, 9)
+        t.txCodFicha.Text = "TD"
+        t.txeDtInicio.Text = "01/11/2031"
+        t.txeDtFim.Text = "30/11/2031"
+        t.lstTpPes.Selected(t.lstTpPes.FindString("1-")) = True
+        t.cmdTabula.PerformClick()
+    End Sub
+
     ''' <summary>Clicks the tree node whose text starts with pInicio, as a user does.</summary>
     Private Shared Sub ClicaNo(ByVal tv As TreeView, ByVal pInicio As String)
         Dim n = tv.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(x) x.Text.StartsWith(pInicio))
@@ -127,12 +137,7 @@ Public Class EntrevistaDesligamentoTests
         Try
             ' Answers as the individual form stores them: Ana chose Ruim, Bruno Bom.
             CR77LibLogin.HSIS.BDConexao.Execute("INSERT INTO RES_ENTRDESL_INDIV (einCodEmpresa, einCodpessoa, einCodFicha, einNroFicha, einCodQuestao, einColunaResposta, einTextoResposta1) VALUES ('001', 9941, 'TD', 0, 9941, 1, ''), ('001', 9942, 'TD', 0, 9941, 2, '')")
-            Dim t = Abre(Of f76EDFichaTabulacao)(mdi, 9)
-            t.txCodFicha.Text = "TD"
-            t.txeDtInicio.Text = "01/11/2031"
-            t.txeDtFim.Text = "30/11/2031"
-            t.lstTpPes.Selected(t.lstTpPes.FindString("1-")) = True
-            t.cmdTabula.PerformClick()
+            Tabula(mdi)
             Assert.Equal(2, Conta("SELECT MAX(etiTotalRespostas) FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9941'"))
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9941' AND etiTituloColuna = 'Ruim' AND etiFreqResposta = 1"))
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9941' AND etiTituloColuna = 'Bom' AND etiFreqResposta = 1"))
@@ -150,12 +155,7 @@ Public Class EntrevistaDesligamentoTests
             cnx.Execute("INSERT INTO RES_ENTRDESL_QUESTAO (eqsCodQuestao, eqsCodGrupo, eqsTipoQuestao, eqsTexto, eqsTexto1) VALUES ('9942', 'TG', 9941, 'Como avalia o salário?', '')")
             cnx.Execute("INSERT INTO RES_ENTRDESL_FICHADET (efdCodFicha, efdCodQuestao, efdOrdemQuestao) VALUES ('TD', 9942, 2)")
             cnx.Execute("INSERT INTO RES_ENTRDESL_INDIV (einCodEmpresa, einCodpessoa, einCodFicha, einNroFicha, einCodQuestao, einColunaResposta, einTextoResposta1) VALUES ('001', 9941, 'TD', 0, 9941, 1, ''), ('001', 9942, 'TD', 0, 9941, 2, ''), ('001', 9941, 'TD', 0, 9942, 1, '')")
-            Dim t = Abre(Of f76EDFichaTabulacao)(mdi, 9)
-            t.txCodFicha.Text = "TD"
-            t.txeDtInicio.Text = "01/11/2031"
-            t.txeDtFim.Text = "30/11/2031"
-            t.lstTpPes.Selected(t.lstTpPes.FindString("1-")) = True
-            t.cmdTabula.PerformClick()
+            Tabula(mdi)
             Assert.Equal(1, Conta("SELECT COUNT(*) FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9942' AND etiTituloColuna = 'N/R' AND etiFreqResposta = 1 AND etiPercentual = 50"))
             ' Each column row keeps its place: Ruim, Bom, N/R.
             Assert.Equal(123, Conta("SELECT GROUP_CONCAT(etiNroOrdem ORDER BY etiNroOrdem SEPARATOR '') FROM RES_ENTRDESL_TABIMP WHERE etiCodQuestao = '9941'"))

@@ -10,12 +10,17 @@ Public Class LoteInfoTests
         Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_loteinfo_msgs.txt"))
     End Sub
 
-    <Fact>
-    Public Sub LoteIncluidoPelaBarraFicaNaTabela()
+    ''' <summary>Signs in as ADMIN with company 001 and the main window; returns the connection.</summary>
+    Private Shared Function Entra() As ADODB.Connection
         Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
         CR77LibLogin.HSIS.CodEmpresa = "001"
         If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Return CR77LibLogin.HSIS.BDConexao
+    End Function
+
+    <Fact>
+    Public Sub LoteIncluidoPelaBarraFicaNaTabela()
+        Dim cnx = Entra()
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T13'")
         ' As the menu Cadastros / Lotes de Informação opens it.
         S_ZenbeTra.S_OrigemLoteInfAdm = 1
@@ -53,10 +58,7 @@ Public Class LoteInfoTests
 
     <Fact>
     Public Sub LoteColetivoSalvoPeloBotaoExigeEmpresaFilialETipo()
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cnx = Entra()
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T28'")
         S_ZenbeTra.P_colUsrPrivInd = "11111"
         Dim f As New sLoteInfoAdm
@@ -96,10 +98,7 @@ Public Class LoteInfoTests
 
     <Fact>
     Public Sub LoteSemTipoDePessoaMostradoNaAdmissaoColetiva()
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cnx = Entra()
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T30'")
         ' As the eSocial batch screen saves a batch of company 001, branch 1, person type left blank.
         cnx.Execute("INSERT INTO LOTE_INFO_ADM (liaCodLote, liaDenomLote, liaCodEmpresa, liaNroFilial, liaTipoPessoa) VALUES ('T30', 'Lote sem tipo', '001', 1, '')")
@@ -119,10 +118,7 @@ Public Class LoteInfoTests
 
     <Fact>
     Public Sub TipoDePessoaComumDepoisDeUmDeCadastroDoisReabreOSalario()
-        Assert.True(CR77Lib.CR_f77Inicializa(0, "/user:ADMIN /pwd:admin123", 4))
-        CR77LibLogin.HSIS.CodEmpresa = "001"
-        If CR77LibView.FMDI Is Nothing Then CR77LibView.FMDI = New MDIZenbeTra
-        Dim cnx = CR77LibLogin.HSIS.BDConexao
+        Dim cnx = Entra()
         cnx.Execute("DELETE FROM TIPO_PESSOA WHERE tppCodTipoPessoa = 'T9'")
         cnx.Execute("INSERT INTO TIPO_PESSOA (tppCodTipoPessoa, tppDenominacao, tppCodEspAgrupMatr, tppPesFisJur, tppPesFisCadastro) VALUES ('T9', 'Autônomo', '', 1, 2)")
         S_ZenbeTra.S_OrigemLoteInfAdm = 1

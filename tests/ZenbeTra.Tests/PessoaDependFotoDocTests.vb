@@ -184,6 +184,9 @@ Public Class PessoaDependFotoDocTests
                     c.cmdAdiciona.PerformClick()
                     tm.Stop()
                     Assert.Equal("1", CStr(cnx.Execute("SELECT COUNT(*) FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862 AND LENGTH(pesFoto) > 0").Fields(0).Value))
+                    ' The stored photo is the re-encoded temporary JPEG, byte for byte.
+                    Dim gravada = CType(cnx.Execute("SELECT pesFoto FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9862").Fields(0).Value, Byte())
+                    Assert.Equal(IO.File.ReadAllBytes(CR77LibLogin.HSIS.DiretorioTemp & "\xx.jpg"), gravada)
                     ' The webcam: the device picker opens with no camera and OK off; cancelling it
                     ' closes the capture screen.
                     ScreenOpenTests.NoModal(Of fWCDevices)(Sub() c.cmdCapta.PerformClick(),
@@ -199,35 +202,6 @@ Public Class PessoaDependFotoDocTests
         Finally
             f.Dispose()
             Pessoa(cnx, 9862, False)
-            IO.File.Delete(jpg)
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub FotoAdicionadaGravaExatamenteOsBytesDoJpeg()
-        Dim cnx = Entra()
-        Pessoa(cnx, 9864, True)
-        cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864")
-        Dim jpg As String = IO.Path.Combine(IO.Path.GetTempPath(), "foto9864.jpg")
-        Using b As New Drawing.Bitmap(60, 80)
-            b.Save(jpg, Drawing.Imaging.ImageFormat.Jpeg)
-        End Using
-        Dim f = Cadastro(9864)
-        Try
-            ScreenOpenTests.NoModal(Of F77CadFoto)(Sub() f.cmdGeraFoto.PerformClick(),
-                Sub(c)
-                    Dim tm = RespondeArquivo(jpg)
-                    c.cmdAdiciona.PerformClick()
-                    tm.Stop()
-                    ' The stored photo is the re-encoded temporary JPEG, byte for byte.
-                    Dim gravada = CType(cnx.Execute("SELECT pesFoto FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864").Fields(0).Value, Byte())
-                    Assert.Equal(IO.File.ReadAllBytes(CR77LibLogin.HSIS.DiretorioTemp & "\xx.jpg"), gravada)
-                    Clica(c.CRTBAR1, "Sair")
-                End Sub)
-        Finally
-            f.Dispose()
-            cnx.Execute("DELETE FROM PESSOA_FOTO1 WHERE pesCodPessoa = 9864")
-            Pessoa(cnx, 9864, False)
             IO.File.Delete(jpg)
         End Try
     End Sub
