@@ -1105,6 +1105,14 @@ TrataErro:
 		
 	End Function
 	
+	''' <summary>Closes rs when it is open and releases it.</summary>
+	Friend Sub sFechaRs(ByRef rs As ADODB.Recordset)
+		If Not rs Is Nothing Then
+			If (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
+			rs = Nothing
+		End If
+	End Sub
+	
 	''' <summary>The JPEG encoder, which the photo screens' SaveJPG hand a quality parameter to.</summary>
 	Friend Function ObtemCodecJpeg() As System.Drawing.Imaging.ImageCodecInfo
 		For Each codec As System.Drawing.Imaging.ImageCodecInfo In System.Drawing.Imaging.ImageCodecInfo.GetImageEncoders()

@@ -211,13 +211,6 @@ TrataErro:
 
 End Sub
   '------------------------------------------------------------------------------------------------------
-  Private Sub sFechaRs(ByRef rs As ADODB.Recordset)
-    If Not rs Is Nothing Then
-      If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
-      rs = Nothing
-    End If
-  End Sub
-
   Private Sub Form_Unload(ByRef Cancel As Short) Handles MyBase.Unload
     '------------------------------------------------------------------------------------------------------
   End Sub

@@ -158,8 +158,7 @@ Friend Class o76RESSelecaoFator
 
         ' The old recordset is closed and dropped first. If Execute then fails, LeProximo finds Nothing and
         ' returns 1 instead of reading stale rows.
-        Call sFechaDset()
-        mvarDset = Nothing
+        Call sFechaRs(mvarDset)
 
         sSQL = "SELECT I.*, F.DenominacaoFator"
         ' This is an inner join, so a factor row with no matching CAD_FATOR entry is not returned.
@@ -433,13 +432,7 @@ Trata_Erro:
     End Sub
     Private Sub Class_Terminate_VB6()
         On Error Resume Next
-        Call sFechaDset()
-        mvarDset = Nothing
-    End Sub
-    Private Sub sFechaDset()
-        If Not mvarDset Is Nothing Then
-            If (mvarDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mvarDset.Close()
-        End If
+        Call sFechaRs(mvarDset)
     End Sub
     Protected Overrides Sub Finalize()
         Class_Terminate_VB6()

@@ -288,8 +288,7 @@ Friend Class o77PesCandTrein
         End If
 
 
-        Call sFechaDset()
-        mDset = Nothing
+        Call sFechaRs(mDset)
         mDset = New ADODB.Recordset
 
         ' Monta o SELECT de montagem do SET
@@ -354,8 +353,7 @@ Aviso:
         End If
 
 
-        Call sFechaDset()
-        mDset = Nothing
+        Call sFechaRs(mDset)
         mDset = New ADODB.Recordset
 
         ' Monta o SELECT de montagem do SET
@@ -830,16 +828,10 @@ Aviso:
 		Class_Initialize_VB6()
 	End Sub
 
-	Private Sub sFechaDset()
-		If mDset Is Nothing Then Exit Sub
-		If (mDset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then mDset.Close()
-	End Sub
-
 	Private Sub Class_Terminate_VB6()
 		'~ Finalizacao da classe
 		On Error Resume Next
-		Call sFechaDset()
-		mDset = Nothing
+		Call sFechaRs(mDset)
 		mCnx = Nothing
 	End Sub
 	Protected Overrides Sub Finalize()

@@ -308,13 +308,6 @@ L2:
       Return 0
    End Function
 
-    Private Sub sFechaRs(ByRef rs As ADODB.Recordset)
-        If Not rs Is Nothing Then
-            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
-            rs = Nothing
-        End If
-    End Sub
-
     Private Sub cbCampo_Click() Handles cbCampo.Click
         iCampo = cbCampo.ListIndex
 
