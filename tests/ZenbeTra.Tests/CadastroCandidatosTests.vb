@@ -1,4 +1,4 @@
-' Cadastros > Candidatos (issue 15): registering candidates in f77CadBasico, their candidate data
+' Cadastros > Candidatos: registering candidates in f77CadBasico, their candidate data
 ' and their admission, each through the screens as the program opens them.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001 with branch 1, person type 1).
 ' Message boxes go to the file named by ZENBETRA_MSG_LOG and get their default answer.

@@ -1,4 +1,4 @@
-' Candidate screen (issue 11.2): its toolbar and "Salva e Inicializa Processo Atual" act on MariaDB.
+' Candidate screen: its toolbar and "Salva e Inicializa Processo Atual" act on MariaDB.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG; a timer closes any modal window left open, so nothing can hang.
 Imports ZenbeTra

@@ -1,4 +1,4 @@
-' Screens joined by issue 11.3, each opened from its place in the running program: the webcam from
+' Screens opened from their place in the running program: the webcam from
 ' the photo button of the basic register, the salary-change date from the salary field of the
 ' functional data. Each modal is closed by the test once seen (any left after 15 s are closed).
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001, person type 1 = física).

@@ -1,4 +1,4 @@
-' The program's own data classes written for issue 8 (src/o77RequisVaga, o77QuadroVagas, o76Dependente,
+' The program's own data classes (src/o77RequisVaga, o77QuadroVagas, o76Dependente,
 ' oCstBnfDoc, o77EstrutChefias, o76EstrutExtCadastro, o77RelDocUsuarioDetalhe, o76TabSalRef ...), on the
 ' session connection HSIS.BDConexao. Needs db/load.sh run first (company 001). Messages of the classes
 ' go to the file named by ZENBETRA_MSG_LOG instead of a message box.

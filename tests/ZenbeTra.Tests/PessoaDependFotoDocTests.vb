@@ -1,4 +1,4 @@
-' Issues 16 and 27: the dependents, photos, documents and functional data of a person found on
+' The dependents, photos, documents and functional data of a person found on
 ' Cadastros > Candidatos (f77CadBasico), each screen opened by its button there. Modal screens are worked on by a timer
 ' once they are on screen (any modal left after 15 s is closed, so nothing hangs).
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001, person type 1 = física).

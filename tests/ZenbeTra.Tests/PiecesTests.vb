@@ -1,4 +1,4 @@
-' Events that nothing joined (issue 11.2): each test clicks the form's toolbar (or control) the way
+' Form events: each test clicks the form's toolbar (or control) the way
 ' a user does and looks at what the form then did: a screen state or a row in MariaDB.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.

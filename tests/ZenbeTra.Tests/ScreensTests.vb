@@ -1,4 +1,4 @@
-' The program's screens that no file held (issue 9), each through its own toolbar: the exit
+' The program's screens, each through its own toolbar: the exit
 ' interview registers keep their rows in MariaDB, the report dialogs hand a computed selection to
 ' the report manager stand-in, the about box shows the session.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
