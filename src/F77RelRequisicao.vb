@@ -42,11 +42,11 @@ Private Sub ChkHabilitado_Click(ByRef Index As Short)
 End Sub
 
 Private Sub cmdTodDes_Click(ByRef Index As Short)
-	Call sMarcaDesmarcaTodos(lstDados.Item(CShort(Index)), 0)
+	Call sMarcaDesmarcaTodos(lstDados.Item(Index), 0)
 End Sub
 
 Private Sub cmdTodSel_Click(ByRef Index As Short)
-	Call sMarcaDesmarcaTodos(lstDados.Item(CShort(Index)), 1)
+	Call sMarcaDesmarcaTodos(lstDados.Item(Index), 1)
 End Sub
 
 Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado

@@ -460,7 +460,7 @@ fim:
             'Pegar parametrização
             oFAD.CR_fGetParamGEF(0, "", 0, 39, s_Top)
             If VB6Methods.IsNumeric6(s_Top) Then
-                s_Top = " TOP " & CStr(s_Top) & " "
+                s_Top = " TOP " & s_Top & " "
             End If
         End If
 

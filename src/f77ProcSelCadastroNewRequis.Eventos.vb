@@ -122,32 +122,32 @@ Partial Class f77ProcSelCadastroNewRequis
         End If
         Select Case Indice
             Case 0
-                txCodLotacao.Text = CStr(PL1.Retorno1)
-                lblNomeLotacao.Caption = CStr(PL1.Retorno2)
+                txCodLotacao.Text = PL1.Retorno1
+                lblNomeLotacao.Caption = PL1.Retorno2
             Case 1
-                txMatrRequisitante.Text = CStr(PL1.Retorno3)
-                lblNomeRequisitante.Caption = CStr(PL1.Retorno4)
+                txMatrRequisitante.Text = PL1.Retorno3
+                lblNomeRequisitante.Caption = PL1.Retorno4
                 ' Order matters here. The text must hold the matrícula before CInt reads it, and
                 ' sTipoPessoa must be set before the agrupamento lookup, which feeds the
                 ' lCodPessoa lookup.
                 lMatricula = CInt(txMatrRequisitante.Text)
-                sTipoPessoa = CStr(PL1.Retorno2)
+                sTipoPessoa = PL1.Retorno2
                 lNroFilial = CShort(PL1.Retorno1)
                 sCodAgrupamento = oModObj.CR_f77GetAgrupMatr(sTipoPessoa)
                 ' When P_InsNumMatr is 1, the branch is passed as 0 instead of lNroFilial.
                 lCodPessoa = oModObj.CR_fGetMatrOuPessoa(HSIS.CodEmpresa, If(P_InsNumMatr = 1, 0, lNroFilial), sCodAgrupamento, 0, lMatricula, 1, 2) '(106804)
             Case 2
-                txTipoSalario.Text = CStr(PL1.Retorno1)
-                lblTipoSalario.Caption = CStr(PL1.Retorno2)
+                txTipoSalario.Text = PL1.Retorno1
+                lblTipoSalario.Caption = PL1.Retorno2
             Case 3
-                txCodCargo.Text = CStr(PL1.Retorno1)
-                lblNomeCargo.Caption = CStr(PL1.Retorno2)
+                txCodCargo.Text = PL1.Retorno1
+                lblNomeCargo.Caption = PL1.Retorno2
             Case 4
-                txCodHorario.Text = CStr(PL1.Retorno1)
-                lblNomeHorario.Caption = CStr(PL1.Retorno2)
+                txCodHorario.Text = PL1.Retorno1
+                lblNomeHorario.Caption = PL1.Retorno2
             Case 5
-                txtConsultorResponsavel.Text = CStr(PL1.Retorno1)
-                lblConsultorResponsavel.Caption = CStr(PL1.Retorno2)
+                txtConsultorResponsavel.Text = PL1.Retorno1
+                lblConsultorResponsavel.Caption = PL1.Retorno2
                 ' The consultant's person code comes from Retorno3. The textbox shows only
                 ' Retorno1.
                 lCodPessoaConsResp = CInt(PL1.Retorno3) '20100503 103637
@@ -247,7 +247,7 @@ Partial Class f77ProcSelCadastroNewRequis
                     lblNomeRequisitante.Caption = oModObj.CR_fGetNomePessoa(.CodRequisitante)
                     ' CR_retMatricula is read right after CR_fGetNomePessoa, so the matrícula
                     ' shown belongs to the person just looked up. Keep this order.
-                    txMatrRequisitante.Text = CStr(oModObj.CR_retMatricula)
+                    txMatrRequisitante.Text = oModObj.CR_retMatricula
                     lCodPessoa = .CodRequisitante
                 Else
                     txMatrRequisitante.Text = ""

@@ -466,7 +466,7 @@ Erro:
 
       Case 0
         Dim nTipo As Short, nTam As Short, nDec As Short, nLeg As String = "", nPlst As Short
-        If oModObj.CR_f76GetAtributo(CShort(CStr(PL1.Retorno1)), nTipo, nTam, nDec, nLeg, nPlst) AndAlso nPlst = 20 Then ' Picklist de tipos de conhecimento específico
+        If oModObj.CR_f76GetAtributo(CShort(PL1.Retorno1), nTipo, nTam, nDec, nLeg, nPlst) AndAlso nPlst = 20 Then ' Picklist de tipos de conhecimento específico
           'Proteção - validando se o SP de atualização 643 e 644 foi executado e se o coluna SitValidade existe
           If oModObj.CR_f77ExisteColunaTabela("CRL_FORMACAO_ESCOLAR", "SitValidade") = False Then
             VB6Methods.MsgBox6("Execute o serviço de atualização 643!", vbCritical, "Crítica")
@@ -474,8 +474,8 @@ Erro:
             Exit Sub
           End If
         End If
-        txCdAtrib.Text = CStr(PL1.Retorno1)
-        lblAtrib.Caption = CStr(PL1.Retorno2)
+        txCdAtrib.Text = PL1.Retorno1
+        lblAtrib.Caption = PL1.Retorno2
         ' Type label, width and picklist button change only when the lookup returns True.
         If oModObj.CR_f76GetAtributo(CShort(txCdAtrib.Text), Tipo, tam, Dec, Leg, Plst) Then
 
@@ -511,7 +511,7 @@ Erro:
 
       Case Else
         ' Value picklists only fill the value, never the attribute.
-        txValor.Text = CStr(PL1.Retorno1)
+        txValor.Text = PL1.Retorno1
 
     End Select
 

@@ -205,7 +205,7 @@ Busca:
 					End If
 					' An empty end field turns the range into a single person: the start number,
 					' name and code are copied into it.
-					If Trim(CStr(txNroMatricF.Text)) = "" Then
+					If Trim(txNroMatricF.Text) = "" Then
 						txNroMatricF.Text = txNroMatric.Text
 						lbNomePessF.Caption = lbNomePess.Caption
 						lCodPessoaF = lCodPessoa

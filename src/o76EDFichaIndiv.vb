@@ -388,7 +388,7 @@ TrataErro:
             mvarRetorno = 2
             Exit Sub
         End If
-        If CBool(mvarTipoBanco = -1) Then
+        If mvarTipoBanco = -1 Then
             VB6Methods.MsgBox6("oEDFichaIndiv:Tipo do Banco de Dados não informado!", vbCritical, "Método: MontaSet")
             mvarRetorno = 2
             Exit Sub

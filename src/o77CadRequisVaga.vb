@@ -519,9 +519,7 @@ L1:
 			End If
 		End With
 
-		' CShort raises an overflow when NroVaga is above 32767. That happens after the row has
-		' already been inserted.
-		SetVagaRequisitada(pObjeto.CodEmpresa, CShort(pObjeto.NroVaga), pObjeto.Situacao)
+		SetVagaRequisitada(pObjeto.CodEmpresa, pObjeto.NroVaga, pObjeto.Situacao)
 	End Sub
 
 	Public Sub Edita(ByVal pObjeto As o77RequisVaga)
@@ -613,7 +611,7 @@ L1:
 
 		' Re-evaluates the vacancy with the edited status. If NroVaga was changed, only the new
 		' vacancy is touched.
-		SetVagaRequisitada(pObjeto.CodEmpresa, CShort(pObjeto.NroVaga), pObjeto.Situacao)
+		SetVagaRequisitada(pObjeto.CodEmpresa, pObjeto.NroVaga, pObjeto.Situacao)
 
 	End Sub
 

@@ -412,7 +412,7 @@ TrataSaida:
 TrataErro:
         ' A return of 4 from CR_ExibeErros runs the statement again from TrataReentrada. Any other
         ' return ends with Retorno 2.
-        Select Case CShort(CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0))
+        Select Case CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0)
             Case 4
                 Resume TrataReentrada
             Case Else

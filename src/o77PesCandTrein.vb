@@ -276,13 +276,13 @@ Friend Class o77PesCandTrein
         Dim SQL As String = ""
 
         If mCnx Is Nothing Then
-            Call oErr.CR_ExibeErros(1002, "", 16, CStr("Método: MontaSet"), 1)
+            Call oErr.CR_ExibeErros(1002, "", 16, "Método: MontaSet", 1)
             mRetorno = 2
             Exit Sub
         End If
 
         If mTipoBanco = -1 Then
-            Call oErr.CR_ExibeErros(1020, "", 16, CStr("Método: MontaSet"), 1)
+            Call oErr.CR_ExibeErros(1020, "", 16, "Método: MontaSet", 1)
             mRetorno = 2
             Exit Sub
         End If
@@ -312,7 +312,7 @@ Friend Class o77PesCandTrein
                 ' ABRE O DATASET 
                 mDset = mCnx.Execute(.CR_SQLGerado, , 0)
             Else
-                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: MontaSet"), 0)
+                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, "Método: MontaSet", 0)
                 mRetorno = 2
                 Exit Sub
             End If
@@ -329,7 +329,7 @@ Friend Class o77PesCandTrein
         Exit Sub
 
 Aviso:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: MontaSet"), 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MontaSet", 0)
         mRetorno = 2
         Exit Sub
 
@@ -341,13 +341,13 @@ Aviso:
         Dim SQL As String = ""
 
         If mCnx Is Nothing Then
-            Call oErr.CR_ExibeErros(1002, "", 16, CStr("Método: MontaSet_14904"), 1)
+            Call oErr.CR_ExibeErros(1002, "", 16, "Método: MontaSet_14904", 1)
             mRetorno = 2
             Exit Sub
         End If
 
         If mTipoBanco = -1 Then
-            Call oErr.CR_ExibeErros(1020, "", 16, CStr("Método: MontaSet_14904"), 1)
+            Call oErr.CR_ExibeErros(1020, "", 16, "Método: MontaSet_14904", 1)
             mRetorno = 2
             Exit Sub
         End If
@@ -369,7 +369,7 @@ Aviso:
                 ' ABRE O DATASET 
                 mDset = mCnx.Execute(.CR_SQLGerado, , 0)
             Else
-                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: MontaSet_14904"), 0)
+                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, "Método: MontaSet_14904", 0)
                 mRetorno = 2
                 Exit Sub
             End If
@@ -386,7 +386,7 @@ Aviso:
         Exit Sub
 
 Aviso:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: MontaSet_14904"), 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MontaSet_14904", 0)
         mRetorno = 2
         Exit Sub
     End Sub
@@ -408,12 +408,12 @@ Aviso:
         BuscaChave = False
 
         If mCnx Is Nothing Then
-            Call oErr.CR_ExibeErros(1002, "", 16, CStr("Método: BuscaChave"), 1)
+            Call oErr.CR_ExibeErros(1002, "", 16, "Método: BuscaChave", 1)
             Exit Function
         End If
 
         If mTipoBanco = -1 Then
-            Call oErr.CR_ExibeErros(1020, "", 16, CStr("Método: BuscaChave"), 1)
+            Call oErr.CR_ExibeErros(1020, "", 16, "Método: BuscaChave", 1)
             Exit Function
         End If
 
@@ -431,7 +431,7 @@ Aviso:
             If .CR_Traduz(SQL, False) Then
                 rs = mCnx.Execute(.CR_SQLGerado, , 0)
             Else
-                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: BuscaChave"), 0)
+                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, "Método: BuscaChave", 0)
                 GoTo Sair
             End If
         End With
@@ -454,7 +454,7 @@ Sair:
         Exit Function
 
 Aviso:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: BuscaChave"), 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: BuscaChave", 0)
         mBuscaChave = False
         BuscaChave = False
         Resume Sair
@@ -468,7 +468,7 @@ Aviso:
         Dim SQL As String = ""
 
         If Not mBuscaChave Then
-            Call oErr.CR_ExibeErros(1024, "", 16, CStr("Método: Salva"), 1)
+            Call oErr.CR_ExibeErros(1024, "", 16, "Método: Salva", 1)
             mRetorno = 2
             Exit Sub
         End If
@@ -481,13 +481,13 @@ Aviso:
             If pModo = 1 Then
                 vModo = 1
             Else
-                Call oErr.CR_ExibeErros(45, "", 16, CStr("Método: Salva"), 0)
+                Call oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 0)
                 mRetorno = 2
                 Exit Sub
             End If
         Else
             If pModo = 1 Then
-                Call oErr.CR_ExibeErros(15, "", 16, CStr("Método: Salva"), 0)
+                Call oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 0)
                 mRetorno = 2
                 Exit Sub
             Else
@@ -577,7 +577,7 @@ Monta:
             If .CR_Traduz(SQL, False) Then
                 Call mCnx.Execute(.CR_SQLGerado)
             Else
-                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: Salva"), 0)
+                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, "Método: Salva", 0)
                 mRetorno = 2
                 Exit Sub
             End If
@@ -591,7 +591,7 @@ Sair:
 
 Aviso:
         '~ Caso ocorra erro de tentativa de Inclusao de um registro que ja existe
-        If oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: Salva"), 0) = 4 Then
+        If oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0) = 4 Then
             Resume Monta
         End If
         mRetorno = 2
@@ -718,7 +718,7 @@ Aviso:
 
         Exit Sub
 Aviso:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: MoveDados"), 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MoveDados", 0)
         mRetorno = 2
         Exit Sub
     End Sub
@@ -742,7 +742,7 @@ Aviso:
             If .CR_Traduz(SQL, False) Then
                 Call mCnx.Execute(.CR_SQLGerado)
             Else
-                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, CStr("Método: Exclui"), 0)
+                Call oErr.CR_ExibeErros(1019, .CR_MsgErro + vbCrLf + .CR_SQLGerado, 16, "Método: Exclui", 0)
                 mRetorno = 2
                 Exit Sub
             End If
@@ -753,7 +753,7 @@ Aviso:
 Sair:
         Exit Sub
 Aviso:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: Exclui"), 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Exclui", 0)
         mRetorno = 2
         GoTo Sair
 
@@ -781,7 +781,7 @@ Aviso:
         ' Verifica se existe o registro
         Call mDset.MoveNext()
         If Err.Number <> 0 Then
-            Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, CStr("Método: LeProximo"), 0)
+            Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: LeProximo", 0)
             mRetorno = 2
             Exit Sub
         End If
