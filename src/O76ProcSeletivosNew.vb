@@ -435,7 +435,7 @@ Class o76ProcSeletivosNew
 
         ' Without a connection nothing is queried, and the list loaded earlier is kept.
         If mvarCn Is Nothing Then
-            Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(2002, "", 16, "Método: MontaSet", 1)
+            Call CR77Lib.oErr.CR_ExibeErros(2002, "", 16, "Método: MontaSet", 1)
             mvarRetorno = 2
             Exit Sub
         End If
@@ -509,7 +509,7 @@ Class o76ProcSeletivosNew
         Exit Sub
 
 L0:
-        Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description & "Sql.: " & mvarSql, 16, "Método: MontaSet", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description & "Sql.: " & mvarSql, 16, "Método: MontaSet", 0)
         mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
     End Sub
 
@@ -539,7 +539,7 @@ L0:
             If pModo = 1 Then
                 mvarModoSalve = 1
             Else
-                Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 1)
+                Call CR77Lib.oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 1)
                 mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
                 Exit Sub
             End If
@@ -547,7 +547,7 @@ L0:
         Else
             mvarDset.Close()
             If pModo = 1 Then
-                Dim tmp3 As Short = CR77Lib.oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
+                Call CR77Lib.oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
                 mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
                 Exit Sub
             End If
@@ -726,7 +726,7 @@ L0:
 L1:
         Exit Sub
 L2:
-        Dim tmp4 As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0)
         mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
         ' Resume clears the error state before leaving, with Retorno left at 2.
         Resume L1
@@ -940,7 +940,7 @@ L2:
         Exit Sub
 
 L0:
-        Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MoveDados", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MoveDados", 0)
         mvarRetorno = 2 'ERRO MOVIATO DE DADOS
     End Sub
 
@@ -982,7 +982,7 @@ L0:
         Exit Sub
 
 L0:
-        Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Exclui", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Exclui", 0)
         mvarRetorno = 2 'ERRO MANIPULAý├O DE DADOS
         ' The rollback is guarded by the same test as BeginTrans, so it runs only when a
         ' transaction was opened.

@@ -16,9 +16,7 @@ Partial Friend Class f77LoteInfoAdm
 		
 		
 		If pNMsg > 0 Then
-			Dim tpWhat As Short
-			tpWhat = 16
-			CR77Lib.oErr.CR_Msg((pNMsg), tpWhat, "Crítica")
+			CR77Lib.oErr.CR_Msg((pNMsg), 16, "Crítica")
 		End If
 		
 		If pGrupo = 0 Then
@@ -387,7 +385,7 @@ TrataerroMostraGrid:
 	End Sub
 	
 	Private Sub cmdInclui_Click() Handles cmdInclui.Click
-		Dim iErr, iCod As Short
+		Dim iErr As Short
 		
 		If CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSEG_ADC, 0) Then
 			If Trim(txCampo(0).Text) = "" Then
@@ -425,8 +423,7 @@ TrataerroMostraGrid:
 						' Codes above 2 are shown to the user before rollback. Any other nonzero
 						' code (1, 2 or negative) rolls back silently.
 						If .Retorno > 2 Then
-							iCod = .Retorno
-							CR77Lib.oErr.CR_Msg((iCod), (16), "Salva")
+							CR77Lib.oErr.CR_Msg((.Retorno), (16), "Salva")
 							GoTo TrataErro_RollBack
 						ElseIf .Retorno = 0 Then 
 						Else

@@ -555,16 +555,14 @@ DFError:
 
         Exit Sub
 DFError:
-        Dim i As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
     End Sub
 
     Private Sub Form_Load() Handles MyBase.Load
 
-        Dim objForm As VBLibrary.VB6Form
         Dim i As Short
 
-        objForm = Me
-        CR77Lib.setaHelpContextID(objForm)
+        CR77Lib.setaHelpContextID(Me)
 
         Me.Icon = CR77LibView.FMDI.Icon
 

@@ -85,7 +85,7 @@ Friend Class fClbCargoImp
         Next
 
         If Not Report1.Action(1) Then
-            Dim RetArray As Short = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
+            Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, vbCritical, "Impressão", 0)
         End If
 
 Sai:
@@ -93,7 +93,7 @@ Sai:
         Exit Sub
 
 Trata_Erro:
-        Dim RetErro As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Impressão", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Impressão", 0)
         ' Resuming at Sai restores the normal pointer after any error.
         Resume Sai
 
@@ -153,7 +153,7 @@ Trata_Erro:
         Exit Sub
 
 Trata_Erro:
-        Dim RetErro As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
 
     End Sub
 

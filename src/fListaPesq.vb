@@ -159,8 +159,6 @@ TrataErro:
     End Sub
 
     Private Sub cmdPlist_Click(ByRef Index As Short)
-        Dim sSql As String = ""
-
         Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
         ' The old survey's list and selection are dropped before the picklist opens, so the report
@@ -176,8 +174,7 @@ TrataErro:
         PL1.Campo1 = "idsCodIdent"
         PL1.Campo2 = "idsDescricao"
         ' Single quotes are doubled so the company code stays inside the SQL string literal.
-        sSql = "RES_IDENTIFICACAO WHERE idsCodEmpresa='" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
-        PL1.Sql = sSql
+        PL1.Sql = "RES_IDENTIFICACAO WHERE idsCodEmpresa='" & Replace(CR77LibLogin.HSIS.CodEmpresa, "'", "''") & "'"
         PL1.SqlOrdCod = "ORDER BY idsCodIdent ASC"
         PL1.SqlOrdAlfa = "ORDER BY idsDescricao ASC"
         PL1.Ativa()

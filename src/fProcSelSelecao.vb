@@ -75,7 +75,6 @@ Partial Friend Class fProcSelSelecao
   End Sub
 
   Private Sub cmdPlist_Click(ByRef Index As Short)
-    Dim NomeTab As String = ""
     MousePointer = VBRUN.MousePointerConstants.vbHourglass
     PL1.DBClasse = HSIS.BDClasse
     With PL1
@@ -87,8 +86,7 @@ Partial Friend Class fProcSelSelecao
     PL1.Campo2 = "idsDescricao"
 
     ' Single quotes are doubled so the company code cannot end the SQL string literal early.
-    NomeTab = "RES_IDENTIFICACAO WHERE idsCodEmpresa='" & Replace(HSIS.CodEmpresa, "'", "''") & "'"
-    PL1.Sql = NomeTab
+    PL1.Sql = "RES_IDENTIFICACAO WHERE idsCodEmpresa='" & Replace(HSIS.CodEmpresa, "'", "''") & "'"
     PL1.SqlOrdCod = "ORDER BY idsCodIdent ASC"
     PL1.SqlOrdAlfa = "ORDER BY idsDescricao ASC"
 

@@ -282,13 +282,13 @@ Friend Class o77PesCandHstSel
 		Dim oSql As CRSql80.CRSql
 		
 		If mCnx Is Nothing Then
-			Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 1)
+			Call CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 1)
 			mRetorno = 2
 			Exit Sub
 		End If
 		
 		If mTipoBanco = -1 Then
-			Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 1)
+			Call CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 1)
 			mRetorno = 2
 			Exit Sub
 		End If
@@ -311,7 +311,7 @@ Friend Class o77PesCandHstSel
 		If oSql.CR_Traduz(sSql, False) Then
 			mDset = mCnx.Execute(oSql.CR_SQLGerado, , 0)
 		Else
-			Dim tmp3 As Short = CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 0)
+			Call CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 0)
 			mRetorno = 2
 			Exit Sub
 		End If
@@ -328,7 +328,7 @@ Friend Class o77PesCandHstSel
 		
 Trata_erro: 
 		
-		Dim tmp4 As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MontaSet", 0)
 		mRetorno = 2
 		
 	End Sub
@@ -344,12 +344,12 @@ Trata_erro:
 		BuscaChave = False
 		
 		If mCnx Is Nothing Then
-			Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 1)
+			Call CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 1)
 			Exit Function
 		End If
 		
 		If mTipoBanco = -1 Then
-			Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 1)
+			Call CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 1)
 			Exit Function
 		End If
 		
@@ -364,7 +364,7 @@ Trata_erro:
 		If oSql.CR_Traduz(sSql, False) Then
 			mDset1 = mCnx.Execute(oSql.CR_SQLGerado, , 0)
 		Else
-			Dim tmp3 As Short = CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 0)
+			Call CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 0)
 			GoTo Done
 		End If
 		oSql = Nothing
@@ -386,7 +386,7 @@ Done:
 		
 Trata_erro: 
 		
-		Dim tmp4 As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: BuscaChave", 0)
 		mBuscaChave = False
 		BuscaChave = False
 		Resume Done
@@ -400,7 +400,7 @@ Trata_erro:
 		Dim sSql As String = ""
 		
 		If mBuscaChave = False Then
-			Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(1024, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
+			Call CR77Lib.oErr.CR_ExibeErros(1024, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
 			mRetorno = 2
 			Exit Sub
 		End If
@@ -410,7 +410,7 @@ Trata_erro:
 			If pModo = 1 Then
 				iModo = 1
 			Else
-				Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(45, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
+				Call CR77Lib.oErr.CR_ExibeErros(45, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
 				mRetorno = 2
 				Exit Sub
 			End If
@@ -418,7 +418,7 @@ Trata_erro:
 			If pModo <> 1 Then
 				iModo = 0
 			Else
-				Dim tmp3 As Short = CR77Lib.oErr.CR_ExibeErros(15, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
+				Call CR77Lib.oErr.CR_ExibeErros(15, "", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 1)
 				mRetorno = 2
 				Exit Sub
 			End If
@@ -519,7 +519,7 @@ Grava:
 		If oSql.CR_Traduz(sSql, False) Then
 			mCnx.Execute(oSql.CR_SQLGerado, , -1)
 		Else
-			Dim tmp4 As Short = CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 0)
+			Call CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Salva", 0)
 			mRetorno = 2
 			Exit Sub
 		End If
@@ -692,7 +692,7 @@ Trata_erro:
 		
 Trata_Erro: 
 		
-		Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MoveDados", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: MoveDados", 0)
 		mRetorno = 2
 		
 	End Sub
@@ -712,7 +712,7 @@ Trata_Erro:
 		If oSql.CR_Traduz(sSql, False) Then
 			mCnx.Execute(oSql.CR_SQLGerado, , -1)
 		Else
-			Dim tmp As Short = CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Exclui", 0)
+			Call CR77Lib.oErr.CR_ExibeErros(1019, oSql.CR_MsgErro & vbNewLine & oSql.CR_SQLGerado, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Exclui", 0)
 			mRetorno = 2
 			Exit Sub
 		End If
@@ -724,7 +724,7 @@ Trata_Erro:
 		
 Trata_erro: 
 		
-		Dim tmp2 As Short = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Exclui", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Método: Exclui", 0)
 		mRetorno = 2
 		
 	End Sub
