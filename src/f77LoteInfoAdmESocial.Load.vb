@@ -65,7 +65,7 @@ Partial Friend Class f77LoteInfoAdmESocial
 		VB6Methods.DoEvents6()
 		
 		Dim liMsg0900 As Short : liMsg0900 = CR77Lib.oFAD.CR_fGetOpcaoModulo(3, 3, sVincMultplGRupoCargo)
-		Dim BUGGY_RETOK As Short : BUGGY_RETOK = CR77Lib.oFAD.CR_fGetParametrosSistema(CRLibFAD80.crEnumFAD_TipoGEF.gefTPFAD, "", 0, 4, CR77Lib.I_sArgRet)
+		Call CR77Lib.oFAD.CR_fGetParametrosSistema(CRLibFAD80.crEnumFAD_TipoGEF.gefTPFAD, "", 0, 4, CR77Lib.I_sArgRet)
 		If CR77Lib.I_sArgRet <> "" Then
 			'Seta flag indicando Assinatura via FADMSEG (Se lIndUsaFADAssinatura = Verdadeiro)
 			P_tbsParGbl4 = Val(CR77Lib.I_sArgRet)

@@ -72,14 +72,11 @@ erro:
 
 
     Private Sub Form_Load() Handles MyBase.Load
-        Dim formCopy As VBLibrary.VB6Form
-        formCopy = Me
-        SetaHelpContextID(formCopy)
+        SetaHelpContextID(Me)
 
         Me.Icon = FMDI.Icon
 
-        formCopy = Me
-        CR_s76CenterForm(formCopy)
+        CR_s76CenterForm(Me)
 
         'Estes comandos estão no Form_Load de todos os forms
         CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
