@@ -198,42 +198,42 @@ L2:
                 '=== Mostrando os Benefícios
                 grBnfDep.Row = iNroLinha
                 'codigo tipo beneficiario
-                grBnfDep.Col = 0
+                grBnfDep.Col = ccColCodBnf
                 grBnfDep.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
                 grBnfDep.Text = .TipoBeneficiario
                 'nome do tipo beneficiario
-                grBnfDep.Col = 1
+                grBnfDep.Col = ccColDescrBnf
                 grBnfDep.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
                 .GetNome(0, .TipoBeneficiario, "", 2)
                 grBnfDep.Text = .NomeBeneficiario
                 'codigo beneficio
-                grBnfDep.Col = 2
+                grBnfDep.Col = ccColCodBnfcio
                 grBnfDep.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
                 grBnfDep.Text = .CodBeneficio
                 'denominacao beneficio
-                grBnfDep.Col = 3
+                grBnfDep.Col = ccColDescrBnfcio
                 .GetNome(P_EmpBenef, .CodBeneficio, "", 0)
                 grBnfDep.Text = .NomeBeneficio
                 'codigo plano
-                grBnfDep.Col = 4
+                grBnfDep.Col = ccColCodPlano
                 grBnfDep.CellAlignment = MSFlexGridLib.AlignmentSettings.flexAlignLeftBottom
                 grBnfDep.Text = .CodPlano
                 'denominacao plano()
-                grBnfDep.Col = 5
+                grBnfDep.Col = ccColDescrPlano
                 .GetNome(P_EmpBenef, .CodBeneficio, .CodPlano, 1)
                 grBnfDep.Text = .NomePlano
                 'codigo faixa()
-                grBnfDep.Col = 6
+                grBnfDep.Col = ccColFaixa
                 grBnfDep.Text = CStr(.NroFaixa)
                 'area atuação()
-                grBnfDep.Col = 7
+                grBnfDep.Col = ccColRepasse
                 grBnfDep.Text = .LocalRepasse
                 'Motivos
-                grBnfDep.Col = 8
+                grBnfDep.Col = ccColNegociacao
                 grBnfDep.Text = .Negociacao
 
-                grBnfDep.Col = 9
-                grBnfDep.ColAlignment(9) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
+                grBnfDep.Col = ccColIndEnquad
+                grBnfDep.ColAlignment(ccColIndEnquad) = MSFlexGridLib.AlignmentSettings.flexAlignCenterCenter
                 ' An Enquadramento of 1 shows "Não" and every other value shows "Sim".
                 grBnfDep.Text = If(.Enquadramento = 1, "Não", "Sim")
 

@@ -245,18 +245,18 @@ Partial Friend Class f77LoteInfoAdmESocial
 		grCua.FixedCols = 0
 		grCua.Cols = 3
 		grCua.Rows = grCua.Height / 230
-		grCua.FixedAlignment(0) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
-		grCua.FixedAlignment(1) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
-		grCua.FixedAlignment(2) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
-		grCua.ColWidth(0) = 750
-		grCua.ColWidth(1) = 4000
-		grCua.ColWidth(2) = 4320
+		grCua.FixedAlignment(ccColSeql) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
+		grCua.FixedAlignment(ccColDescr) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
+		grCua.FixedAlignment(ccColConteudo) = MSFlexGridLib.AlignmentSettings.flexAlignCenterBottom
+		grCua.ColWidth(ccColSeql) = 750
+		grCua.ColWidth(ccColDescr) = 4000
+		grCua.ColWidth(ccColConteudo) = 4320
 		grCua.Row = 0
-		grCua.Col = 0
+		grCua.Col = ccColSeql
 		grCua.Text = "#"
-		grCua.Col = 1
+		grCua.Col = ccColDescr
 		grCua.Text = "Nome do Campo"
-		grCua.Col = 2
+		grCua.Col = ccColConteudo
 		grCua.Text = "Conteúdo"
 		
 		Call sMostraGrid()
