@@ -481,7 +481,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                 MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2)
                 ' 7 is the No answer of a Yes/No box. Declining only refreshes the grid and skips
                 ' the deletion.
-                If Resp = 7 Then
+                If Resp = vbNo Then
                     sMostraGridBenef()
                     GoTo Finaliza
                 End If
@@ -504,11 +504,11 @@ Partial Friend Class f77LoteInfoAdmESocial
             Else
                 Resp = oErr.CR_Msg(12, 292, "Confirmação")
                 ' 6 is the Yes answer. Any other reply leaves without changing anything.
-                If Resp <> 6 Then Exit Sub
+                If Resp <> vbYes Then Exit Sub
             End If
         Else
             Resp = oErr.CR_Msg(12, 292, "Confirmação")
-            If Resp <> 6 Then Exit Sub
+            If Resp <> vbYes Then Exit Sub
         End If
 
         MousePointer = MousePointerConstants.vbHourglass
@@ -588,7 +588,7 @@ Finaliza:
                 If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, crEnumPrivilegios.Exclusao, 0) Then Exit Sub
                 ' 6 is the Yes answer. Any other reply skips the deletion and only restores the
                 ' cursor.
-                If oErr.CR_Msg(12, 292, "Exclusão") <> 6 Then GoTo Saida
+                If oErr.CR_Msg(12, 292, "Exclusão") <> vbYes Then GoTo Saida
                 With oLoteInfo
                     .CodLote = S_ZenbeTra.sCodLote
                     .Exclui()

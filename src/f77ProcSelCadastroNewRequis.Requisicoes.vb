@@ -6,8 +6,8 @@ Partial Friend Class f77ProcSelCadastroNewRequis
 
         If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_DELETA, 0) Then Exit Sub
 
-        ' The delete goes ahead only when the answer is 6 (vbYes).
-        If oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then
+        ' The delete goes ahead only when the answer is vbYes.
+        If oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then
             Exit Sub
         End If
 
@@ -310,7 +310,7 @@ ErrorHandler:
                 txCdProcesso.SetFocus()
             Case "EXCLUI"
                 If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_DELETA, 0) Then Exit Sub
-                If oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then Exit Sub
+                If oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then Exit Sub
                 With oProcSel
                     .CodEmpresa = lsCodEmpresa
                     .CodProcSeletivo = txCdProcesso.Text

@@ -444,7 +444,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
-        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
     End Sub
 	
 	' ****************************************************************************

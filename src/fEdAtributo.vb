@@ -240,28 +240,28 @@ Friend Class fEdAtributo
       Case "SALVA"
 
         If txCdAtrib.Text = "" Then
-          oErr.CR_Msg(426, 16, "Crítica")
+          oErr.CR_Msg(426, vbCritical, "Crítica")
           cmdPlist.SetFocus()
           Exit Sub
         ElseIf VB6Methods.IsNumeric6(txNroSeq.Text) = False Then
-          oErr.CR_Msg(168, 16, "Crítica")
+          oErr.CR_Msg(168, vbCritical, "Crítica")
           txNroSeq.SetFocus()
           Exit Sub
         ElseIf Tipo = 1 Then
           If VB6Methods.IsNumeric6(txValor.Text) = False Then
-            oErr.CR_Msg(168, 16, "Crítica")
+            oErr.CR_Msg(168, vbCritical, "Crítica")
             txValor.SetFocus()
             Exit Sub
           End If
         ElseIf Tipo = 2 Then
           If VB6Methods.IsDate6(txValor.Text) = False Then
-            oErr.CR_Msg(22, 16, "Crítica")
+            oErr.CR_Msg(22, vbCritical, "Crítica")
             txValor.SetFocus()
             Exit Sub
           End If
         Else
           If Trim(txValor.Text) = "" Then
-            oErr.CR_Msg(24, 16, "Crítica")
+            oErr.CR_Msg(24, vbCritical, "Crítica")
             txValor.SetFocus()
             Exit Sub
           End If
@@ -307,7 +307,7 @@ Fim:
     Exit Sub
 
 Erro:
-    oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+    oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Operação", 0)
     Resume Fim
 
   End Sub
