@@ -29,15 +29,15 @@ Friend Class fClbCargoImp
     End Sub
 
     Private Sub cbTpPess_Click() Handles cbTpPess.Click
-        Dim CodAgrupMatrExc As Short
-        Dim Background As String = ""
+        Dim iPos As Short
+        Dim sDivisao As String = ""
 
         On Error Resume Next
         ' The person-type text is split at its first hyphen, e.g. "01-Text" passes "01" to look up
         ' the registration grouping used in the filter.
-        CodAgrupMatrExc = InStr(cbTpPess.Text, "-")
-        Background = VB.Left(cbTpPess.Text, CodAgrupMatrExc - 1)
-        CodAgrupMatrExc = CR77Lib.oFAD.CR_fGetAgrupMatricula(Background, P_ecrCodAgrupMatr)
+        iPos = InStr(cbTpPess.Text, "-")
+        sDivisao = VB.Left(cbTpPess.Text, iPos - 1)
+        iPos = CR77Lib.oFAD.CR_fGetAgrupMatricula(sDivisao, P_ecrCodAgrupMatr)
     End Sub
     Private Sub sImprime()
         On Error GoTo Trata_Erro

@@ -105,7 +105,7 @@ Trata_Erro:
     ''' </summary>
     Private Sub sImprime()
 
-        Dim Internacional As String = ""
+        Dim Restricao As String = ""
         Dim RestricaoFilial As String = ""
         Dim Empresa As String = ""
         Dim TipoImpres As Short
@@ -205,11 +205,11 @@ Trata_Erro:
         End If
 
         'Verifica o tipo de restrição
-        Internacional = CR77Lib.CR_GetSqlRelRestricao(Empresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", oModObj.CR_TipoRestricao)
+        Restricao = CR77Lib.CR_GetSqlRelRestricao(Empresa, "{MATRICULA_EXTERNA.mteNroFilial}", "{PESSOA_FUNC.pfuCodLotacao}", oModObj.CR_TipoRestricao)
 
         ' The restriction text is appended with no separator, so it has to bring its own leading
         ' AND or be empty.
-        RestricaoFilial += Internacional
+        RestricaoFilial += Restricao
 
 
         'ENVIA PARAMETROS DO RELATÓRIO

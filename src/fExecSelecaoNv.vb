@@ -58,7 +58,7 @@ Partial Friend Class fExecSelecaoNv
 	''' </summary>
 	Private Function fBuscaPalChaveCA(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		Dim ObsCand As String = ""
 		
@@ -74,8 +74,8 @@ Partial Friend Class fExecSelecaoNv
 		For i = 1 To VB6ArrayMethods.UBound6(vtCA, 1)
 			' An empty keyword, as left by ",," in the text, always counts as found, because InStr
 			' returns the start position for an empty search string.
-			findbehind = InStr(1, UCase(ObsCand), UCase(vtCA(i)))
-			If vtIdCA(i) = 0 And findbehind <> 0 Then
+			iPos = InStr(1, UCase(ObsCand), UCase(vtCA(i)))
+			If vtIdCA(i) = 0 And iPos <> 0 Then
 				vtIdCA(i) = 1
 			End If
 		Next 
@@ -115,7 +115,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveCL(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		Dim ObsCol As String = ""
 		
@@ -127,8 +127,8 @@ TrataErro:
 		ObsCol = CR77Lib.oModObj.CR_fGetObsPFU(pCodPessoa)
 		
 		For i = 1 To VB6ArrayMethods.UBound6(vtCL, 1)
-			findbehind = InStr(1, UCase(ObsCol), UCase(vtCL(i)))
-			If vtIdCL(i) = 0 And findbehind <> 0 Then
+			iPos = InStr(1, UCase(ObsCol), UCase(vtCL(i)))
+			If vtIdCL(i) = 0 And iPos <> 0 Then
 				vtIdCL(i) = 1
 			End If
 		Next 
@@ -166,7 +166,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveCR(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		
 		On Error GoTo TrataErro
@@ -182,8 +182,8 @@ TrataErro:
 			' cleared inside the loop, so the records are combined with OR.
 			Do While .Retorno = 0
 				For i = 1 To VB6ArrayMethods.UBound6(vtCR, 1)
-					findbehind = InStr(1, UCase(.Observacao), UCase(vtCR(i)))
-					If vtIdCR(i) = 0 And findbehind <> 0 Then
+					iPos = InStr(1, UCase(.Observacao), UCase(vtCR(i)))
+					If vtIdCR(i) = 0 And iPos <> 0 Then
 						vtIdCR(i) = 1
 					End If
 				Next 
@@ -223,7 +223,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveEX(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		
 		On Error GoTo TrataErro
@@ -237,8 +237,8 @@ TrataErro:
 			.MontaSet()
 			Do While .Retorno = 0
 				For i = 1 To VB6ArrayMethods.UBound6(vtEX, 1)
-					findbehind = InStr(1, UCase(.Observacao), UCase(vtEX(i)))
-					If vtIdEX(i) = 0 And findbehind <> 0 Then
+					iPos = InStr(1, UCase(.Observacao), UCase(vtEX(i)))
+					If vtIdEX(i) = 0 And iPos <> 0 Then
 						vtIdEX(i) = 1
 					End If
 				Next 
@@ -278,7 +278,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveFE(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		
 		On Error GoTo TrataErro
@@ -292,8 +292,8 @@ TrataErro:
 			.MontaSet()
 			Do While .Retorno = 0
 				For i = 1 To VB6ArrayMethods.UBound6(vtFE, 1)
-					findbehind = InStr(1, UCase(.Observacao), UCase(vtFE(i)))
-					If vtIdFE(i) = 0 And findbehind <> 0 Then
+					iPos = InStr(1, UCase(.Observacao), UCase(vtFE(i)))
+					If vtIdFE(i) = 0 And iPos <> 0 Then
 						vtIdFE(i) = 1
 					End If
 				Next 
@@ -333,7 +333,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveIN(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		
 		On Error GoTo TrataErro
@@ -347,8 +347,8 @@ TrataErro:
 			.MontaSet()
 			Do While .Retorno = 0
 				For i = 1 To VB6ArrayMethods.UBound6(vtIN, 1)
-					findbehind = InStr(1, UCase(.Observacao), UCase(vtIN(i)))
-					If vtIdIN(i) = 0 And findbehind <> 0 Then
+					iPos = InStr(1, UCase(.Observacao), UCase(vtIN(i)))
+					If vtIdIN(i) = 0 And iPos <> 0 Then
 						vtIdIN(i) = 1
 					End If
 				Next 
@@ -388,7 +388,7 @@ TrataErro:
 	''' </summary>
 	Private Function fBuscaPalChaveRF(ByVal pCodPessoa As Integer) As Boolean
 		Dim i As Short
-		Dim findbehind As Short
+		Dim iPos As Short
 		Dim lfResultado As Short
 		
 		On Error GoTo TrataErro
@@ -402,8 +402,8 @@ TrataErro:
 			.MontaSet()
 			Do While .Retorno = 0
 				For i = 1 To VB6ArrayMethods.UBound6(vtRF, 1)
-					findbehind = InStr(1, UCase(.Observacao), UCase(vtRF(i)))
-					If vtIdRF(i) = 0 And findbehind <> 0 Then
+					iPos = InStr(1, UCase(.Observacao), UCase(vtRF(i)))
+					If vtIdRF(i) = 0 And iPos <> 0 Then
 						vtIdRF(i) = 1
 					End If
 				Next 
