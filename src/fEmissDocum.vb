@@ -175,11 +175,11 @@ Trata_Erro:
 	End Sub
 	
 	Private Sub cmdDesmTodos_Click() Handles CmdDesmTodos.Click
-		Dim iLoop_Renamed As Short
+		Dim iLoop As Short
 		
 		' An empty list gives an upper bound of -1, so the loop does not run.
-		For iLoop_Renamed = 0 To LstColab.ListCount - 1
-			LstColab.set_Selected(iLoop_Renamed, False)
+		For iLoop = 0 To LstColab.ListCount - 1
+			LstColab.set_Selected(iLoop, False)
 		Next 
 	End Sub
 	
