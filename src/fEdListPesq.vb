@@ -57,8 +57,7 @@ CRTBAR1_Clicado_Exit:
 		Exit Sub
 		
 CRTBAR1_Clicado_Err: 
-		Dim tmpErro As Short
-		tmpErro = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
 		Resume CRTBAR1_Clicado_Exit
 	End Sub
 

@@ -551,8 +551,7 @@ erro:
 			'Apresenta formulário CRMAT
 			
 		End With
-		Dim tmpBool1 As Boolean
-		tmpBool1 = CRLibMatric.CR_fStartMATRIC(CRMATR1)
+		Call CRLibMatric.CR_fStartMATRIC(CRMATR1)
 	End Sub
 	
 	Private Sub opAbrang_Click(ByRef Index As Short)
