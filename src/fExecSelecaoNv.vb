@@ -509,10 +509,10 @@ TrataErro:
 		Dim cmdConsulta As ADODB.Command
 		Dim lsNomeCandidato As String = ""
 		
-		Dim Mensagens As String = ""
-		Dim vbs1 As Short
-		Dim vbs2 As Short
-		Dim vbn As Short
+		Dim lsPalavras As String = ""
+		Dim liInicio As Short
+		Dim liVirgula As Short
+		Dim liPalavra As Short
 		
 		On Error GoTo L_Erro
 		
@@ -554,27 +554,27 @@ TrataErro:
 		ReDim vtIdCL(0)
 		
 		If Trim(txFE.Text) <> "" Then
-			Mensagens = Trim(txFE.Text)
+			lsPalavras = Trim(txFE.Text)
 			' The trailing comma ends the last keyword with a separator, so the split loop picks
 			' it up.
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdFE(vbn)
-				ReDim Preserve vtFE(vbn)
+				ReDim Preserve vtIdFE(liPalavra)
+				ReDim Preserve vtFE(liPalavra)
 				' For example, "java, sql" becomes "java, sql," and yields vtFE(1)="java" and
 				' vtFE(2)=" sql". Only the whole text is trimmed, so the space stays in the
 				' keyword. Index 0 stays unused.
-				vtFE(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				vtFE(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			' Id 1 means E (all keywords) and 2 means OU (any keyword). Id 0 means the field is
@@ -589,22 +589,22 @@ TrataErro:
 		End If
 		
 		If Trim(txCR.Text) <> "" Then
-			Mensagens = Trim(txCR.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txCR.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdCR(vbn)
-				ReDim Preserve vtCR(vbn)
-				vtCR(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdCR(liPalavra)
+				ReDim Preserve vtCR(liPalavra)
+				vtCR(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opCR(0).Value = True Then
@@ -617,22 +617,22 @@ TrataErro:
 		End If
 		
 		If Trim(txEX.Text) <> "" Then
-			Mensagens = Trim(txEX.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txEX.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdEX(vbn)
-				ReDim Preserve vtEX(vbn)
-				vtEX(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdEX(liPalavra)
+				ReDim Preserve vtEX(liPalavra)
+				vtEX(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opEX(0).Value = True Then
@@ -645,22 +645,22 @@ TrataErro:
 		End If
 		
 		If Trim(txRF.Text) <> "" Then
-			Mensagens = Trim(txRF.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txRF.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdRF(vbn)
-				ReDim Preserve vtRF(vbn)
-				vtRF(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdRF(liPalavra)
+				ReDim Preserve vtRF(liPalavra)
+				vtRF(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opRF(0).Value = True Then
@@ -673,22 +673,22 @@ TrataErro:
 		End If
 		
 		If Trim(txIN.Text) <> "" Then
-			Mensagens = Trim(txIN.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txIN.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdIN(vbn)
-				ReDim Preserve vtIN(vbn)
-				vtIN(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdIN(liPalavra)
+				ReDim Preserve vtIN(liPalavra)
+				vtIN(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opIN(0).Value = True Then
@@ -701,22 +701,22 @@ TrataErro:
 		End If
 		
 		If Trim(txCA.Text) <> "" Then
-			Mensagens = Trim(txCA.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txCA.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdCA(vbn)
-				ReDim Preserve vtCA(vbn)
-				vtCA(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdCA(liPalavra)
+				ReDim Preserve vtCA(liPalavra)
+				vtCA(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opCA(0).Value = True Then
@@ -729,22 +729,22 @@ TrataErro:
 		End If
 		
 		If Trim(txCL.Text) <> "" Then
-			Mensagens = Trim(txCL.Text)
-			If VB.Right(Mensagens, 1) <> "," Then
-				Mensagens = Mensagens & ","
+			lsPalavras = Trim(txCL.Text)
+			If VB.Right(lsPalavras, 1) <> "," Then
+				lsPalavras = lsPalavras & ","
 			End If
-			vbs1 = 1
-			vbn = 0
+			liInicio = 1
+			liPalavra = 0
 			Do 
-				vbn = vbn + 1
-				vbs2 = InStr(CInt(vbs1), Mensagens, ",")
-				If vbs2 = 0 Then
+				liPalavra = liPalavra + 1
+				liVirgula = InStr(CInt(liInicio), lsPalavras, ",")
+				If liVirgula = 0 Then
 					Exit Do
 				End If
-				ReDim Preserve vtIdCL(vbn)
-				ReDim Preserve vtCL(vbn)
-				vtCL(vbn) = Mid(Mensagens, vbs1, vbs2 - 1 - vbs1 + 1)
-				vbs1 = vbs2 + 1
+				ReDim Preserve vtIdCL(liPalavra)
+				ReDim Preserve vtCL(liPalavra)
+				vtCL(liPalavra) = Mid(lsPalavras, liInicio, liVirgula - 1 - liInicio + 1)
+				liInicio = liVirgula + 1
 			Loop 
 			
 			If opCL(0).Value = True Then
