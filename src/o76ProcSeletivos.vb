@@ -313,8 +313,8 @@ Friend Class o76ProcSeletivos
     ' --------------------------------------------------
     ' Monta um recordset com base na chave
     ' --------------------------------------------------
-    Dim mensagemSQL As String
-    mensagemSQL = ""
+    Dim mvarSql As String
+    mvarSql = ""
 
     On Error GoTo MontaSet_Err
 
@@ -323,10 +323,10 @@ Friend Class o76ProcSeletivos
       mvarDset = Nothing
 
       If Trim(mpslCodEmpresa) = "" Then
-        mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
+        mvarSql = "SELECT * FROM RES_PROC_SELETIVO WHERE 1=1"
       Else
-        mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO"
-        mensagemSQL = mensagemSQL & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
+        mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
+        mvarSql = mvarSql & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
       End If
 
       ' TotalSet False means a lookup of one process by company and code. Assigning BDConexao sets
@@ -334,7 +334,7 @@ Friend Class o76ProcSeletivos
       ' runs instead.
       If mvarTotalSet = False Then
 
-        mensagemSQL = mensagemSQL & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+        mvarSql = mvarSql & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
 
       Else
 
@@ -343,14 +343,14 @@ Friend Class o76ProcSeletivos
         ' saved values are not offset.
         If mpslStatus > 0 Then
           If mpslStatus = 1 Then
-            mensagemSQL = mensagemSQL & " AND (pslStatus=" & CStr(mpslStatus - 1) & " OR pslStatus is null)"
+            mvarSql = mvarSql & " AND (pslStatus=" & CStr(mpslStatus - 1) & " OR pslStatus is null)"
           Else
-            mensagemSQL = mensagemSQL & " AND pslStatus=" & CStr(mpslStatus - 1)
+            mvarSql = mvarSql & " AND pslStatus=" & CStr(mpslStatus - 1)
           End If
         End If
 
         If mpslNroFilial > 0 Then
-          mensagemSQL = mensagemSQL & " AND pslNroFilial=" & CStr(mpslNroFilial)
+          mvarSql = mvarSql & " AND pslNroFilial=" & CStr(mpslNroFilial)
         End If
 
         ' Codes are text, so a plain sort puts "10" before "2". Setting ProcSeletivoNumerico = 1
@@ -360,34 +360,34 @@ Friend Class o76ProcSeletivos
 
           If mvarTipoBanco = 0 Then
 
-            mensagemSQL = mensagemSQL & " ORDER BY Val(pslCodProcSeletivo) ASC"
+            mvarSql = mvarSql & " ORDER BY Val(pslCodProcSeletivo) ASC"
 
           ElseIf mvarTipoBanco = 1 Then
 
-            mensagemSQL = mensagemSQL & " ORDER BY TO_NUMBER(pslCodProcSeletivo) ASC"
+            mvarSql = mvarSql & " ORDER BY TO_NUMBER(pslCodProcSeletivo) ASC"
 
           ElseIf mvarTipoBanco = 2 Or HSIS.BDClasse = 3 Or HSIS.BDClasse = 4 Then
 
             ' This CAST branch also runs when the global HSIS.BDClasse is 3 or 4, whatever
             ' mvarTipoBanco holds.
-            mensagemSQL = mensagemSQL & " ORDER BY Cast(pslCodProcSeletivo as int) ASC"
+            mvarSql = mvarSql & " ORDER BY Cast(pslCodProcSeletivo as int) ASC"
 
           Else
 
-            mensagemSQL = mensagemSQL & " ORDER BY TO_NUMBER(pslCodProcSeletivo) ASC"
+            mvarSql = mvarSql & " ORDER BY TO_NUMBER(pslCodProcSeletivo) ASC"
 
           End If
 
         Else
 
           ' With the default ProcSeletivoNumerico of 0, the list is ordered as text.
-          mensagemSQL = mensagemSQL & " ORDER BY pslCodProcSeletivo ASC"
+          mvarSql = mvarSql & " ORDER BY pslCodProcSeletivo ASC"
 
         End If
 
       End If
 
-      mvarDset = mvarCn.Execute(mensagemSQL, , 0)
+      mvarDset = mvarCn.Execute(mvarSql, , 0)
 
       ' Retorno codes: 0 means a row is loaded into the fields, 1 means no row or end of list, and
       ' 2 means an error. With no rows, the fields keep their earlier values.
@@ -416,16 +416,16 @@ MontaSet_Err:
     ' Salva o objeto no banco de dados
     ' --------------------------------------------------
 
-    Dim mensagemSQL As String
+    Dim mvarSql As String
     Dim DUPCHK As Recordset
     Dim mexiste As Short
     On Error GoTo Salva_Err
 
-    mensagemSQL = "SELECT * FROM RES_PROC_SELETIVO"
-    mensagemSQL = mensagemSQL & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
-    mensagemSQL = mensagemSQL & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+    mvarSql = "SELECT * FROM RES_PROC_SELETIVO"
+    mvarSql = mvarSql & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
+    mvarSql = mvarSql & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
 
-    DUPCHK = mvarCn.Execute(mensagemSQL, , 0)
+    DUPCHK = mvarCn.Execute(mvarSql, , 0)
 
     ' A missing row is required for insert (pModo = 1), and an existing row is required for update
     ' (any other mode). Each wrong case reports its own error code and leaves the table unchanged.
@@ -449,106 +449,106 @@ MontaSet_Err:
 
     ' mexiste = 1 means insert; 0 means update.
     If mexiste = 1 Then
-      mensagemSQL = "INSERT INTO RES_PROC_SELETIVO"
-      mensagemSQL = mensagemSQL & "(pslCodEmpresa,pslCodProcSeletivo,pslDenominacao,"
-      mensagemSQL = mensagemSQL & "pslDataInicio,pslDataEncerramento,"
-      mensagemSQL = mensagemSQL & "pslStatus,pslObservacao1,pslObservacao2,pslObservacao3,pslObservacao4,"
-      mensagemSQL = mensagemSQL & "pslObservacao5,pslObservacao6,pslObservacao7,pslObservacao8,pslObservacao9,pslObservacao10,"
-      mensagemSQL = mensagemSQL & "pslDiasLimite,pslNroFilial, pslCodLotacao,pslTipoProcSeletivo,pslCodCargo,"
-      mensagemSQL = mensagemSQL & "pslNomeCliente,pslDataLimite,pslTotalVagas)"
-      mensagemSQL = mensagemSQL & " VALUES ("
+      mvarSql = "INSERT INTO RES_PROC_SELETIVO"
+      mvarSql = mvarSql & "(pslCodEmpresa,pslCodProcSeletivo,pslDenominacao,"
+      mvarSql = mvarSql & "pslDataInicio,pslDataEncerramento,"
+      mvarSql = mvarSql & "pslStatus,pslObservacao1,pslObservacao2,pslObservacao3,pslObservacao4,"
+      mvarSql = mvarSql & "pslObservacao5,pslObservacao6,pslObservacao7,pslObservacao8,pslObservacao9,pslObservacao10,"
+      mvarSql = mvarSql & "pslDiasLimite,pslNroFilial, pslCodLotacao,pslTipoProcSeletivo,pslCodCargo,"
+      mvarSql = mvarSql & "pslNomeCliente,pslDataLimite,pslTotalVagas)"
+      mvarSql = mvarSql & " VALUES ("
 
-      mensagemSQL = mensagemSQL & "'" & Replace(mpslCodEmpresa, "'", "''") & "',"
-      mensagemSQL = mensagemSQL & "'" & Replace(mpslCodProcSeletivo, "'", "''") & "',"
+      mvarSql = mvarSql & "'" & Replace(mpslCodEmpresa, "'", "''") & "',"
+      mvarSql = mvarSql & "'" & Replace(mpslCodProcSeletivo, "'", "''") & "',"
       ' Free-text fields pass through CR_fCheckTexto, while code fields only get their quotes
       ' doubled. Keep each field on the same treatment in both INSERT and UPDATE.
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslDenominacao) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslDenominacao) & "',"
 
       ' A blank or all-space date string is written as NULL. Any other value is formatted for the
       ' dialect chosen by BDClasse.
       If Trim(mpslDataInicio) = "" Then
-        mensagemSQL = mensagemSQL & "NULL,"
+        mvarSql = mvarSql & "NULL,"
       Else
-        mensagemSQL = mensagemSQL & oLib.CR_FormatDataEdit(mpslDataInicio, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & oLib.CR_FormatDataEdit(mpslDataInicio, mvarTipoBanco, "") & ","
       End If
 
       If Trim(mpslDataEncerramento) = "" Then
-        mensagemSQL = mensagemSQL & "NULL,"
+        mvarSql = mvarSql & "NULL,"
       Else
-        mensagemSQL = mensagemSQL & oLib.CR_FormatDataEdit(mpslDataEncerramento, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & oLib.CR_FormatDataEdit(mpslDataEncerramento, mvarTipoBanco, "") & ","
       End If
 
-      mensagemSQL = mensagemSQL & CStr(mpslStatus) & ","
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao1) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao2) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao3) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao4) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao5) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao6) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao7) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao8) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao9) & "',"
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslObservacao10) & "',"
-      mensagemSQL = mensagemSQL & CStr(mpslDiasLimite) & ","
-      mensagemSQL = mensagemSQL & CStr(mpslNroFilial) & ","
+      mvarSql = mvarSql & CStr(mpslStatus) & ","
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao1) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao2) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao3) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao4) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao5) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao6) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao7) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao8) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao9) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslObservacao10) & "',"
+      mvarSql = mvarSql & CStr(mpslDiasLimite) & ","
+      mvarSql = mvarSql & CStr(mpslNroFilial) & ","
 
-      mensagemSQL = mensagemSQL & "'" & Replace(mpslCodLotacao, "'", "''") & "',"
-      mensagemSQL = mensagemSQL & CStr(mpslTipoProcSeletivo) & ","
-      mensagemSQL = mensagemSQL & "'" & Replace(mpslCodCargo, "'", "''") & "',"
+      mvarSql = mvarSql & "'" & Replace(mpslCodLotacao, "'", "''") & "',"
+      mvarSql = mvarSql & CStr(mpslTipoProcSeletivo) & ","
+      mvarSql = mvarSql & "'" & Replace(mpslCodCargo, "'", "''") & "',"
       ' NomeCliente is read-only, so it is saved as the last loaded value, or "" on a fresh
       ' object.
-      mensagemSQL = mensagemSQL & "'" & oLib.CR_fCheckTexto(mpslNomeCliente) & "',"
+      mvarSql = mvarSql & "'" & oLib.CR_fCheckTexto(mpslNomeCliente) & "',"
       If Trim(mpslDataLimite) = "" Then
-        mensagemSQL = mensagemSQL & "NULL,"
+        mvarSql = mvarSql & "NULL,"
       Else
-        mensagemSQL = mensagemSQL & oLib.CR_FormatDataEdit(mpslDataLimite, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & oLib.CR_FormatDataEdit(mpslDataLimite, mvarTipoBanco, "") & ","
       End If
 
-      mensagemSQL = mensagemSQL & CStr(mpslTotalVagas) & ")"
+      mvarSql = mvarSql & CStr(mpslTotalVagas) & ")"
     Else
-      mensagemSQL = "UPDATE RES_PROC_SELETIVO"
-      mensagemSQL = mensagemSQL & " SET pslDenominacao='" & oLib.CR_fCheckTexto(mpslDenominacao) & "',"
+      mvarSql = "UPDATE RES_PROC_SELETIVO"
+      mvarSql = mvarSql & " SET pslDenominacao='" & oLib.CR_fCheckTexto(mpslDenominacao) & "',"
       If Trim(mpslDataInicio) = "" Then
-        mensagemSQL = mensagemSQL & "pslDataInicio=NULL,"
+        mvarSql = mvarSql & "pslDataInicio=NULL,"
       Else
-        mensagemSQL = mensagemSQL & "pslDataInicio=" & oLib.CR_FormatDataEdit(mpslDataInicio, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & "pslDataInicio=" & oLib.CR_FormatDataEdit(mpslDataInicio, mvarTipoBanco, "") & ","
       End If
       If Trim(mpslDataEncerramento) = "" Then
-        mensagemSQL = mensagemSQL & "pslDataEncerramento=NULL,"
+        mvarSql = mvarSql & "pslDataEncerramento=NULL,"
       Else
-        mensagemSQL = mensagemSQL & "pslDataEncerramento=" & oLib.CR_FormatDataEdit(mpslDataEncerramento, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & "pslDataEncerramento=" & oLib.CR_FormatDataEdit(mpslDataEncerramento, mvarTipoBanco, "") & ","
       End If
-      mensagemSQL = mensagemSQL & "pslStatus=" & CStr(mpslStatus) & ","
-      mensagemSQL = mensagemSQL & "pslObservacao1 ='" & oLib.CR_fCheckTexto(mpslObservacao1) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao2 ='" & oLib.CR_fCheckTexto(mpslObservacao2) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao3 ='" & oLib.CR_fCheckTexto(mpslObservacao3) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao4 ='" & oLib.CR_fCheckTexto(mpslObservacao4) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao5 ='" & oLib.CR_fCheckTexto(mpslObservacao5) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao6 ='" & oLib.CR_fCheckTexto(mpslObservacao6) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao7 ='" & oLib.CR_fCheckTexto(mpslObservacao7) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao8 ='" & oLib.CR_fCheckTexto(mpslObservacao8) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao9 ='" & oLib.CR_fCheckTexto(mpslObservacao9) & "',"
-      mensagemSQL = mensagemSQL & "pslObservacao10 ='" & oLib.CR_fCheckTexto(mpslObservacao10) & "',"
-      mensagemSQL = mensagemSQL & "pslDiasLimite=" & CStr(mpslDiasLimite) & ","
-      mensagemSQL = mensagemSQL & "pslNroFilial=" & CStr(mpslNroFilial) & ","
+      mvarSql = mvarSql & "pslStatus=" & CStr(mpslStatus) & ","
+      mvarSql = mvarSql & "pslObservacao1 ='" & oLib.CR_fCheckTexto(mpslObservacao1) & "',"
+      mvarSql = mvarSql & "pslObservacao2 ='" & oLib.CR_fCheckTexto(mpslObservacao2) & "',"
+      mvarSql = mvarSql & "pslObservacao3 ='" & oLib.CR_fCheckTexto(mpslObservacao3) & "',"
+      mvarSql = mvarSql & "pslObservacao4 ='" & oLib.CR_fCheckTexto(mpslObservacao4) & "',"
+      mvarSql = mvarSql & "pslObservacao5 ='" & oLib.CR_fCheckTexto(mpslObservacao5) & "',"
+      mvarSql = mvarSql & "pslObservacao6 ='" & oLib.CR_fCheckTexto(mpslObservacao6) & "',"
+      mvarSql = mvarSql & "pslObservacao7 ='" & oLib.CR_fCheckTexto(mpslObservacao7) & "',"
+      mvarSql = mvarSql & "pslObservacao8 ='" & oLib.CR_fCheckTexto(mpslObservacao8) & "',"
+      mvarSql = mvarSql & "pslObservacao9 ='" & oLib.CR_fCheckTexto(mpslObservacao9) & "',"
+      mvarSql = mvarSql & "pslObservacao10 ='" & oLib.CR_fCheckTexto(mpslObservacao10) & "',"
+      mvarSql = mvarSql & "pslDiasLimite=" & CStr(mpslDiasLimite) & ","
+      mvarSql = mvarSql & "pslNroFilial=" & CStr(mpslNroFilial) & ","
 
-      mensagemSQL = mensagemSQL & "pslCodLotacao ='" & Replace(mpslCodLotacao, "'", "''") & "',"
-      mensagemSQL = mensagemSQL & "pslTipoProcSeletivo=" & CStr(mpslTipoProcSeletivo) & ","
-      mensagemSQL = mensagemSQL & "pslCodCargo ='" & Replace(mpslCodCargo, "'", "''") & "',"
-      mensagemSQL = mensagemSQL & "pslNomeCliente ='" & oLib.CR_fCheckTexto(mpslNomeCliente) & "',"
+      mvarSql = mvarSql & "pslCodLotacao ='" & Replace(mpslCodLotacao, "'", "''") & "',"
+      mvarSql = mvarSql & "pslTipoProcSeletivo=" & CStr(mpslTipoProcSeletivo) & ","
+      mvarSql = mvarSql & "pslCodCargo ='" & Replace(mpslCodCargo, "'", "''") & "',"
+      mvarSql = mvarSql & "pslNomeCliente ='" & oLib.CR_fCheckTexto(mpslNomeCliente) & "',"
       If Trim(mpslDataLimite) = "" Then
-        mensagemSQL = mensagemSQL & "pslDataLimite=NULL,"
+        mvarSql = mvarSql & "pslDataLimite=NULL,"
       Else
-        mensagemSQL = mensagemSQL & "pslDataLimite=" & oLib.CR_FormatDataEdit(mpslDataLimite, mvarTipoBanco, "") & ","
+        mvarSql = mvarSql & "pslDataLimite=" & oLib.CR_FormatDataEdit(mpslDataLimite, mvarTipoBanco, "") & ","
       End If
 
-      mensagemSQL = mensagemSQL & "pslTotalVagas=" & CStr(mpslTotalVagas)
+      mvarSql = mvarSql & "pslTotalVagas=" & CStr(mpslTotalVagas)
 
-      mensagemSQL = mensagemSQL & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
-      mensagemSQL = mensagemSQL & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+      mvarSql = mvarSql & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
+      mvarSql = mvarSql & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
     End If
 
-    mvarCn.Execute(mensagemSQL)
+    mvarCn.Execute(mvarSql)
 
     mvarRetorno = 0
 
@@ -743,11 +743,11 @@ sMoveDados_Err:
     ' --------------------------------------------------
     ' Exclui o objeto do banco de dados
     ' --------------------------------------------------
-    Dim mensagemSQL As String
+    Dim mvarSql As String
 
     On Error GoTo Exclui_Err
 
-    mensagemSQL = ""
+    mvarSql = ""
     ' Database type 2 runs the three deletes with no transaction. If a later delete fails there,
     ' the earlier ones stay committed.
     If mvarTipoBanco <> 2 Then
@@ -757,25 +757,25 @@ sMoveDados_Err:
     '-----------------------------------
     ' Esclui o PROCESSO SELTIVO no banco
     '-----------------------------------
-    mensagemSQL = "DELETE FROM RES_PROC_SELETIVO"
-    mensagemSQL = mensagemSQL & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
-    mensagemSQL = mensagemSQL & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
-    mvarCn.Execute(mensagemSQL)
+    mvarSql = "DELETE FROM RES_PROC_SELETIVO"
+    mvarSql = mvarSql & " WHERE pslCodEmpresa='" & Replace(mpslCodEmpresa, "'", "''") & "'"
+    mvarSql = mvarSql & " AND pslCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+    mvarCn.Execute(mvarSql)
 
     '-----------------------------------
     ' Esclui os CANDIDATOS no banco
     '-----------------------------------
-    mensagemSQL = "DELETE FROM RES_PROC_CANDIDATO"
+    mvarSql = "DELETE FROM RES_PROC_CANDIDATO"
     ' The child tables are matched on the process code alone.
-    mensagemSQL = mensagemSQL & " WHERE cnpCodProcesso='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
-    mvarCn.Execute(mensagemSQL)
+    mvarSql = mvarSql & " WHERE cnpCodProcesso='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+    mvarCn.Execute(mvarSql)
 
     '-----------------------------------
     ' Esclui as FASES DE SELEÇÂO no banco
     '-----------------------------------
-    mensagemSQL = "DELETE FROM RES_FASES_SELECAO"
-    mensagemSQL = mensagemSQL & " WHERE fasCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
-    mvarCn.Execute(mensagemSQL)
+    mvarSql = "DELETE FROM RES_FASES_SELECAO"
+    mvarSql = mvarSql & " WHERE fasCodProcSeletivo='" & Replace(mpslCodProcSeletivo, "'", "''") & "'"
+    mvarCn.Execute(mvarSql)
 
     If mvarTipoBanco <> 2 Then
       mvarCn.CommitTrans()
