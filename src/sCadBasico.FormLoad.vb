@@ -350,62 +350,62 @@ ExitSub:
         Select Case Indice
 
             Case 0 'estado civil
-                txCampo(4).Text = CStr(PL1.Retorno1)
-                lblEstCiv.Caption = CStr(PL1.Retorno2)
+                txCampo(4).Text = PL1.Retorno1
+                lblEstCiv.Caption = PL1.Retorno2
 
             Case 1 'Nacionalidade
-                txCampo(5).Text = CStr(PL1.Retorno1)
-                lblNacion.Caption = CStr(PL1.Retorno2)
+                txCampo(5).Text = PL1.Retorno1
+                lblNacion.Caption = PL1.Retorno2
 
             Case 2 'grau de instrução
-                txCampo(6).Text = CStr(PL1.Retorno1)
-                lblGrauInstr.Caption = CStr(PL1.Retorno2)
+                txCampo(6).Text = PL1.Retorno1
+                lblGrauInstr.Caption = PL1.Retorno2
 
             Case 3 'ufs
-                txCampo(3).Text = CStr(PL1.Retorno1)
+                txCampo(3).Text = PL1.Retorno1
 
             Case 4 'especialidade (PJ)
-                txCampo(14).Text = CStr(PL1.Retorno1)
-                lblEsp.Caption = CStr(PL1.Retorno2)
+                txCampo(14).Text = PL1.Retorno1
+                lblEsp.Caption = PL1.Retorno2
 
             Case 5 'Nacionalidade Mae
-                txCampo(18).Text = CStr(PL1.Retorno1)
-                lblNacMae.Caption = CStr(PL1.Retorno2)
+                txCampo(18).Text = PL1.Retorno1
+                lblNacMae.Caption = PL1.Retorno2
 
             Case 6 'Nacionalidade Pai
-                txCampo(21).Text = CStr(PL1.Retorno1)
-                lblNacPai.Caption = CStr(PL1.Retorno2)
+                txCampo(21).Text = PL1.Retorno1
+                lblNacPai.Caption = PL1.Retorno2
 
             Case 7 'UF Principal
-                txCampo(26).Text = CStr(PL1.Retorno1)
+                txCampo(26).Text = PL1.Retorno1
 
             Case 8 'UF Residencial
-                txCampo(31).Text = CStr(PL1.Retorno1)
+                txCampo(31).Text = PL1.Retorno1
 
             Case 9 'UF Comercial
-                txCampo(35).Text = CStr(PL1.Retorno1)
+                txCampo(35).Text = PL1.Retorno1
 
             Case 10 'UF Fatura Principal
-                txCampo(40).Text = CStr(PL1.Retorno1)
+                txCampo(40).Text = PL1.Retorno1
 
             Case 11 'Banco/Agencia
-                txCampo(43).Text = CStr(PL1.Retorno1)
-                txCampo(44).Text = CStr(PL1.Retorno2)
+                txCampo(43).Text = PL1.Retorno1
+                txCampo(44).Text = PL1.Retorno2
 
             Case 12 'UF Secundario
-                txCampo(47).Text = CStr(PL1.Retorno1)
+                txCampo(47).Text = PL1.Retorno1
 
             Case 13 'Empresa
                 ' Changing the company clears the filial, because the filial list depends on the
                 ' company.
-                txCampo(63).Text = CStr(PL1.Retorno1)
+                txCampo(63).Text = PL1.Retorno1
                 txCampo(64).Text = ""
 
             Case 14 'Filial
-                txCampo(64).Text = CStr(PL1.Retorno1)
+                txCampo(64).Text = PL1.Retorno1
 
             Case 15 'Lote
-                txCampo(65).Text = CStr(PL1.Retorno1)
+                txCampo(65).Text = PL1.Retorno1
 
                 'Após escolher o lote de informação, preenche os dados do Pré-cadastro no form
                 'apresentado o padrão de informação
@@ -444,7 +444,7 @@ ExitSub:
 
             Case 16
                 ' Besides filling the field, this updates the shared P_colTipoPessoa.
-                txCampo(66).Text = CStr(PL1.Retorno1)
+                txCampo(66).Text = PL1.Retorno1
                 P_colTipoPessoa = txCampo(66).Text
 
         End Select

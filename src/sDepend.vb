@@ -1061,16 +1061,16 @@ TrataErro:
 		
 		Select Case Indice
 			Case 3
-				txNacionalidade.Text = CStr(PL1.Retorno1)
-				lblNacion.Caption = CStr(PL1.Retorno2)
+				txNacionalidade.Text = PL1.Retorno1
+				lblNacion.Caption = PL1.Retorno2
 			Case 4
-				txEstadoNascim.Text = CStr(PL1.Retorno1)
+				txEstadoNascim.Text = PL1.Retorno1
 			Case 5
 				lfLoading = True
 				' The code is set before the name because setting it raises txNroMatric_Change,
 				' which blanks the name caption. lfLoading is held around the lookup that follows.
-				txNroMatric.Text = CStr(PL1.Retorno1)
-				txExibeNome.Caption = CStr(PL1.Retorno2)
+				txNroMatric.Text = PL1.Retorno1
+				txExibeNome.Caption = PL1.Retorno2
 				P_dpaNomeColab = txExibeNome.Caption
 				cmdMostra_Click()
 				lfLoading = False

@@ -117,9 +117,9 @@ Partial Friend Class sEdVacina
 		
 		' A False status keeps the previous selection.
 		If Status Then
-			vrTipoVacina = CStr(PL1.Retorno1)
+			vrTipoVacina = PL1.Retorno1
 			txTipoVacina.Text = CStr(vrTipoVacina)
-			lblVacina.Caption = CStr(PL1.Retorno2)
+			lblVacina.Caption = PL1.Retorno2
 		End If
 		
 	End Sub

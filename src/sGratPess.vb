@@ -138,16 +138,16 @@ Friend Class sGratPess
 
         Select Case Indice
             Case 0 ' Tabela de Gratificação
-                txCodTab.Text = CStr(PL1.Retorno1)
+                txCodTab.Text = PL1.Retorno1
                 ' Retorno3 is Campo3 (gtfDataVigencia). It fills the date, and txDtVig_Change then
                 ' enables the values picker.
-                txDtVig.Text = CStr(PL1.Retorno3)
+                txDtVig.Text = PL1.Retorno3
             Case 1 ' Código Gratificação
-                txCodGratif.Text = CStr(PL1.Retorno1)
-                txDenom.Text = CStr(PL1.Retorno2)
+                txCodGratif.Text = PL1.Retorno1
+                txDenom.Text = PL1.Retorno2
                 txValor.Text = oLib.CR_fFormataValor(PL1.Retorno3)
             Case 2 ' Rubrica associada
-                txCodRub.Text = CStr(PL1.Retorno1)
+                txCodRub.Text = PL1.Retorno1
         End Select
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 

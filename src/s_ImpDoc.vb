@@ -368,23 +368,23 @@ TrataErro:
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
         Select Case CShort(Indice)
             Case 0
-                txLote.Text = CStr(PL1.Retorno1)
+                txLote.Text = PL1.Retorno1
             Case 1
-                txEmp.Text = CStr(PL1.Retorno1)
+                txEmp.Text = PL1.Retorno1
                 ' A branch chosen for the previous company would not match the new one, so it is
                 ' cleared.
                 txFil.Text = "" ' Limpa a filial
             Case 2
-                txFil.Text = CStr(PL1.Retorno1)
+                txFil.Text = PL1.Retorno1
             Case 3 ' tipo pessoa
-                txTpPess.Text = CStr(PL1.Retorno1)
+                txTpPess.Text = PL1.Retorno1
             Case 4 ' matrícula
-                txMatric.Text = CStr(PL1.Retorno1)
+                txMatric.Text = PL1.Retorno1
             Case 5 ' Assunto do Relatório
                 ' The description is shown while the code in Retorno1 is kept for queries, and the
                 ' report list is reloaded for the new category.
-                txCodAssunto.Text = CStr(PL1.Retorno2)
-                semdCodIdent = CStr(PL1.Retorno1)
+                txCodAssunto.Text = PL1.Retorno2
+                semdCodIdent = PL1.Retorno1
                 sCarregaRelDocUsu(lstRelDocUsu)
         End Select
 
