@@ -916,9 +916,9 @@ TerminaFuncao:
             ' Any OrigemLoteInfAdm other than 0 writes the eight extra columns. sMoveDados reads
             ' them back only when it is exactly 1.
             If mvarOrigemLoteInfAdm = 0 Then
-                dSql = dSql & CStr(iliaCodPessoaSuperv) & ")"
+                dSql = dSql & iliaCodPessoaSuperv & ")"
             Else
-                dSql = dSql & CStr(iliaCodPessoaSuperv) & ","
+                dSql = dSql & iliaCodPessoaSuperv & ","
                 dSql = dSql & "'" & Replace(Me.mliaTipoBeneficiario, "'", "''") & "',"
 
                 If Not IsDate(Me.mliaDtTermProrrogContr) Then
@@ -1022,9 +1022,9 @@ TerminaFuncao:
             ' before WHERE. The other branch ends on liaCodSubcontratado without a comma for the
             ' same reason.
             If mvarOrigemLoteInfAdm = 0 Then
-                dSql = dSql & "liaCodPessoaSuperv = " & CStr(iliaCodPessoaSuperv)
+                dSql = dSql & "liaCodPessoaSuperv = " & iliaCodPessoaSuperv
             Else
-                dSql = dSql & "liaCodPessoaSuperv = " & CStr(iliaCodPessoaSuperv) & ","
+                dSql = dSql & "liaCodPessoaSuperv = " & iliaCodPessoaSuperv & ","
                 dSql = dSql & "liaTipoBeneficiario ='" & Replace(Me.mliaTipoBeneficiario, "'", "''") & "',"
 
                 If Not VBLibrary.VB6Methods.IsDate6(Me.mliaDtTermProrrogContr) Then

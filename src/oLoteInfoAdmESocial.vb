@@ -1208,7 +1208,7 @@ TrataErro:
                 If Not IsDate6(mliaDtTermProrrogContr) Then
                     lstr = lstr & "liaDtTermProrrogContr = NULL,"
                 Else
-                    lstr = lstr & "liaDtTermProrrogContr = " & CR_FormatDataEdit(CStr(mliaDtTermProrrogContr), mvarTipoBanco, vbNullString) & ","
+                    lstr = lstr & "liaDtTermProrrogContr = " & CR_FormatDataEdit(mliaDtTermProrrogContr, mvarTipoBanco, vbNullString) & ","
                 End If
                 lstr = lstr & "liaRequisVaga = " & mliaRequisVaga & ","
                 lstr = lstr & "liaDireitoBaixada = " & mliaDireitoBaixada & ","

@@ -81,19 +81,19 @@ Partial Friend Class sCadBasico
 					End If
 				End If
 
-				If CStr(txCampo(65).Text) = "" Then
+				If txCampo(65).Text = "" Then
 					sSetaFoco(0, 65, 24)
 					Exit Sub
 				End If
-				If CStr(txCampo(63).Text) = "" Then
+				If txCampo(63).Text = "" Then
 					sSetaFoco(0, 63, 24)
 					Exit Sub
 				End If
-				If CStr(txCampo(64).Text) = "" Then
+				If txCampo(64).Text = "" Then
 					sSetaFoco(0, 64, 24)
 					Exit Sub
 				End If
-				If CStr(txCampo(66).Text) = "" Then
+				If txCampo(66).Text = "" Then
 					sSetaFoco(0, 66, 24)
 					Exit Sub
 				End If

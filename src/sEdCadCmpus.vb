@@ -202,7 +202,7 @@ L1:     lRetorno = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Atualiza√
         If S_ZenbeTra.P_colTipoCampo = 1 Then
             optTipo(1).Value = True
             txCadeia.Visible = True
-            txCadeia.Text = CStr(S_ZenbeTra.P_colString)
+            txCadeia.Text = S_ZenbeTra.P_colString
             ' The field's own size replaces the designer limit of 30.
             txCadeia.MaxLength = S_ZenbeTra.P_colTamCampo
             txeData.Visible = False

@@ -31,7 +31,7 @@ Partial Friend Class sEdVacina
 
     Private Sub cmdOK_Click() Handles cmdOK.Click
 
-        If Trim(CStr(txTipoVacina.Text)) = "" Then
+        If Trim(txTipoVacina.Text) = "" Then
             CR77Lib.oErr.CR_Msg(124, vbExclamation, "Crítica")
             ' txTipoVacina is disabled, so focus goes to the lookup button instead.
             cmdPlst1.SetFocus()
@@ -118,7 +118,7 @@ Partial Friend Class sEdVacina
 		' A False status keeps the previous selection.
 		If Status Then
 			vrTipoVacina = PL1.Retorno1
-			txTipoVacina.Text = CStr(vrTipoVacina)
+			txTipoVacina.Text = vrTipoVacina
 			lblVacina.Caption = PL1.Retorno2
 		End If
 		

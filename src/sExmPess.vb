@@ -103,7 +103,7 @@ Partial Friend Class sExmPess
                 .Col = 2
                 P_epaData = .Text
             End With
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
                 .CodPreCad = ZenbeTra.P_CodPreCad
                 .DataExame = CStr(P_epaData)
                 .CodExameMedico = P_epaCodStr1
@@ -148,7 +148,7 @@ TrataErro:
         ' variables.
         If P_CodRetorno <> 0 Then
             On Error GoTo TrataErro
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
 
                 .CodPreCad = ZenbeTra.P_CodPreCad
                 .DataExame = CStr(P_epaData)
@@ -200,7 +200,7 @@ TrataErro:
         Else
             On Error GoTo TrataErro
             Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
                 ' Reads the module variable, not the text box. KeyPress, LostFocus and PL1_Change
                 ' set it from txNroMatric before this runs.
                 .CodPreCad = ZenbeTra.P_CodPreCad
@@ -208,7 +208,7 @@ TrataErro:
             End With
 
 
-            With CType(oPreCadAdm, oPreCadAdm)
+            With oPreCadAdm
                 .CodPreCad = ZenbeTra.P_CodPreCad
                 .TotalSet = False
                 .MontaSet()
@@ -364,7 +364,7 @@ TrataErro:
             grCot.Col = 2
             P_epaData = grCot.Text
 
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
                 .CodPreCad = ZenbeTra.P_CodPreCad
                 .DataExame = CStr(P_epaData)
                 .CodExameMedico = P_epaCodStr1
@@ -409,7 +409,7 @@ TrataErro:
             .Col = 4
             P_epaCmpStr1 = .Text
         End With
-        With CType(oExMedAdm, oExMedAdm)
+        With oExMedAdm
             .CodPreCad = ZenbeTra.P_CodPreCad
             .DataExame = CStr(P_epaData)
             .CodExameMedico = P_epaCodStr1
@@ -429,7 +429,7 @@ TrataErro:
         Me.Refresh()
 
         If P_CodRetorno <> 0 Then
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
                 .CodPreCad = ZenbeTra.P_CodPreCad
                 .DataExame = CStr(P_epaData)
                 .CodExameMedico = P_epaCodStr1
@@ -464,7 +464,7 @@ TrataErro:
         End With
         txObserv.Text = ""
 
-        With CType(oExMedAdm, oExMedAdm)
+        With oExMedAdm
             .CodPreCad = ZenbeTra.P_CodPreCad
             .MontaSet()
             ' With no exams found, the grid keeps only the blank rows from the reset above.
@@ -525,7 +525,7 @@ TrataErro:
             If i > grCot.Rows - 1 Then
                 grCot.Rows = i + 1
             End If
-            With CType(oExMedAdm, oExMedAdm)
+            With oExMedAdm
                 .LeProximo()
                 If .Retorno <> 0 Then
                     Exit Do

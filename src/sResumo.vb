@@ -25,7 +25,7 @@ Partial Friend Class sResumo
         FontChangeName6(Printer6.Font, cbFonte.Text)
         Printer6.FontSize = 8
         Dim X As Short = CShort(List1.ListCount)
-        For xLin = CShort(0) To CShort(X - 1)
+        For xLin = 0 To X - 1
             ' Moving the selection to each line shows the progress in the list while printing.
             List1.ListIndex = xLin
             Printer6.PrintLine(List1.List(List1.ListIndex))

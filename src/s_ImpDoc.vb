@@ -225,7 +225,7 @@ TrataErro:
         ' filled.
         PL1.Indice = Index
 
-        Select Case CShort(Index)
+        Select Case Index
             Case 0 'Lote
                 PL1.Tipo = CRPLst80.crEnumTipoPickList.crPickTabelaMemo
                 PL1.Titulo = "Lotes de Informação"
@@ -366,7 +366,7 @@ TrataErro:
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
-        Select Case CShort(Indice)
+        Select Case Indice
             Case 0
                 txLote.Text = PL1.Retorno1
             Case 1

@@ -52,7 +52,7 @@ Public Module CR77LibWebCam
         Dim bmp As New Bitmap(Math.Max(1, dest.Width), Math.Max(1, dest.Height))
         Using g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.Black)
-            Dim img As Image = TryCast(DirectCast(pOrigem, PictureBox).Image, Image)
+            Dim img As Image = DirectCast(pOrigem, PictureBox).Image
             If img IsNot Nothing AndAlso CInt(pRet.width) > 0 AndAlso CInt(pRet.height) > 0 Then
                 g.DrawImage(img, New Rectangle(0, 0, bmp.Width, bmp.Height), New Rectangle(CInt(pRet.left), CInt(pRet.top), CInt(pRet.width), CInt(pRet.height)), GraphicsUnit.Pixel)
             End If
