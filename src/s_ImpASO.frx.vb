@@ -580,10 +580,7 @@ Trata_Erro:
     End Sub
 
     Private Sub PL1_Change(ByVal Indice As Short, ByVal Status As Boolean) Handles PL1.Change
-        Dim i As Short
-        i = Indice
-
-        Select Case i
+        Select Case Indice
             Case 0 ' LOTE
                 txLote.Text = PL1.Retorno1
 
