@@ -122,14 +122,14 @@ Saida:
 		sSQL = ""
 		
 		If mvarCn Is Nothing Then
-			Call oErr.CR_ExibeErros(1002, "", 16, "Método: MontaSetMontaSet_13017", 1)
+			Call oErr.CR_ExibeErros(1002, "", vbCritical, "Método: MontaSetMontaSet_13017", 1)
 			mvarRetorno = 2
 			Exit Sub
 		End If 
 		
 		' A TipoBanco of -1 is rejected before any SQL is built.
 		If mvarTipoBanco = -1 Then
-			Call oErr.CR_ExibeErros(1020, "", 16, "Método: MontaSetMontaSet_13017", 1)
+			Call oErr.CR_ExibeErros(1020, "", vbCritical, "Método: MontaSetMontaSet_13017", 1)
 			mvarRetorno = 2
 			Exit Sub
 		End If 
@@ -159,7 +159,7 @@ Saida:
 			Else 
 				' When translation fails, the message and the generated text are shown together
 				' and nothing is executed.
-				Call oErr.CR_ExibeErros(1019, .CR_MsgErro & Chr(13) & Chr(10) & .CR_SQLGerado, 16, "Método: MontaSet", 0)
+				Call oErr.CR_ExibeErros(1019, .CR_MsgErro & Chr(13) & Chr(10) & .CR_SQLGerado, vbCritical, "Método: MontaSet", 0)
 				mvarRetorno = 2
 				Exit Sub
 			End If 
@@ -177,7 +177,7 @@ Saida:
 		
 		Exit Sub
 TrataErro: 
-		Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MontaSetMontaSet_13017", 0)
+		Call oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Método: MontaSetMontaSet_13017", 0)
 		mvarRetorno = 2
 		Resume Saida
 	End Sub

@@ -64,18 +64,18 @@ Partial Friend Class sCadBasico
 				If AlterouSenha Then
 					If Trim(txUsrID.Text) <> "" Then
 						If Trim(txUsrPwd.Text) = "" Then
-							lfRtn = oErr.CR_Msg(518, 16, "Salva")
+							lfRtn = oErr.CR_Msg(518, vbCritical, "Salva")
 							sSetFocusIdent(1)
 							Exit Sub
 						Else
 							If Len6(txUsrPwd.Text) < 6 Then
-								lfRtn = oErr.CR_Msg(520, 16, "Salva")
+								lfRtn = oErr.CR_Msg(520, vbCritical, "Salva")
 								sSetFocusIdent(1)
 								Exit Sub
 							End If
 						End If
 					Else
-						lfRtn = oErr.CR_Msg(517, 16, "Salva")
+						lfRtn = oErr.CR_Msg(517, vbCritical, "Salva")
 						sSetFocusIdent(0)
 						Exit Sub
 					End If
@@ -261,7 +261,7 @@ Partial Friend Class sCadBasico
 						lsListaNegra = ""
 						lsListaNegra = Trim(oModObj.CR_fGetParamGlobal(1001))
 						If lsListaNegra = "" Then
-							lfRtn = oErr.CR_Msg(968, 16, "Crítica")
+							lfRtn = oErr.CR_Msg(968, vbCritical, "Crítica")
 							Exit Sub
 						End If
 						' This turns the comma list into quoted items, for example 10,20 becomes

@@ -182,44 +182,44 @@ Partial Friend Class sCadBasico
         ' Any positive return from a mask lookup ends the load through ExitSub, which unloads the
         ' form.
         If oModObj.CR_fGetMascEdicao(4, "global", CgcMask, CgcFormat) > 0 Then
-            oErr.CR_Msg(30, 16, "Crítica")
+            oErr.CR_Msg(30, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(1).Format = CgcFormat
         End If
         If oModObj.CR_fGetMascEdicao(5, "global", CeiMask, CEIFormat) > 0 Then
-            oErr.CR_Msg(31, 16, "Crítica")
+            oErr.CR_Msg(31, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(2).Format = CEIFormat
         End If
         If oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then
-            oErr.CR_Msg(32, 16, "Crítica")
+            oErr.CR_Msg(32, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(3).Format = CPFFormat
             txeCampo(20).Format = CPFFormat
         End If
         If oModObj.CR_fGetMascEdicao(7, "global", InscrEstmask, InscrEstFormat) > 0 Then
-            oErr.CR_Msg(33, 16, "Crítica")
+            oErr.CR_Msg(33, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(4).Format = InscrEstFormat
         End If
         If oModObj.CR_fGetMascEdicao(8, "global", InscrMunmask, InscrMunFormat) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(5).Format = InscrMunFormat
         End If
         If oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(7).Format = DocIdentFormat
         End If
         If oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             GoTo ExitSub
         Else
             txeCampo(12).Format = NroPisFormat
@@ -550,7 +550,7 @@ ExitSub:
                     txCampo.Item(Index).Text = UCase(txCampo.Item(Index).Text)
                     Resp = oModObj.CR_fGetDescrCarac((txCampo.Item(Index).Tag), txCampo.Item(Index).Text)
                     If Resp = "" Then
-                        oErr.CR_Msg(24, 16, "Crítica")
+                        oErr.CR_Msg(24, vbCritical, "Crítica")
                         txCampo.Item(Index).SetFocus()
                     Else
                         Select Case Index
@@ -657,11 +657,11 @@ ExitSub:
                     Resp = CStr(CRLib80.CRBiblioteca.GetTextBoxValue(txeCampo(Index)))
                     If VB6Methods.Len6(Resp) = 11 Then
                         If (oLib.CR_fCalcDgCPF(Resp) = False) Then
-                            oErr.CR_Msg(275, 64, "Crítica")
+                            oErr.CR_Msg(275, vbInformation, "Crítica")
                             txeCampo(Index).SetFocus()
                         End If
                     Else
-                        oErr.CR_Msg(275, 64, "Crítica")
+                        oErr.CR_Msg(275, vbInformation, "Crítica")
                         txeCampo(Index).SetFocus()
                     End If
                 Case 12 'PIS
@@ -670,11 +670,11 @@ ExitSub:
                     Resp = CStr(CRLib80.CRBiblioteca.GetTextBoxValue(txeCampo(12)))
                     If VB6Methods.Len6(Resp) = 11 Then
                         If (oLib.CR_fCalcDgPIS(Resp) = False) Then
-                            oErr.CR_Msg(277, 16, "Crítica")
+                            oErr.CR_Msg(277, vbCritical, "Crítica")
                             txeCampo(12).SetFocus()
                         End If
                     Else
-                        oErr.CR_Msg(277, 16, "Crítica")
+                        oErr.CR_Msg(277, vbCritical, "Crítica")
                         txeCampo(12).SetFocus()
 
                     End If

@@ -497,7 +497,7 @@ Erro_Renamed:
         On Error Resume Next
 
         If pNMsg > 0 Then
-            Call CR77Lib.oErr.CR_Msg(pNMsg, 16, "Crítica")
+            Call CR77Lib.oErr.CR_Msg(pNMsg, vbCritical, "Crítica")
         End If
 
         If pGrupo = 0 Then

@@ -66,7 +66,7 @@ Partial Friend Class sEdCadCmpus
 
         If S_ZenbeTra.P_colTipoCampo = 1 Then
             If VB6.VB6Methods.Len6(txCadeia.Text) = 0 Then
-                lFuncRetorno = oErr.CR_Msg(24, 16, "Crítica")
+                lFuncRetorno = oErr.CR_Msg(24, vbCritical, "Crítica")
                 txCadeia.SetFocus()
                 Exit Sub
             Else
@@ -76,7 +76,7 @@ Partial Friend Class sEdCadCmpus
 
         If S_ZenbeTra.P_colTipoCampo = 3 Then
             If Not VB6.VB6Methods.IsDate6(txeData.Text) Then
-                lFuncRetorno = oErr.CR_Msg(22, 16, "Crítica")
+                lFuncRetorno = oErr.CR_Msg(22, vbCritical, "Crítica")
                 txeData.SetFocus()
                 Exit Sub
             Else
@@ -87,7 +87,7 @@ Partial Friend Class sEdCadCmpus
         If S_ZenbeTra.P_colTipoCampo = 2 Then
             If optTipo(2).Value Then
                 If Not VB6.VB6Methods.IsNumeric6(txInteiro.Text) Then
-                    lFuncRetorno = oErr.CR_Msg(24, 16, "Crítica")
+                    lFuncRetorno = oErr.CR_Msg(24, vbCritical, "Crítica")
                     txInteiro.SetFocus()
                     Exit Sub
                 Else
@@ -98,7 +98,7 @@ Partial Friend Class sEdCadCmpus
                 End If
             ElseIf optTipo(3).Value Then
                 If Not VB6.VB6Methods.IsNumeric6(txNumero.Text) Then
-                    lFuncRetorno = oErr.CR_Msg(24, 16, "Crítica")
+                    lFuncRetorno = oErr.CR_Msg(24, vbCritical, "Crítica")
                     txNumero.SetFocus()
                     Exit Sub
                 Else

@@ -269,7 +269,7 @@ FimExclui:
 
         If Trim(txCodBenef.Text) = "" Then
 
-            CR77Lib.oErr.CR_Msg(475, 16, "Crítica")
+            CR77Lib.oErr.CR_Msg(475, vbCritical, "Crítica")
             cmdPlst(0).SetFocus()
             Exit Sub
 
@@ -277,7 +277,7 @@ FimExclui:
 
         If Trim(txCodPlano.Text) = "" Then
 
-            CR77Lib.oErr.CR_Msg(476, 16, "Crítica")
+            CR77Lib.oErr.CR_Msg(476, vbCritical, "Crítica")
             cmdPlst(1).SetFocus()
             Exit Sub
 
@@ -780,7 +780,7 @@ Err_sMostraGridBenef:
 
                     ' Retorno 1 shows message 540 and closes the edit area with saving disabled.
                     If .Retorno = 1 Then
-                        CR77Lib.oErr.CR_Msg(540, 16, "Crítica")
+                        CR77Lib.oErr.CR_Msg(540, vbCritical, "Crítica")
                         lfLoading = True
                         sLimpaTela(False)
                         cmdSalva.Enabled = False

@@ -14,13 +14,13 @@ Friend Class sGratPess
         ' Resume Next ignores a SetFocus on a disabled button, such as picker 1 while no date is
         ' set.
         If Trim(txCodTab.Text) = "" Then
-            oErr.CR_Msg(13, 16, "Crítica")
+            oErr.CR_Msg(13, vbCritical, "Crítica")
             txCodTab.SetFocus()
         ElseIf Trim(txCodGratif.Text) = "" Then
-            oErr.CR_Msg(13, 16, "Crítica")
+            oErr.CR_Msg(13, vbCritical, "Crítica")
             cmdPList(1).SetFocus()
         ElseIf Trim(txCodRub.Text) = "" Then
-            oErr.CR_Msg(13, 16, "Crítica")
+            oErr.CR_Msg(13, vbCritical, "Crítica")
             cmdPList(2).SetFocus()
         Else
             P_CodRetorno = -1

@@ -424,7 +424,7 @@ TrataErro:
                 .Salva(1)
                 ' A Retorno above 2 is shown as a message; 1 or 2 roll back without one.
                 If .Retorno > 2 Then
-                    oErr.CR_Msg(.Retorno, 16, "Salva")
+                    oErr.CR_Msg(.Retorno, vbCritical, "Salva")
                     GoTo TrataRollBack
                 ElseIf .Retorno <> 0 Then
                     GoTo TrataRollBack
@@ -589,7 +589,7 @@ TrataRollBack:
                 ' edited (Modo 0). Otherwise message 202 is shown.
                 If S_Filhacad(1).Modo <> 0 Then
 
-                    oErr.CR_Msg(202, 64, "Crítica")
+                    oErr.CR_Msg(202, vbInformation, "Crítica")
                     Me.MousePointer = MousePointerConstants.vbDefault
                     Exit Sub
 
@@ -863,7 +863,7 @@ TrataRollBack:
 
         If Trim(txCodBenef.Text) = "" Then
 
-            oErr.CR_Msg(475, 16, "Crítica")
+            oErr.CR_Msg(475, vbCritical, "Crítica")
             cmdPlist(30).SetFocus()
             Exit Sub
 
@@ -871,7 +871,7 @@ TrataRollBack:
 
         If Trim(txCodPlano.Text) = "" Then
 
-            oErr.CR_Msg(476, 16, "Crítica")
+            oErr.CR_Msg(476, vbCritical, "Crítica")
             cmdPlist(31).SetFocus()
             Exit Sub
 

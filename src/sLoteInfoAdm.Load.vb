@@ -91,7 +91,7 @@ NormalExit:
 	'UPGRADE_WARNING: Event CRMATR1.Erro may fire when form is initialized. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="88B12AE1-6DE0-48A0-86F1-60C0686C026A"'
 	Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
         'UPGRADE_NOTE: The return value of function oerr.Cr_ExibeErros is not used and was removed. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="EF7F40F4-D4A3-44FD-A84C-4FCCA26E5B56"'
-        oErr.CR_ExibeErros(CodErro, Descricao, 16, "Seleção de Matrícula", Tipo)
+        oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, "Seleção de Matrícula", Tipo)
 		MousePointer = VBRUN.MousePointerConstants.vbDefault
 	End Sub
 
@@ -206,7 +206,7 @@ NormalExit:
 
         '--- Matricula
         If oModObj.CR_fGetMascEdicao(9, "global", LotacMask, Lotacformat) > 0 Then
-            oErr.CR_Msg(33, 16, "Crítica")
+            oErr.CR_Msg(33, vbCritical, "Crítica")
             cmdoper(0).Enabled = False
             GoTo NormalExit
         Else

@@ -107,7 +107,7 @@ Partial Friend Class sLoteInfoAdm
                 ' the position is not taken and txCampo(28) keeps its old value.
                 If (P_tbsParGbl4 = 1) Then
                     If Trim(txCampo(25).Text) = "" Then
-                        Call oErr.CR_Msg(346, 16, "Código do Sindicato")
+                        Call oErr.CR_Msg(346, vbCritical, "Código do Sindicato")
                         Me.MousePointer = vbDefault
                         Exit Sub
                     End If
@@ -193,7 +193,7 @@ Partial Friend Class sLoteInfoAdm
                     ' LeProximo sets a nonzero Retorno.
                     Call .MontaSet(1)
                     If .Retorno = 1 Then
-                        Call oErr.CR_Msg(540, 16, "Crítica")
+                        Call oErr.CR_Msg(540, vbCritical, "Crítica")
                         ' lfLoading is set before sLimpaTela, so the Change handlers that test it
                         ' skip their work while sLimpaTela runs. It is still True when this
                         ' handler exits.
@@ -320,7 +320,7 @@ change:
                 End If
                 P_colTpPesExt = oTpPess.CodTipoPessoa & "-" & oTpPess.Denominacao
             Else
-                Call oErr.CR_Msg(45, 16, "Tipo de Pessoa")
+                Call oErr.CR_Msg(45, vbCritical, "Tipo de Pessoa")
                 MousePointer = vbDefault
                 Exit Sub
             End If
@@ -406,7 +406,7 @@ erro:   oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Busca")
                     txCampo(Index).Text = UCase(txCampo(Index).Text)
                     S_Desc = oModObj.CR_fGetDescrCarac(VBLibrary.VB6SpecialMethods.ByVal6(Me.txCampo(Index).Tag), txCampo(Index).Text)
                     If S_Desc = "" Then
-                        Call oErr.CR_Msg(24, 16, "Crítica")
+                        Call oErr.CR_Msg(24, vbCritical, "Crítica")
                         txCampo(Index).SetFocus()
                     Else
                         Select Case Index
@@ -463,7 +463,7 @@ erro:   oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Busca")
                     ' A positive Retorno from BuscaChave shows message 15 and calls
                     ' sMostraTela(3).
                     If .Retorno > 0 Then
-                        Call oErr.CR_Msg(15, 16, "Salva")
+                        Call oErr.CR_Msg(15, vbCritical, "Salva")
                         Call sMostraTela(3)
                     End If
                 End With

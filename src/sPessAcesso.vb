@@ -472,7 +472,7 @@ Erro_Mostra_Consulta:
     Private Sub cmdBuscaNome_Click() Handles cmdBuscaNome.Click
 
         If Trim(txArgumento.Text) = "" Then
-            oErr.CR_Msg(429, 64, "Crítica")
+            oErr.CR_Msg(429, vbInformation, "Crítica")
             txArgumento.SetFocus()
             Exit Sub
         End If
@@ -487,7 +487,7 @@ Erro_Mostra_Consulta:
 
         ' While an inclusion is pending, no child form may be opened.
         If iOperIncl Then
-            oErr.CR_Msg(202, 64, "Crítica")
+            oErr.CR_Msg(202, vbInformation, "Crítica")
             Exit Sub
         End If
         '
@@ -700,7 +700,7 @@ excluiIND:
         If CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crOperInclusao, 0) = False Then Exit Sub
         '
         If fTelaFilhaAberta(0) <> -1 Then
-            oErr.CR_Msg(193, 64, "Tipo de Pessoa")
+            oErr.CR_Msg(193, vbInformation, "Tipo de Pessoa")
             cmdOK.SetFocus()
             Exit Sub
         End If
@@ -717,7 +717,7 @@ excluiIND:
 
     Private Sub cmdOK_Click() Handles cmdOK.Click
         If iOperIncl Then
-            oErr.CR_Msg(202, 64, "Crítica")
+            oErr.CR_Msg(202, vbInformation, "Crítica")
             Exit Sub
         End If
         Unload6(Me)
@@ -868,25 +868,25 @@ Erro_cmdProc:
         Dim il1 As Integer
         '
         If Trim(txMatric.Text) = "" Then
-            oErr.CR_Msg(313, 16, "Crítica")
+            oErr.CR_Msg(313, vbCritical, "Crítica")
             txMatric.SetFocus()
             Exit Sub
         End If
 
         If Not IsNumeric6(txMatric.Text) Then
-            oErr.CR_Msg(168, 16, "Crítica")
+            oErr.CR_Msg(168, vbCritical, "Crítica")
             txMatric.SetFocus()
             Exit Sub
         End If
 
         If Val(txMatric.Text) = 0 Then
-            oErr.CR_Msg(24, 16, "Crítica")
+            oErr.CR_Msg(24, vbCritical, "Crítica")
             txMatric.SetFocus()
             Exit Sub
         End If
 
         If Trim(txNome.Text) = "" Then
-            oErr.CR_Msg(14, 16, "Crítica")
+            oErr.CR_Msg(14, vbCritical, "Crítica")
             txNome.SetFocus()
             Exit Sub
         End If
@@ -1030,14 +1030,14 @@ Erro_cmdSalva:
         End If
 
         If Not IsNumeric6(txMatrInicial.Text) Then
-            oErr.CR_Msg(168, 16, "Crítica")
+            oErr.CR_Msg(168, vbCritical, "Crítica")
             fSetMatriculas = False
             Exit Function
         End If
 
         '' Este sistema não permite matrículas maiores que 2.147.483.647 
         If Val(txMatrInicial.Text) > 2147483647 Then
-            oErr.CR_Msg(466, 16, "Crítica")
+            oErr.CR_Msg(466, vbCritical, "Crítica")
             fSetMatriculas = False
             Exit Function
         End If
@@ -1195,14 +1195,14 @@ erro_Prox_Matricula:
 
         ' A failure to load either the PIS or the identity mask closes the form through Erro_Load.
         If oModObj.CR_fGetMascEdicao(14, "global", NroPismask, NroPisFormat) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             GoTo Erro_Load
         End If
 
         txPIS.Format = NroPisFormat
 
         If oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             GoTo Erro_Load
         End If
         txRG.Format = DocIdentFormat
@@ -1240,7 +1240,7 @@ Erro_Load:
 
         If lfRet >= 0 Then
             '
-            lfRet = oErr.CR_Msg(193, 16, "Encerramento")
+            lfRet = oErr.CR_Msg(193, vbCritical, "Encerramento")
 
             Cancel = True
 
@@ -1272,7 +1272,7 @@ Erro_Load:
     Private Sub LWMatr_GotFocus() Handles LWMatr.GotFocus
         '
         If iOperIncl Then
-            oErr.CR_Msg(202, 64, "Crítica")
+            oErr.CR_Msg(202, vbInformation, "Crítica")
             Exit Sub
         End If
 
@@ -1346,7 +1346,7 @@ Erro_Load:
 
     Private Sub opOrdem_GotFocus(ByRef Index As Short)
         If iOperIncl Then
-            oErr.CR_Msg(202, 64, "Crítica")
+            oErr.CR_Msg(202, vbInformation, "Crítica")
             Exit Sub
         End If
     End Sub
@@ -1457,7 +1457,7 @@ Erro_Load:
     Private Sub txMatric_GotFocus() Handles txMatric.GotFocus
 
         If fTelaFilhaAberta(0) <> -1 Then
-            oErr.CR_Msg(193, 64, "Matrícula")
+            oErr.CR_Msg(193, vbInformation, "Matrícula")
         End If
 
     End Sub
@@ -1497,11 +1497,11 @@ Erro_Load:
             ' A PIS needs exactly 11 digits and a check digit accepted by CR_fCalcDgPIS.
             If Len6(esPis) = 11 Then
                 If Not CShort(oLib.CR_fCalcDgPIS(esPis)) Then
-                    oErr.CR_Msg(277, 16, "Crítica")
+                    oErr.CR_Msg(277, vbCritical, "Crítica")
                     txPIS.SetFocus()
                 End If
             Else
-                oErr.CR_Msg(277, 16, "Crítica")
+                oErr.CR_Msg(277, vbCritical, "Crítica")
                 txPIS.SetFocus()
             End If
         End If

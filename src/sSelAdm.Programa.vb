@@ -78,7 +78,7 @@ Partial Friend Class sSelAdm
                 lMatrInicial = 0
             Else
                 If Not CR77Lib.oLib.CR_fValidaMatricula(txMatrInicial.Text) Then
-                    CR77Lib.oErr.CR_Msg(466, 16, "Admissão em Massa")
+                    CR77Lib.oErr.CR_Msg(466, vbCritical, "Admissão em Massa")
                     txMatrInicial.SetFocus()
                     Exit Sub
                 End If
@@ -197,7 +197,7 @@ Partial Friend Class sSelAdm
                 oTpPess.MontaSet()
                 ' A person type that cannot be loaded stops the whole batch, not just this item.
                 If oTpPess.Retorno <> 0 Then
-                    CR77Lib.oErr.CR_Msg(45, 16, "Tipo de Pessoa")
+                    CR77Lib.oErr.CR_Msg(45, vbCritical, "Tipo de Pessoa")
                     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
                     GoTo Executa_Fim
                 End If

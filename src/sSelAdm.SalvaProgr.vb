@@ -462,7 +462,7 @@ Partial Friend Class sSelAdm
                             ' failures abort the admission, while dependent and benefit saves are
                             ' not checked.
                             If .Retorno > 2 Then
-                                oErr.CR_Msg(.Retorno, 16, "Salva")
+                                oErr.CR_Msg(.Retorno, vbCritical, "Salva")
                                 GoTo ErroAdmPessoa      ' Volta para Transação
                             ElseIf .Retorno <> 0 Then
                                 GoTo ErroAdmPessoa

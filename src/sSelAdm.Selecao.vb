@@ -333,7 +333,7 @@ ErrEE:
         If iCampo = 5 Or iCampo = 6 Then
             If cbCond1.ListIndex > -1 Then
                 If Not VB6Methods.IsDate6(txOpcao1.Text) Then
-                    CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                    CR77Lib.oErr.CR_Msg(22, vbCritical, "Crítica")
                     txOpcao1.SelLength = VB6Methods.Len6(txOpcao1.Text)
                     txOpcao1.SetFocus()
                     Exit Sub
@@ -341,7 +341,7 @@ ErrEE:
             End If
             If cbCond2.ListIndex > -1 Then
                 If Not VB6Methods.IsDate6(txOpcao2.Text) Then
-                    CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                    CR77Lib.oErr.CR_Msg(22, vbCritical, "Crítica")
                     txOpcao2.SelLength = VB6Methods.Len6(txOpcao2.Text)
                     txOpcao2.SetFocus()
                     Exit Sub
@@ -379,7 +379,7 @@ ErrEE:
                     .Salva(2)
                     sMostraGrid()
                 Else
-                    CR77Lib.oErr.CR_Msg(.Retorno, 16, "Salva")
+                    CR77Lib.oErr.CR_Msg(.Retorno, vbCritical, "Salva")
                 End If
             ElseIf .Retorno = 0 Then
                 sMostraGrid()

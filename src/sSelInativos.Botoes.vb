@@ -74,7 +74,7 @@ Partial Friend Class sSelInativos
 		If (iCampo = 5) Or (iCampo = 6) Then
 			If cbCond1.ListIndex > -1 Then
 				If Not IsDate6(txOpcao1.Text) Then
-					oErr.CR_Msg(22, 16, "Crítica")
+					oErr.CR_Msg(22, vbCritical, "Crítica")
 					txOpcao1.SelLength = Len6(txOpcao1.Text)
 					txOpcao1.SetFocus()
 					Exit Sub
@@ -82,7 +82,7 @@ Partial Friend Class sSelInativos
 			End If
 			If cbCond2.ListIndex > -1 Then
 				If Not IsDate6(txOpcao2.Text) Then
-					oErr.CR_Msg(22, 16, "Crítica")
+					oErr.CR_Msg(22, vbCritical, "Crítica")
 					txOpcao2.SelLength = Len6(txOpcao2.Text)
 					txOpcao2.SetFocus()
 					Exit Sub
@@ -121,7 +121,7 @@ Partial Friend Class sSelInativos
 					.Salva(2)
 					Call sMostraGrid()
 				Else
-					oErr.CR_Msg(.Retorno, 16, "Salva")
+					oErr.CR_Msg(.Retorno, vbCritical, "Salva")
 				End If
 			ElseIf .Retorno = 0 Then
 				Call sMostraGrid()

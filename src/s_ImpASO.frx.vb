@@ -43,21 +43,21 @@ Partial Friend Class s_ImpASO
         ' A date range must be filled in both boxes or left empty in both. A partly typed date
         ' also fails here.
         If Not IsDate(txeDataInicio.FormattedText) And IsDate(txeDataFinal.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txeDataInicio.SetFocus()
             Exit Sub
 
         ElseIf IsDate(txeDataInicio.FormattedText) And Not IsDate(txeDataFinal.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txeDataFinal.SetFocus()
             Exit Sub
 
         ElseIf txeDataInicio.Text <> "" And Not IsDate(txeDataInicio.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txeDataInicio.SetFocus()
             Exit Sub
         ElseIf txeDataFinal.Text <> "" And Not IsDate(txeDataFinal.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txeDataFinal.SetFocus()
             Exit Sub
         End If
@@ -65,35 +65,35 @@ Partial Friend Class s_ImpASO
         If IsDate(txeDataInicio.FormattedText) Then
             ' A negative difference means the final date is earlier than the initial one.
             If DateDiff(DateInterval.Day, CDate(txeDataInicio.FormattedText), CDate(txeDataFinal.FormattedText)) < 0 Then
-                oErr.CR_Msg(238, 16, "Crítica")
+                oErr.CR_Msg(238, vbCritical, "Crítica")
                 txeDataInicio.SetFocus()
                 Exit Sub
             End If
         End If
 
         If Not IsDate(txDtExmIni.FormattedText) And IsDate(txDtExmFim.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txDtExmIni.SetFocus()
             Exit Sub
 
         ElseIf IsDate(txDtExmIni.FormattedText) And Not IsDate(txDtExmFim.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txDtExmFim.SetFocus()
             Exit Sub
 
         ElseIf txDtExmIni.Text <> "" And Not IsDate(txDtExmIni.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txDtExmIni.SetFocus()
             Exit Sub
         ElseIf txDtExmFim.Text <> "" And Not IsDate(txDtExmFim.FormattedText) Then
-            oErr.CR_Msg(22, 64, "Crítica")
+            oErr.CR_Msg(22, vbInformation, "Crítica")
             txDtExmFim.SetFocus()
             Exit Sub
         End If
 
         If IsDate(txDtExmIni.FormattedText) Then
             If DateDiff(DateInterval.Day, CDate(txDtExmIni.FormattedText), CDate(txDtExmFim.FormattedText)) < 0 Then
-                oErr.CR_Msg(238, 16, "Crítica")
+                oErr.CR_Msg(238, vbCritical, "Crítica")
                 txDtExmIni.SetFocus()
                 Exit Sub
             End If
@@ -112,7 +112,7 @@ Partial Friend Class s_ImpASO
         MousePointer = VBRUN.MousePointerConstants.vbDefault
 
         If oModObj.CR_fGetMascEdicao(13, "global", sMascEdicao, sIdentidade) > 0 Then
-            oErr.CR_Msg(34, 16, "Crítica")
+            oErr.CR_Msg(34, vbCritical, "Crítica")
             Exit Sub
         End If
 
@@ -121,7 +121,7 @@ Partial Friend Class s_ImpASO
         iNroNvsQbr = oModObj.CR_f76LotacaoNroQuebras()
         ' With no levels, the lotação loop would never run, so the print stops here.
         If iNroNvsQbr = 0 Then
-            oErr.CR_Msg(606, 16, "Crítica")
+            oErr.CR_Msg(606, vbCritical, "Crítica")
             GoTo Termina_Programa
         End If
 
@@ -326,13 +326,13 @@ Trata_Erro:
 Erros_Especificos:
         Select Case Err.Number
             Case 20504 'Preencha alguns Campos na Ficha do Pre-Cadastro para Excluir o Risco.
-                Call oErr.CR_Msg(218, 16, "Impressão")
+                Call oErr.CR_Msg(218, vbCritical, "Impressão")
             Case 20506 'Não existem funções a serem impressas!
-                Call oErr.CR_Msg(216, 16, "Impressão")
+                Call oErr.CR_Msg(216, vbCritical, "Impressão")
             Case 20510 'Não existem riscos a serem impressos!
-                Call oErr.CR_Msg(217, 16, "Impressão")
+                Call oErr.CR_Msg(217, vbCritical, "Impressão")
             Case 20515 'Tipo de Estrutura Física não foi encontrada para a sua Empresa. O Módulo ignorou esta Estrutura.
-                Call oErr.CR_Msg(219, 16, "Impressão")
+                Call oErr.CR_Msg(219, vbCritical, "Impressão")
             Case Else
                 Call oErr.CR_TrataErros(Err.Number, ErrorToString, 0, "Impressão")
         End Select
