@@ -14,7 +14,7 @@ Partial Friend Class sCadFunc
 	Public WithEvents frHistSal As VBLibrary.VB6Frame
 	
 	Private Sub cmdExclui_Click() Handles cmdExclui.Click
-		Dim Case0 As Short
+		Dim lfTrans As Short
 		
 		On Error GoTo L1
 		
@@ -23,9 +23,9 @@ Partial Friend Class sCadFunc
 		' BDClasse 2 runs without transactions. Every BeginTrans, CommitTrans and RollbackTrans in
 		' this form uses the same guard, so they always pair up.
 		If HSIS.BDClasse <> 2 Then HSIS.BDConexao.BeginTrans()
-		' Case0 is set only after BeginTrans, so the error handler rolls back only a transaction
+		' lfTrans is set only after BeginTrans, so the error handler rolls back only a transaction
 		' that was actually opened.
-		Case0 = -1
+		lfTrans = -1
 		
 		With oGratPess
 			.CodPreCad = P_CodPreCad
@@ -44,7 +44,7 @@ Partial Friend Class sCadFunc
 		
 		' This is cleared right after the commit, so an error raised by sMontaGrid does not try to
 		' roll back work that is already committed.
-		Case0 = 0
+		lfTrans = 0
 		
 		sMontaGrid()
 		
@@ -53,16 +53,16 @@ L0:
 		Exit Sub
 		
 L1:
-		If Case0 <> 0 Then
+		If lfTrans <> 0 Then
 			If HSIS.BDClasse <> 2 Then HSIS.BDConexao.RollbackTrans()
 		End If
-		Case0 = 0
+		lfTrans = 0
 		
 		Resume L0
 		
 L2:
 		If HSIS.BDClasse <> 2 Then HSIS.BDConexao.RollbackTrans()
-		Case0 = 0
+		lfTrans = 0
 		
 		Resume L0
 		
@@ -80,7 +80,7 @@ L2:
 	End Sub
 	
 	Private Sub cmdInclui_Click() Handles cmdInclui.Click
-		Dim Case1 As Short
+		Dim lfTrans As Short
 		
 		Me.MousePointer = 11
 		
@@ -95,12 +95,12 @@ L2:
 			' not trapped by it.
 			On Error GoTo L2
 			
-			Case1 = 0
+			lfTrans = 0
 			
 			DoEvents6()
 			
 			If HSIS.BDClasse <> 2 Then HSIS.BDConexao.BeginTrans()
-			Case1 = -1
+			lfTrans = -1
 			
 			With oGratPess
 				.CodPreCad = P_CodPreCad
@@ -123,7 +123,7 @@ L2:
 			End With
 			If HSIS.BDClasse <> 2 Then HSIS.BDConexao.CommitTrans()
 			
-			Case1 = 0
+			lfTrans = 0
 			
 			sMontaGrid()
 		End If
@@ -135,10 +135,10 @@ L0:
 		Exit Sub
 		
 L2:
-		If Case1 <> 0 Then
+		If lfTrans <> 0 Then
 			If HSIS.BDClasse <> 2 Then HSIS.BDConexao.RollbackTrans()
 		End If
-		Case1 = 0
+		lfTrans = 0
 		
 		Resume L0
 		

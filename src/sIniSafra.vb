@@ -27,11 +27,11 @@ Partial Friend Class sIniSafra
     Private Sub cmdExecuta_Click() Handles cmdExecuta.Click
         Dim SqlFixo = ""
         Dim SqlFixoPCD = ""
-        Dim SqlFixoPerAquisitivo = ""
+        Dim SqlFixoHistLotacao = ""
         Dim SqlFixoFGTS = ""
-        Dim Sql3 = ""
+        Dim SqlFixoPerAquisitivo = ""
         Dim SqlFiltro = ""
-        Dim WhereAtivo = ""
+        Dim SqlCampoUsuario = ""
         Dim Ret As Short
         Dim Rst As ADODB.Recordset
         On Error GoTo Trata_Erro
@@ -113,9 +113,9 @@ Partial Friend Class sIniSafra
         ' All four statements set the same new date, formatted for the database class in
         ' HSIS.BDClasse.
         SqlFixo = "UPDATE PRE_CADASTRO_ADM SET prcDtInicioContrato =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
-        SqlFixoPerAquisitivo = "UPDATE PRE_CADASTRO_ADM SET prcDataHistLotacao =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
+        SqlFixoHistLotacao = "UPDATE PRE_CADASTRO_ADM SET prcDataHistLotacao =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
         SqlFixoFGTS = "UPDATE PRE_CADASTRO_ADM SET prcFgtsDtOpcao =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
-        Sql3 = "UPDATE PRE_CADASTRO_ADM SET prcPerAquisitivo =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
+        SqlFixoPerAquisitivo = "UPDATE PRE_CADASTRO_ADM SET prcPerAquisitivo =" & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
         'Filtros
         If txEmp.Text <> "" Then
             If WhereUsado Then
@@ -213,9 +213,9 @@ Partial Friend Class sIniSafra
             ' Each secondary date is overwritten only where it already holds a value. An empty
             ' SqlFiltro means no WHERE has been opened yet, so the null test must start one
             ' instead of adding AND.
-            HSIS.BDConexao.Execute(SqlFixoPerAquisitivo & SqlFiltro & " AND prcDataHistLotacao is not null")
+            HSIS.BDConexao.Execute(SqlFixoHistLotacao & SqlFiltro & " AND prcDataHistLotacao is not null")
         Else
-            HSIS.BDConexao.Execute(SqlFixoPerAquisitivo & SqlFiltro & " WHERE prcDataHistLotacao is not null")
+            HSIS.BDConexao.Execute(SqlFixoHistLotacao & SqlFiltro & " WHERE prcDataHistLotacao is not null")
         End If
         If SqlFiltro <> "" Then
             HSIS.BDConexao.Execute(SqlFixoFGTS & SqlFiltro & " AND prcFGTSDtOpcao is not null")
@@ -223,18 +223,18 @@ Partial Friend Class sIniSafra
             HSIS.BDConexao.Execute(SqlFixoFGTS & SqlFiltro & " WHERE prcFGTSDtOpcao is not null")
         End If
         If SqlFiltro <> "" Then
-            HSIS.BDConexao.Execute(Sql3 & SqlFiltro & " AND prcPerAquisitivo is not null")
+            HSIS.BDConexao.Execute(SqlFixoPerAquisitivo & SqlFiltro & " AND prcPerAquisitivo is not null")
         Else
-            HSIS.BDConexao.Execute(Sql3 & SqlFiltro & " WHERE prcPerAquisitivo is not null")
+            HSIS.BDConexao.Execute(SqlFixoPerAquisitivo & SqlFiltro & " WHERE prcPerAquisitivo is not null")
         End If
         If HSIS.CustomID = "CST0001" Then
             'Alimenta com mesmas datas a campo_usuario_ADM
             Rst = HSIS.BDConexao.Execute(SqlFixoPCD & SqlFiltro, , 0)
             While Rst.EOF = False
-                WhereAtivo = "UPDATE CAMPO_USUARIO_ADM SET cuaData = " & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
+                SqlCampoUsuario = "UPDATE CAMPO_USUARIO_ADM SET cuaData = " & oLib.CR_FormatDataEdit(txeDataNova.Text, HSIS.BDClasse, "") & " "
                 ' The code is inserted without quotes, so cuaCodPrecad is compared as a number.
-                WhereAtivo = WhereAtivo & " WHERE cuaCodPrecad = " & Rst.Fields("prccodprecad").Value
-                HSIS.BDConexao.Execute(WhereAtivo)
+                SqlCampoUsuario = SqlCampoUsuario & " WHERE cuaCodPrecad = " & Rst.Fields("prccodprecad").Value
+                HSIS.BDConexao.Execute(SqlCampoUsuario)
                 Rst.MoveNext()
             End While
         End If

@@ -852,12 +852,12 @@ Erro_cmdProc:
     End Sub
 
     Private Sub cmdReset_Click() Handles cmdReset.Click
-        Dim pr1A As Integer
+        Dim lMatrInicial As Integer
 
-        pr1A = fBuscaMatrInicial()
+        lMatrInicial = fBuscaMatrInicial()
 
-        If pr1A > 0 Then
-            txMatrInicial.Text = CStr(pr1A)
+        If lMatrInicial > 0 Then
+            txMatrInicial.Text = CStr(lMatrInicial)
             optBusca(0).Value = True
         End If
 
@@ -1011,7 +1011,7 @@ Erro_cmdSalva:
         ' Se o valor de registros por bloco não for preenchido ou contiver 
         ' Valor não numérico A quantidade de registrors p bloco será zero
 
-        Dim pr1A As Integer
+        Dim lMatrInicial As Integer
 
         ' A blank or non-numeric block size becomes 100, and the change event writes that value to
         ' the registry.
@@ -1020,12 +1020,12 @@ Erro_cmdSalva:
         End If
 
         If txMatrInicial.Text = "" Then
-            pr1A = fBuscaMatrInicial()
-            If pr1A < 0 Then
+            lMatrInicial = fBuscaMatrInicial()
+            If lMatrInicial < 0 Then
                 fSetMatriculas = False
                 Exit Function
             Else
-                txMatrInicial.Text = CStr(pr1A)
+                txMatrInicial.Text = CStr(lMatrInicial)
             End If
         End If
 
@@ -1044,12 +1044,12 @@ Erro_cmdSalva:
 
         '' Primeiro Bloco
         If pModo = 0 Then
-            pr1A = fBuscaMatrInicial()
-            If pr1A < 0 Then
+            lMatrInicial = fBuscaMatrInicial()
+            If lMatrInicial < 0 Then
                 fSetMatriculas = False
                 Exit Function
             Else
-                txMatrInicial.Text = CStr(pr1A)
+                txMatrInicial.Text = CStr(lMatrInicial)
             End If
             '' Próximo bloco
         ElseIf pModo = 1 Then
@@ -1065,15 +1065,15 @@ Erro_cmdSalva:
     ''' -1 on any error. Callers treat a negative value as failure.
     ''' </summary>
     Public Function fBuscaMatrInicial() As Object
-        Dim pr2Tmp As String = ""
+        Dim sSQL As String = ""
         Dim tbPreCad As ADODB.Recordset
 
         On Error GoTo erro_Prox_Matricula
         '
-        pr2Tmp = "SELECT Min(prcCodPreCad) as M FROM PRE_CADASTRO_ADM "
+        sSQL = "SELECT Min(prcCodPreCad) as M FROM PRE_CADASTRO_ADM "
 
         '
-        tbPreCad = HSIS.BDConexao.Execute(pr2Tmp)
+        tbPreCad = HSIS.BDConexao.Execute(sSQL)
         '
         If tbPreCad.EOF Then
             fBuscaMatrInicial = 1
