@@ -89,7 +89,7 @@ Friend Class oSelInativos
 			Exit Sub
 		End If
 		
-		On Error GoTo Err_Renamed
+		On Error GoTo TrataErro
 		If Not mvarDset Is Nothing Then
 			If mvarDset.State <> ADODB.ObjectStateEnum.adStateClosed Then mvarDset.Close()
 		End If
@@ -99,7 +99,7 @@ Friend Class oSelInativos
 		
 		Exit Sub
 		
-		Err_Renamed: 
+		TrataErro: 
 		Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: MontaSetSelColet")
 		mvarRetorno = 2
 	End Sub
@@ -149,7 +149,7 @@ Friend Class oSelInativos
 		
 		' Needs a positioned row. With no recordset or at EOF, every property stays unchanged and
 		' Retorno becomes 1.
-		On Error GoTo Err_Renamed
+		On Error GoTo TrataErro
 		
 		If mvarDset Is Nothing Then
 			mvarRetorno = 1
@@ -240,7 +240,7 @@ Friend Class oSelInativos
 		mvarRetorno = 0
 		Exit Sub
 		
-		Err_Renamed: 
+		TrataErro: 
 		Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: MoveDadosSelColet")
 		mvarRetorno = 2
 	End Sub
@@ -366,7 +366,7 @@ Friend Class oSelInativos
 			Exit Sub
 		End If
 		
-		On Error GoTo Err_Renamed
+		On Error GoTo TrataErro
 		
 		rs = mvarCn.Execute(pSql)
 		
@@ -384,7 +384,7 @@ Friend Class oSelInativos
 		Exit Sub
 		
 		
-		Err_Renamed: 
+		TrataErro: 
 		Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: CalcNroRegs")
 		mvarNroRegs = 0
 		' Returns to Finaliza so the recordset is closed on the error path as well.

@@ -154,7 +154,7 @@ Erro:
     ''' row 2, in the order BuscaDependentes/LeProximaDep return them.
     ''' </summary>
     Private Sub sMostraGrDep()
-        On Error GoTo Erro_Renamed
+        On Error GoTo Erro
 
         Dim lcCod As Short
 
@@ -219,7 +219,7 @@ TrataErro:
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
-Erro_Renamed:
+Erro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Carrega Dependentes")
         Resume TrataErro
     End Sub
@@ -306,7 +306,7 @@ TrataErro:
     ''' are 285 twips tall here, not 230.
     ''' </summary>
     Private Sub sMontaGrid()
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         Me.MousePointer = VBRUN.MousePointerConstants.vbHourglass
 
@@ -352,7 +352,7 @@ Erro:
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
-Erro_Renamed:
+TrataErro:
         Dim liConta As Short
         liConta = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exibição da Tela")
 

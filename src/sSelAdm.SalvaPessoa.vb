@@ -18,7 +18,7 @@ Partial Friend Class sSelAdm
 		Dim SQL As String
 		Dim dset As ADODB.Recordset
 		
-		On Error GoTo ERRO_Renamed
+		On Error GoTo TrataErro
 		
 		'BUSCA OS DADOS NA TABELA PESSOA_FISICA
 		SQL = "SELECT * FROM PESSOA_FISICA WHERE pfiCodPessoa=" & CStr(S_ZenbeTra.P_colCodPessoa)
@@ -298,7 +298,7 @@ ProcError:
 		dset = Nothing
 		Exit Function
 		
-ERRO_Renamed: 
+TrataErro: 
 		' A handler result of 4 retries the save. Any other result marks the save as failed.
 		If oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Atualização") = 4 Then
 			Resume ProcInclui
@@ -372,7 +372,7 @@ ERRO_Renamed:
 		
 		Dim mSQL As String
 		
-		On Error GoTo ERRO_Renamed
+		On Error GoTo TrataErro
 		mSQL = ""
 		mSQL = "SELECT * FROM "
 		mSQL = mSQL & " MATRICULA_EXTERNA, PESSOA_FIS_FUNC, "
@@ -396,7 +396,7 @@ ERRO_Renamed:
 ProcError: 
 		Exit Function
 		
-ERRO_Renamed: 
+TrataErro: 
 		Call oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Método: BuscaChave")
 		Resume ProcError
 	End Function
@@ -408,7 +408,7 @@ ERRO_Renamed:
 	''' </summary>
 	Private Sub sMostraGrid()
 		Dim lRetAux As Short
-		On Error GoTo ERRO_Renamed
+		On Error GoTo TrataErro
 		
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
 		
@@ -506,7 +506,7 @@ ERRO_Renamed:
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
 		
-ERRO_Renamed: 
+TrataErro: 
 		' A handler result of 5 continues with the next statement. Otherwise the routine ends with
 		' the normal mouse pointer restored.
 		lRetAux = oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exibição da Tela")
