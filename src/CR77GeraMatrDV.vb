@@ -142,7 +142,7 @@ TrataErro:
 
 			' A free manual number is taken as is and skips DV generation. An existing one returns
 			' -1 after message 686.
-			If CBool(fRecordSet.EOF) Then
+			If fRecordSet.EOF Then
 				fProxMatricula = pNovaMatricula
 				GoTo TerminaGetProx
 			Else
@@ -599,7 +599,7 @@ TrataErro:
 			End With
 
 
-			If CBool(fRecordSet.EOF) Then
+			If fRecordSet.EOF Then
 				' fProxMatricula is never set on this path, so the function returns 0.
 				GoTo TerminaGetProx
 			Else

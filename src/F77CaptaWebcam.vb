@@ -344,7 +344,7 @@ Trata_Erro:
 
         ' The capture window is a visible child of Picture1, created at 640 x 480 and resized to
         ' the preview box only after the driver connects.
-        hHwndCam = capCreateCaptureWindowA(CStr(cbDispositivos.SelectedIndex), WS_CHILD Or WS_VISIBLE, 0, 0, 640, 480, CInt(Picture1.Handle.ToInt32), 0)
+        hHwndCam = capCreateCaptureWindowA(CStr(cbDispositivos.SelectedIndex), WS_CHILD Or WS_VISIBLE, 0, 0, 640, 480, Picture1.Handle.ToInt32, 0)
 
         inicio = Date.Now
 

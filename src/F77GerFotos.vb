@@ -381,7 +381,7 @@ sListaCargo_error:
         F_TipoPessoa = sX
 
         ' Loads F_CodAgrupMatr for the chosen person type. ExecSelec filters on it.
-        iResp = CShort(CR77Lib.oFAD.CR_fGetAgrupMatricula(F_TipoPessoa, F_CodAgrupMatr))
+        iResp = CR77Lib.oFAD.CR_fGetAgrupMatricula(F_TipoPessoa, F_CodAgrupMatr)
 
         F_PesFisCadastro = CR77Lib.oModObj.CR_fGetCadNorRed(F_TipoPessoa)
 

@@ -266,11 +266,11 @@ TrataErro:
     End If
     Select Case Indice
       Case 0
-        txCdFase.Text = CStr(PL1.Retorno1)
-        lblFase.Caption = CStr(PL1.Retorno2)
+        txCdFase.Text = PL1.Retorno1
+        lblFase.Caption = PL1.Retorno2
       Case 1
-        txCdParecer.Text = CStr(PL1.Retorno1)
-        lblParecer.Caption = CStr(PL1.Retorno2)
+        txCdParecer.Text = PL1.Retorno1
+        lblParecer.Caption = PL1.Retorno2
     End Select
     Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
 

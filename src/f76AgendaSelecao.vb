@@ -583,9 +583,9 @@ Err_Carrega:
         Else
             Select Case Indice
                 Case 0
-                    txCdProcesso.Text = CStr(PL1.Retorno1)
-                    lblProcesso.Caption = CStr(PL1.Retorno2)
-                    lsCodEmpresa = CStr(PL1.Retorno4)
+                    txCdProcesso.Text = PL1.Retorno1
+                    lblProcesso.Caption = PL1.Retorno2
+                    lsCodEmpresa = PL1.Retorno4
                     ' This must run after txCdProcesso is set, because it reads that text. It must
                     ' also run before SetaOperacoesProcesso, which turns off the buttons enabled
                     ' below again when the process is not open.
@@ -690,7 +690,7 @@ Err_Carrega:
         ' equals its index, from 0 to 8.
         cbSituacao.ListIndex = CInt(Node.Child.Tag)
         lblMatric.Caption = CStr(S_ZenbeTra.P_cnpMatrCand)
-        lblNome.Caption = CStr(S_ZenbeTra.P_cnpNomeCand)
+        lblNome.Caption = S_ZenbeTra.P_cnpNomeCand
 
         Me.SetaOperacoesProcesso()
 

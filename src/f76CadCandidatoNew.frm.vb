@@ -183,7 +183,7 @@ Partial Class f76CadCandidatoNew
                                 lblNroQtdeCandPreAdm.Caption = .CandPreAdm
                                 lblNroQtdeDispCPreAdm.Caption = .VagasDispCPreAdm
                                 Me.txTipoSalario.Text = .TipoSalario
-                                Me.lblTipoSalario.Caption = oModObj.CR_fGetDescrCarac("TIPOSAL", CStr(.TipoSalario))
+                                Me.lblTipoSalario.Caption = oModObj.CR_fGetDescrCarac("TIPOSAL", .TipoSalario)
                                 ' The salary shows two decimals with grouped thousands. For
                                 ' example, 1234.5 becomes "1,234.50", using the current culture's
                                 ' separators.
@@ -368,7 +368,7 @@ Partial Class f76CadCandidatoNew
 
                         Dim ndTV2 As VBLibrary.VB6Node
 
-                        ndTV2 = TVProcSel.Nodes.Add(sChave, VBLibrary.MSComctlLib.TreeRelationshipConstants.tvwChild, s, .CodFase & " - " & .Denominacao & " (" & oModObj.CR_fGetDescrCarac("PARECMED", CStr(.Status)) & ")", 0, 0)
+                        ndTV2 = TVProcSel.Nodes.Add(sChave, VBLibrary.MSComctlLib.TreeRelationshipConstants.tvwChild, s, .CodFase & " - " & .Denominacao & " (" & oModObj.CR_fGetDescrCarac("PARECMED", .Status) & ")", 0, 0)
                         ndTV2.Tag = .CodFase
                         ndTV2.Expanded = True
                         ndTV2.Image = 9

@@ -391,7 +391,7 @@ Partial Friend Class f76CadDependEdita
 		Select Case Indice
             Case 0 'código do dependente
 
-                txNroSeqlDP.Text = CStr(PL1.Retorno1)
+                txNroSeqlDP.Text = PL1.Retorno1
 
 				Call sMostraTelaDP(0)
 

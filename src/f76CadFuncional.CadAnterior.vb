@@ -145,7 +145,7 @@ Partial Friend Class f76CadFuncional
 				Me.txCampo(4).Text = .CR_PFUCodRecebimento
 				Me.lblCdReceb.Caption = .CR_PFUDenomCodRecebimento
 				
-				Me.txCampo(5).Text = CStr(.CR_PFUCodGRPS)
+				Me.txCampo(5).Text = .CR_PFUCodGRPS
 				Me.lblCdGrps.Caption = CR77Lib.oModObj.CR_fGetNomeGRPS(Me.txCampo(5).Text)
 				
 				Me.txCampo(38).Text = .CR_PFUCategTrab
@@ -294,11 +294,11 @@ Partial Friend Class f76CadFuncional
 						cbESTpProvimento.ListIndex = 10
 				End Select
 				
-				Me.txeCampo(32).Text = CStr(.CR_PFFESDtExercicio)
+				Me.txeCampo(32).Text = .CR_PFFESDtExercicio
 				
 				If .CR_PFFESIdAbPerman = 1 Then
 					Me.chkOpc(20).Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
-					Me.txeCampo(36).Text = CStr(.CR_PFFESDtAbPerman)
+					Me.txeCampo(36).Text = .CR_PFFESDtAbPerman
 				Else 
 					Me.chkOpc(20).Value = VBLibrary.VBRUN.CheckBoxConstants.vbChecked
 					Me.chkOpc(20).Value = VBLibrary.VBRUN.CheckBoxConstants.vbUnchecked
@@ -333,7 +333,7 @@ Partial Friend Class f76CadFuncional
 				Select Case CR77LibLogin.HSIS.CustomID
 					Case "CST0027"
 						Me.txCampo(18).Text = .CR_PFUIDFuncionario
-						Me.txeCampo(10).Text = CStr(.CR_PFUIDFuncionarioData)
+						Me.txeCampo(10).Text = .CR_PFUIDFuncionarioData
 						Me.txCampo(20).Text = .CR_PFUCodSubcontratado
 						Me.lblNomeSubContratado.Caption = CR77Lib.oModObj.CR_fGetDescrCarac("SUBCONTR", Me.txCampo(20).Text)
 					Case "CST0047"

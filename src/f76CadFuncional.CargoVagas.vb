@@ -452,7 +452,7 @@ L1:
 
         ' Index 0 of iSupervisores is never filled, so the walk stops at 1. Built top-down, the
         ' same example gives "000000000007000000000015" plus 216 zeros.
-        For i = CInt(UBound(iSupervisores)) To 1 Step -1
+        For i = UBound(iSupervisores) To 1 Step -1
             sEstruturaNav = sEstruturaNav & Format6(iSupervisores(i), "000000000000", 0, 0)
         Next i
         sEstruturaNav = sEstruturaNav & String6((20 - UBound(iSupervisores)) * 12, "0")

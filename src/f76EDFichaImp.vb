@@ -259,7 +259,7 @@ TrapErro:
 		' The range defaults to the current month; CR_fUltimoDiaMes gives its last day, e.g. 30
 		' for a 30-day month.
 		txeDataInicio.Text = VBLibrary.VB6Methods.Format6("01" & "/" & VBLibrary.VB6Methods.Format6(Month(Today), "0#", 0, 0) & "/" & Year(Today), "dd/mm/yyyy", 0, 0)
-		iUltDia = oLib.CR_fUltimoDiaMes(Month(CDate(Today)), Year(CDate(Today)))
+		iUltDia = oLib.CR_fUltimoDiaMes(Month(Today), Year(Today))
 		txeDataFinal.Text = VBLibrary.VB6Methods.Format6(iUltDia & "/" & VBLibrary.VB6Methods.Format6(Month(Today), "0#", 0, 0) & "/" & Year(Today), "dd/mm/yyyy", 0, 0)
 		
 		lCodPessoa = - 1

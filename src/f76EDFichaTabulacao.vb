@@ -378,7 +378,7 @@ L1:
 				' pairs with entry n of Aux.
 				iLot = iLot + 1
 				iFil = InStr(iLot, sListaLot, ",")
-				dLotProc = CStr(Mid(sListaLot, iLot, iFil - iLot))
+				dLotProc = Mid(sListaLot, iLot, iFil - iLot)
 				iLot = iFil
 				
 			End If
@@ -387,7 +387,7 @@ L1:
 			
 			With oFchInd
 				.CodEmpresa = CR77LibLogin.HSIS.CodEmpresa
-				.CodFicha = CStr(txCodFicha.Text)
+				.CodFicha = txCodFicha.Text
 				.SqlTpPess = sTpPess
 				
 				If opRes(0).Value Then

@@ -387,9 +387,9 @@ TrataErro:
 			cmdExclui.Enabled = False
 			' Node text is "matric - name", so the value ends before the first "-" and keeps its
 			' trailing space; for "123 - ANA", "-" is at 5, giving "123 ".
-			S_rscMatricula = VB.Left(Node.Text, CInt(InStr(Node.Text, "-")) - 1)
+			S_rscMatricula = VB.Left(Node.Text, InStr(Node.Text, "-") - 1)
 			' Starts two past the "-" to skip "- ", so "123 - ANA" yields "ANA".
-			S_rscNomeColaborador = Mid(Node.Text, CInt(InStr(Node.Text, "-")) + 2)
+			S_rscNomeColaborador = Mid(Node.Text, InStr(Node.Text, "-") + 2)
 			' Tag was filled with CodPessoa when the tree was built.
 			S_rscCodPessoa = Node.Tag
 			cmdEdita.Enabled = True

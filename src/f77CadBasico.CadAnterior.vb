@@ -217,7 +217,7 @@ L2:
                 txCampo(77).Text = .CR_PESESExtBairro
                 txCampo(78).Text = .CR_PESESExtNomeCidade
                 txCampo(79).Text = .CR_PESESExtCodPostal
-                chkOpc(15).Value = CType(.CR_PESESResidExterior, Short)
+                chkOpc(15).Value = .CR_PESESResidExterior
                 '18/10/2006 - FIM
 
                 If fPessoaFisica = False Then
@@ -242,14 +242,14 @@ L2:
                     ' uses its own controls (txeCampo 36–39, txCampo 91–96), not the
                     ' individual-person ones.
                     If CR77LibLogin.HSIS.CustomID = "CST0192" Then
-                        txeCampo(36).Text = CStr(.CR_PFIDataNascimento)
+                        txeCampo(36).Text = .CR_PFIDataNascimento
                         txCampo(91).Text = .CR_PFILocalNascimento
                         txCampo(92).Text = .CR_PFIEstadoNascimento
                         txeCampo(37).Text = .CR_PFIESNascCodMunicipio
                         txCampo(93).Text = .CR_PFIESNascCodPaisNascto
                         txCampo(96).Text = .CR_PFINomeMae
                         txeCampo(38).Text = .CR_PFIDINumero
-                        txeCampo(39).Text = CStr(.CR_PFIDIDataEmissao)
+                        txeCampo(39).Text = .CR_PFIDIDataEmissao
                         txCampo(94).Text = .CR_PFIDIOrgaoEmissor
                         txCampo(95).Text = .CR_PFIDIEstado
                     End If
@@ -262,7 +262,7 @@ L2:
                     txCampo(90).Text = .CR_pfiCodSindCategProf
                     lblSindicato.Caption = CR77Lib.oModObj.CR_fGetNomeSindicato(.CR_pfiCodSindCategProf)
                     'final modificacao 24/04/2023 - sCodigo140
-                    txeCampo(0).Text = CStr(.CR_PFIDataNascimento)
+                    txeCampo(0).Text = .CR_PFIDataNascimento
                     txCampo(2).Text = .CR_PFILocalNascimento
                     txCampo(3).Text = .CR_PFIEstadoNascimento
                     txCampo(4).Text = .CR_PFIEstadoCivil
@@ -308,11 +308,11 @@ L2:
                     End If
 
                     txeCampo(7).Text = .CR_PFIDINumero
-                    txeCampo(8).Text = CStr(.CR_PFIDIDataEmissao)
+                    txeCampo(8).Text = .CR_PFIDIDataEmissao
                     txCampo(30).Text = .CR_PFIDIOrgaoEmissor
                     txCampo(31).Text = .CR_PFIDIEstado
                     txeCampo(12).Text = .CR_PFIPISNumeroDigito
-                    txeCampo(13).Text = CStr(.CR_PFIPISDataCadastram)
+                    txeCampo(13).Text = .CR_PFIPISDataCadastram
                     '17/05/2021 - VALOR DO PIS/PASEP BANCO (TOTVS)
                     txCampo(43).Text = .CR_PFIPISCodBanco
                     txCampo(44).Text = .CR_PFIPISDescrBanco
@@ -320,7 +320,7 @@ L2:
                     txeCampo(20).Text = .CR_PFICPFNumeroDigito
                     txCampo(45).Text = .CR_PFICTPSNumero
                     txCampo(46).Text = .CR_PFICTPSSerie
-                    txeCampo(14).Text = CStr(.CR_PFICTPSDataEmissao)
+                    txeCampo(14).Text = .CR_PFICTPSDataEmissao
                     txCampo(47).Text = .CR_PFICTPSEstado
                     'inicio modificacao 02/10/2007 - sCodigo33
                     txCampo(66).Text = .CR_PFINroCartNacSaude
@@ -331,21 +331,21 @@ L2:
                     txCampo(32).Text = .CR_PFITENumero
                     txCampo(33).Text = .CR_PFITEZona
                     txCampo(34).Text = .CR_PFITESecao
-                    txeCampo(9).Text = CStr(.CR_PFITEDataEmissao)
+                    txeCampo(9).Text = .CR_PFITEDataEmissao
                     txCampo(35).Text = .CR_PFITEEstado
                     txCampo(36).Text = .CR_PFICMNumero
                     txCampo(37).Text = .CR_PFICMEspecie
                     txCampo(38).Text = .CR_PFICMCategoria
                     txCampo(39).Text = .CR_PFICMTipoDispensa
-                    txeCampo(10).Text = CStr(.CR_PFICMDataEmissao)
+                    txeCampo(10).Text = .CR_PFICMDataEmissao
                     txCampo(40).Text = .CR_PFICMEstado
                     txCampo(41).Text = .CR_PFICNHNumero
                     txCampo(42).Text = .CR_PFICNHCategoria
-                    txeCampo(11).Text = CStr(.CR_PFICNHDataVencimento)
+                    txeCampo(11).Text = .CR_PFICNHDataVencimento
 
                     '30/05/2013
                     'inicio modificacao 160 09/03/2012
-                    txeCampo(35).Text = CStr(.CR_PFIESCNHDtPrimHabilitacao)
+                    txeCampo(35).Text = .CR_PFIESCNHDtPrimHabilitacao
                     txCampo(86).Text = .CR_PFIESCNHEstadoEmissor
                     'final modificacao 160 09/03/2012
 
@@ -383,25 +383,25 @@ L2:
                     End Select
 
                     txCampo(68).Text = .CR_PFIESRICOrgaoEmissor
-                    txeCampo(24).Text = CStr(.CR_PFIESRICDtExpedicao)
+                    txeCampo(24).Text = .CR_PFIESRICDtExpedicao
                     txCampo(69).Text = .CR_PFIESRNEOrgaoEmissor
-                    txeCampo(25).Text = CStr(.CR_PFIESRNEDtExpedicao)
-                    txeCampo(26).Text = CStr(.CR_PFIESOCDtExpedicao)
-                    txeCampo(27).Text = CStr(.CR_PFIESOCDtValidade)
+                    txeCampo(25).Text = .CR_PFIESRNEDtExpedicao
+                    txeCampo(26).Text = .CR_PFIESOCDtExpedicao
+                    txeCampo(27).Text = .CR_PFIESOCDtValidade
                     txCampo(70).Text = .CR_PFIESCNHOrgaoEmissor
-                    txeCampo(28).Text = CStr(.CR_PFIESCNHDtExpedicao)
+                    txeCampo(28).Text = .CR_PFIESCNHDtExpedicao
 
-                    chkOpc(4).Value = CType(.CR_PFIESResidenciaPropria, Short)
-                    chkOpc(5).Value = CType(.CR_PFIESRecursoFGTS, Short)
-                    txeCampo(29).Text = CStr(.CR_PFIESEstrDtNaturalizacao)
-                    chkOpc(6).Value = CType(.CR_PFIESEstrFilhosBr, Short)
+                    chkOpc(4).Value = .CR_PFIESResidenciaPropria
+                    chkOpc(5).Value = .CR_PFIESRecursoFGTS
+                    txeCampo(29).Text = .CR_PFIESEstrDtNaturalizacao
+                    chkOpc(6).Value = .CR_PFIESEstrFilhosBr
 
-                    chkOpc(7).Value = CType(.CR_PFIESDeficDeMotora, Short)
-                    chkOpc(8).Value = CType(.CR_PFIESDeficDeVisual, Short)
-                    chkOpc(9).Value = CType(.CR_PFIESDeficDeAuditiva, Short)
-                    chkOpc(10).Value = CType(.CR_PFIESDeficReabilitado, Short)
-                    chkOpc(11).Value = CType(.CR_PFIESDeficDeMental, Short)
-                    chkOpc(12).Value = CType(.CR_PFIESDeficDeIntelectual, Short)
+                    chkOpc(7).Value = .CR_PFIESDeficDeMotora
+                    chkOpc(8).Value = .CR_PFIESDeficDeVisual
+                    chkOpc(9).Value = .CR_PFIESDeficDeAuditiva
+                    chkOpc(10).Value = .CR_PFIESDeficReabilitado
+                    chkOpc(11).Value = .CR_PFIESDeficDeMental
+                    chkOpc(12).Value = .CR_PFIESDeficDeIntelectual
                     txCampo(71).Text = .CR_PFIESDeficObservacao
                     'final modificacao 160 09/03/2012
                     'final modificacao 26/12/2011 - sCodigo6
@@ -427,7 +427,7 @@ L2:
                         txeCampo(19).Enabled = False
                     Else
                         txeCampo(19).Enabled = True
-                        txeCampo(19).Text = CStr(.CR_PFIDataUltimaDoacao)
+                        txeCampo(19).Text = .CR_PFIDataUltimaDoacao
                     End If
 
                     ' Same pattern as the donor block. 0 selects opOpc(16) and clears and disables
@@ -443,7 +443,7 @@ L2:
                         txeCampo(40).Enabled = False
                     Else
                         txeCampo(40).Enabled = True
-                        txeCampo(40).Text = CStr(.CR_PFIESDtIncFisMen) 'inicio modificacao 160 09/03/2012
+                        txeCampo(40).Text = .CR_PFIESDtIncFisMen 'inicio modificacao 160 09/03/2012
                     End If
 
                     'inicio modificacao 99 99
@@ -517,18 +517,18 @@ L2:
                     txCampo(48).Text = .CR_PFIEstrangCartNro
                     txCampo(49).Text = .CR_PFIEstrangRENro
                     txCampo(50).Text = .CR_PFIDecreto
-                    chkOpc(0).Value = CType(.CR_PFINaturalizado, Short)
-                    chkOpc(1).Value = CType(.CR_PFICasadoBrasil, Short)
+                    chkOpc(0).Value = .CR_PFINaturalizado
+                    chkOpc(1).Value = .CR_PFICasadoBrasil
                     ' Visa type 1 selects opOpc(2). Any other value selects opOpc(3).
                     If .CR_PFITipoVisto = 1 Then
                         opOpc(2).Value = True
                     Else
                         opOpc(3).Value = True
                     End If
-                    txeCampo(15).Text = CStr(.CR_PFIDataChegada)
-                    txeCampo(16).Text = CStr(.CR_PFIVenctoVisto)
-                    txeCampo(17).Text = CStr(.CR_PFIVenctoCTPS)
-                    txeCampo(18).Text = CStr(.CR_PFIVenctoDI)
+                    txeCampo(15).Text = .CR_PFIDataChegada
+                    txeCampo(16).Text = .CR_PFIVenctoVisto
+                    txeCampo(17).Text = .CR_PFIVenctoCTPS
+                    txeCampo(18).Text = .CR_PFIVenctoDI
 
                     'inicio modificacao 21/12/2022 - sCodigo138
                     If CR77LibLogin.HSIS.CustomID = "CST0139" Then

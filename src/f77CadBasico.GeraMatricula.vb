@@ -273,7 +273,7 @@ Partial Friend Class f77CadBasico
         End If
         If HSIS.CustomID = "CST0226" Or HSIS.CustomID = "DMS0000" Then
 
-            Ind = CShort(CR77Lib.oFAD.CR_fGetParamGEF(0, "", 0, 1200, numdiasdocadmissao))
+            Ind = CR77Lib.oFAD.CR_fGetParamGEF(0, "", 0, 1200, numdiasdocadmissao)
 
             If Val(numdiasdocadmissao) > 0 Then
                 ' Cut-off date for admissions. Start at the last day of the current month and walk
@@ -394,7 +394,7 @@ Partial Friend Class f77CadBasico
             .CR_EEMNroFilial = iNroFilial
             ' When P_InsNumMatr is 1 the branch key is 0, so registration numbers are shared by
             ' all branches. The manual duplicate check in CR_fGetMatrOuPessoa uses the same rule.
-            .CR_EEMNroFilialChave = CInt(If(CR77Lib.P_InsNumMatr = 1, 0, iNroFilial))
+            .CR_EEMNroFilialChave = If(CR77Lib.P_InsNumMatr = 1, 0, iNroFilial)
             .CR_EEMCandidato = iCandidato
             .CR_iPessoaFisica = fPessoaFisica
             .CR_EEMNomeExtenso = (txNome.Text)
@@ -497,7 +497,7 @@ Inclui_Sai:
 ' Any runtime error in this routine is reported under the title "Inicialização de Inclusão" and
 ' leaves through Inclui_Sai.
 Inclui_Erro:
-        Ind = CShort(CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Inicialização de Inclusão", 0))
+        Ind = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Inicialização de Inclusão", 0)
         Resume Inclui_Sai
 
     End Sub

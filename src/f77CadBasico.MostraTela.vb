@@ -50,7 +50,7 @@ Partial Class f77CadBasico
                         End If
                     End If
                     'atualiza reserva da vaga para o Candidato
-                    Dim nReturn As Short = CInt(CR77Lib.oModObj.CR_fSetRegOcup(lCodPessoa, 1))
+                    Dim nReturn As Short = CR77Lib.oModObj.CR_fSetRegOcup(lCodPessoa, 1)
                     CRMATR1.CR_iReserva = "X"
                 End If
             End If

@@ -571,7 +571,7 @@ Trata_Erro:
             'Remove reserva de vaga de emprego
             If S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 2 Or S_ZenbeTra.oCadPes.CR_EEMCandidatoEspecif = 3 Then
                 If CRMATR1.CR_oReserva = "X" And S_ZenbeTra.oCadPes.CR_EEMCodPessoa <> 0 Then
-                    iRC = CInt(CR77Lib.oModObj.CR_fSetRegOcup(S_ZenbeTra.oCadPes.CR_EEMCodPessoa, 2))
+                    iRC = CR77Lib.oModObj.CR_fSetRegOcup(S_ZenbeTra.oCadPes.CR_EEMCodPessoa, 2)
                     CRMATR1.CR_iReserva = ""
                 End If
             End If

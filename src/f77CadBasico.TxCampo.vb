@@ -310,7 +310,7 @@ Partial Friend Class f77CadBasico
 			Else
                 If Index = 90 Then
                     If Trim(txCampo(Index).Text) <> "" Then
-                        lblSindicato.Caption = oModObj.CR_fGetNomeSind(CStr(txCampo(Index).Text))
+                        lblSindicato.Caption = oModObj.CR_fGetNomeSind(txCampo(Index).Text)
                     End If
                 End If
 			End If
@@ -351,7 +351,7 @@ Partial Friend Class f77CadBasico
                 Case 3, 20
                     Ret = oModObj.GetTextBoxValue(txeCampo(Index))
                     If Len(Ret) = 11 Then
-                        If CR77Lib.oLib.CR_fCalcDgCPF(CStr(Ret)) = False Then
+                        If CR77Lib.oLib.CR_fCalcDgCPF(Ret) = False Then
                             Call oErr.CR_Msg(275, 64, "Crítica")
                             txeCampo(Index).SetFocus()
                         End If
@@ -362,7 +362,7 @@ Partial Friend Class f77CadBasico
                 Case 12
                     Ret = oModObj.GetTextBoxValue(txeCampo(12))
                     If Len(Ret) = 11 Then
-                        If CR77Lib.oLib.CR_fCalcDgPIS(CStr(Ret)) = False Then
+                        If CR77Lib.oLib.CR_fCalcDgPIS(Ret) = False Then
                             Call oErr.CR_Msg(277, 16, "Crítica")
                             txeCampo(12).SetFocus()
                         End If

@@ -207,7 +207,7 @@ TRATA_ERRO:
             txCadeia.Text = S_ZenbeTra.P_colString
             ' CShort raises an overflow above 32767. That error goes to TrataErro, which closes
             ' the form.
-            txCadeia.MaxLength = CShort(S_ZenbeTra.P_colTamCampo)
+            txCadeia.MaxLength = S_ZenbeTra.P_colTamCampo
             txeData.Visible = False
             txInteiro.Visible = False
             txNumero.Visible = False

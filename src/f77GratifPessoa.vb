@@ -172,19 +172,19 @@ VAL_Err:
         End If
         Select Case Indice
             Case 0 '-> Tabela de Gratificações
-                Me.txCodTab.Text = CStr(Me.PL1.Retorno1)
+                Me.txCodTab.Text = Me.PL1.Retorno1
                 ' This date is what the value picker filters on.
-                Me.txDtVig.Text = CStr(Me.PL1.Retorno3)
+                Me.txDtVig.Text = Me.PL1.Retorno3
                 Me.txCodGratif.Text = ""
                 Me.txDenom.Text = ""
                 Me.txValor.Text = ""
             Case 1 
-                Me.txCodGratif.Text = CStr(Me.PL1.Retorno1)
-                Me.txDenom.Text = CStr(Me.PL1.Retorno2)
+                Me.txCodGratif.Text = Me.PL1.Retorno1
+                Me.txDenom.Text = Me.PL1.Retorno2
                 ' Unload converts this text back with CDbl.
                 Me.txValor.Text = oLib.CR_fFormataValor((Me.PL1.Retorno3))
             Case 2 'Rubricas
-                Me.txCodRub.Text = CStr(Me.PL1.Retorno1)
+                Me.txCodRub.Text = Me.PL1.Retorno1
         End Select
         Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
     End Sub

@@ -254,11 +254,11 @@ tratar:
 
         Select Case Indice
             Case 0
-                sCodCargo = CStr(PL1.Retorno1)
-                txCargo.Text = CStr(PL1.Retorno1 & " - " & PL1.Retorno2)
+                sCodCargo = PL1.Retorno1
+                txCargo.Text = PL1.Retorno1 & " - " & PL1.Retorno2
             Case 1
-                sCodProcesso = CStr(PL1.Retorno1)
-                txCdProcesso.Text = CStr(PL1.Retorno1 & " - " & PL1.Retorno2)
+                sCodProcesso = PL1.Retorno1
+                txCdProcesso.Text = PL1.Retorno1 & " - " & PL1.Retorno2
         End Select
 
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault

@@ -46,10 +46,10 @@ Partial Friend Class f77LoteInfoAdm
                 .LocalizaCargo()
 
                 If .Retorno = 0 Then
-                    sCodGrupo = CStr(.CodGrupo)
+                    sCodGrupo = .CodGrupo
                     sCodClasse = .CodClasse
-                    lblClasse.Caption = CStr(sCodClasse)
-                    lblGrupo.Caption = CStr(sCodGrupo) & "-" & .Denominacao
+                    lblClasse.Caption = sCodClasse
+                    lblGrupo.Caption = sCodGrupo & "-" & .Denominacao
 
                 ElseIf .Retorno = 2 Then
                     ' Retorno 2 skips every other step and goes straight to cleanup. The labels
@@ -66,7 +66,7 @@ Partial Friend Class f77LoteInfoAdm
             ' sCodGrupo is still empty here whenever LocalizaCargo returned anything but 0. In
             ' that case the cargo is treated as having no group.
             If sCodGrupo <> "" Then
-                If CR77Lib.oModObj.CR_fGetTabSalVigente(0, sCodGrupo, sCodTabela, dDataVigencia, P_tbsParGbl4, CStr(txCampo(25).Text)) Then
+                If CR77Lib.oModObj.CR_fGetTabSalVigente(0, sCodGrupo, sCodTabela, dDataVigencia, P_tbsParGbl4, txCampo(25).Text) Then
 
                     If sCodTabela = "" Then
                         lblTabSalVig.Caption = "Não há Tabela Salarial vigente para este Grupo"
