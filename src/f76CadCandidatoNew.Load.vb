@@ -264,7 +264,7 @@ Partial Friend Class f76CadCandidatoNew
 	Private Sub CRDater1_Click(ByRef Index As Short)
 		
 		Dim vdata As String
-		vdata = CRDater1(CInt(Index)).Data
+		vdata = CRDater1(Index).Data
 		
 		' Indexes 0-2 only fill the date. Indexes 3-16 also show the weekday, but only for a valid
 		' date, so an invalid date leaves the previous weekday label in place.

@@ -1062,7 +1062,7 @@ TrataErro:
                                 '
                                 With Me.GridEspecificas
                                     ' linha
-                                    .Row = CInt(lIdGrau)
+                                    .Row = lIdGrau
                                     .Col = 0
                                     .Text = Me.oReqCargo.CodGrupoFator
                                     .Col = 1
@@ -1158,7 +1158,7 @@ TrataErro:
                             Me.TxDescGrauEssen.Text = ""
                             With Me.GridEssenciais
                                 ' linha
-                                .Row = CInt(iCntFator)
+                                .Row = iCntFator
                                 .Col = 0
                                 .Text = Me.oCrgCompet.CodGrupoFator
                                 .Col = 1

@@ -71,8 +71,8 @@ Partial Class f77CadBasico
 
             If chkAcessaPontoWeb.Visible = True Then
                 CR77Lib.oModObj.CR_f77PontoWebBusca(lCodPessoa, iAcessaPortal, iAcessaPontoWeb)
-                chkAcessaPortal.Value = CInt(iAcessaPortal)
-                chkAcessaPontoWeb.Value = CInt(iAcessaPontoWeb)
+                chkAcessaPortal.Value = iAcessaPortal
+                chkAcessaPontoWeb.Value = iAcessaPontoWeb
             End If
 
             If CR77LibLogin.HSIS.CustomID = "CST0042" Or CR77LibLogin.HSIS.CustomID = "CST0003" Or bDadosCadTrilha Then
@@ -121,7 +121,7 @@ Partial Class f77CadBasico
             txCampo(77).Text = .CR_PESESExtBairro
             txCampo(78).Text = .CR_PESESExtNomeCidade
             txCampo(79).Text = .CR_PESESExtCodPostal
-            chkOpc(15).Value = CInt(.CR_PESESResidExterior)
+            chkOpc(15).Value = .CR_PESESResidExterior
 
             objProg = .CR_BuscaAcesso(lCodPessoa)
 
@@ -150,14 +150,14 @@ Partial Class f77CadBasico
                         chkValidadeSenha.Value = 0
                         txPrazoValidadeSenha.Text = CStr(objProg.PrazoValidade)
                     End If
-                    chkTrocaProxAcesso.Value = CInt(objProg.TrocaSenhaProximoAcesso)
+                    chkTrocaProxAcesso.Value = objProg.TrocaSenhaProximoAcesso
                 End If
             End If
 
             'Acessos
-            chkAdminPortal.Value = CInt(.CR_PESAdminPortalWeb)
-            chkAdminTrabConosco.Value = CInt(.CR_PESAdminTrabConosco)
-            chkAdminDash.Value = CInt(.CR_PESAdminDASH)
+            chkAdminPortal.Value = .CR_PESAdminPortalWeb
+            chkAdminTrabConosco.Value = .CR_PESAdminTrabConosco
+            chkAdminDash.Value = .CR_PESAdminDASH
 
             If Not IsNothing(objProg) Then
                 chkAprovaVaga1.Value = objProg.AprovaVaga
@@ -323,16 +323,16 @@ Partial Class f77CadBasico
                 txeCampo(27).Text = .CR_PFIESOCDtValidade
                 txCampo(70).Text = .CR_PFIESCNHOrgaoEmissor
                 txeCampo(28).Text = .CR_PFIESCNHDtExpedicao
-                chkOpc(4).Value = CInt(.CR_PFIESResidenciaPropria)
-                chkOpc(5).Value = CInt(.CR_PFIESRecursoFGTS)
+                chkOpc(4).Value = .CR_PFIESResidenciaPropria
+                chkOpc(5).Value = .CR_PFIESRecursoFGTS
                 txeCampo(29).Text = .CR_PFIESEstrDtNaturalizacao
-                chkOpc(6).Value = CInt(.CR_PFIESEstrFilhosBr)
-                chkOpc(7).Value = CInt(.CR_PFIESDeficDeMotora)
-                chkOpc(8).Value = CInt(.CR_PFIESDeficDeVisual)
-                chkOpc(9).Value = CInt(.CR_PFIESDeficDeAuditiva)
-                chkOpc(10).Value = CInt(.CR_PFIESDeficReabilitado)
-                chkOpc(11).Value = CInt(.CR_PFIESDeficDeMental)
-                chkOpc(12).Value = CInt(.CR_PFIESDeficDeIntelectual)
+                chkOpc(6).Value = .CR_PFIESEstrFilhosBr
+                chkOpc(7).Value = .CR_PFIESDeficDeMotora
+                chkOpc(8).Value = .CR_PFIESDeficDeVisual
+                chkOpc(9).Value = .CR_PFIESDeficDeAuditiva
+                chkOpc(10).Value = .CR_PFIESDeficReabilitado
+                chkOpc(11).Value = .CR_PFIESDeficDeMental
+                chkOpc(12).Value = .CR_PFIESDeficDeIntelectual
                 txCampo(71).Text = .CR_PFIESDeficObservacao
                 txCampo(51).Text = CStr(.CR_PFIFisAltura)
                 txCampo(52).Text = CStr(.CR_PFIFisPeso)
@@ -423,8 +423,8 @@ Partial Class f77CadBasico
                 txCampo(48).Text = .CR_PFIEstrangCartNro
                 txCampo(49).Text = .CR_PFIEstrangRENro
                 txCampo(50).Text = .CR_PFIDecreto
-                chkOpc(0).Value = CInt(.CR_PFINaturalizado)
-                chkOpc(1).Value = CInt(.CR_PFICasadoBrasil)
+                chkOpc(0).Value = .CR_PFINaturalizado
+                chkOpc(1).Value = .CR_PFICasadoBrasil
                 If .CR_PFITipoVisto = 1 Then
                     opOpc(2).Value = True
                 Else

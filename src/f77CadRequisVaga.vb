@@ -72,7 +72,7 @@ Partial Friend Class f77CadRequisVaga
         fModoExibe = ModoSelecao
         ' The Short code is widened to Integer before turning it into text, so 42 becomes "42" and
         ' a negative code keeps its sign.
-        txCodRequisicao.Text = CStr(CInt(pCodigo))
+        txCodRequisicao.Text = CStr(pCodigo)
         ' lfLoading stays True through screen setup, filter selection and the grid load. It is
         ' cleared just before the form is shown, so any handler that tests it treats the whole
         ' setup as loading.

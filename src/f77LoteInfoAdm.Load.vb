@@ -285,7 +285,7 @@ L0:
             ' set by the current culture.
             .MontaSet(1)
             Do While .Retorno = 0
-                cbFaixa.AddItem("Faixa " & CStr(CInt(.NroFaixa)) & " - (Valor: " & VBLibrary.VB6Methods.Format6(.Valor, "#,##0.00000", 0, 0) & ")", -1)
+                cbFaixa.AddItem("Faixa " & CStr(.NroFaixa) & " - (Valor: " & VBLibrary.VB6Methods.Format6(.Valor, "#,##0.00000", 0, 0) & ")", -1)
                 .LeProximo()
             Loop
         End With
