@@ -232,10 +232,7 @@ Trata_Erro:
     End Sub
 
     Private Sub Form_Load() Handles Me.Load
-        Dim X As VBLibrary.VB6Form
-        X = Me
-
-        Call CR77Lib.setaHelpContextID(X)
+        Call CR77Lib.setaHelpContextID(Me)
 
         ' Only 0 or 1 can result here, which makes the help context 50101610 for candidates and
         ' 40101610 otherwise.

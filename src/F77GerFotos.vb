@@ -1236,13 +1236,10 @@ cmdSalvaImg_Click_Err:
 	End Sub
 	
 	Private Sub CRTBAR1_Clicado(ByVal Button As VB6.VB6Button) Handles CRTBAR1.Clicado
-		Dim sBtn As String
 		Dim iResp As Short
 		On Error GoTo CRTBAR1_Clicado_Error
 		
-		sBtn = Button.Key
-		
-		Select Case sBtn
+		Select Case Button.Key
 			Case "SAI"
                 '************************************************************
                 ' ENCERRAMENTO CONTROLADO DA TAREFA

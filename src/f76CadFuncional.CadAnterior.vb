@@ -7,7 +7,6 @@ Partial Friend Class f76CadFuncional
 	''' </summary>
 	Private Sub sBuscaDadosFuncionaisCadAnt()
 		
-		Dim oCadPes As CRCadPes80.CRCadastroDePessoal
 		Dim iESIndFGTSPag As Short
 		Dim sAux As String
 		Dim sMascara As String
@@ -30,8 +29,7 @@ Partial Friend Class f76CadFuncional
 			.CR_BuscaAssinatura()
 		End With
 		
-		oCadPes = S_ZenbeTra.oCadPes
-		With oCadPes
+		With S_ZenbeTra.oCadPes
 			.CR_iPessoaFisica = mPessoaFisica
 			.CR_EEMCodPessoa = I_fContinuaCadAntCdPes
 			' In recruitment admission the company is the one selected on screen; otherwise it is

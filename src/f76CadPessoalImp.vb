@@ -117,10 +117,8 @@ Erro_CR_Exibe:
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
         On Error GoTo Erro_CRTBAR1_Clicado
 
-        Dim Buttonx As VBLibrary.VB6Button = Button
-
         ' Only the SAI and IMPRIME keys act; any other button is ignored.
-        Select Case Buttonx.Key
+        Select Case Button.Key
             Case "SAI"
                 VBLibrary.VB6Methods.Unload6(Me)
 

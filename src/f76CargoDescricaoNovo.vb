@@ -608,7 +608,6 @@ TrataErro:
     End Sub
 
     Private Sub CRTBAR1_Clicado(ByVal Button As VBLibrary.VB6Button) Handles CRTBAR1.Clicado
-        Dim oDescr As o76CargoDescricao
         On Error GoTo TrataErro
         '
         Select Case Button.Key
@@ -777,8 +776,7 @@ TrataErro:
                     End If
                     '
                     Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
-                    oDescr = oCrgDesc
-                    With oDescr
+                    With oCrgDesc
                         .CodEmpresa = P_EmpCargo
                         .CodCargo = Me.txCodigo.Text
                         ' An empty mask is saved as an empty date.

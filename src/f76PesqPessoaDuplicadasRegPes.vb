@@ -54,12 +54,10 @@ Friend Class f76PesqPessoaDuplicadasRegPes
 		'------------------------------------------------------------------------------------------------------
 		'Função chamada externamente. Leva a ação de verificação do cadastro para dentro da Lib
 		'------------------------------------------------------------------------------------------------------
-		Dim X As o76PesqColDuplicado
 		
 		On Error GoTo TrataErro
 
-        X = oPesqDup
-        With X
+        With oPesqDup
             .TotalSet = True
             .MontaSet(mNroPIS, mNroRG, mNroCPF)
             
@@ -186,10 +184,7 @@ TrataSaida:
 		grGrid.Enabled = True
 		Me.MousePointer = VBLibrary.VBRUN.MousePointerConstants.VbHourglass
 		
-		Dim oD As o76PesqColDuplicado
-		
-		oD = oPesqDup
-		With oD
+		With oPesqDup
 			.TotalSet = True
 			' The search runs again here, so the grid lists a fresh set. Rows are read only while
 			' Retorno stays 0, and LeProximo moves it on.

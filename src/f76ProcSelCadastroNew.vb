@@ -348,10 +348,7 @@ Erro:
 
     Private Sub CREMP1_GotFocus() Handles CREMP1.GotFocus
 
-        Dim tmpVB6Ctl1 As VB6.VB6TreeView
-
-        tmpVB6Ctl1 = TWProcSel
-        Call tmpVB6Ctl1.Nodes.Clear()
+        Call TWProcSel.Nodes.Clear()
 
         If CR77LibLogin.HSIS.CustomID = "CST0049" Then
             Call CRTBAR1.CR_SetBarra("2022202")
