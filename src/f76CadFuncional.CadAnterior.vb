@@ -61,7 +61,7 @@ Partial Friend Class f76CadFuncional
 								If CR77Lib.oModObj.CR_fGetMascEdicao(3, .CR_PFUCodBancoPgto, CtaCorrmask, sFormat) Then
 									If CR77Lib.oModObj.CR_fGetMascEdicao(3, "global", CtaCorrmask, sFormat) Then
 										
-										CR77Lib.oErr.CR_Msg(28, 64, "Crítica")
+										CR77Lib.oErr.CR_Msg(mCdMsg0028, 64, "Crítica")
 										' Leaving here skips every field below, so the form is
 										' only partly filled. lfLoading and the pointer are still
 										' restored at L_Saida.

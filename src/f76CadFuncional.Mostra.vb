@@ -8,7 +8,6 @@ Partial Friend Class f76CadFuncional
     Inherits VB6Form
 
     ' Mensagem 28: nem a máscara de conta corrente do banco nem a global foram encontradas
-    ' (sBuscaDadosFuncionaisCadAnt mostra a mesma mensagem pelo número).
     Private Const mCdMsg0028 As Short = 28
 
     ' Botões da barra que os eventos dos combos do eSocial e da bolsa nomeiam: Consistir é o

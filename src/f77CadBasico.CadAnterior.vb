@@ -499,14 +499,14 @@ L2:
                     ' When the box is unchecked, the deficiency type, its caption and the aid list
                     ' are cleared and disabled, even though txCampo(65) was just loaded.
                     If chkOpc(2).Value = System.Windows.Forms.CheckState.Checked Then
-                        cmdPlist(14).Enabled = True
+                        cmdPlist(CPLST.dmTpDeficiencia).Enabled = True
                         txCampo(65).Enabled = True
                         frApoioDefic.Enabled = True
                     Else
                         txCampo(65).Text = ""
                         lblTipoDefic.Caption = ""
                         lstApar.Clear()
-                        cmdPlist(14).Enabled = False
+                        cmdPlist(CPLST.dmTpDeficiencia).Enabled = False
                         txCampo(65).Enabled = False
                         frApoioDefic.Enabled = False
                     End If

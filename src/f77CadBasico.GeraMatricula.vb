@@ -545,7 +545,7 @@ Inclui_Erro:
             CR77LibLogin.SetaConexao(.DBConexao)
             ' Opens the aid list in selection mode against the TPAPRDEF source, using the same
             ' database class and connection as the login.
-            .Indice = 15
+            .Indice = CPLST.otTpAparelhoDefic
             .Tipo = CRPLst80.crEnumTipoPickList.crPLstSelecao
             .Titulo = "Aparelhos de Apoio à Deficiência"
             .Sql = "TPAPRDEF"

@@ -406,14 +406,14 @@ Partial Class f77CadBasico
                 txCampo(65).Text = .CR_PFITipoDeficiencia
                 lblTipoDefic.Caption = .CR_PFIDenomTipoDefic
                 If chkOpc(2).Value = 1 Then
-                    cmdPlist(14).Enabled = True
+                    cmdPlist(CPLST.dmTpDeficiencia).Enabled = True
                     txCampo(65).Enabled = True
                     frApoioDefic.Enabled = True
                 Else
                     txCampo(65).Text = ""
                     lblTipoDefic.Caption = ""
                     lstApar.Clear()
-                    cmdPlist(14).Enabled = False
+                    cmdPlist(CPLST.dmTpDeficiencia).Enabled = False
                     txCampo(65).Enabled = False
                     frApoioDefic.Enabled = False
                 End If

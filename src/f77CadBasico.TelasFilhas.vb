@@ -473,7 +473,7 @@ Partial Friend Class f77CadBasico
 
         If Index = 2 Then
             If chkOpc(2).Value = 1 Then
-                cmdPlist(14).Enabled = True
+                cmdPlist(CPLST.dmTpDeficiencia).Enabled = True
                 txCampo(65).Enabled = True
                 If iModoEdicao = 1 Then
                     frApoioDefic.Enabled = False
@@ -490,7 +490,7 @@ Partial Friend Class f77CadBasico
                     oPessoaDefic.TotalSet = True
                     oPessoaDefic.Exclui()
                     lstApar.Clear()
-                    cmdPlist(14).Enabled = False
+                    cmdPlist(CPLST.dmTpDeficiencia).Enabled = False
                     txCampo(65).Enabled = False
                     frApoioDefic.Enabled = False
                 End If

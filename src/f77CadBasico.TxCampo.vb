@@ -261,7 +261,7 @@ Partial Friend Class f77CadBasico
 					KeyAscii = 0
 				End If
 				If KeyAscii = eTeclas.KEY_PONTO Then
-					KeyAscii = 44
+					KeyAscii = eTeclas.KEY_VIRGULA
 				End If
 				
 		End Select
