@@ -368,7 +368,7 @@ ErrHandler:
                 ' Return codes above 2 are message numbers shown to the user. Codes 1 and 2 end
                 ' without a message or a grid refresh.
                 If .Retorno > 2 Then
-                    CR77Lib.oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                    CR77Lib.oErr.CR_Msg(.Retorno, vbCritical, "Inclusão")
                 ElseIf .Retorno = 0 Then
                     Call sMontaGridAtr()
                 End If
@@ -528,7 +528,7 @@ ErrHandler:
 							' unmatched "(" fails at once. Any count left over is caught after the
 							' loop.
 							If liAbre < 0 Then
-								CR77Lib.oErr.CR_Msg(442, 16, "Verificação: Atributos")
+								CR77Lib.oErr.CR_Msg(442, vbCritical, "Verificação: Atributos")
 								GoTo L_ErroAtributos
 							End If
 						End If
@@ -537,7 +537,7 @@ ErrHandler:
 						' On attributes, an OU is accepted only while at least one parenthesis is
 						' open.
 						If .Text = "OU" And liAbre = 0 Then
-							CR77Lib.oErr.CR_Msg(453, 16, "Verificação")
+							CR77Lib.oErr.CR_Msg(453, vbCritical, "Verificação")
 							GoTo L_ErroAtributos
 						End If
 						
@@ -547,14 +547,14 @@ ErrHandler:
 							' drops it to 0, and any later row raises 438. The result is that
 							' every row except the last must carry E or OU.
 							If Not lfLig Then
-								CR77Lib.oErr.CR_Msg(438, 16, "Verificação")
+								CR77Lib.oErr.CR_Msg(438, vbCritical, "Verificação")
 								GoTo L_ErroAtributos
 							End If
 						Else
 							If lfLig Then
 								lfLig = 0
 							Else
-								CR77Lib.oErr.CR_Msg(438, 16, "Verificação")
+								CR77Lib.oErr.CR_Msg(438, vbCritical, "Verificação")
 								GoTo L_ErroAtributos
 							End If
 						End If
@@ -565,12 +565,12 @@ ErrHandler:
 				' If lfLig is still -1 here, no row ended the chain: the last condition carries a
 				' dangling E/OU, so 439 is raised.
 				If lfLig Then
-					CR77Lib.oErr.CR_Msg(439, 16, "Verificação")
+					CR77Lib.oErr.CR_Msg(439, vbCritical, "Verificação")
 					GoTo L_ErroAtributos
 				End If
 				
 				If liAbre <> 0 Then
-					CR77Lib.oErr.CR_Msg(442, 16, "Verificação: Atributos")
+					CR77Lib.oErr.CR_Msg(442, vbCritical, "Verificação: Atributos")
 					GoTo L_ErroAtributos
 				End If
 				
@@ -606,7 +606,7 @@ ErrHandler:
 							' Factor parentheses use two counters. The running count of ")" may
 							' never exceed the count of "(" seen so far.
 							If liAbre < liFecha Then
-								CR77Lib.oErr.CR_Msg(442, 16, "Verificação: Fatores")
+								CR77Lib.oErr.CR_Msg(442, vbCritical, "Verificação: Fatores")
 								GoTo L_ErroFatores
 							End If
 						End If
@@ -618,14 +618,14 @@ ErrHandler:
 							If lfLig Then
 								lfLig = -1
 							Else
-								CR77Lib.oErr.CR_Msg(440, 16, "Verificação")
+								CR77Lib.oErr.CR_Msg(440, vbCritical, "Verificação")
 								GoTo L_ErroFatores
 							End If
 						Else
 							If lfLig Then
 								lfLig = 0
 							Else
-								CR77Lib.oErr.CR_Msg(440, 16, "Verificação")
+								CR77Lib.oErr.CR_Msg(440, vbCritical, "Verificação")
 								GoTo L_ErroFatores
 							End If
 						End If
@@ -633,12 +633,12 @@ ErrHandler:
 					
 				Next liIx
 				If lfLig Then
-					CR77Lib.oErr.CR_Msg(441, 16, "Verificação")
+					CR77Lib.oErr.CR_Msg(441, vbCritical, "Verificação")
 					GoTo L_ErroFatores
 				End If
 				
 				If liAbre <> liFecha Then
-					CR77Lib.oErr.CR_Msg(442, 16, "Verificação: Fatores")
+					CR77Lib.oErr.CR_Msg(442, vbCritical, "Verificação: Fatores")
 					GoTo L_ErroFatores
 				End If
 			End With
@@ -874,15 +874,15 @@ ErrHandler:
 				' All three fields must pass these checks before Salva runs. The date is checked
 				' in its masked form, and that same form is what gets saved.
 				If Trim(txCdIdent.Text) = "" Then
-					CR77Lib.oErr.CR_Msg(435, 16, "Crítica")
+					CR77Lib.oErr.CR_Msg(435, vbCritical, "Crítica")
 					txCdIdent.SetFocus()
 					Exit Sub
 				ElseIf Trim(txDescr.Text) = "" Then 
-					CR77Lib.oErr.CR_Msg(152, 16, "Crítica")
+					CR77Lib.oErr.CR_Msg(152, vbCritical, "Crítica")
 					txDescr.SetFocus()
 					Exit Sub
 				ElseIf Not VBLibrary.VB6Methods.IsDate6(txeDataIdent.FormattedText) Then 
-					CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+					CR77Lib.oErr.CR_Msg(22, vbCritical, "Crítica")
 					txeDataIdent.SetFocus()
 					Exit Sub
 				Else
@@ -1184,7 +1184,7 @@ ErrHandler:
 				.Salva(0) '0 = ALTERAÇÃO  =  próximo número sequencial
 
 				If .Retorno > 2 Then
-					CR77Lib.oErr.CR_Msg(.Retorno, 16, "Inclusão")
+					CR77Lib.oErr.CR_Msg(.Retorno, vbCritical, "Inclusão")
 				ElseIf .Retorno = 0 Then
 					Call sMontaGridAtr()
 				End If
