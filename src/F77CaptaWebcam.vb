@@ -353,7 +353,7 @@ Trata_Erro:
 
         ' A return of 1 means the driver connected; only then are scaling, a 66 ms preview rate
         ' and live preview switched on.
-        If SendMessage(hHwndCam, WM_CAP_DRIVER_CONNECT, iDevice, CInt(CStr(0))) = 1 Then
+        If SendMessage(hHwndCam, WM_CAP_DRIVER_CONNECT, iDevice, 0) = 1 Then
             SendMessageCam(hHwndCam, WM_CAP_SET_SCALE, -1, 0)
             SendMessageCam(hHwndCam, WM_CAP_SET_PREVIEWRATE, 66, 0)
             SendMessageCam(hHwndCam, WM_CAP_SET_PREVIEW, -1, 0)

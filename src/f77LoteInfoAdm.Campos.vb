@@ -87,7 +87,7 @@ Partial Friend Class f77LoteInfoAdm
             Case ePList.cCodLotac
                 lsCodLotac = PL1.Retorno1
                 ' The "!" prefix makes Format fill placeholders from the left.
-                txCampo(crLotaPessoa).Text = VB6Methods.Format6(CObj(lsCodLotac), "!" & Lotacformat, 0, 0)
+                txCampo(crLotaPessoa).Text = VB6Methods.Format6(lsCodLotac, "!" & Lotacformat, 0, 0)
                 lblLotac.Caption = PL1.Retorno2
             Case ePList.cCodTpContr
                 txCampo(15).Text = PL1.Retorno1
