@@ -11,7 +11,7 @@ Module CR77GeraMatrDV
 		Dim iSoma As Short
 		Dim iResto As Short
 		Dim sDigitoVerif As String
-		Dim Testando As Short
+		Dim iTamMatricula As Short
 
 		sDigitoVerif = ""
 
@@ -36,9 +36,9 @@ Module CR77GeraMatrDV
 
 		iSoma = 0
 		pNroMatricula = LTrim(pNroMatricula)
-		Testando = Len6(pNroMatricula)
+		iTamMatricula = Len6(pNroMatricula)
 		'Multiplica os digitos
-		For i = 2 To Testando
+		For i = 2 To iTamMatricula
 			' Example "124": 2×2 + 1×3 = 7, 7 mod 11 = 7, 11−7 = 4, which matches the last digit.
 			iSoma = CShort(iSoma + iCodigo(i - 2) * CDbl(Mid(pNroMatricula, Len6(pNroMatricula) + 1 - i, 1)))
 		Next 

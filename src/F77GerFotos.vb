@@ -450,16 +450,16 @@ sListaCargo_error:
             If SaveJPG(picFtJpg.Image, mTmpPath & "x.jpg") <> 0 Then GoTo ExitFunction
 
             MousePointer = VB6.VBRUN.MousePointerConstants.vbHourglass
-            Dim xa As New IO.FileStream(mTmpPath & "x.jpg", IO.FileMode.Open)
-            lQtdeBytes = CInt((xa.Length))
+            Dim myFile As New IO.FileStream(mTmpPath & "x.jpg", IO.FileMode.Open)
+            lQtdeBytes = CInt((myFile.Length))
             ' VB arrays are declared by upper bound, so this holds lQtdeBytes elements. For a
             ' 5000-byte file the indexes run 0..4999, all filled by Read.
             ReDim byFoto_A(lQtdeBytes - 1)
 
             ReDim byFoto_A(lQtdeBytes - 1)
 
-            xa.Read(byFoto_A, 0, lQtdeBytes)
-            xa.Close()
+            myFile.Read(byFoto_A, 0, lQtdeBytes)
+            myFile.Close()
 
             VB6.VB6Methods.DoEvents6()
             Dim oCmd As New ADODB.CommandClass
@@ -1374,14 +1374,14 @@ CRTBAR1_Clicado_Error:
 		End If
 		
         vErro = True
-        Dim m As New IO.FileStream(CR77LibWebCam.Diret, IO.FileMode.Open)
-        lQtdeBytes = CInt((m.Length))
+        Dim myFile As New IO.FileStream(CR77LibWebCam.Diret, IO.FileMode.Open)
+        lQtdeBytes = CInt((myFile.Length))
 
         ReDim BinDadosFoto_A(lQtdeBytes - 1)
         ReDim BinDadosFoto_A(lQtdeBytes - 1)
 
-        m.Read(BinDadosFoto_A, 0, lQtdeBytes)
-        m.Close()
+        myFile.Read(BinDadosFoto_A, 0, lQtdeBytes)
+        myFile.Close()
 		
 		' Photos over 64000 bytes are not stored, only reported. A 70,000-byte file is rejected
 		' here.
@@ -1565,7 +1565,7 @@ AddFoto_Err:
         '-----------------
 		On Error GoTo CR_BuscaFoto_err
 
-        Dim OBJETO As System.Object = Nothing
+        Dim vFoto As System.Object = Nothing
 
         Dim sParSQL As String = ""
         Dim rs As ADODB.Recordset
@@ -1616,12 +1616,12 @@ AddFoto_Err:
 
         End If
 
-        OBJETO = rs.Fields("pesFoto").Value
+        vFoto = rs.Fields("pesFoto").Value
         rs.Close()
 
 
         ' setaImagePictureBox returns Nothing for a Null or one-byte value instead of raising.
-        picIMG.Image = Me.setaImagePictureBox(OBJETO)
+        picIMG.Image = Me.setaImagePictureBox(vFoto)
 
         picFtJpg.PaintPicture(picIMG.Picture, 0, 0, picIMG.Width, picIMG.Height, 0, 0, -1, -1, VB6.VBRUN.DrawModeConstants.vbCopyPen)
 

@@ -703,8 +703,8 @@ Trata_Erro:
         Exit Sub
 TrataErro:
         Screen6.MousePointer = MousePointerConstants.vbDefault
-        Dim RRR As Short
-        RRR = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga da Tela", 0)
+        Dim lRetVal As Short
+        lRetVal = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga da Tela", 0)
         Unload6(Me)
     End Sub
 

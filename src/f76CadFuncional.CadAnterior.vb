@@ -412,7 +412,7 @@ ErrorHandler:
 10025:  Dim rsADOLidos, rsAux As ADODB.Recordset
 10030:
 10035:  Dim Foto() As Byte
-10040:  Dim BXO As Object
+10040:  Dim vFoto As Object
 10045:  Dim tam As Integer
 10050:
 10055:  Dim sSQL As String = ""
@@ -455,8 +455,8 @@ ErrorHandler:
 10160:      sSQL = "INSERT INTO " & pTabela & " (" & rsADOLidos.Fields(0).Name & "," & rsADOLidos.Fields(1).Name & ") VALUES (" & pCodPessoaDestino & ",NULL)"
 10165:      CR77LibLogin.HSIS.BDConexao.Execute(sSQL)
 			
-10170:      BXO = rsAux.Fields(0).Value
-10175:      Foto = VBLibrary.VB6Support.CloneArray6(BXO)
+10170:      vFoto = rsAux.Fields(0).Value
+10175:      Foto = VBLibrary.VB6Support.CloneArray6(vFoto)
 10180:      tam = rsAux.Fields(0).ActualSize
 10185:      rsAux = Nothing
 			

@@ -802,8 +802,8 @@ TrataErro:
                         .Pontuacao = Val(Me.TxPontosEssen.Text)
                         .GrupoFatores = sGrupoFatores
 
-                        Dim teste5 As Short
-                        teste5 = .BuscaChave
+                        Dim iAchou As Short
+                        iAchou = .BuscaChave
                         .Salva(liModoEdicao)
                         If .Retorno = 0 Then
                             If liModoEdicao = 1 Then

@@ -141,10 +141,10 @@ L2:
         On Error GoTo L1
 
         'inicio modificacao 21/12/2022 - sCodigo138
-        Dim sCodTemp138 As String = ""
+        Dim sCodRacaCor As String = ""
         'final modificacao 21/12/2022 - sCodigo138
 
-        Dim sTemp99 As String = ""
+        Dim sCotaPNP As String = ""
         Dim sTempPNE As String = ""
 
         ' Reset to the default pointer at L0 on every exit path.
@@ -534,17 +534,17 @@ L2:
                     If CR77LibLogin.HSIS.CustomID = "CST0139" Then
                         ' The race/colour code is read by the origin person code. Its description
                         ' is looked up in the RACACOR table.
-                        Call CR77Lib.oModObj.CR_f77RacaCorBusca(CR77Lib.I_fContinuaCadAntCdPes, sCodTemp138)
-                        txCampo(88).Text = sCodTemp138
-                        lblRacaCor.Caption = CR77Lib.oModObj.CR_fGetDescrCarac("RACACOR", sCodTemp138)
+                        Call CR77Lib.oModObj.CR_f77RacaCorBusca(CR77Lib.I_fContinuaCadAntCdPes, sCodRacaCor)
+                        txCampo(88).Text = sCodRacaCor
+                        lblRacaCor.Caption = CR77Lib.oModObj.CR_fGetDescrCarac("RACACOR", sCodRacaCor)
                     End If
                     'final modificacao 21/12/2022 - sCodigo138
 
                     'inicio modificacao 99 16/10/2008
-                    Call CR77Lib.oModObj.CR_f77CotaPNPBusca(CR77Lib.I_fContinuaCadAntCdPes, sTemp99)
+                    Call CR77Lib.oModObj.CR_f77CotaPNPBusca(CR77Lib.I_fContinuaCadAntCdPes, sCotaPNP)
                     ' "0" or an empty result counts as not in the quota (opOpc(12)). Any other
                     ' text counts as in the quota (opOpc(13)).
-                    If ((sTemp99 = "0") Or (sTemp99 = "")) Then
+                    If ((sCotaPNP = "0") Or (sCotaPNP = "")) Then
                         opOpc(12).Value = True
                     Else
                         opOpc(13).Value = True

@@ -166,7 +166,7 @@ Partial Friend Class f77CadBasico
         Dim Ind As Short
 
         Dim numdiasdocadmissao As String = ""
-        Dim diamenorquedatabase As String = ""
+        Dim sDescrNacion As String = ""
 
         Dim sListaNegra As String = ""
         Dim dDataLimite As Date
@@ -446,16 +446,16 @@ Partial Friend Class f77CadBasico
                     txeCampo.Item(7).Text = CR77Lib.oModObj.GetTextBoxValue(txeRG)
                     txeCampo.Item(12).Text = CR77Lib.oModObj.GetTextBoxValue(txePIS)
                     txeCampo.Item(20).Text = CR77Lib.oModObj.GetTextBoxValue(txeCPF)
-                    ' The two day-count variables are reused here only as output buffers. The
-                    ' first value fills the nationality text fields and the second fills their
-                    ' labels.
-                    CR77Lib.oModObj.CR_fGetDescrCaracPadrao("NACIONAL", "", numdiasdocadmissao, diamenorquedatabase)
+                    ' The day-count variable is reused here only as an output buffer: the default
+                    ' nationality code it receives fills the nationality text fields, and sDescrNacion
+                    ' receives the description for their labels.
+                    CR77Lib.oModObj.CR_fGetDescrCaracPadrao("NACIONAL", "", numdiasdocadmissao, sDescrNacion)
                     txCampo.Item(5).Text = numdiasdocadmissao
-                    lblNacion.Caption = diamenorquedatabase
+                    lblNacion.Caption = sDescrNacion
                     txCampo.Item(18).Text = numdiasdocadmissao
-                    lblNacMae.Caption = diamenorquedatabase
+                    lblNacMae.Caption = sDescrNacion
                     txCampo.Item(21).Text = numdiasdocadmissao
-                    lblNacPai.Caption = diamenorquedatabase
+                    lblNacPai.Caption = sDescrNacion
                 Else
                     txCampo.Item(12).Text = sNomePessoa
                 End If

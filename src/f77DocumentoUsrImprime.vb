@@ -523,7 +523,7 @@ Trata_Erro:
         Dim sCustomID As String
 
         Dim vStackRetorno As New Stack(Of Integer)
-        Dim FimamFormula As Integer
+        Dim iFormula As Integer
         Dim ErrorReturn As Integer
 
         On Error GoTo L_CRErro
@@ -668,8 +668,8 @@ ReexecRel:
                                         oErr.CR_Msg(216, 16, "Impressão")
                                     Case 20510
                                         If J1 = 0 Then
-                                            For FimamFormula = 0 To 14
-                                                Report1.SetFormula("", FimamFormula)
+                                            For iFormula = 0 To 14
+                                                Report1.SetFormula("", iFormula)
                                             Next
                                             J1 = 1
                                             GoTo ReexecRel
@@ -703,11 +703,11 @@ L_CRErro:
         Exit Sub
 
 ExecAposErro:
-        FimamFormula = 0
+        iFormula = 0
         Do
-            Report1.SetFormula("", FimamFormula)
-            FimamFormula += 1
-        Loop While FimamFormula <= 14
+            Report1.SetFormula("", iFormula)
+            iFormula += 1
+        Loop While iFormula <= 14
         If vStackRetorno.Count = 0 Then
             Err.Raise(3)
         End If
@@ -721,7 +721,7 @@ ExecAposErro:
 
         Dim sCustomID As String
         Dim vStackRetorno As New Stack(Of Integer)
-        Dim FimamFormula As Integer
+        Dim iFormula As Integer
 		
         On Error GoTo L_CRErro
 
@@ -801,8 +801,8 @@ ExecAposErro:
                             oErr.CR_Msg(216, 16, "Impressão")
                         Case 20510
                             If J1 = 0 Then
-                                For FimamFormula = 0 To 14
-                                    Report1.SetFormula("", FimamFormula)
+                                For iFormula = 0 To 14
+                                    Report1.SetFormula("", iFormula)
                                 Next
                                 J1 = 1
                                 GoTo ExecAposErro
