@@ -416,7 +416,7 @@ Partial Friend Class f77CadBasico
 
         Dim Ret As Short
 
-        Ret = oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        Ret = oErr.CR_ExibeErros(CodErro, Descricao, vbCritical, Onde, Tipo)
 
     End Sub
 
