@@ -1,14 +1,14 @@
-' Rules of the gaps mended for the build (gapsB): the exit-interview return codes and modes
+' The exit-interview return codes and modes
 ' (src/m76EDConstantes.vb), the date-change dialog handing its answer back to the functional data
 ' screen (fDtAltGfip.Unload.vb) and the pre-registration dependent's save (sedDependente.Salva.vb).
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
 
-Public Class GapsTests
+Public Class ReturnCodesAndDialogsTests
 
     Shared Sub New()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_gaps_msgs.txt"))
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_returncodes_msgs.txt"))
     End Sub
 
     Private Shared Function Entra() As ADODB.Connection

@@ -4,10 +4,10 @@
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
 
-Public Class PiecesTests
+Public Class FormEventsTests
 
     Shared Sub New()
-        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_pieces_msgs.txt"))
+        Environment.SetEnvironmentVariable("ZENBETRA_MSG_LOG", IO.Path.Combine(IO.Path.GetTempPath(), "zenbetra_formevents_msgs.txt"))
     End Sub
 
     Private Shared Function Entra() As ADODB.Connection
