@@ -215,7 +215,7 @@ Partial Friend Class f76CadFuncional
     Private Function fBuscaPerAqsLicPremio(ByVal pCodPessoa As Integer) As String
         Dim sSQL As String = ""
         Dim rs As ADODB.Recordset
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         ' For other clients the function exits before any assignment and returns Nothing, not "".
         If CR77LibLogin.HSIS.CustomID <> "CST0139" Then Exit Function
@@ -225,25 +225,25 @@ Partial Friend Class f76CadFuncional
         sSQL = "SELECT pffPerAquisitivoLP FROM PESSOA_FIS_FUNC"
         sSQL = sSQL & " WHERE pffCodPessoa = " & pCodPessoa
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
-        If rs.EOF OrElse IsDBNull(rs.Fields("pffPerAquisitivoLP").Value) = True Then GoTo Fim_Renamed
+        If rs.EOF OrElse IsDBNull(rs.Fields("pffPerAquisitivoLP").Value) = True Then GoTo Fim
 
         fBuscaPerAqsLicPremio = rs.Fields("pffPerAquisitivoLP").Value
 
-Fim_Renamed:
+Fim:
         If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fBuscaPerAqsLicPremio")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fBuscaCampoAuxiliarPELVOTIX(ByVal pCodPessoa As Integer) As Integer
         Dim sSQL As String = ""
         Dim rs As ADODB.Recordset
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         ' For other clients, and when the row or the value is missing, the result is 0.
         If CR77LibLogin.HSIS.CustomID <> "CST0004" Then Exit Function
@@ -253,25 +253,25 @@ Erro_Renamed:
         sSQL = "SELECT pfuCodPessoaSupervAux FROM PESSOA_FUNC"
         sSQL = sSQL & " WHERE pfuCodPessoa = " & pCodPessoa
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
-        If rs.EOF OrElse IsDBNull(rs.Fields("pfuCodPessoaSupervAux").Value) = True Then GoTo Fim_Renamed
+        If rs.EOF OrElse IsDBNull(rs.Fields("pfuCodPessoaSupervAux").Value) = True Then GoTo Fim
 
         fBuscaCampoAuxiliarPELVOTIX = rs.Fields("pfuCodPessoaSupervAux").Value
 
-Fim_Renamed:
+Fim:
         If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fBuscaCampoAuxiliarPELVOTIX")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fMatrESocialBusca(ByVal pCodPessoa As Integer) As Integer
         Dim sSQL As String = ""
         Dim rs As ADODB.Recordset
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         fMatrESocialBusca = 0
         sSQL = "SELECT pffESMatrESocial FROM PESSOA_FIS_FUNC"
@@ -281,26 +281,26 @@ Erro_Renamed:
         ' The field is selected as pffESMatrESocial and read back with different casing. ADO looks
         ' up field names without regard to case.
         If rs.EOF OrElse IsDBNull(rs.Fields("PFFESMatrESocial").Value) = True Then
-            GoTo Fim_Renamed
+            GoTo Fim
         End If
 
         fMatrESocialBusca = rs.Fields("PFFESMatrESocial").Value
 
-Fim_Renamed:
+Fim:
         If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Matr.ESocial Busca")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fMatrESocialBuscaTx(ByVal pCodPessoa As Integer) As String
         Dim sSQL As String = ""
         Dim rs As ADODB.Recordset
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         fMatrESocialBuscaTx = ""
         sSQL = "SELECT pffESMatrESocialTx FROM PESSOA_FIS_FUNC"
@@ -308,25 +308,25 @@ Erro_Renamed:
         rs = CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
 
         If rs.EOF OrElse IsDBNull(rs.Fields("PFFESmatrEsocialTx").Value) = True Then
-            GoTo Fim_Renamed
+            GoTo Fim
         End If
 
         fMatrESocialBuscaTx = "" & rs.Fields("PFFESmatrEsocialTx").Value
 
-Fim_Renamed:
+Fim:
         If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Matr.ESocial Texto Busca")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fSalvaPerAqsLicPremio(ByVal pCodPessoa As Integer, ByVal pDataPerAqsLicPremio As String) As Boolean
         Dim sSQL As String = ""
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         ' For other clients this returns False without touching the database, so a skip looks the
         ' same as a failure to the caller.
@@ -347,19 +347,19 @@ Erro_Renamed:
 
         fSalvaPerAqsLicPremio = True
 
-Fim_Renamed:
+Fim:
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         fSalvaPerAqsLicPremio = False
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fSalvaPerAqsLicPremio")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fSalvaCampoAuxiliarPELVOTIX(ByVal pCodPessoa As Integer, ByVal pCodPessoaSupervAux As Integer) As Boolean
         Dim sSQL As String = ""
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         If CR77LibLogin.HSIS.CustomID <> "CST0004" Then Exit Function
 
@@ -376,13 +376,13 @@ Erro_Renamed:
         Call CR77LibLogin.HSIS.BDConexao.Execute(sSQL, , 0)
         fSalvaCampoAuxiliarPELVOTIX = True
 
-Fim_Renamed:
+Fim:
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         fSalvaCampoAuxiliarPELVOTIX = False
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "fSalvaCampoAuxiliarPELVOTIX")
-        Resume Fim_Renamed
+        Resume Fim
         Resume
 
         Exit Function
@@ -392,7 +392,7 @@ Erro_Renamed:
 
     Private Function fMatrEsocialSalva(ByVal pCodPessoa As Integer, ByVal pESMatrESocial As Integer) As Boolean
         Dim sSQL As String = ""
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         sSQL = "UPDATE PESSOA_FIS_FUNC"
         sSQL = sSQL & " SET pffESMatrESocial = " & pESMatrESocial
@@ -401,19 +401,19 @@ Erro_Renamed:
 
         Return True
 
-Fim_Renamed:
+Fim:
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         fMatrEsocialSalva = False
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Matr.eSocial Salva")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
     Private Function fMatrEsocialTxSalva(ByVal pCodPessoa As Integer, ByVal pESMatrESocial As String) As Boolean
         Dim sSQL As String = ""
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         sSQL = "UPDATE PESSOA_FIS_FUNC"
         ' Single quotes are doubled so that a value such as D'Avila stays inside the SQL literal.
@@ -424,13 +424,13 @@ Erro_Renamed:
 
         Return True
 
-Fim_Renamed:
+Fim:
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         fMatrEsocialTxSalva = False
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Matr.eSocial Texto Salva")
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
@@ -440,19 +440,19 @@ Erro_Renamed:
     ''' </summary>
     Private Function fLimpaHistSalar() As Short
         Dim sSQL As String = ""
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         sSQL = "DELETE FROM RGL_HISTORICO_SALARIAL WHERE  CodPessoa = " & mCodPessoa
         Call CR77LibLogin.HSIS.BDConexao.Execute(sSQL)
         fLimpaHistSalar = 0
 
-Fim_Renamed:
+Fim:
         Exit Function
 
-Erro_Renamed:
+TrataErro:
         Call CR77Lib.oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Limpa Histórico Salarial")
         fLimpaHistSalar = 1
-        Resume Fim_Renamed
+        Resume Fim
 
     End Function
 
@@ -471,7 +471,7 @@ Erro_Renamed:
         Dim sSQL As String = ""
         ' Instrução SQL - Tabelas de LOOK_UP
 
-        On Error GoTo Erro_Renamed
+        On Error GoTo TrataErro
 
         '==============================================================================================================
         ' Para o dentro de saber qual horário rotinas de shift => tem que haver o código do
@@ -594,7 +594,7 @@ Erro_Renamed:
 
         End If
 
-Fim_Renamed:
+Fim:
         ' Error paths also pass through here, so the recordset is closed and the cursor restored
         ' in every case.
         If rs Is Nothing = False Then rs.Close()
@@ -602,13 +602,13 @@ Fim_Renamed:
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 
-Erro_Renamed:
+TrataErro:
 
         lRetorno = CR77Lib.oErr.CR_TrataErros(Err.Number, ErrorToString(), 0, "Exibição da Tela-Horário Linha: " & Erl())
         ' A return of 5 skips the statement that failed and continues filling. Any other value
         ' stops and goes to cleanup.
         If lRetorno = 5 Then Resume Next
-        Resume Fim_Renamed
+        Resume Fim
 
     End Sub
 
