@@ -729,7 +729,7 @@ sListaCargo_error:
                 sSql = Replace(.CR_SQLGerado, "''''''", If(CR77LibLogin.HSIS.BDClasse = 1, "' '", "''"))
                 Me.dset = CR77LibLogin.HSIS.BDConexao.Execute(sSql, , 0)
             Else
-                iResp = CR77Lib.oErr.CR_ExibeErros(1013, .CR_MsgErro & vbCrLf & .CR_SQLGerado, 16, "Sub: ExecSelec", 0)
+                iResp = CR77Lib.oErr.CR_ExibeErros(1013, .CR_MsgErro & vbCrLf & .CR_SQLGerado, MsgBoxStyle.Critical, "Sub: ExecSelec", 0)
                 GoTo UnLoadFilter
             End If
         End With
@@ -1180,7 +1180,7 @@ cmdSalvaImg_Click_Err:
 
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
         Dim iResp As Short
-        iResp = CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        iResp = CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, Onde, Tipo)
 		Me.CRMATR1.CR_Reset()
 	End Sub
 	
@@ -1252,7 +1252,7 @@ L1:
         MousePointer = VB6.VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
 CRTBAR1_Clicado_Error: 
-        iResp = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        iResp = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
 		Resume L1
 	End Sub
 	

@@ -326,7 +326,7 @@ Partial Class MDIZenbeTra
 
 ' Falls through into Carga_MDI_Terminada, so runtime errors and failed steps end the same way.
 Trata_Erro:     'Erro 01 - Trata Erros (Uso do próprio módulo no tratamento dos erros)
-        iRetorno = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga da MDI", 0)
+        iRetorno = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Carga da MDI", 0)
 Carga_MDI_Terminada:
         fErroCargaMDI = True
         VisualBasic6_Support.Screen6.MousePointer = MousePointerConstants.vbDefault
@@ -469,7 +469,7 @@ Trata_Erro:     'Erro 01 - Trata Erros (Uso deste módulo no tratamento dos erro
                 ' With P_colControle 1, candidates cannot be opened and message 447 is shown
                 ' instead.
                 If P_colControle = 1 Then
-                    Call oErr.CR_Msg(447, 64, "Controle")
+                    Call oErr.CR_Msg(447, MsgBoxStyle.Information, "Controle")
                     MousePointer = MousePointerConstants.vbDefault ' desativa cursor de espera
                     Exit Sub
                 Else

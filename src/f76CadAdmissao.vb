@@ -135,7 +135,7 @@ TrataErro:
         Select Case Index
             Case 0
                 If Me.lCodPesDemHist = 0 Then
-                    Call oErr.CR_Msg(190, 16, "Crítica")
+                    Call oErr.CR_Msg(190, MsgBoxStyle.Critical, "Crítica")
                     Me.CRMATR2.SetFocus()
                     Exit Sub
                 End If
@@ -344,13 +344,13 @@ TrataErro:
             Case "SALVA"
 
                 If NvNroFilial = 0 Then
-                    lRetVal = CR77Lib.oErr.CR_Msg(134, 16, "Crítica")
+                    lRetVal = CR77Lib.oErr.CR_Msg(134, MsgBoxStyle.Critical, "Crítica")
 
                     Exit Sub
                 End If
 
                 If Trim(NvTipoPessoa) = "" Then
-                    lRetVal = CR77Lib.oErr.CR_Msg(264, 16, "Crítica")
+                    lRetVal = CR77Lib.oErr.CR_Msg(264, MsgBoxStyle.Critical, "Crítica")
 
                     Exit Sub
                 End If
@@ -370,7 +370,7 @@ TrataErro:
 
                     ' Validation has to pass before CLng and CInt convert the text further down.
                     If Not oLib.CR_fValidaMatricula(Me.txMatricula.Text) Then
-                        lRetVal = CR77Lib.oErr.CR_Msg(466, 16, "Crítica")
+                        lRetVal = CR77Lib.oErr.CR_Msg(466, MsgBoxStyle.Critical, "Crítica")
 
                         Exit Sub
                     End If
@@ -381,7 +381,7 @@ TrataErro:
                     lResp = oModObj.CR_fGetMatrOuPessoa(I_EmprSelec, CShort(If(CR77Lib.P_InsNumMatr <> 1, NvNroFilial, 0)) _
                                                         , NvCodAgrupMatr, 0, CLng(Me.txMatricula.Text), 5, 1)
                     If lResp = CDbl(Me.txMatricula.Text) Then
-                        Call CR77Lib.oErr.CR_Msg(15, 16, "Inclusão")
+                        Call CR77Lib.oErr.CR_Msg(15, MsgBoxStyle.Critical, "Inclusão")
                         Me.txMatricula.SetFocus()
 
                         Exit Sub
@@ -459,7 +459,7 @@ TrataErro:
 
                         Case -1 ' não houve seleção de pessoa
                         Case 1 ' a matrícula existe para um outro tipo de pessoa no agrupamento de matricula e há controle de matrícula para a empresa
-                            Call CR77Lib.oErr.CR_Msg(686, 16, "Inclusão")
+                            Call CR77Lib.oErr.CR_Msg(686, MsgBoxStyle.Critical, "Inclusão")
                         Case Else
                             If NvMatrAutomatica Then
                                 ' The generated number is written back so that the confirmation
@@ -481,7 +481,7 @@ TrataErro:
                                 sCodEmp = Trim(oModObj.CR_fGetParamGlobal(1001))
 
                                 If sCodEmp = "" Then
-                                    lRetVal = CR77Lib.oErr.CR_Msg(968, 16, "Crítica")
+                                    lRetVal = CR77Lib.oErr.CR_Msg(968, MsgBoxStyle.Critical, "Crítica")
                                     Call CRTBAR1.CR_SetBarra("00022")
 
                                     GoTo Sai
@@ -552,7 +552,7 @@ Sai:
         Exit Sub
 
 Trata_Erro:
-        lRetVal = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        lRetVal = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
         Resume Sai
     End Sub
 
@@ -574,10 +574,10 @@ Trata_Erro:
             ' Clearing NvTipoPessoa after message 600 makes saving stop with message 264 until a
             ' matching type is chosen.
             If Me.mPessoaFisica And NvPesFisJur <> 1 Then
-                CR77Lib.oErr.CR_Msg(600, 16, "Crítica")
+                CR77Lib.oErr.CR_Msg(600, MsgBoxStyle.Critical, "Crítica")
                 NvTipoPessoa = ""
             ElseIf Me.mCadastroNormal And NvPesFisCadastro <> 1 Then
-                CR77Lib.oErr.CR_Msg(600, 16, "Crítica")
+                CR77Lib.oErr.CR_Msg(600, MsgBoxStyle.Critical, "Crítica")
                 NvTipoPessoa = ""
             End If
 
@@ -704,7 +704,7 @@ Trata_Erro:
 TrataErro:
         Screen6.MousePointer = MousePointerConstants.vbDefault
         Dim lRetVal As Short
-        lRetVal = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga da Tela", 0)
+        lRetVal = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Carga da Tela", 0)
         Unload6(Me)
     End Sub
 
@@ -968,7 +968,7 @@ Sai:
 
 TrataErro:
         Dim iRet As Short
-        iRet = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição", 0)
+        iRet = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Exibição", 0)
         CR_Exibe = False
         Resume Sai
 

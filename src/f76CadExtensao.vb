@@ -392,7 +392,7 @@ TrataErro:
                     ' A blank or spaces-only text is rejected. Otherwise the text is kept
                     ' untrimmed.
                     If Trim(txCadeia.Text) = "" Then
-                        iRetorno = CR77Lib.oErr.CR_Msg(24, 16, "Crítica")
+                        iRetorno = CR77Lib.oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                         txCadeia.SetFocus()
                         Exit Sub
                     Else
@@ -404,7 +404,7 @@ TrataErro:
                     ' FormattedText includes the "##/##/####" literals, so IsDate6 sees a full
                     ' date string.
                     If Not IsDate6(txeData.FormattedText) Then
-                        iRetorno = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                        iRetorno = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                         txeData.SetFocus()
                         Exit Sub
                     Else
@@ -417,7 +417,7 @@ TrataErro:
                     ' iDecimais. This relies on EDITA having set the combo to 2 or 3.
                     If iSubTipoCampo = 2 Then
                         If Not IsNumeric6(txInteiro.Text) Then
-                            iRetorno = CR77Lib.oErr.CR_Msg(24, 16, "Crítica")
+                            iRetorno = CR77Lib.oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                             txInteiro.SetFocus()
                             Exit Sub
                         Else
@@ -429,7 +429,7 @@ TrataErro:
                         End If
                     ElseIf iSubTipoCampo = 3 Then
                         If Not IsNumeric6(txNumero.Text) Then
-                            iRetorno = CR77Lib.oErr.CR_Msg(24, 16, "Crítica")
+                            iRetorno = CR77Lib.oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                             txNumero.SetFocus()
                             Exit Sub
                         Else

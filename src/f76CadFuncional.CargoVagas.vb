@@ -75,7 +75,7 @@ Partial Friend Class f76CadFuncional
                                 sCodSindicato = .CodSindicato
                                 .CarregaNiveis(cbNiveis, sCodClasse)
                                 If .Retorno = 1 Then
-                                    CR77Lib.oErr.CR_ExibeErros(253, "", 16, "Crítica", 1)
+                                    CR77Lib.oErr.CR_ExibeErros(253, "", MsgBoxStyle.Critical, "Crítica", 1)
                                 ElseIf .Retorno = 0 Then
                                     ' While lfLoading is True, handlers that check it ignore this
                                     ' programmatic selection.
@@ -118,14 +118,14 @@ L1:
         Exit Sub
 L2:
         ' After the error is shown, execution resumes at L1 so the cursor is always reset.
-        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Busca Dados do Cargo", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Busca Dados do Cargo", 0)
         Resume L1
     End Sub
     Private Sub sSetaFoco(ByVal pGrupo As Short, ByVal pCampo As Short, Optional ByVal pNMsg As Short = 0)
         ' Tab or focus changes that fail, such as on a hidden control, are ignored.
         On Error Resume Next
 
-        If pNMsg > 0 Then CR77Lib.oErr.CR_Msg(pNMsg, 16, "Crítica")
+        If pNMsg > 0 Then CR77Lib.oErr.CR_Msg(pNMsg, MsgBoxStyle.Critical, "Crítica")
         If pGrupo = 0 Then
             ' The first matching branch wins. Fields 5, 6, 9 and 12 go to tab 1 even though the
             ' later range tests would place them elsewhere.

@@ -209,7 +209,7 @@ L1:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 L2:
-        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Exibição dos Dados Funcionais", 0)
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Exibição dos Dados Funcionais", 0)
         Resume L1
     End Sub
 
@@ -412,7 +412,7 @@ L1:
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 L2:
-        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Busca Lote de Informações", 0)
+        oErr.CR_ExibeErros(Err.Number, Err.Description, vbCritical, "Busca Lote de Informações", 0)
         Resume L1
     End Sub
 

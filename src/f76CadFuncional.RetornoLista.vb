@@ -134,7 +134,7 @@ Partial Class f76CadFuncional
                 End If
                 '/*----------------------------------------------------------*
                 If CR_GetAcessoLotacao(HSIS.CodEmpresa, iFilLotac, PL1.Retorno1, oModObj.CR_TipoRestricao) = False Then
-                    Call oErr.CR_Msg(559, 16, "Crítica")
+                    Call oErr.CR_Msg(559, MsgBoxStyle.Critical, "Crítica")
                     Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                     Exit Sub
                 End If
@@ -319,7 +319,7 @@ Partial Class f76CadFuncional
                 If mCadastroNormal Then
                     If P_tbsParGbl4 = 1 Then ' Obrigatoriedade Sindicato
                         If Trim(txCampo(10).Text) = "" Then
-                            Call oErr.CR_Msg(346, 16, "Código do Sindicato")
+                            Call oErr.CR_Msg(346, MsgBoxStyle.Critical, "Código do Sindicato")
                             Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                             Exit Sub
                         End If
@@ -327,7 +327,7 @@ Partial Class f76CadFuncional
                 End If
                 If HSIS.CustomID = "CST0003" Then
                     If oModObj.CR_f76GetBenefGeralVincCargo(P_EmpBenef, P_EmpCargo, PL1.Retorno1, mCodPessoa) = False Then
-                        Call oErr.CR_Msg(571, 16, "Crítica")
+                        Call oErr.CR_Msg(571, MsgBoxStyle.Critical, "Crítica")
                         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
                         Exit Sub
                     End If

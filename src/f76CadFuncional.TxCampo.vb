@@ -35,7 +35,7 @@ Partial Friend Class f76CadFuncional
                         ' An empty description means the code was not found. Focus stays on the
                         ' field, and no label or derived field is updated.
                         If sDescricao = "" Then
-                            oErr.CR_Msg(24, 16, "Crítica")
+                            oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                             txCampo(Index).SetFocus()
                             Return
                         End If
@@ -576,7 +576,7 @@ Partial Friend Class f76CadFuncional
                     ' a message. On a bad check digit the value is kept and focus returns to it.
                     If Len6(lsCPF) = 11 Then
                         If Not oLib.CR_fCalcDgCPF(lsCPF) Then
-                            oErr.CR_Msg(275, 64, "Crítica")
+                            oErr.CR_Msg(275, MsgBoxStyle.Information, "Crítica")
                             txeCampo(Index).SetFocus()
                         End If
                     End If

@@ -156,11 +156,11 @@ Friend Class f76EDFichaHeader
                 sHabilitaEdicao()
             Case "SALVA"
                 If Trim(txCodigo.Text) = "" Then
-                    Call oErr.CR_Msg(13, 16, "Crítica")
+                    Call oErr.CR_Msg(13, MsgBoxStyle.Critical, "Crítica")
                     Exit Sub
                 End If
                 If Trim(txDenominacao.Text) = "" Then
-                    Call oErr.CR_Msg(14, 16, "Crítica")
+                    Call oErr.CR_Msg(14, MsgBoxStyle.Critical, "Crítica")
                     Exit Sub
                 End If
                 With oFicha
@@ -169,7 +169,7 @@ Friend Class f76EDFichaHeader
                     .BuscaChave()
                     .Salva(IIf(lfModoEdicao = 1, 1, 2))
                     If .Retorno <> 0 Then
-                        Call oErr.CR_Msg(.Retorno, 16, "Gravação")
+                        Call oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Gravação")
                         Exit Sub
                     End If
                 End With
@@ -217,7 +217,7 @@ Friend Class f76EDFichaHeader
         End Select
         Exit Sub
 TrataErro:
-        Call oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        Call oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
     End Sub
 
     Private Function fPosicao(ByVal pCodQuestao As Short) As Short

@@ -76,19 +76,19 @@ L1:
 		
 		sSubRelatorio = ""
 		If Trim(txCodFicha.Text) = "" Then
-			oErr.CR_Msg(24, 16, "Crítica")
+			oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
 			cmdPLst(1).SetFocus()
 			Exit Sub 'Não foi Informada a Ficha de Entrevista
 		End If
 		
 		If Not VB6Methods.IsDate6(txeDtInicio.Text) Then
-			oErr.CR_Msg(22, 64, "Crítica")
+			oErr.CR_Msg(22, MsgBoxStyle.Information, "Crítica")
 			txeDtInicio.SetFocus()
 			Exit Sub
 		End If
 		
 		If Not VB6Methods.IsDate6(txeDtFim.Text) Then
-			oErr.CR_Msg(22, 64, "Crítica")
+			oErr.CR_Msg(22, MsgBoxStyle.Information, "Crítica")
 			txeDtFim.SetFocus()
 			Exit Sub
 		End If
@@ -121,7 +121,7 @@ L1:
 		
 		' On failure, the report's own error code and message are shown.
 		If Not Report1.Action(1) Then
-			f = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+			f = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
 		End If
 		
 		Call oAudit.CR_Registra("Imprime Tabulação de Resultados")
@@ -130,7 +130,7 @@ L0:
 		Exit Sub
 		
 L1: 
-		f = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Impressão", 0)
+		f = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Impressão", 0)
 		Resume L0
 		
 	End Sub
@@ -183,7 +183,7 @@ L1:
 	Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
 		Dim f As Short
 		
-		f = oErr.CR_ExibeErros(CodErro, Descricao, 16, "Seleção de Matrícula", Tipo)
+		f = oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, "Seleção de Matrícula", Tipo)
 	End Sub
 	
 	Private Sub cmdTabula_Click() Handles cmdTabula.Click
@@ -217,7 +217,7 @@ L1:
 		On Error GoTo L0
 		
 		If Trim(txCodFicha.Text) = "" Then
-			oErr.CR_Msg(24, 16, "Crítica")
+			oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
 			cmdPLst(1).SetFocus()
 			Exit Sub 'Não foi Informada a Ficha de Entrevista
 		End If
@@ -238,7 +238,7 @@ L1:
 		
 		If P_pslCodPessoa = 0 Then
 			If indice_tpp = 0 Then
-				oErr.CR_Msg(264, 16, "Crítica")
+				oErr.CR_Msg(264, MsgBoxStyle.Critical, "Crítica")
 				Exit Sub
 			End If
 		End If
@@ -408,7 +408,7 @@ L1:
 			' skipped without a message.
 			If iFicha < 1 Then
 				If ExibeTab = 1 Then
-					oErr.CR_Msg(493, 16, "Tabulação") 'A Ficha não possui questões
+					oErr.CR_Msg(493, MsgBoxStyle.Critical, "Tabulação") 'A Ficha não possui questões
 				End If
 			Else
 				
@@ -755,7 +755,7 @@ L0:
 		
 L1: 
 		Dim iFuncao As Short
-		iFuncao = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+		iFuncao = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
 		Resume L0
 		
 	End Sub

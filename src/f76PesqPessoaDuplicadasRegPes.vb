@@ -85,7 +85,7 @@ SaidaSub:
 		
 TrataErro: 
 		
-		Call oErr.CR_ExibeErros(VB.Err.Number, VB.Err.Description, 16, "Verificação", 0)
+		Call oErr.CR_ExibeErros(VB.Err.Number, VB.Err.Description, MsgBoxStyle.Critical, "Verificação", 0)
 		Resume SaidaSub
 		
 TrataSaida: 
@@ -287,7 +287,7 @@ SaidaSub:
 		Exit Sub
 		
 TrataErro: 
-		Call oErr.CR_ExibeErros(VB.Err.Number, VB.Err.Description, 16, "Exibição da Tela", 0)
+		Call oErr.CR_ExibeErros(VB.Err.Number, VB.Err.Description, MsgBoxStyle.Critical, "Exibição da Tela", 0)
 		Resume SaidaSub
 	End Sub
 	
@@ -336,7 +336,7 @@ TrataErro:
 		' Several checked rows only raise a warning here. The single-selection rule is enforced in
 		' cmdContinuaCadAnt_Click.
 		If Cnt > 1 Then
-			oErr.CR_Msg(272, 16, "Crítica")
+			oErr.CR_Msg(272, MsgBoxStyle.Critical, "Crítica")
 		End If
 		
 	End Sub
@@ -356,7 +356,7 @@ TrataErro:
 		
 		' Exactly one row must be checked before its data can be reused.
 		If Cnt = 0 Then
-			oErr.CR_Msg(190, 16, "Crítica")
+			oErr.CR_Msg(190, MsgBoxStyle.Critical, "Crítica")
 			Exit Sub
 		Else
 			If Cnt > 1 Then
@@ -379,7 +379,7 @@ TrataErro:
         Next
 
         If cntAuxCadAnt = 0 Then
-            oErr.CR_Msg(190, 16, "Crítica")
+            oErr.CR_Msg(190, MsgBoxStyle.Critical, "Crítica")
             Exit Sub
         End If
 

@@ -111,7 +111,7 @@ Partial Friend Class f76ProcSelCadastroNew
                             .Salva(1)
                             If .Retorno <> 0 Then
                                 If .Retorno > 2 Then
-                                    Call oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                                    Call oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Inclusão")
                                 End If
                                 iModoEdicao = 0
                                 CRTBAR1.CR_ClicaBotao(crTBCancela)
@@ -168,19 +168,19 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
                 '---- Verifica os Campos Obrigatórios
                 If txCdProcesso.Text = "" Then
-                    Call oErr.CR_Msg(13, 16, "Crítica")
+                    Call oErr.CR_Msg(13, MsgBoxStyle.Critical, "Crítica")
                     txCdProcesso.SetFocus()
                     Exit Sub
                 End If
 
                 If txNomeProcesso.Text = "" Then
-                    Call oErr.CR_Msg(14, 16, "Crítica")
+                    Call oErr.CR_Msg(14, MsgBoxStyle.Critical, "Crítica")
                     txNomeProcesso.SetFocus()
                     Exit Sub
                 End If
 
                 If Not VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
-                    Call oErr.CR_Msg(22, 16, "Crítica")
+                    Call oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                     txeDataInicio.SetFocus()
                     Exit Sub
                 End If
@@ -192,7 +192,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txDiasLimite.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     txDiasLimite.SetFocus()
                     Exit Sub
                 End If
@@ -201,7 +201,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 ' holds some text.
                 If Trim(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataLimite)) <> "" Then
                     If Not VB6Methods.IsDate6(txeDataLimite.FormattedText) Then
-                        Call oErr.CR_Msg(22, 16, "Crítica")
+                        Call oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                         txeDataLimite.SetFocus()
                         Exit Sub
                     End If
@@ -209,7 +209,7 @@ Partial Friend Class f76ProcSelCadastroNew
 
                 If Trim(CRLib80.CRBiblioteca.GetTextBoxValue(txeDataFim)) <> "" Then
                     If Not VB6Methods.IsDate6(txeDataFim.FormattedText) Then
-                        Call oErr.CR_Msg(22, 16, "Crítica")
+                        Call oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                         txeDataFim.SetFocus()
                         Exit Sub
                     End If
@@ -261,7 +261,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txTotalVagas.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     txTotalVagas.SetFocus()
                     Exit Sub
                 End If
@@ -270,19 +270,19 @@ Partial Friend Class f76ProcSelCadastroNew
                 ' picker buttons because these codes come from lookups.
                 If HSIS.CustomID = "CST0049" Then
                     If cbFilial.Text = "" Then
-                        Call oErr.CR_Msg(24, 16, "Crítica")
+                        Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                         cbFilial.SetFocus()
                         Exit Sub
                     End If
 
                     If Trim(txCodLotacao.Text) = "" Then
-                        Call oErr.CR_Msg(24, 16, "Crítica")
+                        Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                         cmdPlst(0).SetFocus()
                         Exit Sub
                     End If
 
                     If Trim(txCodCargo.Text) = "" Then
-                        Call oErr.CR_Msg(24, 16, "Crítica")
+                        Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                         cmdPlst(3).SetFocus()
                         Exit Sub
                     End If
@@ -299,7 +299,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 ' An empty salary becomes 0 so that CDbl below always receives a number.
                 If txSalario.Text <> "" Then
                     If Not VB6Methods.IsNumeric6(txSalario.Text) Then
-                        Call oErr.CR_Msg(24, 16, "Crítica")
+                        Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                         SSTab1.Tab = 1
                         txSalario.SetFocus()
                         Exit Sub
@@ -313,7 +313,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txVagasAdmitidas.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 2
                     txVagasAdmitidas.SetFocus()
                     Exit Sub
@@ -324,7 +324,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txCandProcesso.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 2
                     txCandProcesso.SetFocus()
                     Exit Sub
@@ -335,7 +335,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txQtdeDisponivel.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 2
                     txQtdeDisponivel.SetFocus()
                     Exit Sub
@@ -346,7 +346,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txCandPreAdm.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 2
                     txCandPreAdm.SetFocus()
                     Exit Sub
@@ -357,7 +357,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
 
                 If Not VB6Methods.IsNumeric6(txVagasDispCPreAdm.Text) Then
-                    Call oErr.CR_Msg(24, 16, "Crítica")
+                    Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 2
                     txVagasDispCPreAdm.SetFocus()
                     Exit Sub
@@ -454,7 +454,7 @@ Partial Friend Class f76ProcSelCadastroNew
 
                     ' Return codes 1 and 2 show no message here and leave the form in edit mode.
                     ElseIf .Retorno > 2 Then
-                        Call oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                        Call oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Inclusão")
                     End If
                 End With
             Case "CANCELA"
@@ -514,7 +514,7 @@ Partial Friend Class f76ProcSelCadastroNew
                     ' Action(1) returns False on failure. The report manager's own error code and
                     ' message are shown.
                     If Report1.Action(1) = False Then
-                        Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                        Call CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                     End If
 
                 End If
@@ -527,7 +527,7 @@ L8:
         MousePointer = VBRUN.MousePointerConstants.vbDefault
         Exit Sub
 L9:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
         Resume L8
         Resume
 

@@ -217,12 +217,12 @@ Partial Friend Class f77CadBasico
         ' other length always stops.
         If Trim(CR77Lib.oModObj.GetTextBoxValue(txePIS)) <> "" And HSIS.CustomID = "CST0002" Then
             If Len6(Trim(CR77Lib.oModObj.GetTextBoxValue(txePIS))) <> 11 Then
-                Ind = CR77Lib.oErr.CR_Msg(277, 16, "Crítica")
+                Ind = CR77Lib.oErr.CR_Msg(277, MsgBoxStyle.Critical, "Crítica")
                 txePIS.SetFocus()
                 Exit Sub
             End If
             If Not CR77Lib.oLib.CR_fCalcDgPIS(CR77Lib.oModObj.GetTextBoxValue(txePIS)) Then
-                Ind = CR77Lib.oErr.CR_Msg(277, 16, "Crítica")
+                Ind = CR77Lib.oErr.CR_Msg(277, MsgBoxStyle.Critical, "Crítica")
                 txePIS.SetFocus()
                 Exit Sub
             End If
@@ -234,7 +234,7 @@ Partial Friend Class f77CadBasico
                 End If
             End If
         ElseIf Trim(CR77Lib.oModObj.GetTextBoxValue(txePIS)) <> "" Then
-            Ind = CR77Lib.oErr.CR_Msg(277, 16, "Crítica")
+            Ind = CR77Lib.oErr.CR_Msg(277, MsgBoxStyle.Critical, "Crítica")
             txePIS.SetFocus()
             Exit Sub
         End If
@@ -243,13 +243,13 @@ Partial Friend Class f77CadBasico
         If Trim(CR77Lib.oModObj.GetTextBoxValue(txeCPF)) <> "" Then
             ' CST0002 also rejects the CPF when fPisInvalido returns True for it.
             If HSIS.CustomID = "CST0002" And fPisInvalido(Trim(CR77Lib.oModObj.GetTextBoxValue(txeCPF))) Then
-                Ind = CR77Lib.oErr.CR_Msg(275, 16, "Crítica")
+                Ind = CR77Lib.oErr.CR_Msg(275, MsgBoxStyle.Critical, "Crítica")
                 txeCPF.SetFocus()
                 Exit Sub
             End If
             If Not CR77Lib.oLib.CR_fCalcDgCPF(CR77Lib.oModObj.GetTextBoxValue(txeCPF)) Then
                 If HSIS.CustomID = "CST0042" Or HSIS.CustomID = "CST0004" Or HSIS.CustomID = "CST0002" Then
-                    Ind = CR77Lib.oErr.CR_Msg(275, 16, "Crítica")
+                    Ind = CR77Lib.oErr.CR_Msg(275, MsgBoxStyle.Critical, "Crítica")
                     txeCPF.SetFocus()
                     Exit Sub
                 Else
@@ -350,7 +350,7 @@ Partial Friend Class f77CadBasico
         If chkAutomatica.Value = 0 Then
 
             If Not CR77Lib.oLib.CR_fValidaMatricula(txMatric.Text) Then
-                Ind = CR77Lib.oErr.CR_Msg(466, 16, "Inclusão")
+                Ind = CR77Lib.oErr.CR_Msg(466, MsgBoxStyle.Critical, "Inclusão")
                 txMatric.SetFocus()
                 Exit Sub
             End If
@@ -370,14 +370,14 @@ Partial Friend Class f77CadBasico
             ' A duplicate is detected when the lookup returns exactly the number typed in
             ' txMatric.
             If CR77Lib.oModObj.CR_fGetMatrOuPessoa(HSIS.CodEmpresa, If(CR77Lib.P_InsNumMatr = 1, 0, cbFilial.ItemData(cbFilial.ListIndex)), sCodAgrupMatr, iCandidato, CLng(txMatric.Text), 5, 1) = txMatric.Text Then
-                Ind = CR77Lib.oErr.CR_Msg(15, 16, "Inclusão")
+                Ind = CR77Lib.oErr.CR_Msg(15, MsgBoxStyle.Critical, "Inclusão")
                 txMatric.SetFocus()
                 Exit Sub
             End If
         End If
 
         If Trim(txNome.Text) = "" Then
-            Ind = CR77Lib.oErr.CR_Msg(14, 16, "Crítica")
+            Ind = CR77Lib.oErr.CR_Msg(14, MsgBoxStyle.Critical, "Crítica")
             txNome.SetFocus()
             Exit Sub
         End If
@@ -467,7 +467,7 @@ Partial Friend Class f77CadBasico
             sListaNegra = Trim(CR77Lib.oModObj.CR_fGetParamGlobal(1001))
             ' An empty parameter 1001 is reported and the form is closed through the exit button.
             If sListaNegra = "" Then
-                Ind = CR77Lib.oErr.CR_Msg(968, 16, "Crítica")
+                Ind = CR77Lib.oErr.CR_Msg(968, MsgBoxStyle.Critical, "Crítica")
                 CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSair)
                 Exit Sub
             Else
@@ -497,7 +497,7 @@ Inclui_Sai:
 ' Any runtime error in this routine is reported under the title "Inicialização de Inclusão" and
 ' leaves through Inclui_Sai.
 Inclui_Erro:
-        Ind = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Inicialização de Inclusão", 0)
+        Ind = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Inicialização de Inclusão", 0)
         Resume Inclui_Sai
 
     End Sub

@@ -97,7 +97,7 @@ Partial Friend Class f77CadBasico
 
     Private Sub CRMATR2_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR2.Erro
         Dim iRC As Short
-        iRC = oErr.CR_ExibeErros(CodErro, Descricao, 16, Onde, Tipo)
+        iRC = oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, Onde, Tipo)
     End Sub
 
     Private Sub CRMATR2_Resposta(ByVal Status As Boolean) Handles CRMATR2.Resposta
@@ -117,7 +117,7 @@ Partial Friend Class f77CadBasico
 
         Dim iRC As Short
 
-        iRC = oErr.CR_ExibeErros(CodErro, Descricao, 16, OndeOcorreu, Tipo)
+        iRC = oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, OndeOcorreu, Tipo)
 
     End Sub
 
@@ -163,7 +163,7 @@ Trata_Erro:
 
         Dim iRC As Short
 
-        iRC = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Seleção Tipo Pessoa", 0)
+        iRC = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Seleção Tipo Pessoa", 0)
 
         ' Resuming at Sair restores the mouse pointer after an error.
         Resume Sair
@@ -176,9 +176,9 @@ Trata_Erro:
         Me.Top = 45
         Me.Left = 45
         lsUsrPrivInd = S_ZenbeTra.P_colUsrPrivInd
-        If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(30, 16, "Crítica")
-        If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CeiMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(31, 16, "Crítica")
-        If CR77Lib.oModObj.CR_fGetMascEdicao(6, "global", CpfMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(32, 16, "Crítica")
+        If CR77Lib.oModObj.CR_fGetMascEdicao(4, "global", CgcMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(30, MsgBoxStyle.Critical, "Crítica")
+        If CR77Lib.oModObj.CR_fGetMascEdicao(5, "global", CeiMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(31, MsgBoxStyle.Critical, "Crítica")
+        If CR77Lib.oModObj.CR_fGetMascEdicao(6, "global", CpfMask, sFormat) > 0 Then CR77Lib.oErr.CR_Msg(32, MsgBoxStyle.Critical, "Crítica")
         CRTBAR1.CR_MostraTitulo(HSIS.MostraTituloTBar)
         CRTBAR1.CR_SetBarra("1002202")
         SSTab1.Enabled = False
@@ -246,7 +246,7 @@ Trata_Erro:
         End Select
         Exit Sub
 Trata_Erro:
-        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
     End Sub
 
     ''' <summary>
@@ -406,7 +406,7 @@ Trata_Erro:
         fSalvaTela = True
         Exit Function
 Trata_Erro:
-        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Gravação", 0)
+        CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Gravação", 0)
     End Function
 
     Private Sub Form_Activate() Handles Me.Activate
@@ -443,7 +443,7 @@ Trata_Erro:
         ' In edit mode 1, a generated registration number blocks closing altogether.
         If iModoEdicao = 1 Then
             If fMatriculaGerada Then
-                iRC = oErr.CR_Msg(202, 64, "Crítica")
+                iRC = oErr.CR_Msg(202, MsgBoxStyle.Information, "Crítica")
                 Cancel = -1
                 Exit Sub
             End If
@@ -464,7 +464,7 @@ Trata_Erro:
             CadFunc.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 CadFunc.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(CadFunc)
@@ -475,7 +475,7 @@ Trata_Erro:
             CadExt.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 CadExt.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(CadExt)
@@ -487,7 +487,7 @@ Trata_Erro:
             CObj(CadDoc).CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 CadDoc.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(CadDoc)
@@ -499,7 +499,7 @@ Trata_Erro:
             F77CadFoto.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 F77CadFoto.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(F77CadFoto)
@@ -511,7 +511,7 @@ Trata_Erro:
             f76CadCandidatoNew.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 f76CadCandidatoNew.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(f76CadCandidatoNew)
@@ -522,7 +522,7 @@ Trata_Erro:
             f76CadDependEdita.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 f76CadDependEdita.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(f76CadDependEdita)
@@ -533,7 +533,7 @@ Trata_Erro:
             CadAdmis.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 CadAdmis.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(CadAdmis)
@@ -545,7 +545,7 @@ Trata_Erro:
             CadPrefer.CR_Unload(fSaiu)
             If Not fSaiu Then
                 Cancel = -1
-                iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+                iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
                 CadPrefer.ZOrder(0)
             Else
                 VBLibrary.VB6Methods.Unload6(CadPrefer)
@@ -555,7 +555,7 @@ Trata_Erro:
         If I_CurriculoAberto Then
 
             Cancel = -1
-            iRC = oErr.CR_ExibeErros(687, "", 16, "Aviso", 1)
+            iRC = oErr.CR_ExibeErros(687, "", MsgBoxStyle.Critical, "Aviso", 1)
             f77CurriculoNovo.ZOrder(0)
 
         Else
@@ -698,7 +698,7 @@ Trata_Erro:
         ' An active Save button means the screen has unsaved edits. Approval is refused and both
         ' options are cleared, so no choice appears selected.
         If CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crBtnSave) Then
-            iRC = oErr.CR_Msg(202, 16, "Crítica")
+            iRC = oErr.CR_Msg(202, MsgBoxStyle.Critical, "Crítica")
             opAprovacao(0).Value = False
             opAprovacao(1).Value = False
             Exit Sub

@@ -166,7 +166,7 @@ Partial Friend Class f77CadBasico
         On Error Resume Next
 
         If pNMsg > 0 Then
-            CR77Lib.oErr.CR_Msg(pNMsg, 16, "Crítica")
+            CR77Lib.oErr.CR_Msg(pNMsg, MsgBoxStyle.Critical, "Crítica")
         End If
 
         ' For txCampo, 43 to 47 and 90 go to tab 5, and 58 to 63 go to tab 3. Every index not

@@ -136,7 +136,7 @@ Partial Friend Class f77CadBasico
                             .Salva(1)
                         End If
                         If .Retorno > 2 Then
-                            Call oErr.CR_Msg(.Retorno, 16, "Salva")
+                            Call oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Salva")
                         ElseIf .Retorno = 0 Then
                             cmdExcApar.Enabled = False
                             sExibeApar()
@@ -279,7 +279,7 @@ Partial Friend Class f77CadBasico
 					' An empty description means the code was not found. Focus returns to the
 					' field and the label stays blank.
 					If sDescr = "" Then
-						Call oErr.CR_Msg(24, 16, "Crítica")
+						Call oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
 						txCampo(Index).SetFocus()
 					Else
 						Select Case Index
@@ -352,22 +352,22 @@ Partial Friend Class f77CadBasico
                     Ret = oModObj.GetTextBoxValue(txeCampo(Index))
                     If Len(Ret) = 11 Then
                         If CR77Lib.oLib.CR_fCalcDgCPF(Ret) = False Then
-                            Call oErr.CR_Msg(275, 64, "Crítica")
+                            Call oErr.CR_Msg(275, MsgBoxStyle.Information, "Crítica")
                             txeCampo(Index).SetFocus()
                         End If
                     Else
-                        Call oErr.CR_Msg(275, 64, "Crítica")
+                        Call oErr.CR_Msg(275, MsgBoxStyle.Information, "Crítica")
                         txeCampo(Index).SetFocus()
                     End If
                 Case 12
                     Ret = oModObj.GetTextBoxValue(txeCampo(12))
                     If Len(Ret) = 11 Then
                         If CR77Lib.oLib.CR_fCalcDgPIS(Ret) = False Then
-                            Call oErr.CR_Msg(277, 16, "Crítica")
+                            Call oErr.CR_Msg(277, MsgBoxStyle.Critical, "Crítica")
                             txeCampo(12).SetFocus()
                         End If
                     Else
-                        Call oErr.CR_Msg(277, 16, "Crítica")
+                        Call oErr.CR_Msg(277, MsgBoxStyle.Critical, "Crítica")
                         txeCampo(12).SetFocus()
                     End If
                 Case 6

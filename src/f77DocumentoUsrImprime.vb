@@ -150,7 +150,7 @@ Trata_FimCRaRE:
         Exit Sub
 
 Trata_Erro:
-        I = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Carga Rel. Especiais", 0)
+        I = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Carga Rel. Especiais", 0)
         Resume Trata_FimCRaRE
     End Sub
 
@@ -529,7 +529,7 @@ Trata_Erro:
         On Error GoTo L_CRErro
 
         If Me.txCodAssunto.Text = "" Then
-            oErr.CR_Msg(24, 16, "Crítica")
+            oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
             Me.cmdPlist(0).SetFocus()
             Exit Sub
         End If
@@ -578,7 +578,7 @@ Trata_Erro:
         rDetUsu = CR77LibLogin.HSIS.BDConexao.Execute(SqlPrinc)
 
         If rDetUsu.EOF Then
-            oErr.CR_Msg(289, 16, "Crítica")
+            oErr.CR_Msg(289, MsgBoxStyle.Critical, "Crítica")
             rDetUsu.Close()
             Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub
@@ -663,9 +663,9 @@ ReexecRel:
                             If Not Report1.Exporta(False) Then
                                 Select Case Report1.CodErro
                                     Case 20504
-                                        oErr.CR_Msg(218, 16, "Impressão")
+                                        oErr.CR_Msg(218, MsgBoxStyle.Critical, "Impressão")
                                     Case 20506
-                                        oErr.CR_Msg(216, 16, "Impressão")
+                                        oErr.CR_Msg(216, MsgBoxStyle.Critical, "Impressão")
                                     Case 20510
                                         If J1 = 0 Then
                                             For iFormula = 0 To 14
@@ -674,10 +674,10 @@ ReexecRel:
                                             J1 = 1
                                             GoTo ReexecRel
                                         Else
-                                            oErr.CR_Msg(217, 64, "Impressão")
+                                            oErr.CR_Msg(217, MsgBoxStyle.Information, "Impressão")
                                         End If
                                     Case Else
-                                        J = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                                        J = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                                 End Select
                             End If
                         End If
@@ -688,7 +688,7 @@ ReexecRel:
                 VBLibrary.VB6Methods.DoEvents6()
             Loop
             If Found = False Then
-                oErr.CR_Msg(394, 16, "Crítica")
+                oErr.CR_Msg(394, MsgBoxStyle.Critical, "Crítica")
             End If
         Loop While My.Forms.fEmissDocum.opAbrang(4).Value = True And chkOrdemOriginal.Value = 1
         rDetUsu.Close()
@@ -726,7 +726,7 @@ ExecAposErro:
         On Error GoTo L_CRErro
 
         If Me.txCodAssunto.Text = "" Then
-            oErr.CR_Msg(24, 16, "Crítica")
+            oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
             Me.cmdPlist(0).SetFocus()
             Exit Sub
         End If
@@ -796,9 +796,9 @@ ExecAposErro:
                 If Not Report1.Action(J) Then
                     Select Case Report1.CodErro
                         Case 20504
-                            oErr.CR_Msg(218, 16, "Impressão")
+                            oErr.CR_Msg(218, MsgBoxStyle.Critical, "Impressão")
                         Case 20506
-                            oErr.CR_Msg(216, 16, "Impressão")
+                            oErr.CR_Msg(216, MsgBoxStyle.Critical, "Impressão")
                         Case 20510
                             If J1 = 0 Then
                                 For iFormula = 0 To 14
@@ -807,16 +807,16 @@ ExecAposErro:
                                 J1 = 1
                                 GoTo ExecAposErro
                             Else
-                                oErr.CR_Msg(217, 64, "Impressão")
+                                oErr.CR_Msg(217, MsgBoxStyle.Information, "Impressão")
                             End If
                         Case Else
-                            J1 = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                            J1 = oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                     End Select
                 End If
             End If
         Next I
         If Found = False Then
-            oErr.CR_Msg(394, 16, "Crítica")
+            oErr.CR_Msg(394, MsgBoxStyle.Critical, "Crítica")
         End If
 
         Me.MousePointer = VBRUN.MousePointerConstants.vbDefault
@@ -875,7 +875,7 @@ L_CRErro:
         Exit Sub
 
 Trata_Erro:
-        I = oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        I = oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
     End Sub
 	
 	Private Sub Form_Load() Handles MyBase.Load

@@ -88,7 +88,7 @@ Partial Friend Class f77LoteInfoAdm
 				' Lots can only be picked when the child screen's Modo is 0; otherwise message 202
 				' is shown and the list is not opened.
 				If S_ZenbeTra.S_Filhacad(1).Modo <> 0 Then
-					Call CR77Lib.oErr.CR_Msg(202, 64, "Crítica")
+					Call CR77Lib.oErr.CR_Msg(202, MsgBoxStyle.Information, "Crítica")
 					MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 					Exit Sub
 				End If
@@ -290,11 +290,11 @@ Partial Friend Class f77LoteInfoAdm
 			Return
 		End If
 		If Trim(txCodBenef.Text) = "" Then
-			Call CR77Lib.oErr.CR_Msg(475, 16, "Crítica")
+			Call CR77Lib.oErr.CR_Msg(475, MsgBoxStyle.Critical, "Crítica")
 			cmdPlist(30).SetFocus()
 		Else
 			If Trim(txCodPlano.Text) = "" Then
-				Call CR77Lib.oErr.CR_Msg(476, 16, "Crítica")
+				Call CR77Lib.oErr.CR_Msg(476, MsgBoxStyle.Critical, "Crítica")
 				cmdPlist(31).SetFocus()
 			Else
 				' Benefits "001" and "015" need a Local Repasse. The comparison uses the exact
@@ -378,7 +378,7 @@ Partial Friend Class f77LoteInfoAdm
 		Dim eventArgs As Short
 		If CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, CRSegMgr80.crEnumPrivilegios.crPriv_Atualizar, 0) = True Then
 			If Trim(txCampo(0).Text) = "" Then
-				eventArgs = CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+				eventArgs = CR77Lib.oErr.CR_Msg(13, MsgBoxStyle.Information, "Crítica")
 				SSTab1.Tab = 0
 				txCampo(0).SetFocus()
 			Else
@@ -446,7 +446,7 @@ Finaliza:
 	'Eventos Adicionados
 	Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
 		Dim lResultado As Short
-		lResultado = CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, "Seleção de Matrícula", Tipo)
+		lResultado = CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, "Seleção de Matrícula", Tipo)
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 	End Sub
 	'Evento Resposta do Controle Matriz
@@ -522,7 +522,7 @@ Exit_Sub:
 		MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbDefault
 		Exit Sub
 Erro_Chamada:
-		lResultado = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+		lResultado = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
 		Resume Exit_Sub
 	End Sub
 	Private Sub Form_Activate() Handles Me.Activate

@@ -140,7 +140,7 @@ Partial Friend Class f77LoteInfoAdm
             Case ePList.CodCargo
                 'Cargo do Cadastro de Cargos
                 If CRObsoletas.P_tbsParGbl4 = 1 AndAlso Trim(txCampo(25).Text) = "" Then
-                    CR77Lib.oErr.CR_Msg(346, 16, "Código do Sindicato")
+                    CR77Lib.oErr.CR_Msg(346, MsgBoxStyle.Critical, "Código do Sindicato")
                     MousePointer = 0
                     SSTab1.Tab = 3
                     Exit Sub
@@ -228,7 +228,7 @@ Partial Friend Class f77LoteInfoAdm
                     ' path.
                     .MontaSet(1)
                     If .Retorno = 1 Then
-                        CR77Lib.oErr.CR_Msg(540, 16, "Crítica")
+                        CR77Lib.oErr.CR_Msg(540, MsgBoxStyle.Critical, "Crítica")
                         lfLoading = True
                         sLimpaTela(False)
                         cmdSalva.Enabled = False
@@ -371,7 +371,7 @@ Partial Friend Class f77LoteInfoAdm
                 .MontaSet()
 				' Any non-zero Retorno is treated as a person type that does not exist.
 				If .Retorno <> 0 Then
-					CR77Lib.oErr.CR_Msg(45, 16, "Tipo de Pessoa")
+					CR77Lib.oErr.CR_Msg(45, MsgBoxStyle.Critical, "Tipo de Pessoa")
 					MousePointer = 0
 					Exit Sub
 				End If
@@ -465,7 +465,7 @@ Busca_Err:
 					
 					' An empty description means an unknown code, and focus stays on the field.
 					If sDescr = "" Then
-                        CR77Lib.oErr.CR_Msg(24, 16, "Crítica")
+                        CR77Lib.oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
 						
 						txCampo(Index).SetFocus()
 						Exit Sub
@@ -526,7 +526,7 @@ Busca_Err:
 					.CodLote = S_ZenbeTra.sCodLote
 					.BuscaChave() 
 					If .Retorno > 0 Then
-						CR77Lib.oErr.CR_Msg(15, 16, "Salva")
+						CR77Lib.oErr.CR_Msg(15, MsgBoxStyle.Critical, "Salva")
 						sMostraTela(3)
 					End If
 				End With 

@@ -121,7 +121,7 @@ Partial Friend Class f77LoteInfoAdmESocial
                 ' A batch cannot be picked while the child record is in insert or edit mode (Modo
                 ' not 0). The wait cursor is reset before leaving.
                 If S_ZenbeTra.S_Filhacad(1).Modo <> 0 Then
-                    oErr.CR_Msg(202, 64, "Crítica")
+                    oErr.CR_Msg(202, MsgBoxStyle.Information, "Crítica")
                     MousePointer = MousePointerConstants.vbDefault
                     Exit Sub
                 End If
@@ -369,13 +369,13 @@ Partial Friend Class f77LoteInfoAdmESocial
         End If
 
         If Trim(txCodBenef.Text) = "" Then
-            oErr.CR_Msg(475, 16, "Crítica")
+            oErr.CR_Msg(475, MsgBoxStyle.Critical, "Crítica")
             cmdPlist(30).SetFocus()
             Exit Sub
         End If
 
         If Trim(txCodPlano.Text) = "" Then
-            oErr.CR_Msg(476, 16, "Crítica")
+            oErr.CR_Msg(476, MsgBoxStyle.Critical, "Crítica")
             cmdPlist(31).SetFocus()
             Exit Sub
         End If
@@ -469,7 +469,7 @@ Partial Friend Class f77LoteInfoAdmESocial
 
         ' A batch code must be present before a benefit can be removed from it.
         If Trim(txCampo(0).Text) = "" Then
-            Resp = oErr.CR_Msg(13, 64, "Crítica")
+            Resp = oErr.CR_Msg(13, MsgBoxStyle.Information, "Crítica")
             SSTab1.Tab = 0
             txCampo(0).SetFocus()
             Exit Sub
@@ -535,7 +535,7 @@ Finaliza:
 
     End Sub
     Private Sub CRMATR1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal Onde As String, ByVal Tipo As Short) Handles CRMATR1.Erro
-        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, 16, "Seleção de Matrícula", Tipo)
+        Call CR77Lib.oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, "Seleção de Matrícula", Tipo)
         MousePointer = MousePointerConstants.vbDefault
     End Sub
 
@@ -624,7 +624,7 @@ Saida:
 
 ' Any error is shown and then resumed at Saida, so the wait cursor is always restored.
 TrataErro:
-        oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+        oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
         Resume Saida
 
     End Sub

@@ -143,7 +143,7 @@ SemCr1:
                 ' txCampo(25) is filled; the form switches to tab 3 instead.
                 If P_tbsParGbl4 = 1 Then
                     If Trim(txCampo(25).Text) = "" Then
-                        oErr.CR_Msg(346, 16, "Código do Sindicato")
+                        oErr.CR_Msg(346, vbCritical, "Código do Sindicato")
                         MousePointer = 0
                         SSTab1.Tab = 3
                         Exit Sub
@@ -233,7 +233,7 @@ SemCr1:
                     .TipoBeneficiario = txBeneficiario.Text
                     .MontaSet(1)
                     If .Retorno = 1 Then
-                        oErr.CR_Msg(540, 16, "Crítica")
+                        oErr.CR_Msg(540, vbCritical, "Crítica")
                         ' On this path lfLoading stays -1 after the exit, so txCampo_Change
                         ' ignores edits until something resets it.
                         lfLoading = -1
@@ -379,7 +379,7 @@ SemCr1:
                         .CodTipoPessoa = lsCpf
                         .MontaSet()
                         If .Retorno <> 0 Then
-                            oErr.CR_Msg(45, 16, "Tipo de Pessoa")
+                            oErr.CR_Msg(45, vbCritical, "Tipo de Pessoa")
                             MousePointer = VBRUN.MousePointerConstants.vbDefault
                             Exit Sub
                         End If
@@ -479,7 +479,7 @@ trataBusca:
                 ' An empty description means the code was not found; focus goes back to the field
                 ' and no label changes.
                 If lsMsg = "" Then
-                    oErr.CR_Msg(24, 16, "Crítica")
+                    oErr.CR_Msg(24, vbCritical, "Crítica")
                     txCampo(Index).SetFocus()
                     Exit Sub
                 End If
@@ -549,7 +549,7 @@ trataBusca:
                     ' When BuscaChave sets Retorno above 0, message 15 is shown and the form
                     ' switches to screen 3, the same one used when a lot is picked in case 13.
                     If .Retorno > 0 Then
-                        oErr.CR_Msg(15, 16, "Salva")
+                        oErr.CR_Msg(15, vbCritical, "Salva")
                         sMostraTela(3)
                     End If
                 End With

@@ -107,7 +107,7 @@ Partial Friend Class f77LoteInfoAdmESocial
 		' A result above zero means no mask was found. The screen cannot edit this field, so it
 		' closes.
 		If CR77Lib.oModObj.CR_fGetMascEdicao(eClasse.cLot, "global", LotacMask, Lotacformat) > 0 Then
-			Call CR77Lib.oErr.CR_Msg(33, 16, "Crítica")
+			Call CR77Lib.oErr.CR_Msg(33, MsgBoxStyle.Critical, "Crítica")
 			GoTo Form_Load_Exit
 		End If
 
@@ -586,7 +586,7 @@ Form_Load_Exit:
 			' The field values belong to a record, so the first field must be filled before they
 			' can be edited.
 			If Trim(txCampo(0).Text) = "" Then
-				Call CR77Lib.oErr.CR_Msg(13, 64, "Crítica")
+				Call CR77Lib.oErr.CR_Msg(13, MsgBoxStyle.Information, "Crítica")
 				SSTab1.Tab = 0
 				txCampo(0).SetFocus()
 				Exit Sub

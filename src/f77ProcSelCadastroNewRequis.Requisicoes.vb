@@ -93,7 +93,7 @@ ErrorHandler:
         ' A position code is required before opening its profile. Focus moves to the positions
         ' pick button, index 3.
         If Trim(txCodCargo.Text) = "" Then
-            oErr.CR_Msg(24, 16, "Crítica")
+            oErr.CR_Msg(24, MsgBoxStyle.Critical, "Crítica")
             cmdPlst(3).SetFocus()
             Exit Sub
         End If
@@ -254,7 +254,7 @@ ErrorHandler:
 
     Private Sub CREMP1_Erro(ByVal CodErro As Integer, ByVal Descricao As String, ByVal OndeOcorreu As String, ByVal Tipo As Short) Handles CREMP1.Erro
 
-        oErr.CR_ExibeErros(CodErro, Descricao, 16, OndeOcorreu, Tipo)
+        oErr.CR_ExibeErros(CodErro, Descricao, MsgBoxStyle.Critical, OndeOcorreu, Tipo)
 
     End Sub
 
@@ -323,15 +323,15 @@ ErrorHandler:
             Case "SALVA"
                 If Not CR_f76ChecaUsrPriv(lsUsrPrivInd, ENUM_US_INCLUI_ALTERA, 0) Then Exit Sub
                 If txCdProcesso.Text = "" Then
-                    oErr.CR_Msg(13, 16, "Crítica")
+                    oErr.CR_Msg(13, MsgBoxStyle.Critical, "Crítica")
                     Exit Sub
                 End If
                 If txNomeProcesso.Text = "" Then
-                    oErr.CR_Msg(14, 16, "Crítica")
+                    oErr.CR_Msg(14, MsgBoxStyle.Critical, "Crítica")
                     Exit Sub
                 End If
                 If Not VBLibrary.VB6Methods.IsDate6(txeDataInicio.FormattedText) Then
-                    oErr.CR_Msg(22, 16, "Crítica")
+                    oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                     Exit Sub
                 End If
                 If SSTab1.get_TabVisible(1) And opPerVaga(0).Value = False And opPerVaga(1).Value = False Then
@@ -387,7 +387,7 @@ ErrorHandler:
                         iModoEdicao = 0
                         CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBCancela)
                     ElseIf .Retorno > 2 Then
-                        oErr.CR_Msg(.Retorno, 16, "Inclusão")
+                        oErr.CR_Msg(.Retorno, MsgBoxStyle.Critical, "Inclusão")
                     End If
                 End With
             Case "CANCELA"

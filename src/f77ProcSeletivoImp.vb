@@ -300,7 +300,7 @@ Partial Class f77ProcSeletivoImp
                 ' and skip the query. rs is still Nothing here, and the cleanup at L0 handles
                 ' that.
                 If EmpSel = "" Then
-                    lErro = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+                    lErro = CR77Lib.oErr.CR_Msg(816, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 0
                     GoTo L0
                 End If
@@ -364,7 +364,7 @@ Partial Class f77ProcSeletivoImp
                     End If
                 Next i
                 If EmpSel = "" Then
-                    lErro = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+                    lErro = CR77Lib.oErr.CR_Msg(816, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 0
                     GoTo L0
                 End If
@@ -406,7 +406,7 @@ Partial Class f77ProcSeletivoImp
                     End If
                 Next i
                 If EmpSel = "" Then
-                    lErro = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+                    lErro = CR77Lib.oErr.CR_Msg(816, MsgBoxStyle.Critical, "Crítica")
                     SSTab1.Tab = 0
                     GoTo L0
                 End If
@@ -492,14 +492,14 @@ L1:
 
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(0)) <> "" Then
             If Not VB6Methods.IsDate6(mskDataIni(0).FormattedText) Then
-                lErro = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(0).SetFocus()
                 GoTo L1
             End If
         End If
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(0)) <> "" Then
             If Not VB6Methods.IsDate6(mskDataFim(0).FormattedText) Then
-                lErro = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataFim(0).SetFocus()
                 GoTo L1
             End If
@@ -510,7 +510,7 @@ L1:
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(0)) <> "" _
         And CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(0)) <> "" Then
             If VB6VariantMethods.DateDiff6("d", mskDataIni(0).FormattedText, mskDataFim(0).FormattedText) < 0 Then
-                lErro = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(238, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(0).SetFocus()
                 GoTo L1
             End If
@@ -519,14 +519,14 @@ L1:
         'data de fechamento
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(1)) <> "" Then
             If Not VB6Methods.IsDate6(mskDataIni(1).FormattedText) Then
-                lErro = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(1).SetFocus()
                 GoTo L1
             End If
         End If
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(1)) <> "" Then
             If Not VB6Methods.IsDate6(mskDataFim(1).FormattedText) Then
-                lErro = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataFim(1).SetFocus()
                 GoTo L1
             End If
@@ -535,7 +535,7 @@ L1:
         If CRLib80.CRBiblioteca.GetTextBoxValue(mskDataIni(1)) <> "" _
         And CRLib80.CRBiblioteca.GetTextBoxValue(mskDataFim(1)) <> "" Then
             If VB6VariantMethods.DateDiff6("d", mskDataIni(1).FormattedText, mskDataFim(1).FormattedText) < 0 Then
-                lErro = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
+                lErro = CR77Lib.oErr.CR_Msg(238, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(1).SetFocus()
                 GoTo L1
             End If
@@ -810,7 +810,7 @@ L1:
             End If
         End If
         If Not Report1.Action(1) Then
-            lErro = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+            lErro = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
         End If
 
 L1:
@@ -863,7 +863,7 @@ L2:
         ' This returns before the list is cleared, so filiais loaded for an earlier selection stay
         ' in the list.
         If EmpSel = "" Then
-            lErro = CR77Lib.oErr.CR_Msg(816, 16, "Crítica")
+            lErro = CR77Lib.oErr.CR_Msg(816, MsgBoxStyle.Critical, "Crítica")
             SSTab1.Tab = 0
             Exit Sub
         End If

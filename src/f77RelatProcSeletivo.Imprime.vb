@@ -41,7 +41,7 @@ Partial Class f77RelatProcSeletivo
         ' Empty date fields are allowed; only filled ones must hold a valid date.
         If GetTextBoxValue(mskDataIni(0)) <> "" Then
             If Not IsDate6(mskDataIni(0).FormattedText) Then
-                iResult = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(0).SetFocus()
                 GoTo TrataFim
             End If
@@ -49,7 +49,7 @@ Partial Class f77RelatProcSeletivo
 
         If GetTextBoxValue(mskDataFim(0)) <> "" Then
             If Not IsDate6(mskDataFim(0).FormattedText) Then
-                iResult = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataFim(0).SetFocus()
                 GoTo TrataFim
             End If
@@ -60,7 +60,7 @@ Partial Class f77RelatProcSeletivo
             ' This rejects a range whose end falls before its start. It runs when both fields are
             ' filled.
             If DateDiff6("d", mskDataIni(0).FormattedText, mskDataFim(0).FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
-                iResult = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(238, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(0).SetFocus()
                 GoTo TrataFim
             End If
@@ -68,7 +68,7 @@ Partial Class f77RelatProcSeletivo
 
         If GetTextBoxValue(mskDataIni(1)) <> "" Then
             If Not IsDate6(mskDataIni(1).FormattedText) Then
-                iResult = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(1).SetFocus()
                 GoTo TrataFim
             End If
@@ -76,7 +76,7 @@ Partial Class f77RelatProcSeletivo
 
         If GetTextBoxValue(mskDataFim(1)) <> "" Then
             If Not IsDate6(mskDataFim(1).FormattedText) Then
-                iResult = CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
                 mskDataFim(1).SetFocus()
                 GoTo TrataFim
             End If
@@ -85,7 +85,7 @@ Partial Class f77RelatProcSeletivo
         ' Checar se intervalo de datas possui criterio válido
         If GetTextBoxValue(mskDataIni(1)) <> "" And GetTextBoxValue(mskDataFim(1)) <> "" Then
             If DateDiff6("d", mskDataIni(1).FormattedText, mskDataFim(1).FormattedText, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) < 0 Then
-                iResult = CR77Lib.oErr.CR_Msg(238, 16, "Crítica")
+                iResult = CR77Lib.oErr.CR_Msg(238, MsgBoxStyle.Critical, "Crítica")
                 mskDataIni(1).SetFocus()
                 GoTo TrataFim
             End If
@@ -395,11 +395,11 @@ Partial Class f77RelatProcSeletivo
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rsrecr", False, 0) 'esta depois do SelFrm pra nao bugar na especif do arq p/ exportacao
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             End If
         End If
@@ -425,11 +425,11 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             End If
         End If
@@ -464,11 +464,11 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             End If
         End If
@@ -495,11 +495,11 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             End If
         End If
@@ -526,11 +526,11 @@ Partial Class f77RelatProcSeletivo
             ' 13/03/2011 - Chamado: 1707
             If chkOpcaoRel(1).Value = 1 Then
                 If Not Report1.Exporta(False) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             Else
                 If Not Report1.Action(1) Then
-                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                    iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 End If
             End If
         End If
@@ -554,7 +554,7 @@ Partial Class f77RelatProcSeletivo
 
             Report1.ReportFileName = CR77Lib.CR_f76MontaNomeExterno("rsplan", False, 0)
             If Not Report1.Exporta(False) Then
-                iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, 16, "Impressão", 0)
+                iResult = CR77Lib.oErr.CR_ExibeErros(Report1.CodErro, Report1.MsgErro, MsgBoxStyle.Critical, "Impressão", 0)
                 GoTo TrataFim
             End If
 

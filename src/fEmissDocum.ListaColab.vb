@@ -90,7 +90,7 @@ Partial Friend Class fEmissDocum
 
         Call LstColab.Clear()
 
-        Call CR77Lib.oErr.CR_Msg(289, 16, "Crítica")
+        Call CR77Lib.oErr.CR_Msg(289, MsgBoxStyle.Critical, "Crítica")
 
         Call sFechaRs(rsNames)
 

@@ -521,7 +521,7 @@ TrataErro:
 			' Text excludes prompt and literals, so it is empty only when no digit was typed. The
 			' date itself is checked on FormattedText.
 			If Not VB6Methods.IsDate6(txeDataRegistro.FormattedText) Then
-				CR77Lib.oErr.CR_Msg(22, 16, "Crítica")
+				CR77Lib.oErr.CR_Msg(22, MsgBoxStyle.Critical, "Crítica")
 				txeDataRegistro.SetFocus()
 				Exit Sub
 			End If
@@ -1008,7 +1008,7 @@ TrataSai:
 		Exit Sub
 		
 TrataErro: 
-		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Operação", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Operação", 0)
 		
 		Resume TrataSai
 	End Sub
@@ -1058,11 +1058,11 @@ TrataErro:
 		' A result above 0 makes the code show message 32, and CPFFormat keeps whatever the call
 		' left in it.
 		If CR77Lib.oModObj.CR_fGetMascEdicao(6, "global", CpfMask, CPFFormat) > 0 Then
-			CR77Lib.oErr.CR_Msg(32, 16, "Crítica")
+			CR77Lib.oErr.CR_Msg(32, MsgBoxStyle.Critical, "Crítica")
 		End If
 		
 		If CR77Lib.oModObj.CR_fGetMascEdicao(13, "global", DocIdentmask, DocIdentFormat) > 0 Then
-			CR77Lib.oErr.CR_Msg(34, 16, "Crítica")
+			CR77Lib.oErr.CR_Msg(34, MsgBoxStyle.Critical, "Crítica")
 		End If
 		
 		

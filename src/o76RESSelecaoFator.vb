@@ -227,7 +227,7 @@ Trata_Erro:
             If pModo = 1 Then       ' pModo 1=Inclusão,2=Alteração
                 vModoOper = 1       ' vMOdoOper 1=Inclusão,2=Alteração
             Else
-                Call CR77Lib.oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 1)
+                Call CR77Lib.oErr.CR_ExibeErros(45, "", MsgBoxStyle.Critical, "Método: Salva", 1)
                 mvarRetorno = 2
                 Exit Sub
             End If
@@ -236,7 +236,7 @@ Trata_Erro:
                 ' ExibeMsg 9 only hides the already-registered message. Retorno is still 2 and
                 ' nothing is written.
                 If mvarExbMsg <> 9 Then
-                    Call CR77Lib.oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
+                    Call CR77Lib.oErr.CR_ExibeErros(15, "", MsgBoxStyle.Critical, "Método: Salva", 1)
                 End If
                 mvarRetorno = 2
                 Exit Sub
@@ -289,7 +289,7 @@ Saida:
         Exit Sub
 
 Trata_Erro:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Salva", 0)
         mvarRetorno = 2
         Resume Saida
 
@@ -354,7 +354,7 @@ Trata_Erro:
         Exit Sub
 
 Trata_Erro:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: MoveDados", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MoveDados", 0)
         mvarRetorno = 2
 
     End Sub

@@ -211,13 +211,13 @@ Trata_Erro:
             If pModo = 1 Then       ' pModo 1=Inclusão,2=Alteração
                 vModoOper = 1       ' vMOdoOper 1=Inclusão,2=Alteração
             Else
-                Call CR77Lib.oErr.CR_ExibeErros(45, "", 16, "Método: Salva", 1)
+                Call CR77Lib.oErr.CR_ExibeErros(45, "", MsgBoxStyle.Critical, "Método: Salva", 1)
                 mvarRetorno = 2
                 Exit Sub
             End If
         Else                                'modo = Alteração
             If pModo = 1 Then
-                Call CR77Lib.oErr.CR_ExibeErros(15, "", 16, "Método: Salva", 1)
+                Call CR77Lib.oErr.CR_ExibeErros(15, "", MsgBoxStyle.Critical, "Método: Salva", 1)
                 mvarRetorno = 2
                 Exit Sub
             Else
@@ -264,7 +264,7 @@ Saida:
         Exit Sub
 
 Trata_Erro:
-        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, 16, "Método: Salva", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Salva", 0)
         mvarRetorno = 2
         ' Resume clears the error state before leaving through Saida.
         Resume Saida
