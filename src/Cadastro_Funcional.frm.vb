@@ -169,7 +169,7 @@ Partial Friend Class f76CadFuncional
 							Else
 								If oModObj.CR_fGetMascEdicao(3, "global", CtaCorrmask, sFormat) = 0 Then
 								Else
-									oErr.CR_Msg(28, MsgBoxStyle.Critical, "Crítica")
+									oErr.CR_Msg(mCdMsg0028, MsgBoxStyle.Critical, "Crítica")
 								End If
 							End If
 						End If
@@ -195,7 +195,7 @@ Partial Friend Class f76CadFuncional
 							Else
 								If oModObj.CR_fGetMascEdicao(15, "global", CtaFGTSmask, sFormat) = 0 Then
 								Else
-									oErr.CR_Msg(28, MsgBoxStyle.Information, "Crítica")
+									oErr.CR_Msg(mCdMsg0028, MsgBoxStyle.Information, "Crítica")
 								End If
 							End If
 						End If
@@ -213,7 +213,7 @@ Partial Friend Class f76CadFuncional
 									Else
 										If oModObj.CR_fGetMascEdicao(3, "global", CtaCorrmask, sFormat) = 0 Then
 										Else
-											oErr.CR_Msg(28, MsgBoxStyle.Critical, "Crítica")
+											oErr.CR_Msg(mCdMsg0028, MsgBoxStyle.Critical, "Crítica")
 										End If
 									End If
 								End If
