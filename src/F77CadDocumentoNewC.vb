@@ -466,7 +466,7 @@ L5:
         If CRTBAR1.CR_BotaoAtivo(CRToolBar80.crEnumTBBotoes.crTBSaida) Then 'Foi solicitada a saída pela TBAR
             ' 6 is the Yes answer. Cancel = -1 stops this close and passes the exit to the toolbar
             ' button instead.
-            If CR77Lib.oErr.CR_Msg(1, 36, "Saída") = 6 Then  'Yes =6
+            If CR77Lib.oErr.CR_Msg(1, 36, "Saída") = vbYes Then
                 Cancel = -1
                 Call CRTBAR1.CR_ClicaBotao(CRToolBar80.crEnumTBBotoes.crTBSaida)
             End If

@@ -76,7 +76,7 @@ Partial Friend Class f76AgendaSelecao
             Exit Sub
         End If
 
-        If oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then Exit Sub
+        If oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then Exit Sub
 
         MousePointer = VBLibrary.VBRUN.MousePointerConstants.vbHourglass
         With oCandProc

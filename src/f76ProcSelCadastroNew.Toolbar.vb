@@ -145,7 +145,7 @@ Partial Friend Class f76ProcSelCadastroNew
                 End If
                 ' A return of 6 is the standard Yes answer. Any other answer runs the Cancel
                 ' branch instead of deleting.
-                If oErr.CR_Msg(12, 292, "Confirmação") <> 6 Then
+                If oErr.CR_Msg(12, 292, "Confirmação") <> vbYes Then
                     CRTBAR1.CR_ClicaBotao(crTBCancela)
                     Exit Sub
                 End If

@@ -407,13 +407,13 @@ Partial Friend Class f77LoteInfoAdm
 						End If
 					Else
 						' 292 is YesNo + Question + DefaultButton2; 6 is the Yes answer.
-						If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") = 6 Then
+						If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") = vbYes Then
 						Else
 							Exit Sub
 						End If
 					End If
 				Else
-					If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") = 6 Then
+					If CR77Lib.oErr.CR_Msg(12, 292, "Confirmação") = vbYes Then
 					Else
 						Exit Sub
 					End If
@@ -496,7 +496,7 @@ Finaliza:
 				End If
 				' After the lot is removed, the screen resets in mode 2 and the pick list for
 				' index 0 opens.
-				If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") = 6 Then
+				If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") = vbYes Then
 					With oLoteInfo
 						.CodLote = S_ZenbeTra.sCodLote
 						.Exclui()

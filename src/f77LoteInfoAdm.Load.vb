@@ -219,7 +219,7 @@ L0:
         ' A non-zero Modo means unsaved changes. A reply of 6 clicks toolbar button 6 and keeps
         ' the form open by setting Cancel.
         If S_ZenbeTra.S_Filhacad(1).Modo <> 0 Then
-            If CR77Lib.oErr.CR_Msg(1, 36, "Aviso") = 6 Then
+            If CR77Lib.oErr.CR_Msg(1, 36, "Aviso") = vbYes Then
                 CRTBAR1.CR_ClicaBotao(6)
                 Cancel = -1
             End If

@@ -253,7 +253,7 @@ Partial Friend Class f77LoteInfoAdm
 				txCampo(0).SetFocus()
 			Else
 				' The deletion only proceeds when the confirmation returns 6.
-				If CR77Lib.oErr.CR_Msg((12), (292), "Exclusão") = 6 Then
+				If CR77Lib.oErr.CR_Msg((12), (292), "Exclusão") = vbYes Then
 					On Error GoTo TrataErroExclui
 					
 					MousePointer = MousePointerConstants.vbHourglass

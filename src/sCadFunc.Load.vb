@@ -681,7 +681,7 @@ Fim:
         ' cancelled and the save runs instead.
         If Me.cmdOper.Item(1).Enabled Then
             Me.WindowState = System.Windows.Forms.FormWindowState.Normal
-            If CR77Lib.oErr.CR_Msg(1, 36, "Saída") = 6 Then
+            If CR77Lib.oErr.CR_Msg(1, 36, "Saída") = vbYes Then
                 sPessAcesso.WindowState = System.Windows.Forms.FormWindowState.Minimized
                 ' -1 is True in this event's Short flag, keeping the form open.
                 Cancel = -1

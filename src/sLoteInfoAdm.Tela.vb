@@ -166,7 +166,7 @@ Trata_Erro:
 				Call sMostraTela(1)
 			Case 2
 				If CR77Lib.CR_f76ChecaUsrPriv(lsUsrPrivInd, P_excluir, 0) = False Then Exit Sub
-				If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") <> 6 Then Exit Sub
+				If CR77Lib.oErr.CR_Msg(12, 292, "Exclusão") <> vbYes Then Exit Sub
 				With oLoteInfo
 					.CodLote = S_ZenbeTra.sCodLote
 					.Exclui()

@@ -156,7 +156,7 @@ Partial Friend Class sEdDependente
         If lfModoEdicao <> 0 Then
             ' A reply of 6 (Yes) keeps the form open and saves instead. Any other reply lets the
             ' form close and loses unsaved changes.
-            If oErr.CR_Msg((1), (36), "Saída") = 6 Then
+            If oErr.CR_Msg((1), (36), "Saída") = vbYes Then
                 Cancel = True
                 cmdSalva_Click()
             End If
