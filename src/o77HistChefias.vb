@@ -262,8 +262,7 @@ Friend Class o77HistChefias
 		Exit Sub
 		
 Erro_MoveDados: 
-		Dim VbMsgBoxResult As Short
-		VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MoveDados", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MoveDados", 0)
 		
 		mRetorno = 2
 		Exit Sub

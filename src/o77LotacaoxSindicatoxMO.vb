@@ -154,7 +154,6 @@ Friend Class o77LotacaoxSindicatoxMO
 		'----------------------------------------------------------------------------------------
 		
 		Dim iSQL As String
-		Dim VbMsgBoxResult As Short
 		
 		iSQL = "DELETE FROM CST_LOTACAO_SINDICATO_MO"
 		iSQL = iSQL & " WHERE "
@@ -171,7 +170,7 @@ Friend Class o77LotacaoxSindicatoxMO
 			If .CR_Traduz(iSQL, False) Then
 				mCnx.Execute(.CR_SQLGerado, , ADODB.ExecuteOptionEnum.adOptionUnspecified)
 			Else
-				VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Exclui", 0)
+				Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Exclui", 0)
 				mRetorno = 2
 				Exit Sub
 				
@@ -185,7 +184,7 @@ Sai_Exclui:
 		
 Erro_Exclui: 
 		' Ocorreu algum erro
-		VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Exclui", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Exclui", 0)
 		mRetorno = 2
 		Resume Sai_Exclui
 		
@@ -202,7 +201,6 @@ Erro_Exclui:
 
         Dim iSQL As String
         Dim iRst As ADODB.Recordset
-        Dim VbMsgBoxResult As Short
 
         ' Verifica exclusividade da chave
         iSQL = "SELECT CodEmpresaLotacao"
@@ -223,7 +221,7 @@ Erro_Exclui:
                 iRst = mCnx.Execute(.CR_SQLGerado, , 0)
 
             Else
-                VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Inclui", 0)
+                Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Inclui", 0)
                 mRetorno = 2
                 Exit Sub
 
@@ -259,7 +257,7 @@ Erro_Exclui:
                 mCnx.Execute(.CR_SQLGerado, , ADODB.ExecuteOptionEnum.adOptionUnspecified)
 
             Else
-                VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Inclui", 0)
+                Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: Inclui", 0)
                 mRetorno = 2
                 Exit Sub
 
@@ -280,7 +278,7 @@ Erro_Inclui:
         End If
 
         ' Press. generica de erros desconhecidos
-        VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Inclui", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: Inclui", 0)
         mRetorno = 2
         Resume Sai_Inclui
 
@@ -311,19 +309,18 @@ Erro_Inclui:
         '----------------------------------------------------------------------------------------
 
         Dim iSQL As String
-        Dim VbMsgBoxResult As Short
         iSQL = ""
 
         If mCnx Is Nothing Then
             ' Tratar erro nao definido !!!!!, Conexao nao definida
-            VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical, "Método: MontaSet", 1)
+            Call CR77Lib.oErr.CR_ExibeErros(1002, "", MsgBoxStyle.Critical, "Método: MontaSet", 1)
             mRetorno = 2
             Exit Sub
         End If
 
         If mTipoBanco = -1 Then
             ' Tratar erro, classe de banco de dados não definida !!!!!, 
-            VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical, "Método: MontaSet", 1)
+            Call CR77Lib.oErr.CR_ExibeErros(1020, "", MsgBoxStyle.Critical, "Método: MontaSet", 1)
             mRetorno = 2
             Exit Sub
         End If
@@ -398,7 +395,7 @@ Erro_Inclui:
                 mRst = mCnx.Execute(.CR_SQLGerado, , 0)
 
             Else
-                VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: MontaSet", 0)
+                Call CR77Lib.oErr.CR_ExibeErros(1019, .CR_MsgErro & vbNewLine & .CR_SQLGerado, MsgBoxStyle.Critical, "Método: MontaSet", 0)
                 mRetorno = 2
                 Exit Sub
 
@@ -421,7 +418,7 @@ Sai_MontaSet:
 Erro_MontaSet:
 
         ' Press. generica de erros desconhecidos
-        VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MontaSet", 0)
+        Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MontaSet", 0)
         mRetorno = 2
         Resume Sai_MontaSet
 
@@ -460,8 +457,7 @@ Sai_MoveDados:
 		
 Erro_MoveDados: 
 		
-		Dim VbMsgBoxResult As Short
-		VbMsgBoxResult = CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MoveDados", 0)
+		Call CR77Lib.oErr.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Método: MoveDados", 0)
 		mRetorno = 2
 		Resume Sai_MoveDados
 	End Sub
