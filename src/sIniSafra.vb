@@ -248,11 +248,12 @@ Partial Friend Class sIniSafra
         Exit Sub
 Trata_Erro:
         Ret = oErr.CR_TrataErros(Err.Number, Err.Description, 0, "Operação")
-        ' A result of 5 continues after the failing statement. Any other result runs it again.
+        ' A result of 5 continues after the failing statement and 4 runs it again. Any other
+        ' result ends the run.
         If Ret = 5 Then
             Resume Next
         Else
-            Resume
+            If Ret = 4 Then Resume
             Modo = 0
             MousePointer = VBRUN.MousePointerConstants.vbDefault
             Exit Sub

@@ -116,6 +116,46 @@ Public Class AdmissaoColetivaTests
     End Sub
 
     <Fact>
+    Public Sub InicioDeSafraComErroDeBancoAvisaUmaVezENaoRepeteOComando()
+        Dim cnx = Entra()
+        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9797")
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcTipoPessoa, prcDtInicioContrato, prcDataHistLotacao) VALUES (9797, '001', 1, '', 'Teste Safra C', '1', '2026-01-05', '2026-01-05')")
+        Dim espera = Valor(cnx, "SELECT @@SESSION.innodb_lock_wait_timeout")
+        cnx.Execute("SET SESSION innodb_lock_wait_timeout = 1")
+        ' Another station holds the rows for 4 s, so each update fails while it does; the error box
+        ' is answered with OK.
+        Dim outra As New ADODB.Connection
+        outra.Open(cnx.ConnectionString)
+        outra.BeginTrans()
+        outra.Execute("UPDATE PRE_CADASTRO_ADM SET prcNomeExtenso = 'Teste Safra D' WHERE prcCodPreCad = 9797")
+        Dim solta = Threading.Tasks.Task.Run(Sub()
+                                 Threading.Thread.Sleep(4000)
+                                 outra.RollbackTrans()
+                             End Sub)
+        Dim t = FechaModais()
+        Dim s As New sIniSafra
+        Try
+            s.Show()
+            Application.DoEvents()
+            s.txMatricInicio.Text = "9797"
+            s.txMatricFinal.Text = "9797"
+            s.txeDataNova.Mask = "##/##/####"
+            s.txeDataNova.Text = "16/03/2026"
+            s.cmdExecuta.PerformClick()
+            Application.DoEvents()
+            ' OK ends the run at the failed update: no later update is made once the rows are free.
+            Assert.Equal("2026-01-05", Valor(cnx, "SELECT DATE_FORMAT(prcDtInicioContrato, '%Y-%m-%d') FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9797"))
+        Finally
+            t.Stop()
+            s.Dispose()
+            solta.Wait()
+            outra.Close()
+            cnx.Execute("SET SESSION innodb_lock_wait_timeout = " & espera)
+            cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9797")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LoteComSexoNaoInformadoGravaNoveEOMostraDesmarcado()
         Dim cnx = Entra()
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T29'")
