@@ -121,12 +121,13 @@ Friend Class o77CST_DISCIPLINA_X_LOTACAO
 
         Dim sSQL, sWh As String
 
-        ' The filter uses cadCodDetAssunto alone, so every link of that subject is removed,
-        ' whatever P_EmpLotac and CodLotacao hold.
+        ' The filter uses the whole key, so only the link of this unit and subject is removed.
         sSQL = "DELETE FROM CST_DISCIPLINA_X_LOTACAO"
         sWh = " WHERE "
         ' Values go between $[ ] markers and are resolved by CR_Traduz; only its CR_SQLGerado
         ' output reaches the database.
+        sWh = sWh & "P_EmpLotac = $[" & Me.P_EmpLotac & "] AND "
+        sWh = sWh & "CodLotacao = $[" & Me.CodLotacao & "] AND "
         sWh = sWh & "cadCodDetAssunto = $[" & Me.cadCodDetAssunto & "]"
         sSQL = sSQL & sWh
 
