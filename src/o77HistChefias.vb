@@ -161,6 +161,7 @@ Friend Class o77HistChefias
 	<System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining Or System.Runtime.CompilerServices.MethodImplOptions.NoOptimization)>
 	Public Sub Carrega(ByVal pCodPessoa As Integer)
 		Dim sSQL As String
+		Dim oChefia As o77HistChefias
 		sSQL = ""
 		
 		If mCnx Is Nothing Then
@@ -209,6 +210,19 @@ Friend Class o77HistChefias
 		If mDset.EOF Then
 			mRetorno = 1
 		Else
+			' Each row goes into Chefias (read by Item and Contador); the set then returns to its
+			' first row for LeProximo.
+			Do While Not mDset.EOF
+				oChefia = New o77HistChefias
+				oChefia.CodPessoa = 0 & mDset.Fields("CodPessoa").Value
+				oChefia.CodPessoaSuperv = 0 & mDset.Fields("CodPessoaSuperv").Value
+				oChefia.DataAlteracao = "" & mDset.Fields("DataAlteracao").Value
+				oChefia.CodEmpresaSuperv = "" & mDset.Fields("CodEmpresaSuperv").Value
+				oChefia.NroFilialSuperv = 0 & mDset.Fields("NroFilialSuperv").Value
+				mChefias.Add(oChefia)
+				mDset.MoveNext()
+			Loop
+			mDset.MoveFirst()
 			sMoveDados()
 		End If
 	End Sub
