@@ -3,9 +3,10 @@ Partial Class sCadFunc
 
     ''' <summary>
     ''' Builds the query for one employee's contract row plus the description of each lookup code,
-    ''' as three dialect variants assigned in turn to Sql.
+    ''' in the dialect of CR77LibLogin.HSIS.BDClasse, as sMontaSql chooses its branch.
     ''' </summary>
     Private Sub sMontaSqlPff()
+        If CR77LibLogin.HSIS.BDClasse = 0 Or CR77LibLogin.HSIS.BDClasse = 2 Or CR77LibLogin.HSIS.BDClasse = 3 Then
         Sql = "SELECT "
         Sql = Sql & "PESSOA_FIS_FUNC.`pffCodPessoa`,"
         Sql = Sql & "PESSOA_FIS_FUNC.`pffCodSindicato`,"
@@ -94,6 +95,7 @@ Partial Class sCadFunc
         ' P_colCodPessoa is inserted unquoted, so it must hold a numeric code.
         Sql = Sql & " PESSOA_FIS_FUNC.`pffCodPessoa` =" & P_colCodPessoa
 
+        ElseIf CR77LibLogin.HSIS.BDClasse = 1 Then
         ' Oracle variant using the (+) outer-join marker on the lookup side; it selects every
         ' PESSOA_FIS_FUNC column instead of listing them.
         Sql = "SELECT "
@@ -139,6 +141,7 @@ Partial Class sCadFunc
         Sql = Sql & " AND pffRAISTpVinculo = VINCRAIS.cadCodDetAssunto(+)"
         Sql = Sql & " AND pffRacaCor = RACACOR.cadCodDetAssunto(+)"
 
+        Else
         ' Variant using the *= outer-join operator of older SQL Server and Sybase dialects, with
         ' the same columns and aliases as the Oracle form.
         Sql = "SELECT "
@@ -179,6 +182,7 @@ Partial Class sCadFunc
         Sql = Sql & " AND pffTipoBeneficiario*= TIPBENEF.cadCodDetAssunto"
         Sql = Sql & " AND pffRAISTpVinculo*= VINCRAIS.cadCodDetAssunto"
         Sql = Sql & " AND pffRacaCor*= RACACOR.cadCodDetAssunto"
+        End If
 
     End Sub
 
