@@ -331,6 +331,11 @@ Partial Class f77RelatProcSeletivo
             sSelFrm = sSelFrm & "{RES_PROC_SELETIVO.PSLCODREQUISITANTE} IN [" & sRequisitantes & "]"
         End If
 
+        If Trim(sGrpCurso) <> "" Then
+            sSelFrm = sSelFrm & " AND "
+            sSelFrm = sSelFrm & "{TRN_CURSO.CRSCODCURSO} IN [" & sGrpCurso & "]"
+        End If
+
         ' The pre-admission filter is never applied to the vacancies report.
         If chkCandPreAdm.Value = 1 And optRel(1).Value = False Then
             sSelFrm = sSelFrm & " AND "

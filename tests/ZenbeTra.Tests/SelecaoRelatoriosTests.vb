@@ -259,6 +259,29 @@ Public Class SelecaoRelatoriosTests
     End Sub
 
     <Fact>
+    Public Sub SolicitacaoDeTreinamentosImprimeSoOCursoEscolhido()
+        Entra()
+        Dim f As New f77RelatProcSeletivo
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.lstDados(0).SelectedIndex = -1
+            f.lstDados(0).SelectedIndex = 0
+            Application.DoEvents()
+            f.lstDados(6).Selected(0) = True
+            ' Solicitação de Treinamentos shows the Treinamentos tab; the seed's course 1 ticked.
+            f.optRel(3).Value = True
+            Application.DoEvents()
+            f.lstDados(10).Selected(0) = True
+            Dim r = Imprime(f.CRTBAR1)
+            Assert.Contains("rssotr", r)
+            Assert.Contains("{TRN_CURSO.CRSCODCURSO} IN ['1']", r)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FaseDaAgendaEditadaECanceladaVoltaAoQueEstaGravado()
         Dim cnx = Entra()
         cnx.Execute("DELETE FROM RES_FASES_SELECAO WHERE fasCodPessoa = 9971")
