@@ -524,6 +524,8 @@ L1:
 
 	Public Sub Edita(ByVal pObjeto As o77RequisVaga)
 		Dim w_sql As String
+		Dim dSet As ADODB.Recordset
+		Dim w_copia As Integer
 
 		w_sql = ""
 
@@ -541,6 +543,12 @@ L1:
 			mCodErro = 45
 			Err.Raise(mCodErro, "o77CadRequisVaga:Edita", , ctErr)
 		End If
+
+		' The vacancy linked before the edit, read before the UPDATE replaces it.
+		dSet = fAbreParam(mCnx, "SELECT NroVaga FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = ? AND NroRequisicao = ?", pObjeto.CodEmpresa, pObjeto.NroRequisicao)
+		w_copia = 0 & dSet.Fields("NroVaga").Value
+		dSet.Close()
+		dSet = Nothing
 
 		With pObjeto
 			w_sql = "UPDATE CES_QL_REQUISICAO_PESSOAL SET "
@@ -609,8 +617,9 @@ L1:
 			End If
 		End With
 
-		' Re-evaluates the vacancy with the edited status. If NroVaga was changed, only the new
-		' vacancy is touched.
+		' Re-evaluates the vacancy with the edited status. If NroVaga was changed, the vacancy linked
+		' before is freed as an open requisition leaves it (a vacancy taken by a person stays taken).
+		If w_copia <> pObjeto.NroVaga Then SetVagaRequisitada(pObjeto.CodEmpresa, w_copia, 0)
 		SetVagaRequisitada(pObjeto.CodEmpresa, pObjeto.NroVaga, pObjeto.Situacao)
 
 	End Sub

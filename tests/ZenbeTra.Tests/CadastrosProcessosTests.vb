@@ -447,6 +447,35 @@ Public Class CadastrosProcessosTests
     End Sub
 
     <Fact>
+    Public Sub RequisicaoAprovadaPassadaAOutraVagaLiberaAAnterior()
+        Dim cnx = Entra()
+        Dim f = AbreRequisicoes(cnx)
+        cnx.Execute("DELETE FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga = 9918")
+        cnx.Execute("INSERT INTO CES_QL_VAGA (CodEmpresa, NroVaga, NroFilial, CodLotacao, CodCargo, TipoPessoa, DataCriacao, Desabilitada, Situacao, Ocupada) VALUES ('001', 9918, 1, '01', '3', '1', '2026-02-01', 0, 1, 0)")
+        Try
+            Dim nro = Requisita(f)
+            Grade(f.grGrid, Linha(f.grGrid, 19, nro), "OnClick")
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBEdita)
+            f.cbSituacao.ListIndex = 1
+            f.txeDataAcaoAprovador.Text = "20/03/2026"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("2", Valor(cnx, "SELECT Ocupada FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga = 9917"))
+            ' The approved requisition, listed under Aprovada, moved to vacancy 9918.
+            f.cbSelSituacao.ListIndex = 1
+            f.cmdBusca.PerformClick()
+            Grade(f.grGrid, Linha(f.grGrid, 19, nro), "OnClick")
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBEdita)
+            f.txNroVaga.Text = "9918"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBSalva)
+            Assert.Equal("0 / 2", Valor(cnx, "SELECT Ocupada FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga IN (9917, 9918) ORDER BY NroVaga"))
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM CES_QL_REQUISICAO_PESSOAL WHERE CodEmpresa = '001' AND NroVaga IN (9917, 9918)")
+            cnx.Execute("DELETE FROM CES_QL_VAGA WHERE CodEmpresa = '001' AND NroVaga IN (9917, 9918)")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RequisicaoDeUmProcessoNaoEExcluidaAsDemaisSim()
         Dim cnx = Entra()
         Dim f = AbreRequisicoes(cnx)
