@@ -370,6 +370,7 @@ TrataErro:
     ''' </summary>
     Private Sub sMontaSqlPfuEsp()
 
+        If CR77LibLogin.HSIS.BDClasse = 0 Or CR77LibLogin.HSIS.BDClasse = 2 Or CR77LibLogin.HSIS.BDClasse = 3 Then
         Sql = "SELECT "
         Sql = Sql & "PESSOA_FUNC.*,"             '--- PESSOA_FUNC
         Sql = Sql & "TIPOSAL.cadDenominacao As TPS,"
@@ -394,6 +395,7 @@ TrataErro:
         Sql = Sql & "PESSOA_FUNC LEFT  JOIN  TIPCONTR ON PESSOA_FUNC.pfuTipoContrato = TIPCONTR.cadCodDetAssunto"
         Sql = Sql & " WHERE PESSOA_FUNC.pfuCodPessoa=" & S_ZenbeTra.P_colCodPessoa
 
+        ElseIf CR77LibLogin.HSIS.BDClasse = 1 Then
         Sql = "SELECT "
         Sql = Sql & "PESSOA_FUNC.*,"             '--- PESSOA_FUNC
         Sql = Sql & "TIPOSAL.cadDenominacao As TPS,"
@@ -415,8 +417,7 @@ TrataErro:
         Sql = Sql & " AND pfuCodRecebimento = CODRECEB.cadCodDetAssunto(+)"
         Sql = Sql & " AND pfuMotivoContrato = MOTCONTR.cadCodDetAssunto(+)"
         Sql = Sql & " AND pfuTipoContrato = TIPCONTR.cadCodDetAssunto(+)"
-        ' Each block restarts Sql at "SELECT ". The value left when the method returns is the one
-        ' built from here, with *= outer joins.
+        Else
         Sql = "SELECT "
         Sql = Sql & "PESSOA_FUNC.*,"             '--- PESSOA_FUNC
         Sql = Sql & "TIPOSAL.cadDenominacao As TPS,"
@@ -438,6 +439,7 @@ TrataErro:
         Sql = Sql & " AND pfuCodRecebimento*= CODRECEB.cadCodDetAssunto"
         Sql = Sql & " AND pfuMotivoContrato*= MOTCONTR.cadCodDetAssunto"
         Sql = Sql & " AND pfuTipoContrato*= TIPCONTR.cadCodDetAssunto"
+        End If
     End Sub
 
     ''' <summary>
