@@ -308,9 +308,7 @@ Erro_CRTBAR1_Clicado:
             ElseIf (optOpc(1).Value = True) Then
                 TmpSelectionFormulae = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & HSIS.CodEmpresa & "'" & " and {MATRICULA_EXTERNA.mteNroFilial} = " & mNroFilial & " and {MATRICULA_EXTERNA.mteCodAgrupMatr} = '" & mCodAgrupMatr & "'" & " and {MATRICULA_EXTERNA.mteCandidato} = " & mCandidato
             Else
-                ' The legal-entity current-person filter uses only mCodPessoa, without the company
-                ' code the other two branches add.
-                TmpSelectionFormulae = "{MATRICULA_EXTERNA.mteCodPessoa} = " & mCodPessoa
+                TmpSelectionFormulae = "{MATRICULA_EXTERNA.mteCodEmpresa} = '" & HSIS.CodEmpresa & "'" & " and {MATRICULA_EXTERNA.mteCodPessoa} = " & mCodPessoa
             End If
         ElseIf mPesFisCadastro = 1 Then ''** Pessoa Física Cadastro - a chave é a empresa/pessoa
             If optOpc(0).Value Then

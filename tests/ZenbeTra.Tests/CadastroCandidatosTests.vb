@@ -248,4 +248,30 @@ Public Class CadastroCandidatosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ImpressaoDaPessoaJuridicaCorrenteSoDaEmpresa()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        ' Candidate 9972 is a legal entity (person type 3).
+        Pessoa(cnx, 9972)
+        cnx.Execute("UPDATE PESSOA_PESS SET pesTipoPessoa = '3' WHERE pesCodPessoa = 9972")
+        cnx.Execute("DELETE FROM PESSOA_FISICA WHERE pfiCodPessoa = 9972")
+        cnx.Execute("INSERT INTO PESSOA_JURIDICA (pjuCodPessoa) VALUES (9972)")
+        Dim f As f77CadBasico = Acha(9972)
+        Try
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+            Dim p = Application.OpenForms.OfType(Of f76CadPessoalImp)().First(Function(x) x.Visible)
+            ' The current candidate only, within the session's company.
+            p.optOpc(2).Value = True
+            Clica(p.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+            Assert.Contains("rscpjc", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+            Assert.Contains("{MATRICULA_EXTERNA.mteCodEmpresa} = '001' and {MATRICULA_EXTERNA.mteCodPessoa} = 9972", CRRelMgr80.CRGerenciadorRelatorios.UltimoTrabalho)
+            p.Dispose()
+        Finally
+            f.Dispose()
+            cnx.Execute("DELETE FROM PESSOA_JURIDICA WHERE pjuCodPessoa = 9972")
+            Limpa(cnx)
+        End Try
+    End Sub
+
 End Class
