@@ -116,10 +116,8 @@ Partial Class f77ProcSeletivoImp
 
         If SSTab1.TabVisible(0) Then sCarregaDados(0)
         If SSTab1.TabVisible(7) Then sCarregaDados(7)
-        If SSTab1.TabVisible(9) Then sCarregaDados(9)
         ' This fills the lists that depend on the company selection, so it must run after the
-        ' company list is loaded. Tab 9 is not among them: sCarregaDados(9) is called only from
-        ' Form_Load, so the consultant list reflects the company selection at load.
+        ' company list is loaded.
         lstDados_Click(0)
 
         lfLoading = False
@@ -154,6 +152,10 @@ Partial Class f77ProcSeletivoImp
 
                 If SSTab1.TabVisible(8) Then
                     Call sCarregaDados(8)
+                End If
+
+                If SSTab1.TabVisible(9) Then
+                    Call sCarregaDados(9)
                 End If
         End Select
     End Sub

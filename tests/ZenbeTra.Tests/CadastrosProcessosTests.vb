@@ -242,6 +242,50 @@ Public Class CadastrosProcessosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ConsultoresDaImpressaoSeguemAsEmpresasMarcadas()
+        Dim cnx = Entra()
+        Dim limpa As Action = Sub()
+                                  cnx.Execute("DELETE FROM RES_PROC_SELETIVO WHERE pslCodEmpresa = '992'")
+                                  cnx.Execute("DELETE FROM MATRICULA_EXTERNA WHERE mteCodPessoa = 991802")
+                                  cnx.Execute("DELETE FROM EMPRESA WHERE empCodEmpresa = '992'")
+                              End Sub
+        limpa()
+        ' A second company whose process has an employee of its own as responsible consultant.
+        cnx.Execute("INSERT INTO EMPRESA (empCodEmpresa, empRazaoSocial) VALUES ('992', 'Empresa Teste')")
+        cnx.Execute("INSERT INTO MATRICULA_EXTERNA (mteCodEmpresa, mteNroFilialChave, mteCodAgrupMatr, mteCandidato, mteNroMatrExterno, mteCodPessoa, mteNomeExtenso, mteNroFilial, mteUltSituacao) VALUES ('992', 0, '', 0, 991802, 991802, 'Consultor de Teste', 1, '1')")
+        cnx.Execute("INSERT INTO RES_PROC_SELETIVO (pslCodEmpresa, pslCodProcSeletivo, pslDenominacao, pslStatus, pslNroFilial, pslCodPessoaConsResp) VALUES ('992', 'T26', 'Processo da 992', 0, 1, 991802)")
+        S_ZenbeTra.S_Priv.ProcSelet = "11111"
+        CR77Lib.I_UtilObrigReqPessoal = 0
+        Dim f As New f76ProcSelCadastroNew
+        Dim custom As String = CR77LibLogin.HSIS.CustomID
+        Try
+            f.Show()
+            Application.DoEvents()
+            ' The consultant tab shows where CustomID is CST0083.
+            CR77LibLogin.HSIS.CustomID = "CST0083"
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crTBIMPRIME)
+            Dim p = Application.OpenForms.OfType(Of f77ProcSeletivoImp)().Single()
+            Try
+                Dim consultores = Function() Enumerable.Range(0, p.lstDados(9).ListCount).Select(Function(i) p.lstDados(9).List(i)).ToList()
+                Assert.DoesNotContain(consultores(), Function(t) t.Contains("Consultor de Teste"))
+                ' Ticking company 992 lists its processes and its consultant.
+                Dim i992 = Enumerable.Range(0, p.lstDados(0).ListCount).First(Function(i) p.lstDados(0).List(i).StartsWith("992"))
+                p.lstDados(0).Selected(i992) = True
+                p.lstDados(0).ListIndex = i992
+                Application.DoEvents()
+                Assert.Contains(Enumerable.Range(0, p.lstDados(6).ListCount).Select(Function(i) p.lstDados(6).List(i)), Function(t) t.Contains("Processo da 992"))
+                Assert.Contains(consultores(), Function(t) t.Contains("Consultor de Teste"))
+            Finally
+                p.Dispose()
+            End Try
+        Finally
+            CR77LibLogin.HSIS.CustomID = custom
+            f.Dispose()
+            limpa()
+        End Try
+    End Sub
+
     ''' <summary>Removes batch T17 with its user fields and bonuses.</summary>
     Private Shared Sub LimpaLote(ByVal cnx As ADODB.Connection)
         cnx.Execute("DELETE FROM LOTE_INFO_ADM WHERE liaCodLote = 'T17'")
