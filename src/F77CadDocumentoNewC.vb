@@ -209,7 +209,7 @@ L1:     Resume L0
                 ' The dialog runs in save mode and CancelError is set, so cancelling raises an
                 ' error, jumps to L1 and copies nothing. The chosen path is upper-cased before
                 ' use.
-                lsExtDoc = VB.Right(lsOrigDoc, VB6Methods.Len6(lsOrigDoc) - InStr(lsOrigDoc, "."))
+                lsExtDoc = VB.Right(lsOrigDoc, VB6Methods.Len6(lsOrigDoc) - InStrRev(lsOrigDoc, "."))
 
                 'Efetuando as inserções no banco de dados e a criação do diretório solicitado'
                 Call sConsisteCaminho(lblLocalDoc.Caption)
