@@ -168,11 +168,12 @@ L1:
         If Trim(lbldoc.Caption) = "" Then Exit Sub
 
         ' A leading space means no viewer program was found, so the file is opened through its
-        ' Windows association. Otherwise the label is run as a command line.
+        ' Windows association. Otherwise the viewer command before the path is run with the path
+        ' quoted, so a folder with spaces reaches the viewer as one argument.
         If VB.Left(lbldoc.Caption, 1) = " " Then
             Call A_CCrl.ShellExecute(Me.hWnd, "open", Trim(lbldoc.Caption), vbNullString, vbNullString, 1)
         Else
-            Call Shell((Trim(lbldoc.Caption) & ""))
+            Call Shell(Trim(VB.Left(lbldoc.Caption, VB6Methods.Len6(lbldoc.Caption) - VB6Methods.Len6(sArqDoc))) & " """ & sArqDoc & """")
         End If
 L0:     Exit Sub
 ' Failures to start the viewer are swallowed without a message.

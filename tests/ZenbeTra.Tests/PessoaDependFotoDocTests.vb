@@ -299,4 +299,56 @@ Public Class PessoaDependFotoDocTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DocumentoDePastaComPontoVinculadoEAbertoPeloVisualizadorNumaPastaComEspaco()
+        Dim cnx = Entra()
+        Pessoa(cnx, 9866, True)
+        Dim pasta As String = IO.Path.Combine(IO.Path.GetTempPath(), "docs.v1")
+        IO.Directory.CreateDirectory(pasta)
+        Dim orig As String = IO.Path.Combine(pasta, "rg9866.pdf")
+        IO.File.WriteAllText(orig, "RG")
+        ' The viewer configured for pdf writes each argument it gets on a line of its own.
+        Dim saida As String = IO.Path.Combine(IO.Path.GetTempPath(), "visualizador9866.txt")
+        Dim script As String = IO.Path.Combine(IO.Path.GetTempPath(), "visualizador9866.sh")
+        IO.File.WriteAllText(script, "for a in ""$@""; do echo ""[$a]""; done > " & saida & vbLf)
+        IO.File.Delete(saida)
+        cnx.Execute("UPDATE DOCUMENTO_DETALHE SET Localizacao = '/tmp/zenbetra/doc s/' WHERE CodDocumento = 'RG'")
+        cnx.Execute("UPDATE DOCUMENTO_PARAMETROS SET programaVisualizador = 'sh " & script & "' WHERE TipoArquivo = 'pdf'")
+        Dim f = Cadastro(9866)
+        S_ZenbeTra.A_Opcoes.RotVincDocColab = 1
+        Try
+            f.cmdDocumentos.PerformClick()
+            Dim d = Application.OpenForms.OfType(Of f77CadDocumentoNewC)().First(Function(x) x.Visible)
+            d.cboTpDoc.ListIndex = 0
+            d.lstDenomDocumento.ListIndex = 0
+            Dim tm = RespondeArquivo(orig)
+            d.cmdVincula.PerformClick()
+            tm.Stop()
+            ' The copy keeps the file's own extension, whatever dots its folder holds.
+            Assert.EndsWith(".PDF", Trim(Strings.Left(d.lstDocsColab.List(1), 199)))
+            d.lstDocsColab.ListIndex = 1
+            d.cmdAbre.PerformClick()
+            For i = 1 To 50
+                If IO.File.Exists(saida) AndAlso IO.File.ReadAllText(saida).EndsWith(vbLf) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            ' The viewer gets the whole path as one argument.
+            Dim args = IO.File.ReadAllLines(saida)
+            Assert.Single(args)
+            Assert.StartsWith("[/tmp/zenbetra/doc s/", args(0))
+            Assert.EndsWith(".PDF]", args(0))
+            d.Close()
+        Finally
+            S_ZenbeTra.A_Opcoes.RotVincDocColab = 0
+            cnx.Execute("UPDATE DOCUMENTO_DETALHE SET Localizacao = '/tmp/zenbetra/documentos/' WHERE CodDocumento = 'RG'")
+            cnx.Execute("UPDATE DOCUMENTO_PARAMETROS SET programaVisualizador = 'xdg-open' WHERE TipoArquivo = 'pdf'")
+            f.Dispose()
+            Pessoa(cnx, 9866, False)
+            IO.Directory.Delete(pasta, True)
+            If IO.Directory.Exists("/tmp/zenbetra/doc s") Then IO.Directory.Delete("/tmp/zenbetra/doc s", True)
+            IO.File.Delete(script)
+            IO.File.Delete(saida)
+        End Try
+    End Sub
+
 End Class
