@@ -236,6 +236,8 @@ Trata_Erro:
                 Else
                     If opTpVistoOrc(2).Value = True Then
                         sSQL = sSQL & 3 & ","
+                    Else
+                        sSQL = sSQL & 0 & ","
                     End If
                 End If
             End If
