@@ -390,8 +390,8 @@ Trata_Erro:
         opOpc(14).Value = True
         opOpc(16).Value = True
         opTmpResid(0).Value = False
-        opTmpResid(0).Value = False
-        opTmpResid(0).Value = False
+        opTmpResid(1).Value = False
+        opTmpResid(2).Value = False
         lblEsp.Caption = ""
         lblEstCiv.Caption = ""
         lblNacion.Caption = ""

@@ -274,4 +274,21 @@ Public Class CadastroCandidatosTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub IncluirDepoisDeUmResidenteTemporarioLimpaOTempoDeResidencia()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9981)
+        cnx.Execute("UPDATE PESSOA_FISICA SET pfiESEstrTmpResid = 2 WHERE pfiCodPessoa = 9981")
+        Dim f As f77CadBasico = Acha(9981)
+        Try
+            Assert.True(f.opTmpResid(1).Value)
+            Clica(f.CRTBAR1, CRToolBar80.crEnumTBBotoes.crtbInclui)
+            Assert.False(f.opTmpResid(1).Value)
+        Finally
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
 End Class
