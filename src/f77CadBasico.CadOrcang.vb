@@ -320,9 +320,9 @@ Trata_Erro:
             stBar.Panels(3).Text = "Reduzido"
         End If
 
-        ' This runs after the person-type block, so for a candidate (iCandidato = 1) tab 8 ends up
-        ' disabled even on an individual record.
-        If iCandidato <> 1 Then
+        ' As when the screen is cleared, tab 8 stays enabled only on an individual record that is not
+        ' a candidate (iCandidato <> 1), and only for a user of level 0.
+        If fPessoaFisica = True And HSIS.UsrNivel = 0 And iCandidato <> 1 Then
             SSTab1.TabEnabled(8) = True
         Else
             SSTab1.TabEnabled(8) = False

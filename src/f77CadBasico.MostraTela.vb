@@ -126,7 +126,7 @@ Partial Class f77CadBasico
             objProg = .CR_BuscaAcesso(lCodPessoa)
 
             'usr e prog
-            SSTab1.TabEnabled(8) = True
+            SSTab1.TabEnabled(8) = (fPessoaFisica = True And CR77LibLogin.HSIS.UsrNivel = 0 And iCandidato <> 1)
             If .CR_PESLogin = "OPERADOR" Then
                 optLogin(1).Value = True
                 txLoginPadrao.Text = .CR_PESUserID

@@ -291,4 +291,43 @@ Public Class CadastroCandidatosTests
         End Try
     End Sub
 
+    ''' <summary>Finds pCod on the open f77CadBasico, as a user types another number.</summary>
+    Private Shared Sub Busca(ByVal f As f77CadBasico, ByVal pCod As Integer)
+        f.CRMATR1.txMatricula.Text = CStr(pCod)
+        f.CRMATR1.cmdBusca.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub AbaAcessoSoParaPessoaFisicaNaoCandidataComUsuarioDeNivelZero()
+        Dim cnx = Entra()
+        Limpa(cnx)
+        Pessoa(cnx, 9982)
+        Pessoa(cnx, 9983)
+        ' Two employees (not candidates); 9983 is of person type 3, a legal entity.
+        cnx.Execute("UPDATE MATRICULA_EXTERNA SET mteCandidato = 0 WHERE mteCodPessoa IN (9982, 9983)")
+        cnx.Execute("UPDATE PESSOA_PESS SET pesCandidato = 0, pesTipoPessoa = IF(pesCodPessoa = 9983, '3', '1') WHERE pesCodPessoa IN (9982, 9983)")
+        CR77LibLogin.HSIS.IndCandidato = False
+        Dim f As f77CadBasico = Acha(9982)
+        Try
+            Assert.True(f.SSTab1.TabEnabled(8))
+            Busca(f, 9983)
+            Assert.Equal("Jurídica", f.stBar.Panels(2).Text)
+            Assert.False(f.SSTab1.TabEnabled(8))
+            CR77LibLogin.HSIS.UsrNivel = 1
+            Busca(f, 9982)
+            Assert.Equal("Física", f.stBar.Panels(2).Text)
+            Assert.False(f.SSTab1.TabEnabled(8))
+            ' A new registration is shown as generated, without being read back.
+            Gera(f, "CadCand Beto")
+            Assert.False(f.frInclusao.Visible)
+            Assert.False(f.SSTab1.TabEnabled(8))
+        Finally
+            CR77LibLogin.HSIS.UsrNivel = 0
+            CR77LibLogin.HSIS.IndCandidato = True
+            f.Dispose()
+            Limpa(cnx)
+        End Try
+    End Sub
+
 End Class
