@@ -351,7 +351,7 @@ TrataErro:
 			
 			.Reserva = ""
 			.UserID = oPreCadAdm.UserID
-			.UserPWD = oPreCadAdm.UserID
+			.UserPWD = oPreCadAdm.UserPWD
 			
 			.Salva(pModo)
 			

@@ -3,8 +3,9 @@
 ' of the pre-registered person shown and the certificate print (ASO) of a pre-registered person's exam;
 ' the basic data shown without a marital status, a password saved after a refused save, the functional
 ' data opened before the basic data, the dependents screen kept open while an edit is pending,
-' Seleção de Inativos pre-registering a person whose blank identity card an active employee shares, and
-' Seleção de Inativos left open when Admissão Coletiva closes.
+' Seleção de Inativos pre-registering a person whose blank identity card an active employee shares,
+' Seleção de Inativos left open when Admissão Coletiva closes, and the pre-registration's password that
+' a collective admission stores.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -503,6 +504,45 @@ Public Class AdmissaoColetivaTests
         Finally
             adm.Dispose()
             inativos.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdmissaoColetivaGravaASenhaDoPreCadastro()
+        Dim cnx = Entra()
+        Dim cliente As String = CR77LibLogin.HSIS.CustomID
+        ' The exam and benefit-contract checks are CST0001's.
+        CR77LibLogin.HSIS.CustomID = ""
+        Dim limpa = Sub()
+                        Dim cod As String = Valor(cnx, "SELECT IFNULL(MAX(pesCodPessoa), 0) FROM PESSOA_PESS WHERE pesNomeExtenso = 'Teste Admitido'")
+                        For Each tb In {"MATRICULA_EXTERNA WHERE mteCodPessoa", "PESSOA_PESS WHERE pesCodPessoa", "PESSOA_FISICA WHERE pfiCodPessoa", "PESSOA_FUNC WHERE pfuCodPessoa", "PESSOA_FIS_FUNC WHERE pffCodPessoa",
+                                        "RGL_HISTORICO_SALARIAL WHERE CodPessoa", "HIST_LOTACAO WHERE hltCodPessoa", "HIST_COD_GFIP WHERE hcgCodPessoa"}
+                            cnx.Execute("DELETE FROM " & tb & " = " & cod)
+                        Next
+                        cnx.Execute("DELETE FROM PRE_CADASTRO_ADM WHERE prcCodPreCad = 9747")
+                        cnx.Execute("DELETE FROM PESQ_ADM WHERE psaTpPesq = 1")
+                    End Sub
+        limpa()
+        cnx.Execute("INSERT INTO PRE_CADASTRO_ADM (prcCodPreCad, prcCodEmpresa, prcNroFilial, prcCodAgrupMatr, prcNomeExtenso, prcNomeReduzido, prcTipoPessoa, prcSexo, prcDataNascim, prcEstadoCivil, prcNacionalidade, prcGrauInstrucao, prcCPFNumeroDigito, prcDoador, prcNaturalizado, prcCasadoBras, prcTpVisto, prcCodLotacao, prcCodCargo, prcValorSalario, prcUserID, prcUserPwd) VALUES (9747, '001', 1, '', 'Teste Admitido', 'Admitido', '1', '1', '1990-05-12', '1', '10', '7', '39053344705', 0, 0, 0, 0, '01', '1', 2100, 'TADMIT', 'Sx71q')")
+        ' Registration number equal to 9747.
+        cnx.Execute("INSERT INTO PESQ_ADM (psaCampo, psaCondicao1, psaCondicao2, psaOpcao1, psaOpcao2, psaTpPesq) VALUES (14, 1, -1, '9747', '', 1)")
+        Dim t = FechaModais()
+        Dim f As New sSelAdm
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.cmdExecSelec.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(1, f.List1.ListCount)
+            f.cmdSelTodos.PerformClick()
+            f.cmdPrograma.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("TADMIT Sx71q", Valor(cnx, "SELECT CONCAT(pesUserId, ' ', pesUserPwd) FROM PESSOA_PESS WHERE pesNomeExtenso = 'Teste Admitido'"))
+        Finally
+            CR77LibLogin.HSIS.CustomID = cliente
+            t.Stop()
+            f.Dispose()
+            limpa()
         End Try
     End Sub
 
