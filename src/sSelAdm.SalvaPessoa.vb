@@ -189,9 +189,8 @@ ProcInclui:
 				SQL = SQL & oLib.CR_DesformatVlr(oPreCadAdm.NumeroCalcado) & ","
 			End If
 			SQL = SQL & "'" & oLib.CR_fCheckTexto(oPreCadAdm.TpFtrSangue) & "',"
-			' The stored flag is the inverse of Doador. For example, Doador = 1 writes 0 and
-			' Doador = 0 writes 1.
-			SQL = SQL & CStr(If(oPreCadAdm.Doador <> 0, 0, 1)) & ","
+			' A donor (any nonzero Doador) is stored as 1 and a non-donor as 0, as the person screens read it.
+			SQL = SQL & CStr(If(oPreCadAdm.Doador <> 0, 1, 0)) & ","
 			
 			' The last donation date is kept only when Doador is exactly 1. Any other value writes
 			' NULL, even when a date was entered.
@@ -276,7 +275,7 @@ ProcInclui:
 			SQL = SQL & "pfiManequim=" & If(Trim(oPreCadAdm.Manequim) = "", "NULL", CStr(oPreCadAdm.Manequim)) & ","
 			SQL = SQL & "pfiNumeroCalcado=" & If(Trim(oPreCadAdm.NumeroCalcado) = "", "NULL", CStr(oLib.CR_DesformatVlr(oPreCadAdm.NumeroCalcado))) & ","
 			SQL = SQL & "pfiTpFtrSangue='" & oLib.CR_fCheckTexto(oPreCadAdm.TpFtrSangue) & "',"
-			SQL = SQL & "pfiDoador=" & CStr(If(oPreCadAdm.Doador <> 0, 0, 1)) & ","
+			SQL = SQL & "pfiDoador=" & CStr(If(oPreCadAdm.Doador <> 0, 1, 0)) & ","
 			SQL = SQL & "pfiDataUltimaDoacao=" & If(oPreCadAdm.Doador = 1 AndAlso oPreCadAdm.DataUltimaDoacao <> "", CStr(oLib.CR_FormatDataEdit(oPreCadAdm.DataUltimaDoacao, CR77LibLogin.HSIS.BDClasse, "")), "NULL") & ","
 			SQL = SQL & "pfiDeficFisico=" & CStr(oPreCadAdm.DeficFisico) & ","
 			SQL = SQL & "pfiNroCamisa=" & CStr(NroCamisa) & ","

@@ -4,8 +4,8 @@
 ' the basic data shown without a marital status, a password saved after a refused save, the functional
 ' data opened before the basic data, the dependents screen kept open while an edit is pending,
 ' Seleção de Inativos pre-registering a person whose blank identity card an active employee shares,
-' Seleção de Inativos left open when Admissão Coletiva closes, and the pre-registration's password that
-' a collective admission stores.
+' Seleção de Inativos left open when Admissão Coletiva closes, and the pre-registration's password and donor
+' flag that a collective admission stores.
 ' Needs db/load.sh run first (seed user ADMIN / admin123, company 001). Message boxes go to the file
 ' named by ZENBETRA_MSG_LOG.
 Imports ZenbeTra
@@ -508,7 +508,7 @@ Public Class AdmissaoColetivaTests
     End Sub
 
     <Fact>
-    Public Sub AdmissaoColetivaGravaASenhaDoPreCadastro()
+    Public Sub AdmissaoColetivaGravaASenhaEODoadorDoPreCadastro()
         Dim cnx = Entra()
         Dim cliente As String = CR77LibLogin.HSIS.CustomID
         ' The exam and benefit-contract checks are CST0001's.
@@ -538,6 +538,8 @@ Public Class AdmissaoColetivaTests
             f.cmdPrograma.PerformClick()
             Application.DoEvents()
             Assert.Equal("TADMIT Sx71q", Valor(cnx, "SELECT CONCAT(pesUserId, ' ', pesUserPwd) FROM PESSOA_PESS WHERE pesNomeExtenso = 'Teste Admitido'"))
+            ' Not a donor on the pre-registration (0), not a donor on the person.
+            Assert.Equal("0", Valor(cnx, "SELECT pfiDoador FROM PESSOA_FISICA JOIN PESSOA_PESS ON pesCodPessoa = pfiCodPessoa WHERE pesNomeExtenso = 'Teste Admitido'"))
         Finally
             CR77LibLogin.HSIS.CustomID = cliente
             t.Stop()
